@@ -7,6 +7,7 @@ Partial Public Class Form1
 	
 	Public ch_StaffRoll1_1_Px As Integer
 	Public ch_StaffRoll1_1_Py As Integer
+	Public ch_StaffRoll1_1_Dx, ch_StaffRoll1_1_Dy As Integer
 	
 	Public Sub DrawScoreRanking1_1_1(ByVal CanvasWork As Bitmap)
 		

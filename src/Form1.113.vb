@@ -461,7 +461,7 @@ Partial Public Class Form1
         StageAllToolStripMenuItem.Checked = False
     End Sub
 
-    Private Sub LineFrame4ToolStripMenuItem_Click(sender As Object, e As EventArgs)   '2024/09/15
+    Private Sub LineFrame4ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LineFrame4ToolStripMenuItem.Click   '2024/09/15
         If LineFrame4ToolStripMenuItem.Checked = True Then
             m_CdCg_Lf_On = 1
         End If
@@ -470,7 +470,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub KzStfrLineFrameToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub KzStfrLineFrameToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KzStfrLineFrameToolStripMenuItem.Click
         If KzStfrLineFrameToolStripMenuItem.Checked = True Then
             m_Kz_Stfr_On = 1
         End If

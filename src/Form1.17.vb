@@ -239,5 +239,41 @@ Partial Public Class Form1
     End Sub
 
 
+    '敵表示
+    Public Sub DisplayTeki_0_125(ByVal CanvasWork As Bitmap)
+        Dim iz As Integer
+
+        ' Slots 0 to 125; every active slot is drawn by the routine of its stage, B(m_Back_No).
+        For iz = 0 To 125
+
+            If ch_Teki1_1_Active(iz) = 1 Then
+
+                If m_Back_No = 1 Then
+                    Ptn_Draw_Teki1_1_N56_B1(CanvasWork, iz)
+                End If
+
+                If m_Back_No = 2 Then
+                    Ptn_Draw_Teki1_1_N56_B2(CanvasWork, iz)
+                End If
+
+                If m_Back_No = 3 Then
+                    Ptn_Draw_Teki1_1_N56_B3(CanvasWork, iz)
+                End If
+
+                If m_Back_No = 4 Then
+                    Ptn_Draw_Teki1_1_N56_B4(CanvasWork, iz)
+                End If
+
+                If m_Back_No = 5 Then
+                    Ptn_Draw_Teki1_1_N56_B5(CanvasWork, iz)
+                End If
+
+            End If
+
+        Next
+
+    End Sub
+
+
 
 End Class

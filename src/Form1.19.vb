@@ -124,29 +124,29 @@ Partial Public Class Form1
 
         ' Same rule as above: the bottom edge stays at Py - 7, and the piece grows 11 px per count
         ' behind the side piece drawn next.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0_Bkf02.Image, ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 10, ch_Teki1_1_Py(ti1_1) - 5 - 19 - 11 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 17, 20, 11 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0.Image, ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19, 40, 40)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0_Bkf02.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 10), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 11 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 17, 20, 11 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19, 40, 40)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0_Bkf02.Image, ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 10, ch_Teki1_1_Py(ti1_1) - 5 - 19 - 11 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 17, 20, 11 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0.Image, ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19, 40, 40)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0_Bkf02.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 10), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 11 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 17, 20, 11 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19, 40, 40)
 
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_4.Image, ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66 + 60, 80, 40)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_4.Image, ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66 + 60, 80, 40)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66 + 60, 80, 40)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66 + 60, 80, 40)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_3.Image, ch_Teki1_1_Px(ti1_1) - 15 - 30 - 1.3 * ch_Teki1_1_Rt1_2(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66, 60, 120)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_3.Image, ch_Teki1_1_Px(ti1_1) - 15 + 30 + 1.3 * ch_Teki1_1_Rt1_2(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66, 60, 120)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 1.3 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66, 60, 120)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 1.3 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66, 60, 120)
 
         ' Horizontal offsets build up joint by joint, and each part further out adds one more Rt
         ' term. With Rt1_2 to Rt1_6 all at 10 from a zero start, the arm end below sits 7 + 36 +
         ' 30 + 57 + 33 = 163 px further out than at rest.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_2.Image, ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27, 40, 80)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27, 40, 80)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_2.Image, ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27, 40, 80)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27, 40, 80)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_8.Image, ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57, 40, 160)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57, 40, 160)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_8.Image, ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57, 40, 160)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57, 40, 160)
 
 
         ' The pivot is the top centre of the lower arm segment, at its x + 20 and its y. Point
@@ -166,8 +166,8 @@ Partial Public Class Form1
         ' width varies from 217 to 263 and x shifts by -11 to 11. The length is 50 × (Rt1_4 +
         ' Rt1_5 + Rt1_6). From a zero start that is 250 px at cycle frame 45, 1500 px from frame
         ' 90 to 100, and zero again by frame 150.
-        gr.DrawImage(Me.PicE_Laser0_0_3.Image, ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + rnd.Next(12) - rnd.Next(12) - 100, ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116 + 150, 240 + rnd.Next(24) - rnd.Next(24), 50 * ch_Teki1_1_Rt1_4(ti1_1) + 50 * ch_Teki1_1_Rt1_5(ti1_1) + 50 * ch_Teki1_1_Rt1_6(ti1_1))
-        gr.DrawImage(Me.PicBsf1_8.Image, ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116, 40, 160)
+        gr.DrawImage(Me.PicE_Laser0_0_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + rnd.Next(12) - rnd.Next(12) - 100), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116 + 150, 240 + rnd.Next(24) - rnd.Next(24), 50 * ch_Teki1_1_Rt1_4(ti1_1) + 50 * ch_Teki1_1_Rt1_5(ti1_1) + 50 * ch_Teki1_1_Rt1_6(ti1_1))
+        gr.DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116, 40, 160)
 
 
         mtx = New System.Drawing.Drawing2D.Matrix()
@@ -176,27 +176,27 @@ Partial Public Class Form1
         gr.Transform = mtx
 
         rnd = New Random()
-        gr.DrawImage(Me.PicE_Laser0_0_3.Image, ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + rnd.Next(12) - rnd.Next(12) - 100, ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116 + 150, 240 + rnd.Next(24) - rnd.Next(24), 50 * ch_Teki1_1_Rt1_4(ti1_1) + 50 * ch_Teki1_1_Rt1_5(ti1_1) + 50 * ch_Teki1_1_Rt1_6(ti1_1))
-        gr.DrawImage(Me.PicBsf1_8.Image, ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116, 40, 160)
+        gr.DrawImage(Me.PicE_Laser0_0_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + rnd.Next(12) - rnd.Next(12) - 100), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116 + 150, 240 + rnd.Next(24) - rnd.Next(24), 50 * ch_Teki1_1_Rt1_4(ti1_1) + 50 * ch_Teki1_1_Rt1_5(ti1_1) + 50 * ch_Teki1_1_Rt1_6(ti1_1))
+        gr.DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116, 40, 160)
 
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_6.Image, ch_Teki1_1_Px(ti1_1) - 65 - 80 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36, 160, 80)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_6.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 - 80 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36, 160, 80)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_7.Image, ch_Teki1_1_Px(ti1_1) - 65 + 80 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36, 160, 80)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 + 80 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36, 160, 80)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX, 80, 160)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX, 80, 160)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX, 80, 160)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX, 80, 160)
 
 
         ' These raised pieces move only 1.3 × Rt1_5 beyond the shoulder chain, so they trail the
         ' arm tip. The bottom edge stays at Py - 101 and the piece grows 16 px per count. The +23
         ' offset with width 34 centres it on the 80-wide part drawn next, which covers its base.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5_Bkf01.Image, ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Rt1_5(ti1_1) + 23, ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Rt1_5(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48, 80, 160)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Rt1_5(ti1_1) + 23), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48, 80, 160)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5_Bkf01.Image, ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Rt1_5(ti1_1) + 23, ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Rt1_5(ti1_1), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48, 80, 160)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Rt1_5(ti1_1) + 23), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48, 80, 160)
 
 
     End Sub

@@ -12,6 +12,8 @@ Partial Class Form1
     Friend WithEvents StopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents JikiSuuGageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ScoreGageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LineFrame4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KzStfrLineFrameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PlayerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents JikiSuu0ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents JikiSuu1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -65,4 +67,25 @@ Partial Class Form1
     Friend WithEvents PicCdCg39s As System.Windows.Forms.PictureBox
     Friend WithEvents PicCdCg40s As System.Windows.Forms.PictureBox
     Friend WithEvents PicCdCg41s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg42s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg43s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg44s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg45s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg46s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg47s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg48s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg49s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg50s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg51s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg52s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg53s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg54s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg55s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg56s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg57s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg58s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg59s As System.Windows.Forms.PictureBox
+    Friend WithEvents PicText_CdCg_1_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicText_CGOA_1_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicText_CGCA_1_1 As System.Windows.Forms.PictureBox
 End Class

@@ -203,7 +203,7 @@ Partial Public Class Form1
 
         '左足
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_1.Image,
-                            ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1),
+                            CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 + 23,
                             50,
                             100)
@@ -211,7 +211,7 @@ Partial Public Class Form1
 
         '右足
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_1.Image,
-                            ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1),
+                            CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 + 23,
                             50,
                             100)
@@ -233,67 +233,67 @@ Partial Public Class Form1
 
         '左ブレード
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_0.Image,
-                            ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1),
+                            CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22,
                             50,
                             50)
 
         '右ブレード
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_0.Image,
-                            ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1),
+                            CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22,
                             50,
                             50)
 
         '左上腕の裏
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_2_Bkf01.Image,
-                            ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * ch_Teki1_1_Rt1_3(ti1_1) + 11,
+                            CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * ch_Teki1_1_Rt1_3(ti1_1) + 11),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 82 - 13 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 30,
                             28,
                             13 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
         '左上腕
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_2.Image,
-                            ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * ch_Teki1_1_Rt1_3(ti1_1),
+                            CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * ch_Teki1_1_Rt1_3(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 82,
                             50,
                             100)
 
         '右上腕の裏
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_2_Bkf01.Image,
-                            ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * ch_Teki1_1_Rt1_3(ti1_1) + 11,
+                            CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * ch_Teki1_1_Rt1_3(ti1_1) + 11),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 82 - 13 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 30,
                             28,
                             13 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
         '右上腕
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_2.Image,
-                            ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * ch_Teki1_1_Rt1_3(ti1_1),
+                            CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * ch_Teki1_1_Rt1_3(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 82,
                             50,
                             100)
 
         '左大腕
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_5.Image,
-                                        ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 5.8 * ch_Teki1_1_Rt1_4(ti1_1) - 0.67 * 10 * ch_Teki1_1_Rt1_5(ti1_1),
+                                        CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 5.8 * ch_Teki1_1_Rt1_4(ti1_1) - 0.67 * 10 * ch_Teki1_1_Rt1_5(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 - 70,
                                         80,
                                         200)
         '右大腕
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_5.Image,
-                                        ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 5.8 * ch_Teki1_1_Rt1_4(ti1_1) + 0.67 * 10 * ch_Teki1_1_Rt1_5(ti1_1),
+                                        CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 5.8 * ch_Teki1_1_Rt1_4(ti1_1) + 0.67 * 10 * ch_Teki1_1_Rt1_5(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 - 70,
                                         80,
                                         200)
         '右スラスタ
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_6.Image,
-                                        ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 5.8 * ch_Teki1_1_Rt1_4(ti1_1) - 2.9 * ch_Teki1_1_Rt1_5(ti1_1),
+                                        CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 5.8 * ch_Teki1_1_Rt1_4(ti1_1) - 2.9 * ch_Teki1_1_Rt1_5(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 + 68,
                                         50,
                                         150)
         '左スラスタ
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_6.Image,
-                                        ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 5.8 * ch_Teki1_1_Rt1_4(ti1_1) + 2.9 * ch_Teki1_1_Rt1_5(ti1_1),
+                                        CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 5.8 * ch_Teki1_1_Rt1_4(ti1_1) + 2.9 * ch_Teki1_1_Rt1_5(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 + 68,
                                         50,
                                         150)
@@ -320,7 +320,7 @@ Partial Public Class Form1
             ' (Rt1_4+Rt1_5+Rt1_6): 0 before frame 41 of the Rt1_1 cycle, and 1500 when all three
             ' are 10 (frames 90..100). Example: 10, 10, 5 gives 1250.
             .DrawImage(Me.PicE_Laser1_0_3.Image,
-                            ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 5.8 * ch_Teki1_1_Rt1_4(ti1_1) - 0.9 * ch_Teki1_1_Rt1_5(ti1_1) - 0.4 * ch_Teki1_1_Rt1_5(ti1_1) + RD_L.Next(12) - RD_L.Next(12) - 80,
+                            CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 5.8 * ch_Teki1_1_Rt1_4(ti1_1) - 0.9 * ch_Teki1_1_Rt1_5(ti1_1) - 0.4 * ch_Teki1_1_Rt1_5(ti1_1) + RD_L.Next(12) - RD_L.Next(12) - 80),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 + 68 + 88 + 190,
                             240 + RD_L.Next(24) - RD_L.Next(24),
                             50 * ch_Teki1_1_Rt1_4(ti1_1) + 50 * ch_Teki1_1_Rt1_5(ti1_1) + 50 * ch_Teki1_1_Rt1_6(ti1_1))
@@ -328,7 +328,7 @@ Partial Public Class Form1
             ' Drawn after the beam and under the same transform, so it rotates with the beam about
             ' its own top-centre.
             .DrawImage(Me.PicBsf2_5.Image,
-                            ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 5.8 * ch_Teki1_1_Rt1_4(ti1_1) - 0.9 * ch_Teki1_1_Rt1_5(ti1_1) - 0.4 * ch_Teki1_1_Rt1_5(ti1_1),
+                            CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 5.8 * ch_Teki1_1_Rt1_4(ti1_1) - 0.9 * ch_Teki1_1_Rt1_5(ti1_1) - 0.4 * ch_Teki1_1_Rt1_5(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 + 68 + 88,
                             80,
                             200)
@@ -347,13 +347,13 @@ Partial Public Class Form1
             Dim RD_R As New System.Random
             ' Same beam geometry and length rule as the left beam, with its own jitter.
             .DrawImage(Me.PicE_Laser1_0_3.Image,
-                            ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 5.8 * ch_Teki1_1_Rt1_4(ti1_1) + 0.9 * ch_Teki1_1_Rt1_5(ti1_1) + 0.4 * ch_Teki1_1_Rt1_5(ti1_1) + RD_R.Next(12) - RD_R.Next(12) - 80,
+                            CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 5.8 * ch_Teki1_1_Rt1_4(ti1_1) + 0.9 * ch_Teki1_1_Rt1_5(ti1_1) + 0.4 * ch_Teki1_1_Rt1_5(ti1_1) + RD_R.Next(12) - RD_R.Next(12) - 80),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 + 68 + 88 + 190,
                             240 + RD_R.Next(24) - RD_R.Next(24),
                             50 * ch_Teki1_1_Rt1_4(ti1_1) + 50 * ch_Teki1_1_Rt1_5(ti1_1) + 50 * ch_Teki1_1_Rt1_6(ti1_1))
 
             .DrawImage(Me.PicBsf2_5.Image,
-                            ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 5.8 * ch_Teki1_1_Rt1_4(ti1_1) + 0.9 * ch_Teki1_1_Rt1_5(ti1_1) + 0.4 * ch_Teki1_1_Rt1_5(ti1_1),
+                            CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 5.8 * ch_Teki1_1_Rt1_4(ti1_1) + 0.9 * ch_Teki1_1_Rt1_5(ti1_1) + 0.4 * ch_Teki1_1_Rt1_5(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 + 68 + 88,
                             80,
                             200)
@@ -361,21 +361,21 @@ Partial Public Class Form1
 
         '左大腿後
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_4.Image,
-                                         ch_Teki1_1_Px(ti1_1) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 5.8 * ch_Teki1_1_Rt1_4(ti1_1),
+                                         CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 5.8 * ch_Teki1_1_Rt1_4(ti1_1)),
                                          ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37,
                                          100,
                                          100)
 
         '右大腿後
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_4.Image,
-                                         ch_Teki1_1_Px(ti1_1) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 5.8 * ch_Teki1_1_Rt1_4(ti1_1),
+                                         CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 5.8 * ch_Teki1_1_Rt1_4(ti1_1)),
                                          ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37,
                                          100,
                                          100)
 
         '左下腕
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_2.Image,
-                                        ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_4(ti1_1),
+                                        CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_4(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 + 28,
                                         50,
                                         100)
@@ -383,21 +383,21 @@ Partial Public Class Form1
 
         '右下腕
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_2.Image,
-                                        ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_4(ti1_1),
+                                        CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_4(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 + 28,
                                         50,
                                         100)
 
         '左腿後
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_3.Image,
-                                         ch_Teki1_1_Px(ti1_1) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1),
+                                         CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1)),
                                          ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28,
                                          100,
                                          50)
 
         '右腿後
         Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_3.Image,
-                                        ch_Teki1_1_Px(ti1_1) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1),
+                                        CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28,
                                         100,
                                         50)

@@ -6,10 +6,6 @@ Partial Public Class Form1
 
 
 
-    ''' <summary>
-    ''' Highest enemy index, inclusive. Arrays indexed by enemy need ch_Teki1_1_MAX + 1 rows.
-    ''' </summary>
-    Public Const ch_Teki1_1_MAX As Integer = (322)
 
     Sub PutTeki1_1_V4_Val0_0_0(ByVal Kazu0 As Integer, ByVal Kazu1 As Integer)
 

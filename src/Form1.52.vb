@@ -6,9 +6,7 @@ Partial Public Class Form1
     '-----------------------------
     'Teki1-1 ( Teki1-1 )
     '-----------------------------
-    Public Const ch_Teki1_1_MAX As Integer = 0 + 322
     'Val0_0_0
-    Public Const ch_Teki1_1_V8_Val0_0_0_MAX As Integer = 0 + 47
 
     'V2_Yw_Val0_0_0(Wing/y/Walk)
 

@@ -283,6 +283,7 @@ Partial Class Form1
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(798, 573)
+        Me.ContextMenuStrip = Me.ContextMenuStrip1
         Me.Controls.Add(Me.PicCdCg_Lf_0_0)
         Me.Controls.Add(Me.PicText_CGCA_1_1)
         Me.Controls.Add(Me.PicText_CGOA_1_1)

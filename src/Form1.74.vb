@@ -1,5 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
+    Public ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_cnt As Integer
 
     ''' <summary>
     ''' Launches one bullet into slot (Kazu0, Kazu1) only if that slot is inactive. If an old bullet

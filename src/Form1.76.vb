@@ -1,5 +1,8 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
+    Public ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_cnt As Integer
+    Public ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_cnt As Integer
+    Public ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_cnt As Integer
 
     ''' <summary>
     ''' Parks all 20 slots at x = B270 + 2550, mid-height and inactive, then zeroes the wave

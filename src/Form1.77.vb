@@ -3,6 +3,7 @@ Option Explicit On
 
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
+	Public ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_cnt As Integer
 
 	Public Sub PutTeki1_1_56_St1_V8_Yw_Enk_Val0_0_1(ByVal Kazu1 As Integer)
 

@@ -2,6 +2,8 @@ Imports System.Math
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
+    Public ch_Teki1_1_56_V36_Val0_0_0_cnt As Integer
+    Public ch_Teki1_1_56_V36_Val0_0_1_cnt As Integer
 
     ''' <summary>
     ''' Moves the 60 turning bullets of this volley. Each bullet turns at a rate set by its group

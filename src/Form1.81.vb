@@ -2,6 +2,8 @@ Option Strict Off
 Option Explicit On
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
+	Public ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_cnt As Integer
+	Public ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_cnt As Integer
 	
 	''' <summary>
 	''' Each frame, every active bullet in this wave steps its turn timer, turns its heading, moves,

@@ -3,6 +3,9 @@ Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
+    Public ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_cnt As Integer
+    Public ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_cnt As Integer
+    Public ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_cnt As Integer
 
 #Region "Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0"
     Public Sub MoveTeki1_1_56_St4_V2_Yw_Enk_Val0_0_0()

@@ -2,6 +2,8 @@ Option Strict Off
 Option Explicit On
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
+	Public ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_cnt As Integer
+	Public ch_Teki1_1_56_St4_V20_En6_Val0_0_0_cnt As Integer
 
 	'------------------------------ ******************* ----------------------------------------------------
 	Public Sub PutTeki1_1_56_St4_V3_Val0_0_1(ByVal Kazu1 As Integer)

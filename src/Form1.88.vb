@@ -4,6 +4,10 @@ Imports VB = Microsoft.VisualBasic
 Imports System.Math
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
+	Public ch_Teki1_1_56_St4_V20_En6_Val0_0_1_cnt As Integer
+	Public ch_Teki1_1_56_St4_V36_Val0_0_0_cnt As Integer
+	Public ch_Teki1_1_56_St4_V36_Val0_0_1_cnt As Integer
+	Public ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_cnt As Integer
 	''' <summary>
 	''' Fires six timed rings of 20 bullets each from slots 0 to 119, on counts 10, 15, 50, 55, 90
 	''' and 95 of a cycle of 300 calls.

@@ -1,5 +1,6 @@
 Partial Public Class Form1
     Inherits Form
+    Public ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_cnt As Integer
 
     Public Sub PutTeki1_1_56_St4_V4_Yw_Enk_Val0_0_0(Kazu1 As Integer)
 

@@ -1,5 +1,7 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
+    Public ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_cnt As Integer
+    Public ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_cnt As Integer
 
     ''' <summary>
     ''' Launches bullet Kazu1 of the left wave from the first enemy's position. Bullets go out in

@@ -2,6 +2,9 @@ Imports System.Math
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
+    Public ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_cnt As Integer
+    Public ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_cnt As Integer
+    Public ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_cnt As Integer
 
     Sub PutTeki1_1_Toujyou_56_St1_V20_En6_Val0_0_0(Kazu1%)
         ' A slot still in flight is left alone. If a wave fires again before that slot's earlier

@@ -3,6 +3,10 @@ Option Explicit On
 
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
+	Public ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_cnt As Integer
+	Public ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_cnt As Integer
+	Public ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_cnt As Integer
+	Public ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_cnt As Integer
 
 #Region "                 Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1"
 

@@ -1,5 +1,7 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
+    Public ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_cnt As Integer
+    Public ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_cnt As Integer
 
     Sub PutTeki1_1_Toujyou_56_St3_V9_Val0_0_1(ByVal Kazu1 As Integer)
         ' A slot still in flight is left as it is. A burst that comes round while its earlier

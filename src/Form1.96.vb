@@ -1,5 +1,7 @@
 Partial Public Class Form1
     Inherits Form
+    Public ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_cnt As Integer
+    Public ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_cnt As Integer
 
 
     ''' <summary>

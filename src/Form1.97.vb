@@ -5,6 +5,12 @@ Partial Public Class Form1
     Public ch_Back0_0_2_Px, ch_Back0_0_2_Py As Integer
     Public ch_Back0_0_3_Px, ch_Back0_0_3_Py As Integer
     Public ch_Back4_0_0_Px, ch_Back4_0_0_Py As Integer
+    Public ch_Back0_0_0_Px, ch_Back0_0_0_Py, ch_Back0_0_4_Py As Integer
+    Public ch_Back0_0_0_Dx, ch_Back0_0_0_Dy, ch_Back0_0_1_Dx, ch_Back0_0_1_Dy As Integer
+    Public ch_Back0_0_2_Dx, ch_Back0_0_2_Dy, ch_Back0_0_3_Dx, ch_Back0_0_3_Dy As Integer
+    Public ch_Back4_0_0_Dx, ch_Back4_0_0_Dy, ch_Back4_0_1_Px, ch_Back4_0_1_Py As Integer
+    Public ch_Back4_0_1_Dx, ch_Back4_0_1_Dy, ch_Back4_0_2_Dx, ch_Back4_0_2_Dy As Integer
+    Public ch_Back4_0_3_Dx, ch_Back4_0_3_Dy As Integer
 
     ''' <summary>
     ''' Draws two 400-pixel-wide columns. The left one comes from the left half of Img and the right

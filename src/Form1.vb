@@ -244,6 +244,7 @@ Partial Public Class Form1
     Dim ch_Jiki1_1_Bakuhatuen1_1_0_bonbon(128) As Integer
     Dim ch_Jiki1_1_Bakuhatuen1_1_0_bonbon_cnt(128) As Integer
     Dim ch_Jiki1_1_Bakuhatuen1_1_0_active(128) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_cnt As Integer
 
     'Jiki1_1_Lock1_1
     Dim ch_Jiki1_1_Lock1_1_x(322) As Integer
@@ -1186,8 +1187,10 @@ Partial Public Class Form1
     Dim ch_Teki1_1_56_BackFire1_1_0_bonbon(99) As Integer
     Dim ch_Teki1_1_56_BackFire1_1_0_bonbon_cnt(99) As Integer
     Dim ch_Teki1_1_56_BackFire1_1_0_active(99) As Integer
+    Dim ch_Teki1_1_56_BackFire1_1_0_cnt As Integer
 
     'Teki1_1_56_Bakuhatuen1_1
+    Const ch_Teki1_1_56_Bakuhatuen1_1_0_MAX As Integer = 319
     Dim ch_Teki1_1_56_Bakuhatuen1_1_0_x(319) As Integer
     ''' <summary>
     ''' The 56_Bakuhatuen sets differ in length: _0 has 320 entries, while _1 and _2 have 160 each.
@@ -1202,6 +1205,7 @@ Partial Public Class Form1
     Dim ch_Teki1_1_56_Bakuhatuen1_1_0_bonbon(319) As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_0_bonbon_cnt(319) As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_0_active(319) As Integer
+    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_cnt As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_1_x(159) As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_1_y(159) As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_1_dx(159) As Integer
@@ -1212,6 +1216,7 @@ Partial Public Class Form1
     Dim ch_Teki1_1_56_Bakuhatuen1_1_1_bonbon(159) As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_1_bonbon_cnt(159) As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_1_active(159) As Integer
+    Dim ch_Teki1_1_56_Bakuhatuen1_1_1_cnt As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_2_x(159) As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_2_y(159) As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_2_dx(159) As Integer
@@ -1222,6 +1227,7 @@ Partial Public Class Form1
     Dim ch_Teki1_1_56_Bakuhatuen1_1_2_bonbon(159) As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_2_bonbon_cnt(159) As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_2_active(159) As Integer
+    Dim ch_Teki1_1_56_Bakuhatuen1_1_2_cnt As Integer
 
     'Teki1_1_56_V36_
     Dim ch_Teki1_1_56_V36_Val0_0_0_x(35) As Integer
