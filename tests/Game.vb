@@ -53,6 +53,17 @@ Public Class Game
         Next
     End Sub
 
+    ''' <summary>
+    ''' Starts stage 1 from the File menu, ticks past 201 and skips the ship's fly-in, so the ship
+    ''' stands at the bottom of the screen under the player's control.
+    ''' </summary>
+    Public Sub StartStage1()
+        Click("Stage1")
+        Tick(2)
+        Me("m_GameTime") = 300
+        Tick()
+    End Sub
+
     Public Sub KeyDown(key As Keys)
         Run("OnKeyDown", New KeyEventArgs(key))
     End Sub
