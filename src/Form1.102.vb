@@ -13,10 +13,11 @@ Partial Public Class Form1
         ' scroll at different rates. Any other background number leaves the canvas untouched.
         ' Graphics.FromImage throws if CanvasWork has an indexed pixel format.
         If 5 <> Me.m_Back_No Then Exit Sub
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         '左端の街
         'ここから
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -44,7 +45,7 @@ Partial Public Class Form1
         ' The second copy sits directly below the first. Rows Py-600 to Py-1 and Py to Py+599 meet
         ' with no gap, so while Py stays from 0 to 600, canvas rows 0 to 599 are always covered by
         ' this strip.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -72,7 +73,7 @@ Partial Public Class Form1
 
         '２つ目の街
         'ここから
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -101,7 +102,7 @@ Partial Public Class Form1
         ' is Px(1)+348, the same as source column 348. At zero offset the strip lands where it
         ' sits in the picture and meets the centre strip at x 390. Source and destination sizes
         ' match (42 by 600), so nothing is stretched.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -128,7 +129,7 @@ Partial Public Class Form1
 
         ' Right half of pair 1 reads the same offset index as the left half, so both halves always
         ' move together. Its source starts at column 410, where the centre strip ends.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -156,7 +157,7 @@ Partial Public Class Form1
         ' Drawing order matters where strips overlap. Later draws overwrite earlier ones, so when
         ' offsets differ, outer pairs cover inner strips and the centre strip is covered by
         ' everything.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -184,7 +185,7 @@ Partial Public Class Form1
 
         '３つ目の街
         'ここから
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -211,7 +212,7 @@ Partial Public Class Form1
 
         ' Left half of pair 2: 390-42-44 gives a destination offset of 304, matching source column
         ' 304, just left of pair 1.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -238,7 +239,7 @@ Partial Public Class Form1
 
         ' Right half of pair 2: 410+42 gives 452, matching source column 452, just right of pair
         ' 1's 410 to 451.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -265,7 +266,7 @@ Partial Public Class Form1
 
         ' Lower copy of pair 2's right half, placed at Py(2) to close the vertical gap like every
         ' other strip.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -293,7 +294,7 @@ Partial Public Class Form1
 
         '４つ目の街
         'ここから
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -321,7 +322,7 @@ Partial Public Class Form1
         ' Left half of pair 3: 390-42-44-44 gives 260, matching source column 260. Each added term
         ' is the width of one inner strip, so changing a width means changing every outer pair's
         ' sum.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -347,7 +348,7 @@ Partial Public Class Form1
         )
 
         ' Right half of pair 3: 410+42+44 gives 496, matching source column 496.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -372,7 +373,7 @@ Partial Public Class Form1
             GraphicsUnit.Pixel
         )
 
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -400,7 +401,7 @@ Partial Public Class Form1
 
         '５つ目の街
         'ここから
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -427,7 +428,7 @@ Partial Public Class Form1
 
         ' Left half of pair 4 is only 12 pixels wide: 390-42-44-44-12 gives 248, matching source
         ' column 248.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -453,7 +454,7 @@ Partial Public Class Form1
         )
 
         ' Right half of pair 4: 410+42+44+44 gives 540, matching source column 540.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -479,7 +480,7 @@ Partial Public Class Form1
         )
 
         ' Lower copy of pair 4's right half, at Py(4).
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -507,7 +508,7 @@ Partial Public Class Form1
 
         '6つ目の街
         'ここから
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -533,7 +534,7 @@ Partial Public Class Form1
         )
 
         ' Left half of pair 5: the chain reaches 142, matching source column 142, 106 pixels wide.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -559,7 +560,7 @@ Partial Public Class Form1
         )
 
         ' Right half of pair 5: the chain reaches 552, matching source column 552.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -585,7 +586,7 @@ Partial Public Class Form1
         )
 
         ' Lower copy of pair 5's right half, at Py(5).
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -613,7 +614,7 @@ Partial Public Class Form1
 
         '7つ目の街
         'ここから
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -639,7 +640,7 @@ Partial Public Class Form1
         )
 
         ' Left half of pair 6: the chain reaches 30, matching source column 30, 112 pixels wide.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -666,7 +667,7 @@ Partial Public Class Form1
 
         ' Right half of pair 6: the chain reaches 658, matching source column 658. This strip ends
         ' at Px(6)+769.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -692,7 +693,7 @@ Partial Public Class Form1
         )
 
         ' Lower copy of pair 6's right half, at Py(6).
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -720,7 +721,7 @@ Partial Public Class Form1
 
         '8つ目の街
         'ここから
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -734,7 +735,7 @@ Partial Public Class Form1
             ),
             New Rectangle(
                 New Point(
-                    2,
+                    0,
                     0
                 ),
                 New Size(
@@ -746,8 +747,8 @@ Partial Public Class Form1
         )
 
         ' Left half of pair 7: the subtractions total exactly 390, so this strip starts at Px(7)
-        ' itself, with its source at column 2, 30 pixels wide.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        ' itself, with its source at column 0, 30 pixels wide.
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -761,7 +762,7 @@ Partial Public Class Form1
             ),
             New Rectangle(
                 New Point(
-                    2,
+                    0,
                     0
                 ),
                 New Size(
@@ -773,8 +774,8 @@ Partial Public Class Form1
         )
 
         ' Right half of pair 7: the chain totals 770, so this strip spans Px(7)+770 to Px(7)+799,
-        ' with its source at columns 769 to 798.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        ' with its source at columns 770 to 799.
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -788,7 +789,7 @@ Partial Public Class Form1
             ),
             New Rectangle(
                 New Point(
-                    769,
+                    770,
                     0
                 ),
                 New Size(
@@ -801,7 +802,7 @@ Partial Public Class Form1
 
         ' Lower copy of the outermost right strip, at Py(7). This is the last draw, so it lies
         ' above everything else where strips overlap.
-        Graphics.FromImage(CanvasWork).DrawImage(
+        g.DrawImage(
             Me.PicBack4_0_0.Image,
             New Rectangle(
                 New Point(
@@ -815,7 +816,7 @@ Partial Public Class Form1
             ),
             New Rectangle(
                 New Point(
-                    769,
+                    770,
                     0
                 ),
                 New Size(
@@ -827,5 +828,6 @@ Partial Public Class Form1
         )
         'ここまで
 
+        g.Dispose()
     End Sub
 End Class
