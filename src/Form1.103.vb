@@ -17,6 +17,7 @@ Partial Public Class Form1
     ''' it must be called exactly once per frame.
     ''' </summary>
     Public Sub Draw_Jiki1_1(ByVal CanvasWork As Bitmap)
+        Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
         If m_Jiki_No = 1 Then
             If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Then
                 ' The ship frame only animates on even stages. If the counter takes each value
@@ -42,7 +43,7 @@ Partial Public Class Form1
             ' Each half can then be stretched by its own Sx and Sy.
             If D2_1D = 1 Then
                 ' The flames are drawn before the hull, so the hull covers their upper ends.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_Bkf1_1.Image _
+                g.DrawImage(PicJiki1_Bkf1_1.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + 5 + 1 + 1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 + 46 - 6) _
                             , New Size(20 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
@@ -51,7 +52,7 @@ Partial Public Class Form1
                             , System.Drawing.GraphicsUnit.Pixel)
                 ' Ship 1 uses the same flame image on both sides. Ships 2 and 3 have a separate
                 ' image for the right flame.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_Bkf1_1.Image _
+                g.DrawImage(PicJiki1_Bkf1_1.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px + 30 + 5 + 1 - 3, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 + 46 - 6) _
                             , New Size(20 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
@@ -61,7 +62,7 @@ Partial Public Class Form1
                 ' The left half starts Sx pixels further left, so it widens outward from the
                 ' centre line. Sy / 2 is a Double here, and it is rounded when the Point is built.
                 ' For example, Py = 100 and Sy = 5 gives 92.5, which becomes 92.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1.Image _
+                g.DrawImage(PicJiki1.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 5) _
                             , New Size(30 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1) _
                             ) _
@@ -69,7 +70,7 @@ Partial Public Class Form1
                             , New Size(30, 60)) _
                             , System.Drawing.GraphicsUnit.Pixel)
                 ' The right half always starts at Px + 30 and widens to the right by Sx1_2.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1.Image _
+                g.DrawImage(PicJiki1.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px + 30, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 5) _
                             , New Size(30 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2) _
                             ) _
@@ -78,14 +79,14 @@ Partial Public Class Form1
                             , System.Drawing.GraphicsUnit.Pixel)
             Else
                 'Jiki_Bkf1_1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_Bkf1_1.Image _
+                g.DrawImage(PicJiki1_Bkf1_1.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px + 20 - 16 - 2, ch_Jiki1_1_Py + 46) _
                             , New Size(20, 8 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
                             , New Rectangle(New Point(0, 0) _
                             , New Size(20, ch_Teki1_1_Bakuhatuen1_1_0_MAX)) _
                             , System.Drawing.GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1_Bkf1_1.Image _
+                g.DrawImage(PicJiki1_Bkf1_1.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px + 20 + 16 + 1 - 7, ch_Jiki1_1_Py + 46) _
                             , New Size(20, 8 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
@@ -95,7 +96,7 @@ Partial Public Class Form1
                 ' In single-image mode each frame is 60 pixels wide, so the source x is 60 * Acn.
                 ' Ship 1 is drawn 5 pixels up and left of Px and Py, while ships 2 and 3 are drawn
                 ' at Px and Py.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki1.Image _
+                g.DrawImage(PicJiki1.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px - 5, ch_Jiki1_1_Py - 5) _
                             , New Size(60, 60) _
                             ) _
@@ -122,28 +123,28 @@ Partial Public Class Form1
             If D2_1D = 1 Then
                 ' Ship 2's flame images are 26 by 62 pixels. Its flames are drawn 15 pixels higher
                 ' than ship 1's.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Bkf1_1.Image _
+                g.DrawImage(PicJiki2_Bkf1_1.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + 2 + 1 + 1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 + 46 - 15) _
                             , New Size(26 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
                             , New Rectangle(New Point(0, 0) _
                             , New Size(26, 62)) _
                             , System.Drawing.GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Bkf1_2.Image _
+                g.DrawImage(PicJiki2_Bkf1_2.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px + 30 + 2 + 1 - 3, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 + 46 - 15) _
                             , New Size(26 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
                             , New Rectangle(New Point(0, 0) _
                             , New Size(26, 62)) _
                             , System.Drawing.GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2.Image _
+                g.DrawImage(PicJiki2.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 5) _
                             , New Size(30 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1) _
                             ) _
                             , New Rectangle(New Point(30 * ch_Jiki1_1_Acn, 0) _
                             , New Size(30, 60)) _
                             , System.Drawing.GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2.Image _
+                g.DrawImage(PicJiki2.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px + 30, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 5) _
                             , New Size(30 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2) _
                             ) _
@@ -152,21 +153,21 @@ Partial Public Class Form1
                             , System.Drawing.GraphicsUnit.Pixel)
             Else
                 'Jiki_Bkf1_1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Bkf1_1.Image _
+                g.DrawImage(PicJiki2_Bkf1_1.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px + 17 - 14, ch_Jiki1_1_Py + 46 - 15) _
                             , New Size(26, 8 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
                             , New Rectangle(New Point(0, 0) _
                             , New Size(26, 62)) _
                             , System.Drawing.GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2_Bkf1_2.Image _
+                g.DrawImage(PicJiki2_Bkf1_2.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px + 17 + 14, ch_Jiki1_1_Py + 46 - 15) _
                             , New Size(26, 8 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
                             , New Rectangle(New Point(0, 0) _
                             , New Size(26, 62)) _
                             , System.Drawing.GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki2.Image _
+                g.DrawImage(PicJiki2.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py) _
                           , New Size(60, 60) _
                           ) _
@@ -192,28 +193,28 @@ Partial Public Class Form1
             End If
             If D2_1D = 1 Then
                 ' Ship 3's flame images are 20 by 56 pixels.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Bkf1_1.Image _
+                g.DrawImage(PicJiki3_Bkf1_1.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1 + 5 + 5, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 + 46 - 6) _
                             , New Size(20 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
                             , New Rectangle(New Point(0, 0) _
                             , New Size(20, 56)) _
                             , System.Drawing.GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Bkf1_2.Image _
+                g.DrawImage(PicJiki3_Bkf1_2.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px + 30 + 5 - 5, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 + 46 - 6) _
                             , New Size(20 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
                             , New Rectangle(New Point(0, 0) _
                             , New Size(20, 56)) _
                             , System.Drawing.GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3.Image _
+                g.DrawImage(PicJiki3.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px - ch_Jiki1_1_Sx1_1, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_1 / 2 - 5) _
                             , New Size(30 + ch_Jiki1_1_Sx1_1, 60 + ch_Jiki1_1_Sy1_1) _
                             ) _
                             , New Rectangle(New Point(30 * ch_Jiki1_1_Acn, 0) _
                             , New Size(30, 60)) _
                             , System.Drawing.GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3.Image _
+                g.DrawImage(PicJiki3.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px + 30, ch_Jiki1_1_Py - ch_Jiki1_1_Sy1_2 / 2 - 5) _
                             , New Size(30 + ch_Jiki1_1_Sx1_2, 60 + ch_Jiki1_1_Sy1_2) _
                             ) _
@@ -222,21 +223,21 @@ Partial Public Class Form1
                             , System.Drawing.GraphicsUnit.Pixel)
             Else
                 'Jiki_Bkf1_1
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Bkf1_1.Image _
+                g.DrawImage(PicJiki3_Bkf1_1.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px + 20 - 10, ch_Jiki1_1_Py + 46) _
                             , New Size(20, 8 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
                             , New Rectangle(New Point(0, 0) _
                             , New Size(20, 56)) _
                             , System.Drawing.GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3_Bkf1_2.Image _
+                g.DrawImage(PicJiki3_Bkf1_2.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px + 20 + 10, ch_Jiki1_1_Py + 46) _
                             , New Size(20, 8 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
                             , New Rectangle(New Point(0, 0) _
                             , New Size(20, 56)) _
                             , System.Drawing.GraphicsUnit.Pixel)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicJiki3.Image _
+                g.DrawImage(PicJiki3.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px, ch_Jiki1_1_Py) _
                         , New Size(60, 60) _
                         ) _
@@ -245,6 +246,7 @@ Partial Public Class Form1
                         , System.Drawing.GraphicsUnit.Pixel)
             End If
         End If
+        End Using
 
         '無敵モード
         If m_Muteki_Mode = 0 Then
@@ -287,6 +289,7 @@ Partial Public Class Form1
     ''' sheet cell used.
     ''' </summary>
     Public Sub DrawJiki1_1_Bakuhatuen1_1_0(ByVal CanvasWork As Bitmap)
+        Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
         ' The loop includes ch_Jiki1_1_Bakuhatuen1_1_0_MAX, so all four arrays need at least 129
         ' elements.
         For i As Integer = 0 To ch_Jiki1_1_Bakuhatuen1_1_0_MAX
@@ -298,7 +301,7 @@ Partial Public Class Form1
                         ' offset is always half the size, so the effect stays centred on its x and
                         ' y. For example, size 40 uses an offset of 20.
                         If i >= 0 And i <= 15 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image _
+                            g.DrawImage(PicZbak5bb.Image _
                                         , New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 10) _
                                         , New Size(20, 20) _
                                         ) _
@@ -307,7 +310,7 @@ Partial Public Class Form1
                                         , System.Drawing.GraphicsUnit.Pixel)
                         End If
                         If i >= 16 And i <= 31 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image _
+                            g.DrawImage(PicZbak5bb.Image _
                                         , New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20) _
                                         , New Size(40, 40) _
                                         ) _
@@ -319,7 +322,7 @@ Partial Public Class Form1
                         ' ch_Teki1_1_Bakuhatuen1_1_0_MAX, so changing either constant moves which
                         ' slots are drawn at which size.
                         If i >= 32 And i <= ch_Teki1_1_V8_Val0_0_0_MAX Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image _
+                            g.DrawImage(PicZbak5bb.Image _
                                         , New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30) _
                                         , New Size(60, 60) _
                                         ) _
@@ -329,7 +332,7 @@ Partial Public Class Form1
                         End If
                         ' The largest size takes its cell from x = 400 on the sheet, not 320.
                         If i >= 48 And i <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image _
+                            g.DrawImage(PicZbak5bb.Image _
                                         , New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40) _
                                         , New Size(80, 80) _
                                         ) _
@@ -340,7 +343,7 @@ Partial Public Class Form1
 
                         ' From 65 upward the four sizes repeat in the same order.
                         If i >= 65 And i <= 79 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image _
+                            g.DrawImage(PicZbak5bb.Image _
                                         , New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 10) _
                                         , New Size(20, 20) _
                                         ) _
@@ -349,7 +352,7 @@ Partial Public Class Form1
                                         , System.Drawing.GraphicsUnit.Pixel)
                         End If
                         If i >= 80 And i <= 96 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image _
+                            g.DrawImage(PicZbak5bb.Image _
                                         , New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 20) _
                                         , New Size(40, 40) _
                                         ) _
@@ -357,8 +360,8 @@ Partial Public Class Form1
                                         , New Size(80, 80)) _
                                         , System.Drawing.GraphicsUnit.Pixel)
                         End If
-                        If i >= 98 And i <= 109 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image _
+                        If i >= 97 And i <= 109 Then
+                            g.DrawImage(PicZbak5bb.Image _
                                         , New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30) _
                                         , New Size(60, 60) _
                                         ) _
@@ -367,7 +370,7 @@ Partial Public Class Form1
                                         , System.Drawing.GraphicsUnit.Pixel)
                         End If
                         If i >= 110 And i <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicZbak5bb.Image _
+                            g.DrawImage(PicZbak5bb.Image _
                                         , New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40) _
                                         , New Size(80, 80) _
                                         ) _
@@ -380,6 +383,7 @@ Partial Public Class Form1
                 End If
             End If
         Next
+        End Using
     End Sub
 
 End Class
