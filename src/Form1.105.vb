@@ -11,11 +11,12 @@ Partial Public Class Form1
     ''' The closed panel's top left corner is 55 left of and 280 above ch_Jiki1_1_Px, ch_Jiki1_1_Py.
     ''' </summary>
     Public Sub Draw_Ptn_JikiLockPanel1_1_1(CanvasWork As Bitmap, Img1 As Image)
+        Using g As Graphics = Graphics.FromImage(CanvasWork)
         If m_GameTime >= 321 And m_GameTime <= 400 Then
             ' Grow phase, with t = m_GameTime - 321 running from 0 to 79. The panel is 2t by 1.5t
             ' around the fixed point (Px + 25, Py - 220), which is also the centre of the full 160
             ' by 120 panel drawn from 401 on. At 400 it is 158 by 118.5.
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1, ch_Jiki1_1_Px - 55 + 80 - (m_GameTime - 321), CSng(ch_Jiki1_1_Py - 280 + 60 - 0.75 * (m_GameTime - 321)), 2 * (m_GameTime - 321), CSng(1.5 * (m_GameTime - 321)))
+            g.DrawImage(Img1, ch_Jiki1_1_Px - 55 + 80 - (m_GameTime - 321), CSng(ch_Jiki1_1_Py - 280 + 60 - 0.75 * (m_GameTime - 321)), 2 * (m_GameTime - 321), CSng(1.5 * (m_GameTime - 321)))
         End If
         ' Between 401 and 4900 the panel's shape follows ch_Jiki1_1_Shot1_1_Py_St, not the time.
         If m_GameTime >= 401 And m_GameTime <= 4900 Then
@@ -24,7 +25,7 @@ Partial Public Class Form1
             ' pixels for the quarters to line up with the whole panel. Steps below 0 or above 30
             ' draw nothing in this window.
             If ch_Jiki1_1_Shot1_1_Py_St = 0 Then
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1,
+                g.DrawImage(Img1,
                                                         ch_Jiki1_1_Px - 55,
                                                         ch_Jiki1_1_Py - 280,
                                                         160, 120)
@@ -34,22 +35,22 @@ Partial Public Class Form1
             ' down. At step 15 that is 70 sideways, 56 up and 14 down.
             If ch_Jiki1_1_Shot1_1_Py_St >= 1 And ch_Jiki1_1_Shot1_1_Py_St <= 15 Then
                 '左上
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1,
+                g.DrawImage(Img1,
                                   New Rectangle(New Point(ch_Jiki1_1_Px - 55 - 5 * (ch_Jiki1_1_Shot1_1_Py_St - 1), ch_Jiki1_1_Py - 280 - 4 * (ch_Jiki1_1_Shot1_1_Py_St - 1)), New Size(80, 60)),
                                                         New Rectangle(New Point(0, 0), New Size(80, 60)),
                                                             GraphicsUnit.Pixel)
                 '右上
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1,
+                g.DrawImage(Img1,
                                   New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * (ch_Jiki1_1_Shot1_1_Py_St - 1), ch_Jiki1_1_Py - 280 - 4 * (ch_Jiki1_1_Shot1_1_Py_St - 1)), New Size(80, 60)),
                                                         New Rectangle(New Point(80, 0), New Size(80, 60)),
                                                             GraphicsUnit.Pixel)
                 '左下
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1,
+                g.DrawImage(Img1,
                                   New Rectangle(New Point(ch_Jiki1_1_Px - 55 - 5 * (ch_Jiki1_1_Shot1_1_Py_St - 1), ch_Jiki1_1_Py - 280 + 60 + (ch_Jiki1_1_Shot1_1_Py_St - 1)), New Size(80, 60)),
                                                         New Rectangle(New Point(0, 60), New Size(80, 60)),
                                                             GraphicsUnit.Pixel)
                 '右下
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1,
+                g.DrawImage(Img1,
                               New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * (ch_Jiki1_1_Shot1_1_Py_St - 1), ch_Jiki1_1_Py - 280 + 60 + (ch_Jiki1_1_Shot1_1_Py_St - 1)), New Size(80, 60)),
                                                     New Rectangle(New Point(80, 60), New Size(80, 60)),
                                                         GraphicsUnit.Pixel)
@@ -60,22 +61,22 @@ Partial Public Class Form1
             ' the middle, the upper ones end 8 low and the lower ones end 2 high.
             If ch_Jiki1_1_Shot1_1_Py_St >= 16 And ch_Jiki1_1_Shot1_1_Py_St <= 30 Then
                 '左上
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1,
+                g.DrawImage(Img1,
                                   New Rectangle(New Point(ch_Jiki1_1_Px - 55 - 65 + 5 * (ch_Jiki1_1_Shot1_1_Py_St - 15), ch_Jiki1_1_Py - 280 - 52 + 4 * (ch_Jiki1_1_Shot1_1_Py_St - 15)), New Size(80, 60)),
                                                         New Rectangle(New Point(0, 0), New Size(80, 60)),
                                                             GraphicsUnit.Pixel)
                 '右上
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1,
+                g.DrawImage(Img1,
                                   New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 80 + 65 - 5 * (ch_Jiki1_1_Shot1_1_Py_St - 15), ch_Jiki1_1_Py - 280 - 52 + 4 * (ch_Jiki1_1_Shot1_1_Py_St - 15)), New Size(80, 60)),
                                                         New Rectangle(New Point(80, 0), New Size(80, 60)),
                                                             GraphicsUnit.Pixel)
                 '左下
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1,
+                g.DrawImage(Img1,
                                   New Rectangle(New Point(ch_Jiki1_1_Px - 55 - 65 + 5 * (ch_Jiki1_1_Shot1_1_Py_St - 15), ch_Jiki1_1_Py - 280 + 60 + 13 - (ch_Jiki1_1_Shot1_1_Py_St - 15)), New Size(80, 60)),
                                                         New Rectangle(New Point(0, 60), New Size(80, 60)),
                                                             GraphicsUnit.Pixel)
                 '右下
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1,
+                g.DrawImage(Img1,
                               New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 80 + 65 - 5 * (ch_Jiki1_1_Shot1_1_Py_St - 15), ch_Jiki1_1_Py - 280 + 60 + 13 - (ch_Jiki1_1_Shot1_1_Py_St - 15)), New Size(80, 60)),
                                                     New Rectangle(New Point(80, 60), New Size(80, 60)),
                                                         GraphicsUnit.Pixel)
@@ -89,26 +90,27 @@ Partial Public Class Form1
         ' Double results become Integer with halves rounded to even, so 58.5 becomes 58.
         If m_GameTime >= 4901 And m_GameTime <= 4980 Then
             '左上
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1,
+            g.DrawImage(Img1,
                                   New Rectangle(New Point(ch_Jiki1_1_Px - 55 - 5 * ch_Jiki1_1_Shot1_1_Py_St + 0.5 * (m_GameTime - 4901), ch_Jiki1_1_Py - 280 - 4 * ch_Jiki1_1_Shot1_1_Py_St + 0.75 * (m_GameTime - 4901)), New Size(80 - (m_GameTime - 4901), 60 - 0.75 * (m_GameTime - 4901))),
                                                         New Rectangle(New Point(0, 0), New Size(80, 60)),
                                                             GraphicsUnit.Pixel)
             '右上
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1,
+            g.DrawImage(Img1,
                                   New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * ch_Jiki1_1_Shot1_1_Py_St + 0.5 * (m_GameTime - 4901), ch_Jiki1_1_Py - 280 - 4 * ch_Jiki1_1_Shot1_1_Py_St + 0.75 * (m_GameTime - 4901)), New Size(80 - (m_GameTime - 4901), 60 - 0.75 * (m_GameTime - 4901))),
                                                         New Rectangle(New Point(80, 0), New Size(80, 60)),
                                                             GraphicsUnit.Pixel)
             '左下
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1,
+            g.DrawImage(Img1,
                                   New Rectangle(New Point(ch_Jiki1_1_Px - 55 - 5 * ch_Jiki1_1_Shot1_1_Py_St + 0.5 * (m_GameTime - 4901), ch_Jiki1_1_Py - 280 + 60 + ch_Jiki1_1_Shot1_1_Py_St + 0.75 * (m_GameTime - 4901)), New Size(80 - (m_GameTime - 4901), 60 - 0.75 * (m_GameTime - 4901))),
                                                         New Rectangle(New Point(0, 60), New Size(80, 60)),
                                                             GraphicsUnit.Pixel)
             '右下
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img1,
+            g.DrawImage(Img1,
                               New Rectangle(New Point(ch_Jiki1_1_Px - 55 + 80 + 5 * ch_Jiki1_1_Shot1_1_Py_St + 0.5 * (m_GameTime - 4901), ch_Jiki1_1_Py - 280 + 60 + ch_Jiki1_1_Shot1_1_Py_St + 0.75 * (m_GameTime - 4901)), New Size(80 - (m_GameTime - 4901), 60 - 0.75 * (m_GameTime - 4901))),
                                                     New Rectangle(New Point(80, 60), New Size(80, 60)),
                                                         GraphicsUnit.Pixel)
         End If
+        End Using
     End Sub
     ''' <summary>
     ''' Draws the panel only while m_Lock_Panel_On is 1, with the image picked by m_Jiki_No. A ship
@@ -152,6 +154,8 @@ Partial Public Class Form1
                         g1 = Graphics.FromImage(CanvasWork)
                         g1.Transform = g2
                         g1.DrawImage(PicJiki1_Bc1_1.Image, ch_Jiki1_1_Px - 35, ch_Jiki1_1_Py - 360, 120, 360)
+                        g1.Dispose()
+                        g2.Dispose()
                     End If
                     If m_Jiki_No = 2 Then
                         '==========================================================================回転描画
@@ -161,6 +165,8 @@ Partial Public Class Form1
                         g1 = Graphics.FromImage(CanvasWork)
                         g1.Transform = g2
                         g1.DrawImage(PicJiki2_Bc1_1.Image, ch_Jiki1_1_Px - 35, ch_Jiki1_1_Py - 360, 120, 360)
+                        g1.Dispose()
+                        g2.Dispose()
                     End If
                     If m_Jiki_No = 3 Then
                         '==========================================================================回転描画
@@ -170,6 +176,8 @@ Partial Public Class Form1
                         g1 = Graphics.FromImage(CanvasWork)
                         g1.Transform = g2
                         g1.DrawImage(PicJiki3_Bc1_1.Image, ch_Jiki1_1_Px - 35, ch_Jiki1_1_Py - 360, 120, 360)
+                        g1.Dispose()
+                        g2.Dispose()
                     End If
                 End If
             End If
@@ -194,6 +202,10 @@ Partial Public Class Form1
                         g3 = Graphics.FromImage(CanvasWork)
                         g3.Transform = g4
                         g3.DrawImage(PicJiki1_Bc1_1.Image, ch_Jiki1_1_Px - 35, ch_Jiki1_1_Py - 360, 120, 360)
+                        g1.Dispose()
+                        g2.Dispose()
+                        g3.Dispose()
+                        g4.Dispose()
                     End If
                     If m_Jiki_No = 2 Then
                         '==========================================================================回転描画
@@ -210,6 +222,10 @@ Partial Public Class Form1
                         g3 = Graphics.FromImage(CanvasWork)
                         g3.Transform = g4
                         g3.DrawImage(PicJiki2_Bc1_1.Image, ch_Jiki1_1_Px - 35, ch_Jiki1_1_Py - 360, 120, 360)
+                        g1.Dispose()
+                        g2.Dispose()
+                        g3.Dispose()
+                        g4.Dispose()
                     End If
                     If m_Jiki_No = 3 Then
                         '==========================================================================回転描画
@@ -226,6 +242,10 @@ Partial Public Class Form1
                         g3 = Graphics.FromImage(CanvasWork)
                         g3.Transform = g4
                         g3.DrawImage(PicJiki3_Bc1_1.Image, ch_Jiki1_1_Px - 35, ch_Jiki1_1_Py - 360, 120, 360)
+                        g1.Dispose()
+                        g2.Dispose()
+                        g3.Dispose()
+                        g4.Dispose()
                     End If
                 End If
             End If
@@ -263,6 +283,14 @@ Partial Public Class Form1
                         g7 = Graphics.FromImage(CanvasWork)
                         g7.Transform = g8
                         g7.DrawImage(PicJiki1_Bc1_1.Image, ch_Jiki1_1_Px - 35, ch_Jiki1_1_Py - 360, 120, 360)
+                        g1.Dispose()
+                        g2.Dispose()
+                        g3.Dispose()
+                        g4.Dispose()
+                        g5.Dispose()
+                        g6.Dispose()
+                        g7.Dispose()
+                        g8.Dispose()
                     End If
                     If m_Jiki_No = 2 Then
                         '==========================================================================回転描画
@@ -293,6 +321,14 @@ Partial Public Class Form1
                         g7 = Graphics.FromImage(CanvasWork)
                         g7.Transform = g8
                         g7.DrawImage(PicJiki2_Bc1_1.Image, ch_Jiki1_1_Px - 35, ch_Jiki1_1_Py - 360, 120, 360)
+                        g1.Dispose()
+                        g2.Dispose()
+                        g3.Dispose()
+                        g4.Dispose()
+                        g5.Dispose()
+                        g6.Dispose()
+                        g7.Dispose()
+                        g8.Dispose()
                     End If
                     If m_Jiki_No = 3 Then
                         '==========================================================================回転描画
@@ -323,6 +359,14 @@ Partial Public Class Form1
                         g7 = Graphics.FromImage(CanvasWork)
                         g7.Transform = g8
                         g7.DrawImage(PicJiki3_Bc1_1.Image, ch_Jiki1_1_Px - 35, ch_Jiki1_1_Py - 360, 120, 360)
+                        g1.Dispose()
+                        g2.Dispose()
+                        g3.Dispose()
+                        g4.Dispose()
+                        g5.Dispose()
+                        g6.Dispose()
+                        g7.Dispose()
+                        g8.Dispose()
                     End If
                 End If
             End If
