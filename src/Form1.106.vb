@@ -59,6 +59,8 @@ Partial Public Class Form1
                                            New Rectangle(New Point(ch_Item1_1_x(n, k), ch_Item1_1_y(n, k) + 16 + ch_Item1_1_acn(n, k)), New Size(32, 16)),
                                            New Rectangle(New Point(0, 16), New Size(32, 16)),
                                            GraphicsUnit.Pixel)
+                                tGraphics1.Dispose()
+                                tMatrix1.Dispose()
                             End If
                             If m_Back_No = 2 Or m_Back_No = 4 Or m_Back_No = 6 Or m_Back_No = 8 Then
                                 ' 海面の島
@@ -82,6 +84,8 @@ Partial Public Class Form1
                                            New Rectangle(New Point(ch_Item1_1_x(n, k), ch_Item1_1_y(n, k) + 16 + ch_Item1_1_acn(n, k)), New Size(32, 16)),
                                            New Rectangle(New Point(0, 16), New Size(32, 16)),
                                            GraphicsUnit.Pixel)
+                                tGraphics2.Dispose()
+                                tMatrix2.Dispose()
                             End If
                         End If
                     Next k
@@ -136,6 +140,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5282)) + ax + 0), CInt(aKeisuu * (0 + 42))), New Size(CInt(aKeisuu * (27.5 * (m_GameTime - 5282))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 42))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 If m_GameTime >= 5302 And m_GameTime <= 5701 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
@@ -143,6 +148,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(0 + n1 + ax), CInt(aKeisuu * (0 + 42) + n2)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 42))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 If m_GameTime >= 5702 And m_GameTime <= 5721 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
@@ -153,6 +159,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(aKeisuu * (0 + 27.5 * (m_GameTime - 5702)) + ax), CInt(aKeisuu * (0 + 42))), New Size(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5702))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 42))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 ' Kiroku02.jpg    
                 If m_GameTime >= 5302 And m_GameTime <= 5321 Then
@@ -162,6 +169,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(0 + 0 + ax), CInt(aKeisuu * (0 + 142))), New Size(CInt(aKeisuu * (27.5 * (m_GameTime - 5302))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 142))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 If m_GameTime >= 5322 And m_GameTime <= 5681 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
@@ -169,6 +177,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(0 + n3 + ax), CInt(aKeisuu * (0 + 142) + n4)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 142))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 If m_GameTime >= 5682 And m_GameTime <= 5701 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
@@ -176,6 +185,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(0 + ax), CInt(aKeisuu * (0 + 142))), New Size(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5682))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 142))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 ' Kiroku03.jpg  
                 If m_GameTime >= 5322 And m_GameTime <= 5341 Then
@@ -184,6 +194,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5322)) + ax + 0), CInt(aKeisuu * (0 + 241))), New Size(CInt(aKeisuu * (27.5 * (m_GameTime - 5322))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 241))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 If m_GameTime >= 5342 And m_GameTime <= 5661 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
@@ -191,6 +202,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(0 + n5 + ax), CInt(aKeisuu * (0 + 241) + n6)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 241))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 If m_GameTime >= 5662 And m_GameTime <= 5681 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
@@ -198,6 +210,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(aKeisuu * (0 + 27.5 * (m_GameTime - 5662)) + ax), CInt(aKeisuu * (0 + 241))), New Size(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5662))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 241))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 ' Kiroku04.jpg    
                 If m_GameTime >= 5342 And m_GameTime <= 5361 Then
@@ -206,6 +219,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(0 + 0 + ax), CInt(aKeisuu * (0 + 340))), New Size(CInt(aKeisuu * (27.5 * (m_GameTime - 5342))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 340))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 If m_GameTime >= 5362 And m_GameTime <= 5641 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
@@ -213,6 +227,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(0 + n7 + ax), CInt(aKeisuu * (0 + 340) + n8)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 340))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 If m_GameTime >= 5642 And m_GameTime <= 5661 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
@@ -220,6 +235,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(0 + ax), CInt(aKeisuu * (0 + 340))), New Size(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5642))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 340))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 ' Kiroku05.jpg  
                 If m_GameTime >= 5362 And m_GameTime <= 5381 Then
@@ -228,6 +244,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5362)) + ax + 0), CInt(aKeisuu * (0 + 440))), New Size(CInt(aKeisuu * (27.5 * (m_GameTime - 5362))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 440))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 If m_GameTime >= 5382 And m_GameTime <= 5621 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
@@ -235,6 +252,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(0 + n9 + ax), CInt(aKeisuu * (0 + 440) + n10)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 440))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 If m_GameTime >= 5622 And m_GameTime <= 5641 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
@@ -242,6 +260,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(aKeisuu * (0 + 27.5 * (m_GameTime - 5622)) + ax), CInt(aKeisuu * (0 + 440))), New Size(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5622))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 440))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 ' Kiroku06.jpg  
                 If m_GameTime >= 5382 And m_GameTime <= 5401 Then
@@ -250,6 +269,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(0 + 0 + ax), CInt(aKeisuu * (0 + 543))), New Size(CInt(aKeisuu * (27.5 * (m_GameTime - 5382))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 543))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 If m_GameTime >= 5402 And m_GameTime <= 5601 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
@@ -257,6 +277,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(0 + n11 + ax), CInt(aKeisuu * (0 + 543) + n12)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 543))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
                 If m_GameTime >= 5602 And m_GameTime <= 5621 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
@@ -264,6 +285,7 @@ Partial Public Class Form1
                                         New Rectangle(New Point(CInt(0 + ax), CInt(aKeisuu * (0 + 543))), New Size(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5602))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 543))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
+                    tGraphics1.Dispose()
                 End If
             End If
             '******外へスクロールここまで******
@@ -279,6 +301,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5302 And m_GameTime <= 5701 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawString("1P SCORE", aFont1, aBrush1, aPoint1)
+                    tGraphics1.Dispose()
                 End If
                 Dim aFont2 As New System.Drawing.Font("Geneva", 10, FontStyle.Bold)
                 Dim aBrush2 As New SolidBrush(Color.Yellow)
@@ -286,6 +309,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5322 And m_GameTime <= 5681 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawString("GEKITUI SUU", aFont2, aBrush2, aPoint2)
+                    tGraphics1.Dispose()
                 End If
                 Dim aFont3 As New System.Drawing.Font("Geneva", 10, FontStyle.Bold)
                 Dim aBrush3 As New SolidBrush(Color.Yellow)
@@ -293,6 +317,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5341 And m_GameTime <= 5661 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawString("SC+GEKITUI SUU ", aFont3, aBrush3, aPoint3)
+                    tGraphics1.Dispose()
                 End If
                 Dim aFont4 As New System.Drawing.Font("Geneva", 10, FontStyle.Bold)
                 Dim aBrush4 As New SolidBrush(Color.Yellow)
@@ -300,6 +325,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5361 And m_GameTime <= 5641 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawString("ITEM SUU ", aFont4, aBrush4, aPoint4)
+                    tGraphics1.Dispose()
                 End If
                 Dim aFont5 As New System.Drawing.Font("Geneva", 10, FontStyle.Bold)
                 Dim aBrush5 As New SolidBrush(Color.Yellow)
@@ -307,6 +333,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5381 And m_GameTime <= 5621 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawString("GAME COUNT SUU ", aFont5, aBrush5, aPoint5)
+                    tGraphics1.Dispose()
                 End If
                 Dim aFont6 As New System.Drawing.Font("Geneva", 10, FontStyle.Bold)
                 Dim aBrush6 As New SolidBrush(Color.Yellow)
@@ -314,6 +341,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5401 And m_GameTime <= 5601 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawString("TOTAL SUU ", aFont6, aBrush6, aPoint6)
+                    tGraphics1.Dispose()
                 End If
                 Dim aFont7 As New System.Drawing.Font("Geneva", 8, FontStyle.Bold)
                 Dim aFont8 As New System.Drawing.Font("Geneva", 12, FontStyle.Bold)
@@ -330,11 +358,13 @@ Partial Public Class Form1
                     ' Str pads non-negative numbers with a leading space, so a score of 1000 shows
                     ' as "Kiroku01 :  1000".
                     tGraphics1.DrawString("Kiroku01 : " + Str(m_Score), aFont7, aBrush7, aPoint7)
+                    tGraphics1.Dispose()
                 End If
                 ' kiroku2
                 If m_GameTime >= 5331 And m_GameTime <= 5671 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawString("Kiroku02 : " + Str(m_Gekituisuu), aFont7, aBrush7, aPoint8)
+                    tGraphics1.Dispose()
                 End If
                 ' kiroku3
                 If m_GameTime >= 5351 And m_GameTime <= 5651 Then
@@ -342,11 +372,13 @@ Partial Public Class Form1
                     ' This uses the current m_GameTime, so the shown value rises by 1 each frame.
                     ' Example: score 1000 and m_Gekituisuu 20 at t = 5351 gives 6371.
                     tGraphics1.DrawString("Kiroku03 : " + Str(m_Score + m_Gekituisuu + m_GameTime), aFont7, aBrush7, aPoint9)
+                    tGraphics1.Dispose()
                 End If
                 ' kiroku4
                 If m_GameTime >= 5371 And m_GameTime <= 5631 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawString("Kiroku04 : " + Str(m_Itemusuu), aFont7, aBrush7, aPoint10)
+                    tGraphics1.Dispose()
                 End If
                 ' kiroku5
                 If m_GameTime >= 5391 And m_GameTime <= 5611 Then
@@ -354,6 +386,7 @@ Partial Public Class Form1
                     ' This value also changes every frame, rising by m_Back_No per frame. At stage
                     ' 3 and t = 5391 it shows 16173.
                     tGraphics1.DrawString("Kiroku05 : " + Str(m_GameTime * m_Back_No), aFont7, aBrush7, aPoint11)
+                    tGraphics1.Dispose()
                 End If
                 ' kiroku6
                 If m_GameTime >= 5411 And m_GameTime <= 5591 Then
@@ -366,7 +399,23 @@ Partial Public Class Form1
                     m_Totalsuu = m_Score + m_Gekituisuu + (m_Score + m_Gekituisuu + m_GameTime) + m_Itemusuu + (m_GameTime * m_Back_No)
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawString("Kiroku06 : " + Str(m_Totalsuu), aFont7, aBrush7, aPoint12)
+                    tGraphics1.Dispose()
                 End If
+                aFont1.Dispose()
+                aFont2.Dispose()
+                aFont3.Dispose()
+                aFont4.Dispose()
+                aFont5.Dispose()
+                aFont6.Dispose()
+                aFont7.Dispose()
+                aFont8.Dispose()
+                aBrush1.Dispose()
+                aBrush2.Dispose()
+                aBrush3.Dispose()
+                aBrush4.Dispose()
+                aBrush5.Dispose()
+                aBrush6.Dispose()
+                aBrush7.Dispose()
             End If
 
         End If
