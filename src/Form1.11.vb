@@ -602,7 +602,7 @@ Partial Public Class Form1
 		End If
 		
 		
-		' Enemies 40 down to 31 enter one every 10 ticks from 1200 to 1290, all at the same point.
+		' Enemies 40 down to 29 enter one every 10 ticks from 1200 to 1310, all at the same point.
 		If m_GameTime = 1200 Then
 			PutTeki1_1p(40, (B270 - 30) / 2, -350, 4, 4)
 		End If
@@ -643,11 +643,11 @@ Partial Public Class Form1
 			PutTeki1_1p(31, (B270 - 30) / 2, -350, 4, 4)
 		End If
 		
-		If m_GameTime = 1200 Then
+		If m_GameTime = 1300 Then
 			PutTeki1_1p(30, (B270 - 30) / 2, -350, 4, 4)
 		End If
 		
-		If m_GameTime = 1210 Then
+		If m_GameTime = 1310 Then
 			PutTeki1_1p(29, (B270 - 30) / 2, -350, 4, 4)
 		End If
 		
