@@ -18,12 +18,14 @@ Partial Public Class Form1
                 ' The box grows by 6x2 per frame around the card's centre. At 5510 it is 0x0 and
                 ' at 5549 it is 234x78. The full 240x80 box starts at 5550.
                 g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 120 - 3 * (m_GameTime - 5510), (B480 - 80) / 2 + 40 - (m_GameTime - 5510)), New Size(6 * (m_GameTime - 5510), 2 * (m_GameTime - 5510))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 5550 <= m_GameTime And m_GameTime <= 5599 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 ' "/" is floating-point division. The implicit conversion to Integer rounds halves
                 ' to even, so an odd B270 - 240 lands on an even x.
                 g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 5600 <= m_GameTime And m_GameTime <= 5659 Then
                 Dim mt As New Matrix()
@@ -35,16 +37,20 @@ Partial Public Class Form1
                 ' Graphics, so they draw without rotation.
                 g.Transform = mt
                 g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
+                mt.Dispose()
             End If
             If 5660 <= m_GameTime And m_GameTime <= 5699 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 5700 <= m_GameTime And m_GameTime <= 5739 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 ' This reverses the zoom-in. At 5739 the box is 6x2 at offset 117,39, which is
                 ' still centred.
                 g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 3 * (m_GameTime - 5700), (B480 - 80) / 2 + (m_GameTime - 5700)), New Size(240 - 6 * (m_GameTime - 5700), 80 - 2 * (m_GameTime - 5700))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
         End If
     End Sub
@@ -56,10 +62,12 @@ Partial Public Class Form1
             If 210 <= m_GameTime And m_GameTime <= 249 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 120 - 3 * (m_GameTime - 210), (B480 - 80) / 2 + 40 - (m_GameTime - 210)), New Size(6 * (m_GameTime - 210), 2 * (m_GameTime - 210))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 250 <= m_GameTime And m_GameTime <= 299 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 300 <= m_GameTime And m_GameTime <= 359 Then
                 Dim mt As New Matrix()
@@ -67,14 +75,18 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.Transform = mt
                 g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
+                mt.Dispose()
             End If
             If 360 <= m_GameTime And m_GameTime <= 399 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 400 <= m_GameTime And m_GameTime <= 439 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 3 * (m_GameTime - 400), (B480 - 80) / 2 + (m_GameTime - 400)), New Size(240 - 6 * (m_GameTime - 400), 80 - 2 * (m_GameTime - 400))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
         End If
     End Sub
@@ -86,10 +98,12 @@ Partial Public Class Form1
             If 3010 <= m_GameTime And m_GameTime <= 3049 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 120 - 3 * (m_GameTime - 3010), (B480 - 80) / 2 + 40 - (m_GameTime - 3010)), New Size(6 * (m_GameTime - 3010), 2 * (m_GameTime - 3010))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 3050 <= m_GameTime And m_GameTime <= 3099 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 3100 <= m_GameTime And m_GameTime <= 3159 Then
                 Dim mt As New Matrix()
@@ -97,14 +111,18 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.Transform = mt
                 g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
+                mt.Dispose()
             End If
             If 3160 <= m_GameTime And m_GameTime <= 3199 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 3200 <= m_GameTime And m_GameTime <= 3239 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 3 * (m_GameTime - 3200), (B480 - 80) / 2 + (m_GameTime - 3200)), New Size(240 - 6 * (m_GameTime - 3200), 80 - 2 * (m_GameTime - 3200))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
         End If
     End Sub
@@ -117,10 +135,12 @@ Partial Public Class Form1
             If 5510 <= m_GameTime And m_GameTime <= 5549 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 120 - 3 * (m_GameTime - 5510), (B480 - 80) / 2 + 40 - (m_GameTime - 5510)), New Size(6 * (m_GameTime - 5510), 2 * (m_GameTime - 5510))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 5550 <= m_GameTime And m_GameTime <= 5599 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 5600 <= m_GameTime And m_GameTime <= 5659 Then
                 Dim mt As New Matrix()
@@ -128,14 +148,18 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.Transform = mt
                 g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
+                mt.Dispose()
             End If
             If 5660 <= m_GameTime And m_GameTime <= 5699 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 5700 <= m_GameTime And m_GameTime <= 5739 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 3 * (m_GameTime - 5700), (B480 - 80) / 2 + (m_GameTime - 5700)), New Size(240 - 6 * (m_GameTime - 5700), 80 - 2 * (m_GameTime - 5700))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
         End If
     End Sub
@@ -147,10 +171,12 @@ Partial Public Class Form1
             If 210 <= m_GameTime And m_GameTime <= 249 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 120 - 3 * (m_GameTime - 210), (B480 - 80) / 2 + 40 - (m_GameTime - 210)), New Size(6 * (m_GameTime - 210), 2 * (m_GameTime - 210))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 250 <= m_GameTime And m_GameTime <= 299 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 300 <= m_GameTime And m_GameTime <= 359 Then
                 Dim mt As New Matrix()
@@ -158,14 +184,18 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.Transform = mt
                 g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
+                mt.Dispose()
             End If
             If 360 <= m_GameTime And m_GameTime <= 399 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 400 <= m_GameTime And m_GameTime <= 439 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 3 * (m_GameTime - 400), (B480 - 80) / 2 + (m_GameTime - 400)), New Size(240 - 6 * (m_GameTime - 400), 80 - 2 * (m_GameTime - 400))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
         End If
     End Sub
@@ -180,14 +210,17 @@ Partial Public Class Form1
                 ' The zoom is centred on the fixed point 400,300, while the hold and shrink centre
                 ' on B270/2, B480/2.
                 g.DrawImage(PicLayerImage1_1.Image, New Rectangle(New Point(400 - 3 * (m_GameTime - 461), 300 - (m_GameTime - 461)), New Size(6 * (m_GameTime - 461), 2 * (m_GameTime - 461))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 501 <= m_GameTime And m_GameTime <= 570 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicLayerImage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
             If 571 <= m_GameTime And m_GameTime <= 610 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicLayerImage1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 3 * (m_GameTime - 571), (B480 - 80) / 2 + (m_GameTime - 571)), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.Dispose()
             End If
         End If
     End Sub
@@ -198,18 +231,21 @@ Partial Public Class Form1
                 ' The frame grows by 20x15 per frame from the point 400,300. At frame 40 it is
                 ' 780x585 at 10,7.5. CInt turns 7.5 into 8.
                 g.DrawImage(PicCdCg_Lf_0_0.Image, 400 - 10 * (m_GameTime - 1), CInt(300 - 7.5 * (m_GameTime - 1)), 20 * (m_GameTime - 1), 15 * (m_GameTime - 1))
+                g.Dispose()
             End If
             If 41 <= m_GameTime And m_GameTime <= 6400 Then '開始画像（フレーム）
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 ' The whole image is stretched to a fixed 800x600 area, whatever the image's own
                 ' size.
                 g.DrawImage(PicCdCg_Lf_0_0.Image, 0, 0, 800, 600)
+                g.Dispose()
             End If
             If 6401 <= m_GameTime And m_GameTime <= 6440 Then '終了画像（フレーム）
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 ' This reverses the zoom-in. At 6440 the frame is 20x15 at 390,292.5, and 292.5
                 ' rounds to 292.
                 g.DrawImage(PicCdCg_Lf_0_0.Image, 10 * (m_GameTime - 6401), CInt(7.5 * (m_GameTime - 6401)), 800 - 20 * (m_GameTime - 6401), 600 - 15 * (m_GameTime - 6401))
+                g.Dispose()
             End If
         End If
     End Sub
@@ -222,6 +258,7 @@ Partial Public Class Form1
         If 37 + Suu200 <= m_GameTime And m_GameTime <= 164 + Suu200 Then 'CGを出す処理
             Dim g As Graphics = Graphics.FromImage(CanvasWork)
             g.DrawImage(ImageCg2, 200, 100, 400, 400)
+            g.Dispose()
         End If
         ' Frame 164 + Suu200 is also inside the hold range above. The second draw uses angle 0 and
         ' the same 400x400 rectangle, so that frame looks unchanged.
@@ -235,6 +272,8 @@ Partial Public Class Form1
             ' The box shrinks by 11 and moves by 5.5 per frame, keeping its centre at 400,300. At
             ' step 36 it is 4x4 at 398,298.
             g.DrawImage(ImageCg2, CInt(200 + 5.5 * (m_GameTime - (164 + Suu200))), CInt(100 + 5.5 * (m_GameTime - (164 + Suu200))), 400 - 11 * (m_GameTime - (164 + Suu200)), 400 - 11 * (m_GameTime - (164 + Suu200)))
+            g.Dispose()
+            mt.Dispose()
         End If
         If 1 + Suu200 <= m_GameTime And m_GameTime <= 36 + Suu200 Then 'CGを出す処理
             Dim mt As New Matrix()
@@ -246,10 +285,13 @@ Partial Public Class Form1
             ' CInt rounds halves to even. At step 35 the box is 385x385 at 207.5, which becomes
             ' 208. One frame later it is 400x400 at 200,100.
             g.DrawImage(ImageCg1, CInt(400 - 5.5 * (m_GameTime - (1 + Suu200))), CInt(300 - 5.5 * (m_GameTime - (1 + Suu200))), 11 * (m_GameTime - (1 + Suu200)), 11 * (m_GameTime - (1 + Suu200)))
+            g.Dispose()
+            mt.Dispose()
         End If
         If 37 + Suu200 <= m_GameTime And m_GameTime <= 50 + Suu200 Then 'CGを出す処理
             Dim g As Graphics = Graphics.FromImage(CanvasWork)
             g.DrawImage(ImageCg1, 200, 100, 400, 400)
+            g.Dispose()
         End If
         ' The picture slides 30 px per frame: 0 = left, 1 = up, 2 = right, 3 = down. By step 19 it
         ' has moved 570 px. Any other M_St value draws nothing in this range, so ImageCg2 shows at
@@ -258,18 +300,22 @@ Partial Public Class Form1
             If M_St = 0 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(ImageCg1, 200 - 30 * (m_GameTime - (51 + Suu200)), 100, 400, 400)
+                g.Dispose()
             End If
             If M_St = 1 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(ImageCg1, 200, 100 - 30 * (m_GameTime - (51 + Suu200)), 400, 400)
+                g.Dispose()
             End If
             If M_St = 2 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(ImageCg1, 200 + 30 * (m_GameTime - (51 + Suu200)), 100, 400, 400)
+                g.Dispose()
             End If
             If M_St = 3 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.DrawImage(ImageCg1, 200, 100 + 30 * (m_GameTime - (51 + Suu200)), 400, 400)
+                g.Dispose()
             End If
         End If
     End Sub
