@@ -111,11 +111,14 @@ Partial Public Class Form1
             myGraphics.DrawImage(ImageCg,
                 CInt(400 - 11.1 * (m_GameTime - (1 + Suu200))), CInt(300 - 8.3 * (m_GameTime - (1 + Suu200))),
                 CInt(22.2 * (m_GameTime - (1 + Suu200))), CInt(16.6 * (m_GameTime - (1 + Suu200))))
+            myGraphics.Dispose()
+            myMatrix.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 263 + Suu200 Then
             Dim myGraphics As Graphics
             myGraphics = Graphics.FromImage(CanvasWork)
             myGraphics.DrawImage(ImageCg, 0, 0, B270, B480)
+            myGraphics.Dispose()
         End If
         If m_GameTime >= 264 + Suu200 And m_GameTime <= 300 + Suu200 Then
             Dim myGraphics As Graphics
@@ -128,6 +131,8 @@ Partial Public Class Form1
             myGraphics.DrawImage(ImageCg,
                 CInt(11.1 * (m_GameTime - (264 + Suu200))), CInt(8.3 * (m_GameTime - (264 + Suu200))),
                 CInt(800 - 22.2 * (m_GameTime - (264 + Suu200))), CInt(600 - 16.6 * (m_GameTime - (264 + Suu200))))
+            myGraphics.Dispose()
+            myMatrix.Dispose()
         End If
     End Sub
 
@@ -142,6 +147,7 @@ Partial Public Class Form1
                 Dim myGraphics As Graphics
                 myGraphics = Graphics.FromImage(CanvasWork)
                 myGraphics.FillRectangle(Brushes.Black, 0, 0, B270, B480)   '2023/02/03
+                myGraphics.Dispose()
             End If
             ' With offset -599, the first card spins in from -598 to -563 and holds from -562. Its
             ' spin-out runs from -335 to -299, but this range stops at -300, where the second
@@ -160,11 +166,13 @@ Partial Public Class Form1
                 ' Slides in from the left at 2.5 pixels per frame. At -599 x is -500, and at -400
                 ' it is CInt(-2.5) = -2. From -399 the panel sits at 0.
                 myGraphics.DrawImage(PicPlayText00.Image, CInt(-500 + 2.5 * (m_GameTime + 599)), 0, 500, 600)
+                myGraphics.Dispose()
             End If
             If m_GameTime >= -399 And m_GameTime <= 0 Then
                 Dim myGraphics As Graphics
                 myGraphics = Graphics.FromImage(CanvasWork)
                 myGraphics.DrawImage(PicPlayText00.Image, 0, 0, 500, 600)
+                myGraphics.Dispose()
             End If
         End If
     End Sub
@@ -180,6 +188,7 @@ Partial Public Class Form1
                 Dim myGraphics As Graphics
                 myGraphics = Graphics.FromImage(CanvasWork)
                 myGraphics.FillRectangle(Brushes.Black, 0, 0, B270, B480)
+                myGraphics.Dispose()
             End If
             If m_GameTime >= -1001 And m_GameTime <= -965 Then      '2023/02/03
                 Dim myGraphics As Graphics
@@ -192,11 +201,14 @@ Partial Public Class Form1
                 myGraphics.DrawImage(PicStartText01.Image,
                     CInt(400 - 11.1 * (m_GameTime + 1001)), CInt(300 - 8.3 * (m_GameTime + 1001)),
                     CInt(22.2 * (m_GameTime + 1001)), CInt(16.6 * (m_GameTime + 1001)))
+                myGraphics.Dispose()
+                myMatrix.Dispose()
             End If
             If m_GameTime >= -964 And m_GameTime <= -600 Then
                 Dim myGraphics As Graphics
                 myGraphics = Graphics.FromImage(CanvasWork)
                 myGraphics.DrawImage(PicStartText01.Image, 0, 0, B270, B480)
+                myGraphics.Dispose()
             End If
 
             If m_GameTime >= -1001 And m_GameTime <= -600 Then      '2023/02/03
@@ -205,6 +217,7 @@ Partial Public Class Form1
                 ' Scrolls up 10 pixels per frame from B480 + 100, so it starts below the canvas.
                 ' At -600 its top is at B480 - 3910.
                 myGraphics.DrawImage(PicStartText00.Image, 400, B480 + 100 - 10 * (m_GameTime + 1001), 400, 1200)
+                myGraphics.Dispose()
 
             End If
 
@@ -217,6 +230,7 @@ Partial Public Class Form1
                 myGraphics.DrawImage(PicGoodLuck1_1.Image,
                     New Rectangle(400 - 3 * (m_GameTime + 741), 300 - (m_GameTime + 741), 6 * (m_GameTime + 741), 2 * (m_GameTime + 741)),
                     New Rectangle(0, 0, 240, 80), GraphicsUnit.Pixel)
+                myGraphics.Dispose()
             End If
             If m_GameTime >= -700 And m_GameTime <= -641 Then
                 Dim myGraphics As Graphics
@@ -225,6 +239,7 @@ Partial Public Class Form1
                 myGraphics.DrawImage(PicGoodLuck1_1.Image,
                     New Rectangle(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2), 240, 80),
                     New Rectangle(0, 0, 240, 80), GraphicsUnit.Pixel)
+                myGraphics.Dispose()
             End If
             If m_GameTime >= -640 And m_GameTime <= -600 Then
                 Dim myGraphics As Graphics
@@ -235,6 +250,7 @@ Partial Public Class Form1
                     New Rectangle(CInt((B270 - 240) / 2 + 3 * (m_GameTime + 641)), CInt((B480 - 80) / 2 + (m_GameTime + 641)),
                     240 - 6 * (m_GameTime + 641), 80 - 2 * (m_GameTime + 641)),
                     New Rectangle(0, 0, 240, 80), GraphicsUnit.Pixel)
+                myGraphics.Dispose()
             End If
 
         End If
@@ -495,11 +511,14 @@ Partial Public Class Form1
             myGraphics.DrawImage(Img00,
                 CInt(400 - 11.1 * (m_GameTime + 1200)), CInt(300 - 8.3 * (m_GameTime + 1200)),
                 CInt(22.2 * (m_GameTime + 1200)), CInt(16.6 * (m_GameTime + 1200)))
+            myGraphics.Dispose()
+            myMatrix.Dispose()
         End If
         If m_GameTime >= -1163 And m_GameTime <= -1000 Then
             Dim myGraphics As Graphics
             myGraphics = Graphics.FromImage(CanvasWork)
             myGraphics.DrawImage(Img00, 0, 0, B270, B480)
+            myGraphics.Dispose()
         End If
         If m_GameTime >= -1200 And m_GameTime <= -1190 Then
             Dim myGraphics As Graphics
@@ -513,6 +532,8 @@ Partial Public Class Form1
             myGraphics.DrawImage(Img01, CInt(400 - 25 * (m_GameTime + 1200)), CInt(300 - 4 * (m_GameTime + 1200)), 50 * (m_GameTime + 1200), 8 * (m_GameTime + 1200))
             myGraphics.DrawImage(Img03, CInt(400 - 25 * (m_GameTime + 1200)), CInt(300 - 4 * (m_GameTime + 1200)), 50 * (m_GameTime + 1200), 8 * (m_GameTime + 1200))
             myGraphics.DrawImage(Img02, CInt(400 - 25 * (m_GameTime + 1200)), CInt(300 - 4 * (m_GameTime + 1200)), 50 * (m_GameTime + 1200), 8 * (m_GameTime + 1200))
+            myGraphics.Dispose()
+            myMatrix.Dispose()
         End If
         If m_GameTime >= -1190 And m_GameTime <= -1180 Then
             Dim myGraphics As Graphics
@@ -520,6 +541,7 @@ Partial Public Class Form1
             myGraphics.DrawImage(Img01, 150, 260, 500, 80)
             myGraphics.DrawImage(Img03, 150, 260, 500, 80)
             myGraphics.DrawImage(Img02, 150, 260, 500, 80)
+            myGraphics.Dispose()
         End If
         ' Overlaps the hold at -1181 and -1180, where both draws appear. Per frame, Img01 moves up
         ' 21, Img03 up 16 and Img02 down 20, reaching y 29, 84 and 480 at -1170. After that the
@@ -530,6 +552,7 @@ Partial Public Class Form1
             myGraphics.DrawImage(Img01, 150, CInt(260 - 21 * (m_GameTime + 1181)), 500, 80)
             myGraphics.DrawImage(Img03, 150, CInt(260 - 16 * (m_GameTime + 1181)), 500, 80)
             myGraphics.DrawImage(Img02, 150, CInt(260 + 20 * (m_GameTime + 1181)), 500, 80)
+            myGraphics.Dispose()
         End If
         If m_GameTime >= -1169 And m_GameTime <= -1150 Then
             Dim myGraphics As Graphics
@@ -537,6 +560,7 @@ Partial Public Class Form1
             myGraphics.DrawImage(Img01, 150, 8, 500, 80)
             myGraphics.DrawImage(Img03, 150, 68, 500, 80)
             myGraphics.DrawImage(Img02, 150, 500, 500, 80)
+            myGraphics.Dispose()
         End If
         If m_GameTime >= -1149 And m_GameTime <= -1000 Then
             Dim myGraphics As Graphics
@@ -544,6 +568,7 @@ Partial Public Class Form1
             myGraphics.DrawImage(Img01, 150, 8, 500, 80)
             myGraphics.DrawImage(Img03, 150, 68, 500, 80)
             myGraphics.DrawImage(Img02, 150, 500, 500, 80)
+            myGraphics.Dispose()
         End If
         If m_GameTime >= -1149 And m_GameTime <= -1140 Then
             Dim myGraphics As Graphics
@@ -551,11 +576,13 @@ Partial Public Class Form1
             ' Grows 50 by 8 per frame about (400, 48). At -1140 it is 450 by 72, one step short of
             ' the 500 by 80 at (150, 8) held from -1139.
             myGraphics.DrawImage(Img04, CInt(400 - 25 * (m_GameTime + 1149)), CInt(48 - 4 * (m_GameTime + 1149)), 50 * (m_GameTime + 1149), 8 * (m_GameTime + 1149))
+            myGraphics.Dispose()
         End If
         If m_GameTime >= -1139 And m_GameTime <= -1000 Then
             Dim myGraphics As Graphics
             myGraphics = Graphics.FromImage(CanvasWork)
             myGraphics.DrawImage(Img04, 150, 8, 500, 80)
+            myGraphics.Dispose()
         End If
     End Sub
 
@@ -569,6 +596,7 @@ Partial Public Class Form1
             Dim myGraphics As Graphics
             myGraphics = Graphics.FromImage(CanvasWork)
             myGraphics.FillRectangle(Brushes.Black, 0, 0, B270, B480)
+            myGraphics.Dispose()
             If m_Back_No >= 0 Then
                 DrawOp_Cg1_1_1(CanvasWork, PicTitle01_Ptn01.Image, PicTitle01_Ptn02.Image,
                     PicTitle01_Ptn04.Image, PicTitle01_Ptn03.Image, PicTitle01_Ptn05.Image)
