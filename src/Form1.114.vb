@@ -2,6 +2,8 @@ Imports System.Runtime.InteropServices     'DLL化の為 ※1
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
+    Private m_SG_Prev As Bitmap             '前回表示した仮想スクリーン
+
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Dim hdc As System.Drawing.Graphics       'グラフィックスデバイスハンドル
@@ -238,6 +240,8 @@ Partial Public Class Form1
 
         '仮想画面を、メインスクリーンに表示
         Call DrawDisplay_UpDate(SG)                      '   画面へ出力する部分-DrawDisplay_UpDate #13
+        If m_SG_Prev IsNot Nothing Then m_SG_Prev.Dispose()
+        m_SG_Prev = SG
 
         'バックコード
         If m_Back_No >= 1 And m_Back_No <= 3 Then Call Put_Ptn_Teki_No_01()        '   1面　パターン　敵の初期配置パターン
