@@ -88,6 +88,8 @@ Partial Public Class Form1
                         ' it without any shake.
                         g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX - rD.Next(10), 34, 54)
                         g.DrawImage(PicObj_Hou0_0.Image, ch_Teki1_1_Px(Cnt) - 15, ch_Teki1_1_Py(Cnt) - 16, 60, 80)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                     ' The angle is negated so these slots swing in the opposite direction to 305,
                     ' 308 and 310.
@@ -109,20 +111,24 @@ Partial Public Class Form1
                         End If
                         g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX - rD.Next(10), 34, 54)
                         g.DrawImage(PicObj_Hou0_0.Image, ch_Teki1_1_Px(Cnt) - 15, ch_Teki1_1_Py(Cnt) - 16, 60, 80)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                     ' No transform is set, so this turret always points straight along +y.
                     If Cnt = 307 Then
                         Dim rD As New Random()
+                        Dim g As Graphics = Drawing.Graphics.FromImage(CanvasWork)
                         If ch_Teki1_1_Py(Cnt) >= 100 And (ch_Teki1_1_Rt1_1(Cnt) >= 1 And ch_Teki1_1_Rt1_1(Cnt) <= 199) Then
                             For Cnt1 As Integer = 0 To 9
-                                Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
+                                g.DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
                             Next
                             If ch_Teki1_1_Py(Cnt) >= 100 And ch_Teki1_1_Py(Cnt) <= (50 + 250) Then
-                                Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - rD.Next(10), 34, 18)
+                                g.DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - rD.Next(10), 34, 18)
                             End If
                         End If
-                        Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX - rD.Next(10), 34, 54)
-                        Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicObj_Hou0_0.Image, ch_Teki1_1_Px(Cnt) - 15, ch_Teki1_1_Py(Cnt) - 16, 60, 80)
+                        g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX - rD.Next(10), 34, 54)
+                        g.DrawImage(PicObj_Hou0_0.Image, ch_Teki1_1_Px(Cnt) - 15, ch_Teki1_1_Py(Cnt) - 16, 60, 80)
+                        g.Dispose()
                     End If
                     ' The added 180 degrees turns the whole turret about its pivot, so the beam
                     ' runs toward smaller y. The swing sign matches 306, 309 and 311.
@@ -144,6 +150,8 @@ Partial Public Class Form1
                         End If
                         g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX - rD.Next(10), 34, 54)
                         g.DrawImage(PicObj_Hou0_0.Image, ch_Teki1_1_Px(Cnt) - 15, ch_Teki1_1_Py(Cnt) - 16, 60, 80)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                     ' The same 180 degrees turn as 312, but with the swing sign of 305, 308 and
                     ' 310.
@@ -168,6 +176,8 @@ Partial Public Class Form1
                         End If
                         g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX - rD.Next(10), 34, 54)
                         g.DrawImage(PicObj_Hou0_0.Image, ch_Teki1_1_Px(Cnt) - 15, ch_Teki1_1_Py(Cnt) - 16, 60, 80)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                     ' A fixed 180 degrees with no swing.
                     If Cnt = 314 Then
@@ -188,6 +198,8 @@ Partial Public Class Form1
                         End If
                         g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX - rD.Next(10), 34, 54)
                         g.DrawImage(PicObj_Hou0_0.Image, ch_Teki1_1_Px(Cnt) - 15, ch_Teki1_1_Py(Cnt) - 16, 60, 80)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                     ' A four-barrel turret. Each barrel is the same drawing turned a further 90
                     ' degrees about (Px + 15, Py + 15), and all four add 4.5 degrees per swing
@@ -273,6 +285,16 @@ Partial Public Class Form1
                         g5 = Graphics.FromImage(CanvasWork)
                         g5.Transform = m5
                         g5.DrawImage(PicObj_Hou1_0.Image, ch_Teki1_1_Px(Cnt) - 62, ch_Teki1_1_Py(Cnt) - 62, 154, 154)
+                        g.Dispose()
+                        m.Dispose()
+                        g1.Dispose()
+                        m1.Dispose()
+                        g2.Dispose()
+                        m2.Dispose()
+                        g3.Dispose()
+                        m3.Dispose()
+                        g5.Dispose()
+                        m5.Dispose()
                     End If
                     ' A single turret that swings opposite to 315 and 316, with 4.5 degrees per
                     ' step.
@@ -307,6 +329,8 @@ Partial Public Class Form1
                             g5.DrawImage(PicObj_C_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 7 - 22 - 46, ch_Teki1_1_Py(Cnt) - 17, 44, 74)
                             g5.DrawImage(PicObj_C_Hou0_2.Image, ch_Teki1_1_Px(Cnt) - 7 + 22 + 46, ch_Teki1_1_Py(Cnt) - 17, 44, 74)
                         End If
+                        g5.Dispose()
+                        m5.Dispose()
                     End If
                 End If
                 ' Counts explosion frames. Nothing is drawn for the slot in this method while this
