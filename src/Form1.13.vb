@@ -133,6 +133,9 @@ Partial Public Class Form1
         g.DrawImage(PicBsf0_2_1.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 65 + 80 + (2.2 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1)) + (2.5 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1)) + (2 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1)) + (2 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1)) + 32), ch_Teki1_1_Toujyou_Py(ti1_1) - 115 - 98 + 154, 96, 96)
         g.DrawImage(PicBsf0_2_0.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 65 + 80 + (2.2 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1)) + (2.5 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1)) + (2 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1)) + (2 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1)) + 32), ch_Teki1_1_Toujyou_Py(ti1_1) - 115 - 98 + 154, 96, 96)
 
+        g.Dispose()
+        m.Dispose()
+
     End Sub
 
 End Class
