@@ -156,5 +156,7 @@ Partial Public Class Form1
         g.DrawImage(PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) + 23), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48 - 16 * ch_Teki1_1_Toujyou_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_Toujyou_BkfCnt1_1(ti1_1))
         g.DrawImage(PicBsf1_5.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48, 80, 160)
 
+        g.Dispose()
+        m.Dispose()
     End Sub
 End Class
