@@ -251,6 +251,9 @@ Partial Public Class Form1
                 (ch_Teki1_1_Toujyou_Py(ti1_1) - 10 - 22 - 28), _
                 50 + 50, 50)
 
+        g.Dispose()
+        mat.Dispose()
+
     End Sub
 
 
