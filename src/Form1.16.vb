@@ -129,6 +129,8 @@ Partial Public Class Form1
         ' Centres are at Px+15 ± (70 + S), the same columns as the strips at 120 and 121.
         g.DrawImage(PicBsf3_4.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 50 - 49 - 48, 140, 340)
         g.DrawImage(PicBsf3_4.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 50 - 49 - 48, 140, 340)
+        g.Dispose()
+        Matrix.Dispose()
     End Sub
 #End Region
 End Class
