@@ -200,6 +200,9 @@ Partial Public Class Form1
         '内撃B最後右
         offscreenGraphics.DrawImage(PicSt5_S_Ktf6_8.Image, CSng(ch_Teki1_1_Toujyou_Px(ti1_1) - 79 + 94 + 0.9 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 2.3 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 4.9 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) + 6.3 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) + 5.7 * ch_Teki1_1_Toujyou_Rt1_6(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 10 - 36 - 55 - 109 + 91 + 40, 188, 62)
 
+        offscreenGraphics.Dispose()
+        matrix2.Dispose()
+
     End Sub
 
 
