@@ -114,14 +114,16 @@ Partial Public Class Form1
 
         '2020-02-06
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBsf0_0_Bkf01.Image, ch_Teki1_1_Px(ti1_1) - 20, ch_Teki1_1_Py(ti1_1) - 115 + 59 - 13 * ch_Teki1_1_BkfCnt1_1(ti1_1), 70, 13 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        Using g0 As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+        g0.DrawImage(PicBsf0_0_Bkf01.Image, ch_Teki1_1_Px(ti1_1) - 20, ch_Teki1_1_Py(ti1_1) - 115 + 59 - 13 * ch_Teki1_1_BkfCnt1_1(ti1_1), 70, 13 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         ' Height and top offset both scale with BkfCnt1_1, so the bottom edge stays fixed: at Py -
         ' 78 here and at Py - 56 for the image above. A count of 0 gives height 0.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBsf0_0_Bkf02.Image, ch_Teki1_1_Px(ti1_1) - 66 - 1, ch_Teki1_1_Py(ti1_1) - 115 + 37 - 15 * ch_Teki1_1_BkfCnt1_1(ti1_1), 32, 15 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBsf0_0_Bkf02.Image, ch_Teki1_1_Px(ti1_1) + 66 - 1, ch_Teki1_1_Py(ti1_1) - 115 + 37 - 15 * ch_Teki1_1_BkfCnt1_1(ti1_1), 32, 15 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        g0.DrawImage(PicBsf0_0_Bkf02.Image, ch_Teki1_1_Px(ti1_1) - 66 - 1, ch_Teki1_1_Py(ti1_1) - 115 + 37 - 15 * ch_Teki1_1_BkfCnt1_1(ti1_1), 32, 15 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        g0.DrawImage(PicBsf0_0_Bkf02.Image, ch_Teki1_1_Px(ti1_1) + 66 - 1, ch_Teki1_1_Py(ti1_1) - 115 + 37 - 15 * ch_Teki1_1_BkfCnt1_1(ti1_1), 32, 15 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
         ' The body is drawn after these images so it covers their lower parts.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBsf0_0.Image, ch_Teki1_1_Px(ti1_1) - 67 - 48, ch_Teki1_1_Py(ti1_1) - 115, 260, 260)
+        g0.DrawImage(PicBsf0_0.Image, ch_Teki1_1_Px(ti1_1) - 67 - 48, ch_Teki1_1_Py(ti1_1) - 115, 260, 260)
+        End Using
 
         '---------------------------------------------------------------------------------------------------------------------------
 
@@ -151,14 +153,18 @@ Partial Public Class Form1
 
         ' The pod base is drawn last and unshifted, so it stays steady over the jittering layer.
         g9.DrawImage(PicBsf0_2_0.Image, ch_Teki1_1_Px(ti1_1) - 33, ch_Teki1_1_Py(ti1_1) - 115 + 94, 96, 96)
+        g9.Dispose()
+        r9.Dispose()
 
         '---------------------------------------------------------------------------------------------------------------------------
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBsf0_1.Image, CSng(ch_Teki1_1_Px(ti1_1) - 65 - 80 - 22 / 10 * ch_Teki1_1_Rt1_2(ti1_1) - 25 / 10 * ch_Teki1_1_Rt1_3(ti1_1) - 2 * ch_Teki1_1_Rt1_4(ti1_1) - 2 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 115 - 98, 160, 520)
+        Using g0 As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
+        g0.DrawImage(PicBsf0_1.Image, CSng(ch_Teki1_1_Px(ti1_1) - 65 - 80 - 22 / 10 * ch_Teki1_1_Rt1_2(ti1_1) - 25 / 10 * ch_Teki1_1_Rt1_3(ti1_1) - 2 * ch_Teki1_1_Rt1_4(ti1_1) - 2 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 115 - 98, 160, 520)
         ' The wings move apart symmetrically by 2.2*Rt1_2 + 2.5*Rt1_3 + 2*Rt1_4 + 2*Rt1_5. With
         ' all four at 10 that is 22 + 25 + 20 + 20 = 87 pixels per side. "/" is floating-point
         ' division, hence CSng.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBsf0_1.Image, CSng(ch_Teki1_1_Px(ti1_1) - 65 + 80 + 22 / 10 * ch_Teki1_1_Rt1_2(ti1_1) + 25 / 10 * ch_Teki1_1_Rt1_3(ti1_1) + 2 * ch_Teki1_1_Rt1_4(ti1_1) + 2 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 115 - 98, 160, 520)
+        g0.DrawImage(PicBsf0_1.Image, CSng(ch_Teki1_1_Px(ti1_1) - 65 + 80 + 22 / 10 * ch_Teki1_1_Rt1_2(ti1_1) + 25 / 10 * ch_Teki1_1_Rt1_3(ti1_1) + 2 * ch_Teki1_1_Rt1_4(ti1_1) + 2 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 115 - 98, 160, 520)
+        End Using
 
         '------------------------------------------------
 
@@ -183,6 +189,8 @@ Partial Public Class Form1
 
 
         g7.DrawImage(PicBsf0_2_0.Image, CSng(ch_Teki1_1_Px(ti1_1) - 65 - 80 - 22 / 10 * ch_Teki1_1_Rt1_2(ti1_1) - 25 / 10 * ch_Teki1_1_Rt1_3(ti1_1) - 2 * ch_Teki1_1_Rt1_4(ti1_1) - 2 * ch_Teki1_1_Rt1_5(ti1_1) + 32), ch_Teki1_1_Py(ti1_1) - 115 - 98 + 154, 96, 96)
+        g7.Dispose()
+        r7.Dispose()
 
         Dim r8 As New System.Drawing.Drawing2D.Matrix
         ' The angle has the opposite sign to the left pod, so the two pods swing mirrored, each
@@ -204,6 +212,8 @@ Partial Public Class Form1
         End If
 
         g8.DrawImage(PicBsf0_2_0.Image, CSng(ch_Teki1_1_Px(ti1_1) - 65 + 80 + 22 / 10 * ch_Teki1_1_Rt1_2(ti1_1) + 25 / 10 * ch_Teki1_1_Rt1_3(ti1_1) + 2 * ch_Teki1_1_Rt1_4(ti1_1) + 2 * ch_Teki1_1_Rt1_5(ti1_1) + 32), ch_Teki1_1_Py(ti1_1) - 115 - 98 + 154, 96, 96)
+        g8.Dispose()
+        r8.Dispose()
         '-------------------------------------------------------------------------------------------------------------------------------------------
 
     End Sub
