@@ -86,6 +86,8 @@ Public Sub Ptn_Draw_Teki1_1_N56_B4(ByVal CanvasWork As Bitmap, ByVal ti1_1 As In
 
         '描画
         wk0.DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+53), 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        wk0.Dispose()
+        mtx3x.Dispose()
 
         ' The flame is 22*BkfCnt1_1 tall with its top at Py-94-22*BkfCnt1_1, so it grows upward
         ' from a fixed base. The -20, +20 and unrotated copies fan out from that base.
@@ -97,9 +99,12 @@ Public Sub Ptn_Draw_Teki1_1_N56_B4(ByVal CanvasWork As Bitmap, ByVal ti1_1 As In
 
         '描画
         wk0.DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+53), 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        wk0.Dispose()
+        mtx3x.Dispose()
 
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+53), 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
 
         ' The right-leg flames mirror the left ones, with the same offsets and flipped signs.
@@ -111,6 +116,8 @@ Public Sub Ptn_Draw_Teki1_1_N56_B4(ByVal CanvasWork As Bitmap, ByVal ti1_1 As In
 
         '描画
         wk0.DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+53), 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        wk0.Dispose()
+        mtx3x.Dispose()
 
         mtx3x = New Matrix
         mtx3x.RotateAt(+20, New Point(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50 + 20, ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 + CInt(+53)))
@@ -120,8 +127,11 @@ Public Sub Ptn_Draw_Teki1_1_N56_B4(ByVal CanvasWork As Bitmap, ByVal ti1_1 As In
 
         '描画
         wk0.DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+53), 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        wk0.Dispose()
+        mtx3x.Dispose()
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+53), 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
 
 
@@ -129,47 +139,57 @@ Public Sub Ptn_Draw_Teki1_1_N56_B4(ByVal CanvasWork As Bitmap, ByVal ti1_1 As In
         ' at Px-369 centres this sprite on Px+15.
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBsf3_5.Image, ch_Teki1_1_Px(ti1_1) - 384 + 15, ch_Teki1_1_Py(ti1_1) - 50 - 183, 768, 288)
+            .Dispose()
         End With
 
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBsf3_1.Image, ch_Teki1_1_Px(ti1_1) - 25, ch_Teki1_1_Py(ti1_1) - 50 + 78, 80, 80)
+            .Dispose()
         End With
 
         ' The top is at Py-24-12*BkfCnt1_1, so the bottom edge stays at Py-24 as the height grows.
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBsf3_0_Bkf01.Image, ch_Teki1_1_Px(ti1_1) - 2, ch_Teki1_1_Py(ti1_1) - 50 - 12 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+26), 34, 12 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .Dispose()
         End With
 
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBsf3_0.Image, ch_Teki1_1_Px(ti1_1) - 50, ch_Teki1_1_Py(ti1_1) - 50, 130, 130)
+            .Dispose()
         End With
 
         ' The side copies move out 2.5 px per Rt1_2 step, up to 25 px at its peak of 10.
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBsf3_0.Image, CSng(ch_Teki1_1_Px(ti1_1) - 50 - 65 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 50 - 49, 130, 130)
+            .Dispose()
         End With
 
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBsf3_0.Image, CSng(ch_Teki1_1_Px(ti1_1) - 50 + 65 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 50 - 49, 130, 130)
+            .Dispose()
         End With
 
         ' The arms use 1.3 px per Rt1_2 step, up to 13 px.
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBsf3_2.Image, CSng(ch_Teki1_1_Px(ti1_1) - 65 - 80 - 1.3 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 50 + 78 + 26, 160, 80)
+            .Dispose()
         End With
 
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBsf3_3.Image, CSng(ch_Teki1_1_Px(ti1_1) - 65 + 80 + 1.3 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 50 + 78 + 26, 160, 80)
+            .Dispose()
         End With
 
         ' The leg x is the flame x minus 50, and the leg top is Py-147, 53 px above the flame
         ' base.
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBsf3_4.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48, 140, 340)
+            .Dispose()
         End With
 
         With Graphics.FromImage(CanvasWork)
             .DrawImage(PicBsf3_4.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48, 140, 340)
+            .Dispose()
         End With
 
     End With
