@@ -1,6 +1,8 @@
 Partial Public Class Form1
     Inherits Form
 
+    Private Shared ReadOnly m_Teki1_1_JitterRnd As New Random()
+
 
     ''' <summary>
     ''' Updates and draws turret slots 126 to 165 on CanvasWork once per frame. Each block draws
@@ -171,6 +173,8 @@ Partial Public Class Form1
                                                     g.DrawImage(PicHou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 3 + 18 + ch_Teki1_1_Rt1_2(T), ch_Teki1_1_Py(T) - 25 - +ch_Teki1_1_Rt1_3(T)), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
                                                 End If
                                             End If
+                                            g.Dispose()
+                                            gm1.Dispose()
                                         End If
                                         If T >= 146 And T <= 165 Then
                                             Dim gm1 As New Drawing2D.Matrix()
@@ -199,27 +203,31 @@ Partial Public Class Form1
                                                     g.DrawImage(PicHou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 3 + 18 + ch_Teki1_1_Rt1_2(T), ch_Teki1_1_Py(T) - 25 - +ch_Teki1_1_Rt1_3(T)), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
                                                 End If
                                             End If
+                                            g.Dispose()
+                                            gm1.Dispose()
                                         End If
                                         If m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Then
                                         End If
                                     Else
                                         ' Below 140 the m_Back_No 1 sprites are drawn through
-                                        ' fresh Graphics objects with no transform, so they appear
+                                        ' one fresh Graphics object with no transform, so they appear
                                         ' unrotated.
                                         If m_Back_No = 1 Then
+                                            Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                             If m_GameTime <= 1600 - 1 Then
                                                 ''underwater
-                                                Graphics.FromImage(CanvasWork).DrawImage(PicHou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 3 - 18 - ch_Teki1_1_Rt1_2(T), ch_Teki1_1_Py(T) - 25 - +ch_Teki1_1_Rt1_3(T)), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
-                                                Graphics.FromImage(CanvasWork).DrawImage(PicHou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 3 + 18 + ch_Teki1_1_Rt1_2(T), ch_Teki1_1_Py(T) - 25 - +ch_Teki1_1_Rt1_3(T)), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
+                                                g.DrawImage(PicHou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 3 - 18 - ch_Teki1_1_Rt1_2(T), ch_Teki1_1_Py(T) - 25 - +ch_Teki1_1_Rt1_3(T)), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
+                                                g.DrawImage(PicHou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 3 + 18 + ch_Teki1_1_Rt1_2(T), ch_Teki1_1_Py(T) - 25 - +ch_Teki1_1_Rt1_3(T)), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
                                             End If
                                             If m_GameTime >= 1600 Then
                                                 ''underwater  2個目
-                                                Graphics.FromImage(CanvasWork).DrawImage(PicHou0_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) + 2 - 13 - ch_Teki1_1_Rt1_3(T), ch_Teki1_1_Py(T) + (25) + ch_Teki1_1_Rt1_4(T)), New Size(26, 50)), New Rectangle(New Point(0, 0), New Size(26, 50)), GraphicsUnit.Pixel)
-                                                Graphics.FromImage(CanvasWork).DrawImage(PicHou0_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) + 2 + 13 + ch_Teki1_1_Rt1_3(T), ch_Teki1_1_Py(T) + (25) + ch_Teki1_1_Rt1_4(T)), New Size(26, 50)), New Rectangle(New Point(0, 0), New Size(26, 50)), GraphicsUnit.Pixel)
+                                                g.DrawImage(PicHou0_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) + 2 - 13 - ch_Teki1_1_Rt1_3(T), ch_Teki1_1_Py(T) + (25) + ch_Teki1_1_Rt1_4(T)), New Size(26, 50)), New Rectangle(New Point(0, 0), New Size(26, 50)), GraphicsUnit.Pixel)
+                                                g.DrawImage(PicHou0_2.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) + 2 + 13 + ch_Teki1_1_Rt1_3(T), ch_Teki1_1_Py(T) + (25) + ch_Teki1_1_Rt1_4(T)), New Size(26, 50)), New Rectangle(New Point(0, 0), New Size(26, 50)), GraphicsUnit.Pixel)
                                                 ''underwater
-                                                Graphics.FromImage(CanvasWork).DrawImage(PicHou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 3 - 18 - ch_Teki1_1_Rt1_2(T), ch_Teki1_1_Py(T) - 25 - +ch_Teki1_1_Rt1_3(T)), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
-                                                Graphics.FromImage(CanvasWork).DrawImage(PicHou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 3 + 18 + ch_Teki1_1_Rt1_2(T), ch_Teki1_1_Py(T) - 25 - +ch_Teki1_1_Rt1_3(T)), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
+                                                g.DrawImage(PicHou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 3 - 18 - ch_Teki1_1_Rt1_2(T), ch_Teki1_1_Py(T) - 25 - +ch_Teki1_1_Rt1_3(T)), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
+                                                g.DrawImage(PicHou0_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 3 + 18 + ch_Teki1_1_Rt1_2(T), ch_Teki1_1_Py(T) - 25 - +ch_Teki1_1_Rt1_3(T)), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
                                             End If
+                                            g.Dispose()
                                         End If
                                         If m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Then
                                         End If
@@ -247,6 +255,8 @@ Partial Public Class Form1
                                         gm1.RotateAt(1 * ch_Teki1_1_Rot1_2(T), New Point(ch_Teki1_1_Px(T) + (30 \ 2), ch_Teki1_1_Py(T) + (30 \ 2)))
                                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                         g.Transform = gm1
+                                        g.Dispose()
+                                        gm1.Dispose()
 
                                     Else
 
@@ -304,7 +314,7 @@ Partial Public Class Form1
                                             ' flash is drawn near Py + 115 with its own 0 to 9
                                             ' shift. Random.Next(10) returns 0 through 9.
                                             If ch_Teki1_1_Rt1_1(T) >= 21 And ch_Teki1_1_Rt1_1(T) <= 40 Then
-                                                Dim ystd2 As New Random()
+                                                Dim ystd2 As Random = m_Teki1_1_JitterRnd
                                                 g.DrawImage(PicHou0_6.Image, ch_Teki1_1_Px(T), ch_Teki1_1_Py(T) - 45 + 42 + 118 - ystd2.Next(10), 30, 22)
                                                 g.DrawImage(PicHou0_00.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42 - ystd2.Next(10), 50, 120)
                                             Else
@@ -313,6 +323,8 @@ Partial Public Class Form1
                                             ' PicHou0_0 is drawn last at the fixed Py − 3, so it
                                             ' covers the jittering barrel and stays still.
                                             g.DrawImage(PicHou0_0.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42, 50, 120)
+                                            g.Dispose()
+                                            gm1.Dispose()
                                         End If
                                         If T >= 146 And T <= 165 Then
                                             Dim gm1 As New Drawing2D.Matrix()
@@ -343,13 +355,15 @@ Partial Public Class Form1
                                             g.DrawImage(PicHou0_5.Image, ch_Teki1_1_Px(T) + 30 \ 2 - 18 \ 2, ch_Teki1_1_Py(T) - 8 + 110 * ch_Teki1_1_Rt1_5(T), 18, 46)
                                             g.DrawImage(PicHou0_5.Image, ch_Teki1_1_Px(T) + 30 \ 2 - 18 \ 2, ch_Teki1_1_Py(T) - 8 + 120 * ch_Teki1_1_Rt1_5(T), 18, 46)
                                             If ch_Teki1_1_Rt1_1(T) >= 21 And ch_Teki1_1_Rt1_1(T) <= 40 Then
-                                                Dim ystd2 As New Random()
+                                                Dim ystd2 As Random = m_Teki1_1_JitterRnd
                                                 g.DrawImage(PicHou0_6.Image, ch_Teki1_1_Px(T), ch_Teki1_1_Py(T) - 45 + 42 + 118 - ystd2.Next(10), 30, 22)
                                                 g.DrawImage(PicHou0_00.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42 - ystd2.Next(10), 50, 120)
                                             Else
                                                 g.DrawImage(PicHou0_00.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42, 50, 120)
                                             End If
                                             g.DrawImage(PicHou0_0.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42, 50, 120)
+                                            g.Dispose()
+                                            gm1.Dispose()
 
                                         End If
                                     Else
@@ -361,12 +375,16 @@ Partial Public Class Form1
                                             ' Py − 23 + 2·Rt1_2. From a zero start Rt1_2 runs 1 to
                                             ' 10, so the image slides from Py − 21 down to Py − 3,
                                             ' its resting place in the Else part.
-                                            If ch_Teki1_1_Rt1_1(T) >= 1 And ch_Teki1_1_Rt1_1(T) <= 10 Then Graphics.FromImage(CanvasWork).DrawImage(PicHou0_00.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42 - 20 + (2 * ch_Teki1_1_Rt1_2(T)), 50, 120) Else Graphics.FromImage(CanvasWork).DrawImage(PicHou0_00.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42, 50, 120)
-                                            Graphics.FromImage(CanvasWork).DrawImage(PicHou0_0.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42, 50, 120)
+                                            Dim g As Graphics = Graphics.FromImage(CanvasWork)
+                                            If ch_Teki1_1_Rt1_1(T) >= 1 And ch_Teki1_1_Rt1_1(T) <= 10 Then g.DrawImage(PicHou0_00.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42 - 20 + (2 * ch_Teki1_1_Rt1_2(T)), 50, 120) Else g.DrawImage(PicHou0_00.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42, 50, 120)
+                                            g.DrawImage(PicHou0_0.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42, 50, 120)
+                                            g.Dispose()
                                         End If
                                         If T >= 146 And T <= 165 Then
-                                            If ch_Teki1_1_Rt1_1(T) >= 1 And ch_Teki1_1_Rt1_1(T) <= 10 Then Graphics.FromImage(CanvasWork).DrawImage(PicHou0_00.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42 - 20 + (2 * ch_Teki1_1_Rt1_2(T)), 50, 120) Else Graphics.FromImage(CanvasWork).DrawImage(PicHou0_00.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42, 50, 120)
-                                            Graphics.FromImage(CanvasWork).DrawImage(PicHou0_0.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42, 50, 120)
+                                            Dim g As Graphics = Graphics.FromImage(CanvasWork)
+                                            If ch_Teki1_1_Rt1_1(T) >= 1 And ch_Teki1_1_Rt1_1(T) <= 10 Then g.DrawImage(PicHou0_00.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42 - 20 + (2 * ch_Teki1_1_Rt1_2(T)), 50, 120) Else g.DrawImage(PicHou0_00.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42, 50, 120)
+                                            g.DrawImage(PicHou0_0.Image, ch_Teki1_1_Px(T) - 10, ch_Teki1_1_Py(T) - 45 + 42, 50, 120)
+                                            g.Dispose()
                                         End If
 
                                     End If
@@ -420,6 +438,8 @@ Partial Public Class Form1
                                                     g.DrawImage(PicTeki1_0_7.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 35, ch_Teki1_1_Py(T) - 70), New Size(100, 100)), New Rectangle(New Point(0, 0), New Size(100, 100)), GraphicsUnit.Pixel)
                                                 End If
                                             End If
+                                            g.Dispose()
+                                            gm1.Dispose()
 
                                         End If
                                         If T >= 131 And T <= 145 Then  'S-2型
@@ -454,6 +474,8 @@ Partial Public Class Form1
                                                     g.DrawImage(PicTeki1_0_7.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 35, ch_Teki1_1_Py(T) - 70), New Size(100, 100)), New Rectangle(New Point(0, 0), New Size(100, 100)), GraphicsUnit.Pixel)
                                                 End If
                                             End If
+                                            g.Dispose()
+                                            gm1.Dispose()
                                         End If
                                         If T >= 146 And T <= 150 Then  'S-3型
                                             Dim gm1 As New Drawing2D.Matrix()
@@ -487,6 +509,8 @@ Partial Public Class Form1
                                                     g.DrawImage(PicTeki1_0_7.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 35, ch_Teki1_1_Py(T) - 70), New Size(100, 100)), New Rectangle(New Point(0, 0), New Size(100, 100)), GraphicsUnit.Pixel)
                                                 End If
                                             End If
+                                            g.Dispose()
+                                            gm1.Dispose()
 
                                         End If
                                         If T >= 151 And T <= 165 Then
@@ -519,32 +543,35 @@ Partial Public Class Form1
                                                     g.DrawImage(PicTeki1_0_7.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 35, ch_Teki1_1_Py(T) - 70), New Size(100, 100)), New Rectangle(New Point(0, 0), New Size(100, 100)), GraphicsUnit.Pixel)
                                                 End If
                                             End If
+                                            g.Dispose()
+                                            gm1.Dispose()
                                         End If
                                     Else
                                         'S型
                                         If m_Back_No = 2 Or m_Back_No = 3 Then
-                                            ' Below 140 these bodies are drawn through fresh
-                                            ' Graphics objects, unrotated, at the same sizes and
+                                            ' Below 140 these bodies are drawn through one fresh
+                                            ' Graphics object, unrotated, at the same sizes and
                                             ' offsets.
+                                            Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                             If T >= 126 And T <= 130 Then  'S-1型
                                                 If m_Back_No = 2 Then
                                                     If m_GameTime <= 1600 - 1 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 20, ch_Teki1_1_Py(T) - 45), New Size(70, 70)), New Rectangle(New Point(0, 0), New Size(70, 70)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 20, ch_Teki1_1_Py(T) - 45), New Size(70, 70)), New Rectangle(New Point(0, 0), New Size(70, 70)), GraphicsUnit.Pixel)
                                                     End If
                                                     If m_GameTime >= 1600 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 25, ch_Teki1_1_Py(T) - 50), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 25, ch_Teki1_1_Py(T) - 50), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                                                     End If
                                                 End If
                                                 If m_Back_No = 3 Then
                                                     If m_GameTime <= 1600 - 1 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_6.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 30, ch_Teki1_1_Py(T) - 65), New Size(90, 90)), New Rectangle(New Point(0, 0), New Size(90, 90)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_6.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 30, ch_Teki1_1_Py(T) - 65), New Size(90, 90)), New Rectangle(New Point(0, 0), New Size(90, 90)), GraphicsUnit.Pixel)
                                                     End If
                                                     If m_GameTime >= 1600 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_7.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 35, ch_Teki1_1_Py(T) - 70), New Size(100, 100)), New Rectangle(New Point(0, 0), New Size(100, 100)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_7.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 35, ch_Teki1_1_Py(T) - 70), New Size(100, 100)), New Rectangle(New Point(0, 0), New Size(100, 100)), GraphicsUnit.Pixel)
                                                     End If
                                                 End If
 
@@ -554,21 +581,21 @@ Partial Public Class Form1
                                                 If m_Back_No = 2 Then
                                                     If m_GameTime <= 1600 - 1 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 20, ch_Teki1_1_Py(T) - 45), New Size(70, 70)), New Rectangle(New Point(0, 0), New Size(70, 70)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 20, ch_Teki1_1_Py(T) - 45), New Size(70, 70)), New Rectangle(New Point(0, 0), New Size(70, 70)), GraphicsUnit.Pixel)
                                                     End If
                                                     If m_GameTime >= 1600 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 25, ch_Teki1_1_Py(T) - 50), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 25, ch_Teki1_1_Py(T) - 50), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                                                     End If
                                                 End If
                                                 If m_Back_No = 3 Then
                                                     If m_GameTime <= 1600 - 1 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_6.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 30, ch_Teki1_1_Py(T) - 65), New Size(90, 90)), New Rectangle(New Point(0, 0), New Size(90, 90)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_6.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 30, ch_Teki1_1_Py(T) - 65), New Size(90, 90)), New Rectangle(New Point(0, 0), New Size(90, 90)), GraphicsUnit.Pixel)
                                                     End If
                                                     If m_GameTime >= 1600 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_7.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 35, ch_Teki1_1_Py(T) - 70), New Size(100, 100)), New Rectangle(New Point(0, 0), New Size(100, 100)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_7.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 35, ch_Teki1_1_Py(T) - 70), New Size(100, 100)), New Rectangle(New Point(0, 0), New Size(100, 100)), GraphicsUnit.Pixel)
                                                     End If
                                                 End If
                                             End If
@@ -577,21 +604,21 @@ Partial Public Class Form1
                                                 If m_Back_No = 2 Then
                                                     If m_GameTime <= 1600 - 1 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 20, ch_Teki1_1_Py(T) - 45), New Size(70, 70)), New Rectangle(New Point(0, 0), New Size(70, 70)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 20, ch_Teki1_1_Py(T) - 45), New Size(70, 70)), New Rectangle(New Point(0, 0), New Size(70, 70)), GraphicsUnit.Pixel)
                                                     End If
                                                     If m_GameTime >= 1600 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 25, ch_Teki1_1_Py(T) - 50), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 25, ch_Teki1_1_Py(T) - 50), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                                                     End If
                                                 End If
                                                 If m_Back_No = 3 Then
                                                     If m_GameTime <= 1600 - 1 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_6.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 30, ch_Teki1_1_Py(T) - 65), New Size(90, 90)), New Rectangle(New Point(0, 0), New Size(90, 90)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_6.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 30, ch_Teki1_1_Py(T) - 65), New Size(90, 90)), New Rectangle(New Point(0, 0), New Size(90, 90)), GraphicsUnit.Pixel)
                                                     End If
                                                     If m_GameTime >= 1600 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_7.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 35, ch_Teki1_1_Py(T) - 70), New Size(100, 100)), New Rectangle(New Point(0, 0), New Size(100, 100)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_7.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 35, ch_Teki1_1_Py(T) - 70), New Size(100, 100)), New Rectangle(New Point(0, 0), New Size(100, 100)), GraphicsUnit.Pixel)
                                                     End If
                                                 End If
 
@@ -600,24 +627,25 @@ Partial Public Class Form1
                                                 If m_Back_No = 2 Then
                                                     If m_GameTime <= 1600 - 1 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 20, ch_Teki1_1_Py(T) - 45), New Size(70, 70)), New Rectangle(New Point(0, 0), New Size(70, 70)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_4.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 20, ch_Teki1_1_Py(T) - 45), New Size(70, 70)), New Rectangle(New Point(0, 0), New Size(70, 70)), GraphicsUnit.Pixel)
                                                     End If
                                                     If m_GameTime >= 1600 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 25, ch_Teki1_1_Py(T) - 50), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 25, ch_Teki1_1_Py(T) - 50), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
                                                     End If
                                                 End If
                                                 If m_Back_No = 3 Then
                                                     If m_GameTime <= 1600 - 1 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_6.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 30, ch_Teki1_1_Py(T) - 65), New Size(90, 90)), New Rectangle(New Point(0, 0), New Size(90, 90)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_6.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 30, ch_Teki1_1_Py(T) - 65), New Size(90, 90)), New Rectangle(New Point(0, 0), New Size(90, 90)), GraphicsUnit.Pixel)
                                                     End If
                                                     If m_GameTime >= 1600 Then
                                                         ''TEKI
-                                                        Graphics.FromImage(CanvasWork).DrawImage(PicTeki1_0_7.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 35, ch_Teki1_1_Py(T) - 70), New Size(100, 100)), New Rectangle(New Point(0, 0), New Size(100, 100)), GraphicsUnit.Pixel)
+                                                        g.DrawImage(PicTeki1_0_7.Image, New Rectangle(New Point(ch_Teki1_1_Px(T) - 35, ch_Teki1_1_Py(T) - 70), New Size(100, 100)), New Rectangle(New Point(0, 0), New Size(100, 100)), GraphicsUnit.Pixel)
                                                     End If
                                                 End If
                                             End If
+                                            g.Dispose()
 
                                         End If
 
