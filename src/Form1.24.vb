@@ -26,20 +26,24 @@ Partial Public Class Form1
                             If z >= 0 And z <= 15 Then
                                 Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                                 gs.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(k, z) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(k, z) - 10), New Size(20, 20)), New Rectangle(80, 0, 80, 80), GraphicsUnit.Pixel)
+                                gs.Dispose()
                             End If
                             If z >= 16 And z <= 31 Then
                                 Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                                 gs.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(k, z) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(k, z) - 20), New Size(40, 40)), New Rectangle(160, 0, 80, 80), GraphicsUnit.Pixel)
+                                gs.Dispose()
                             End If
                             ' The bands are tested one after another, not with ElseIf. A slot that
                             ' falls inside two ranges draws both sprites, the smaller one first.
                             If z >= 32 And z <= ch_Teki1_1_V8_Val0_0_0_MAX Then
                                 Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                                 gs.DrawImage(PicZbak5bgg.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(k, z) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(k, z) - 30), New Size(60, 60)), New Rectangle(240, 0, 80, 80), GraphicsUnit.Pixel)
+                                gs.Dispose()
                             End If
                             If z >= 48 And z <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
                                 Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                                 gs.DrawImage(PicZbak5bsp.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(k, z) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(k, z) - 40), New Size(80, 80)), New Rectangle(400, 0, 80, 80), GraphicsUnit.Pixel)
+                                gs.Dispose()
                             End If
 
                         End If
@@ -64,41 +68,50 @@ Partial Public Class Form1
                         If k >= 0 And k <= 39 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_0_x(k) - 10, ch_Teki1_1_56_Bakuhatuen1_1_0_y(k) - 10), New Size(20, 20)), New Rectangle(80, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                         If k >= 40 And k <= 79 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5bgg.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_0_x(k) - 20, ch_Teki1_1_56_Bakuhatuen1_1_0_y(k) - 20), New Size(40, 40)), New Rectangle(160, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                         If k >= 80 And k <= 119 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_0_x(k) - 30, ch_Teki1_1_56_Bakuhatuen1_1_0_y(k) - 30), New Size(60, 60)), New Rectangle(240, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                         If k >= 120 And k <= 159 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5bgg.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_0_x(k) - 40, ch_Teki1_1_56_Bakuhatuen1_1_0_y(k) - 40), New Size(80, 80)), New Rectangle(400, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
 
                         If k >= 160 And k <= 199 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_0_x(k) - 10, ch_Teki1_1_56_Bakuhatuen1_1_0_y(k) - 10), New Size(20, 20)), New Rectangle(80, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                         If k >= 200 And k <= 239 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5bgg.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_0_x(k) - 20, ch_Teki1_1_56_Bakuhatuen1_1_0_y(k) - 20), New Size(40, 40)), New Rectangle(160, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                         If k >= 240 And k <= 279 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_0_x(k) - 30, ch_Teki1_1_56_Bakuhatuen1_1_0_y(k) - 30), New Size(60, 60)), New Rectangle(240, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                         If k >= 280 And k <= ch_Teki1_1_56_Bakuhatuen1_1_0_MAX Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5bgg.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_0_x(k) - 40, ch_Teki1_1_56_Bakuhatuen1_1_0_y(k) - 40), New Size(80, 80)), New Rectangle(400, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                         ' Slots from 200 up also get a 200x200 overlay centred on the same point.
                         ' It is drawn after the band sprite, so it covers it.
                         If k >= 200 And k <= ch_Teki1_1_56_Bakuhatuen1_1_0_MAX Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZsBon_h9.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_0_x(k) - 100, ch_Teki1_1_56_Bakuhatuen1_1_0_y(k) - 100), New Size(200, 200)), New Rectangle(0, 0, 200, 200), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
 
                     End If
@@ -123,18 +136,22 @@ Partial Public Class Form1
                         If k >= 0 And k <= 39 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_1_x(k) - 10, ch_Teki1_1_56_Bakuhatuen1_1_1_y(k) - 10), New Size(20, 20)), New Rectangle(80, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                         If k >= 40 And k <= 79 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5bgg.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_1_x(k) - 20, ch_Teki1_1_56_Bakuhatuen1_1_1_y(k) - 20), New Size(40, 40)), New Rectangle(160, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                         If k >= 80 And k <= 119 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_1_x(k) - 30, ch_Teki1_1_56_Bakuhatuen1_1_1_y(k) - 30), New Size(60, 60)), New Rectangle(240, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                         If k >= 120 And k <= 159 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5bgg.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_1_x(k) - 40, ch_Teki1_1_56_Bakuhatuen1_1_1_y(k) - 40), New Size(80, 80)), New Rectangle(400, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
 
                     End If
@@ -159,18 +176,22 @@ Partial Public Class Form1
                         If k >= 0 And k <= 39 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_2_x(k) - 10, ch_Teki1_1_56_Bakuhatuen1_1_2_y(k) - 10), New Size(20, 20)), New Rectangle(80, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                         If k >= 40 And k <= 79 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5bgg.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_2_x(k) - 20, ch_Teki1_1_56_Bakuhatuen1_1_2_y(k) - 20), New Size(40, 40)), New Rectangle(160, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                         If k >= 80 And k <= 119 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5b.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_2_x(k) - 30, ch_Teki1_1_56_Bakuhatuen1_1_2_y(k) - 30), New Size(60, 60)), New Rectangle(240, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                         If k >= 120 And k <= 159 Then
                             Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                             gs.DrawImage(PicZbak5bgg.Image, New Rectangle(New Point(ch_Teki1_1_56_Bakuhatuen1_1_2_x(k) - 40, ch_Teki1_1_56_Bakuhatuen1_1_2_y(k) - 40), New Size(80, 80)), New Rectangle(400, 0, 80, 80), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
 
                     End If
@@ -252,6 +273,8 @@ Partial Public Class Form1
                                 ' 1.
                                 ch_Teki1_1_V_Val1_1_0_stf(i, k) = 0
                             End If
+                            gs.Dispose()
+                            mt.Dispose()
 
                         End If
 
@@ -293,6 +316,8 @@ Partial Public Class Form1
                                     ' until stf is set to 1 again.
                                     ch_Teki1_1_V3_Val0_0_0_stf(i, k) = 0
                                 End If
+                                gs.Dispose()
+                                mt.Dispose()
 
                             End If
 
@@ -321,6 +346,8 @@ Partial Public Class Form1
                                     gs.DrawImage(PicTeki1_0_12_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V3_Val0_0_0_x(i, k) - 15, ch_Teki1_1_V3_Val0_0_0_y(i, k) - 10 - 28), New Size(40, 36)), New Rectangle(0, 0, 40, 36), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V3_Val0_0_0_stf(i, k) = 0
                                 End If
+                                gs.Dispose()
+                                mt.Dispose()
 
                             End If
 
@@ -347,6 +374,8 @@ Partial Public Class Form1
                                     gs.DrawImage(PicTeki1_0_12_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V3_Val0_0_0_x(i, k) - 15, ch_Teki1_1_V3_Val0_0_0_y(i, k) - 10 - 28), New Size(40, 36)), New Rectangle(0, 0, 40, 36), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V3_Val0_0_0_stf(i, k) = 0
                                 End If
+                                gs.Dispose()
+                                mt.Dispose()
                             End If
                         End If
                     End If
@@ -373,6 +402,8 @@ Partial Public Class Form1
                                     gs.DrawImage(PicVal3_9_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V3_Val0_0_0_x(i, k) - 11, ch_Teki1_1_V3_Val0_0_0_y(i, k) - 10 - 18), New Size(32, 18)), New Rectangle(0, 0, 32, 18), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V3_Val0_0_0_stf(i, k) = 0
                                 End If
+                                gs.Dispose()
+                                mt.Dispose()
 
                             End If
 
