@@ -58,6 +58,8 @@ Partial Public Class Form1
 									' again.
 									ch_Teki1_1_V5_Val0_0_1_stf(i, j) = 0
 								End If
+								g.Dispose()
+								affin.Dispose()
 							End If
 						End If
 					End If
@@ -83,6 +85,8 @@ Partial Public Class Form1
 									g.DrawImage(Me.PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V5_Val0_0_1_x(i, j) - 13, ch_Teki1_1_V5_Val0_0_1_y(i, j) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
 									ch_Teki1_1_V5_Val0_0_1_stf(i, j) = 0
 								End If
+								g.Dispose()
+								affin.Dispose()
 							End If
 						End If
 					End If
@@ -114,6 +118,8 @@ Partial Public Class Form1
                                     g.DrawImage(Me.PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V5_Val0_0_1_x(i, j) - 13, ch_Teki1_1_V5_Val0_0_1_y(i, j) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V5_Val0_0_1_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                affin.Dispose()
 
                             End If
 
@@ -153,6 +159,8 @@ Partial Public Class Form1
                                     g.DrawImage(Me.PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V5_Val0_0_1_x(i, j) - 13, ch_Teki1_1_V5_Val0_0_1_y(i, j) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V5_Val0_0_1_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                affin.Dispose()
 
                             End If
 
@@ -185,6 +193,8 @@ Partial Public Class Form1
                                     g.DrawImage(Me.PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V5_Val0_0_1_x(i, j) - 13, ch_Teki1_1_V5_Val0_0_1_y(i, j) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V5_Val0_0_1_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                affin.Dispose()
 
                             End If
 
@@ -214,6 +224,8 @@ Partial Public Class Form1
                                     g.DrawImage(Me.PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V5_Val0_0_1_x(i, j) - 13, ch_Teki1_1_V5_Val0_0_1_y(i, j) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V5_Val0_0_1_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                affin.Dispose()
 
                             End If
 
@@ -255,6 +267,8 @@ Partial Public Class Form1
                                     g.DrawImage(Me.PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V5_Val0_0_2_x(i, j) - 13, ch_Teki1_1_V5_Val0_0_2_y(i, j) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V5_Val0_0_2_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                affin.Dispose()
 
                             End If
 
@@ -283,6 +297,8 @@ Partial Public Class Form1
                                     g.DrawImage(Me.PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V5_Val0_0_2_x(i, j) - 13, ch_Teki1_1_V5_Val0_0_2_y(i, j) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V5_Val0_0_2_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                affin.Dispose()
 
                             End If
 
@@ -315,6 +331,8 @@ Partial Public Class Form1
                                     g.DrawImage(Me.PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V5_Val0_0_2_x(i, j) - 13, ch_Teki1_1_V5_Val0_0_2_y(i, j) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V5_Val0_0_2_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                affin.Dispose()
 
                             End If
 
@@ -351,6 +369,8 @@ Partial Public Class Form1
                                     g.DrawImage(Me.PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V5_Val0_0_2_x(i, j) - 13, ch_Teki1_1_V5_Val0_0_2_y(i, j) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V5_Val0_0_2_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                affin.Dispose()
                             End If
 
 
@@ -380,6 +400,8 @@ Partial Public Class Form1
                                     g.DrawImage(Me.PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V5_Val0_0_2_x(i, j) - 13, ch_Teki1_1_V5_Val0_0_2_y(i, j) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V5_Val0_0_2_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                affin.Dispose()
 
                             End If
 
@@ -408,6 +430,8 @@ Partial Public Class Form1
                                     g.DrawImage(Me.PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V5_Val0_0_2_x(i, j) - 13, ch_Teki1_1_V5_Val0_0_2_y(i, j) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V5_Val0_0_2_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                affin.Dispose()
 
                             End If
 
