@@ -66,6 +66,8 @@ Partial Public Class Form1
 										' must be set again each frame to keep it showing.
 										ch_Teki1_1_V6_Val0_0_0_stf(i, j) = 0
 									End If
+									w1.Dispose()
+									m1.Dispose()
 								End If
 							End If
 						End If
@@ -92,6 +94,8 @@ Partial Public Class Form1
 									w1.DrawImage(Me.PicVal3_3_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V6_Val0_0_0_x(i, j) - (16 \ 2) + 5, ch_Teki1_1_V6_Val0_0_0_y(i, j) - (28 \ 2) + 5 - 14), New Size(16, 14)), New Rectangle(New Point(0, 0), New Size(16, 14)), GraphicsUnit.Pixel)
 									ch_Teki1_1_V6_Val0_0_0_stf(i, j) = 0
 								End If
+								w1.Dispose()
+								m1.Dispose()
 							End If
 						End If
 					End If
@@ -145,6 +149,8 @@ Partial Public Class Form1
 									w1.DrawImage(Me.PicTeki1_0_10_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V8_Val0_0_0_x(i, j) - 13, ch_Teki1_1_V8_Val0_0_0_y(i, j) - (54 \ 2) + 5 - 26), New Size(36, 26)), New Rectangle(New Point(0, 0), New Size(36, 26)), GraphicsUnit.Pixel)
 									ch_Teki1_1_V8_Val0_0_0_stf(i, j) = 0
 								End If
+								w1.Dispose()
+								m1.Dispose()
 							End If
 						End If
 					End If
@@ -190,6 +196,8 @@ Partial Public Class Form1
 									w1.DrawImage(Me.PicTeki1_0_11_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V8_1_Val0_0_0_x(i, j) - (4 \ 2), ch_Teki1_1_V8_1_Val0_0_0_y(i, j) - (64 \ 2) + 5 - 28), New Size(34, 28)), New Rectangle(New Point(0, 0), New Size(34, 28)), GraphicsUnit.Pixel)
 									ch_Teki1_1_V8_1_Val0_0_0_stf(i, j) = 0
 								End If
+								w1.Dispose()
+								m1.Dispose()
 							End If
 						End If
 					End If
@@ -235,6 +243,8 @@ Partial Public Class Form1
 									w1.DrawImage(Me.PicValh3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V18_En_Val0_0_0_x(i, j) - (46 \ 2) + 5 + (22 \ 2), ch_Teki1_1_V18_En_Val0_0_0_y(i, j) - (46 \ 2) + 5 - 28), New Size(24, 18)), New Rectangle(New Point(0, 0), New Size(24, 28)), GraphicsUnit.Pixel)
 									ch_Teki1_1_V18_En_Val0_0_0_stf(i, j) = 0
 								End If
+								w1.Dispose()
+								m1.Dispose()
 							End If
 						End If
 					End If
@@ -279,6 +289,8 @@ Partial Public Class Form1
 									w1.DrawImage(Me.PicValh3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_0_x(i, j) - (46 \ 2) + 5 + (22 \ 2), ch_Teki1_1_V18_108_En_Val0_0_0_y(i, j) - (46 \ 2) + 5 - 28), New Size(24, 18)), New Rectangle(New Point(0, 0), New Size(24, 28)), GraphicsUnit.Pixel)
 									ch_Teki1_1_V18_108_En_Val0_0_0_stf(i, j) = 0
 								End If
+								w1.Dispose()
+								m1.Dispose()
 							End If
 						End If
 					End If
@@ -299,6 +311,8 @@ Partial Public Class Form1
 									w1.DrawImage(Me.PicValh3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_0_x(i, j) - (46 \ 2) + 5 + (22 \ 2), ch_Teki1_1_V18_108_En_Val0_0_0_y(i, j) - (46 \ 2) + 5 - 28), New Size(24, 18)), New Rectangle(New Point(0, 0), New Size(24, 28)), GraphicsUnit.Pixel)
 									ch_Teki1_1_V18_108_En_Val0_0_0_stf(i, j) = 0
 								End If
+								w1.Dispose()
+								m1.Dispose()
 							End If
 						End If
 					End If
@@ -319,6 +333,8 @@ Partial Public Class Form1
 									w1.DrawImage(Me.PicValh3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_0_x(i, j) - (46 \ 2) + 5 + (22 \ 2), ch_Teki1_1_V18_108_En_Val0_0_0_y(i, j) - (46 \ 2) + 5 - 28), New Size(24, 18)), New Rectangle(New Point(0, 0), New Size(24, 28)), GraphicsUnit.Pixel)
 									ch_Teki1_1_V18_108_En_Val0_0_0_stf(i, j) = 0
 								End If
+								w1.Dispose()
+								m1.Dispose()
 							End If
 						End If
 					End If
@@ -343,6 +359,8 @@ Partial Public Class Form1
 									w1.DrawImage(Me.PicValh3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_0_x(i, j) - (46 \ 2) + 5 + (22 \ 2), ch_Teki1_1_V18_108_En_Val0_0_0_y(i, j) - (46 \ 2) + 5 - 28), New Size(24, 18)), New Rectangle(New Point(0, 0), New Size(24, 28)), GraphicsUnit.Pixel)
 									ch_Teki1_1_V18_108_En_Val0_0_0_stf(i, j) = 0
 								End If
+								w1.Dispose()
+								m1.Dispose()
 							End If
 						End If
 					End If
@@ -363,6 +381,8 @@ Partial Public Class Form1
 									w1.DrawImage(Me.PicValh3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_0_x(i, j) - (46 \ 2) + 5 + (22 \ 2), ch_Teki1_1_V18_108_En_Val0_0_0_y(i, j) - (46 \ 2) + 5 - 28), New Size(24, 18)), New Rectangle(New Point(0, 0), New Size(24, 28)), GraphicsUnit.Pixel)
 									ch_Teki1_1_V18_108_En_Val0_0_0_stf(i, j) = 0
 								End If
+								w1.Dispose()
+								m1.Dispose()
 							End If
 						End If
 					End If
