@@ -55,6 +55,8 @@ Partial Public Class Form1
                                     ' stays set until that slot is drawn.
                                     ch_Teki1_1_V18_108_En_Val0_0_1_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                myMatrix011.Dispose()
                             End If
 
                         End If
@@ -89,6 +91,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicValh3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(i, j) - 18 + 11, ch_Teki1_1_V18_108_En_Val0_0_1_y(i, j) - 18 - 28), New Size(24, 18)), New Rectangle(New Point(0, 0), New Size(24, 28)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V18_108_En_Val0_0_1_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                myMatrix011.Dispose()
                             End If
 
                         End If
@@ -123,6 +127,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicValh3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(i, j) - 18 + 11, ch_Teki1_1_V18_108_En_Val0_0_1_y(i, j) - 18 - 28), New Size(24, 18)), New Rectangle(New Point(0, 0), New Size(24, 28)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V18_108_En_Val0_0_1_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                myMatrix011.Dispose()
                             End If
 
                         End If
@@ -160,6 +166,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicValh3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(i, j) - 18 + 11, ch_Teki1_1_V18_108_En_Val0_0_1_y(i, j) - 18 - 28), New Size(24, 18)), New Rectangle(New Point(0, 0), New Size(24, 28)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V18_108_En_Val0_0_1_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                myMatrix011.Dispose()
                             End If
 
                         End If
@@ -193,6 +201,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicValh3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V18_108_En_Val0_0_1_x(i, j) - 18 + 11, ch_Teki1_1_V18_108_En_Val0_0_1_y(i, j) - 18 - 28), New Size(24, 18)), New Rectangle(New Point(0, 0), New Size(24, 28)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V18_108_En_Val0_0_1_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                myMatrix011.Dispose()
                             End If
 
                         End If
