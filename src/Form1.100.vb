@@ -174,6 +174,7 @@ Partial Public Class Form1
 
             '****背景****
             Call Draw_Back5_0_0_Oku_Scr01_1(CanvasWork)
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
             '小屋
             '奥スクロール
@@ -181,17 +182,17 @@ Partial Public Class Form1
             If m_GameTime >= 201 And m_GameTime <= 228 Then
                 '現在の場所を基準の300pixel左上の720pixelを表示
                 '左上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_0.Image, ch_Back4_0_3_Px + (- 200) + 200, ch_Back4_0_3_Py - 600, 400, 600)
                 '左下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_1.Image, ch_Back4_0_3_Px + (- 200) + 200, ch_Back4_0_3_Py, 400, 600)
 
                 '右上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_0.Image, ch_Back4_0_3_Px + 800 - 200 - 200, ch_Back4_0_3_Py - 600, 400, 600)
                 '右下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_1.Image, ch_Back4_0_3_Px + 800 - 200 - 200, ch_Back4_0_3_Py, 400, 600)
 
             End If
@@ -200,17 +201,17 @@ Partial Public Class Form1
             If m_GameTime >= 229 And m_GameTime <= 428 Then
                 '現在の場所を基準の300pixel左上の720pixelを表示
                 '左上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_0.Image, ch_Back4_0_3_Px + (- 200) + 200 - (m_GameTime - 229), ch_Back4_0_3_Py - 600, 400, 600)
                 '左下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_1.Image, ch_Back4_0_3_Px + (- 200) + 200 - (m_GameTime - 229), ch_Back4_0_3_Py, 400, 600)
 
                 '右上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_0.Image, ch_Back4_0_3_Px + 800 - 200 - 200 + (m_GameTime - 229), ch_Back4_0_3_Py - 600, 400, 600)
                 '右下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_1.Image, ch_Back4_0_3_Px + 800 - 200 - 200 + (m_GameTime - 229), ch_Back4_0_3_Py, 400, 600)
                 'スピードアップ時はハイ
             End If
@@ -219,17 +220,17 @@ Partial Public Class Form1
             If m_GameTime >= 429 And m_GameTime <= 4800 Then
                 '現在の場所を基準の300pixel左上の720pixelを表示
                 '左上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_0.Image, ch_Back4_0_3_Px + (- 200), ch_Back4_0_3_Py - 600, 400, 600)
                 '左下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_1.Image, ch_Back4_0_3_Px + (- 200), ch_Back4_0_3_Py, 400, 600)
 
                 '右上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_0.Image, ch_Back4_0_3_Px + 800 - 200, ch_Back4_0_3_Py - 600, 400, 600)
                 '右下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_1.Image, ch_Back4_0_3_Px + 800 - 200, ch_Back4_0_3_Py, 400, 600)
 
             End If
@@ -239,17 +240,17 @@ Partial Public Class Form1
             If m_GameTime >= 4801 And m_GameTime <= 5000 Then
                 '現在の場所を基準の300pixel左上の720pixelを表示
                 '左上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_0.Image, ch_Back4_0_3_Px + (- 200) + (m_GameTime - 4801), ch_Back4_0_3_Py - 600, 400, 600)
                 '左下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_1.Image, ch_Back4_0_3_Px + (- 200) + (m_GameTime - 4801), ch_Back4_0_3_Py, 400, 600)
 
                 '右上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_0.Image, ch_Back4_0_3_Px + 800 - 200 - (m_GameTime - 4801), ch_Back4_0_3_Py - 600, 400, 600)
                 '右下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_1.Image, ch_Back4_0_3_Px + 800 - 200 - (m_GameTime - 4801), ch_Back4_0_3_Py, 400, 600)
 
 
@@ -259,20 +260,21 @@ Partial Public Class Form1
             If m_GameTime >= 5001 Then
                 '現在の場所を基準の300pixel左上の720pixelを表示
                 '左上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_0.Image, ch_Back4_0_3_Px + (- 200) + 200, ch_Back4_0_3_Py - 600, 400, 600)
                 '左下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_1.Image, ch_Back4_0_3_Px + (- 200) + 200, ch_Back4_0_3_Py, 400, 600)
 
                 '右上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_0.Image, ch_Back4_0_3_Px + 800 - 200 - 200, ch_Back4_0_3_Py - 600, 400, 600)
                 '右下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_1.Image, ch_Back4_0_3_Px + 800 - 200 - 200, ch_Back4_0_3_Py, 400, 600)
 
             End If
+            g.Dispose()
         End If
     End Sub
     ''' <summary>
