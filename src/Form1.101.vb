@@ -88,11 +88,11 @@ Partial Public Class Form1
 
 
         ' Outermost pair, 30 columns wide. The destination offsets reduce to 0 on the left and 770
-        ' on the right, while the source starts at column 2 and column 769.
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack4_0_0.Image, New Rectangle(New Point(ch_Back5_0_0_Oku_Scr01_1_Px(7) + 390 - 42 - 44 - 44 - 12 - 106 - 112 - 30, ch_Back5_0_0_Oku_Scr01_1_Py(7) - 600), New Size(30, 600)), New Rectangle(New Point(2, 0), New Size(30, 600)), GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack4_0_0.Image, New Rectangle(New Point(ch_Back5_0_0_Oku_Scr01_1_Px(7) + 390 - 42 - 44 - 44 - 12 - 106 - 112 - 30, ch_Back5_0_0_Oku_Scr01_1_Py(7)), New Size(30, 600)), New Rectangle(New Point(2, 0), New Size(30, 600)), GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack4_0_0.Image, New Rectangle(New Point(ch_Back5_0_0_Oku_Scr01_1_Px(7) + 410 + 42 + 44 + 44 + 12 + 106 + 112, ch_Back5_0_0_Oku_Scr01_1_Py(7) - 600), New Size(30, 600)), New Rectangle(New Point(769, 0), New Size(30, 600)), GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack4_0_0.Image, New Rectangle(New Point(ch_Back5_0_0_Oku_Scr01_1_Px(7) + 410 + 42 + 44 + 44 + 12 + 106 + 112, ch_Back5_0_0_Oku_Scr01_1_Py(7)), New Size(30, 600)), New Rectangle(New Point(769, 0), New Size(30, 600)), GraphicsUnit.Pixel)
+        ' on the right, and the source starts at the same columns, 0 and 770.
+        Graphics.FromImage(CanvasWork).DrawImage(PicBack4_0_0.Image, New Rectangle(New Point(ch_Back5_0_0_Oku_Scr01_1_Px(7) + 390 - 42 - 44 - 44 - 12 - 106 - 112 - 30, ch_Back5_0_0_Oku_Scr01_1_Py(7) - 600), New Size(30, 600)), New Rectangle(New Point(0, 0), New Size(30, 600)), GraphicsUnit.Pixel)
+        Graphics.FromImage(CanvasWork).DrawImage(PicBack4_0_0.Image, New Rectangle(New Point(ch_Back5_0_0_Oku_Scr01_1_Px(7) + 390 - 42 - 44 - 44 - 12 - 106 - 112 - 30, ch_Back5_0_0_Oku_Scr01_1_Py(7)), New Size(30, 600)), New Rectangle(New Point(0, 0), New Size(30, 600)), GraphicsUnit.Pixel)
+        Graphics.FromImage(CanvasWork).DrawImage(PicBack4_0_0.Image, New Rectangle(New Point(ch_Back5_0_0_Oku_Scr01_1_Px(7) + 410 + 42 + 44 + 44 + 12 + 106 + 112, ch_Back5_0_0_Oku_Scr01_1_Py(7) - 600), New Size(30, 600)), New Rectangle(New Point(770, 0), New Size(30, 600)), GraphicsUnit.Pixel)
+        Graphics.FromImage(CanvasWork).DrawImage(PicBack4_0_0.Image, New Rectangle(New Point(ch_Back5_0_0_Oku_Scr01_1_Px(7) + 410 + 42 + 44 + 44 + 12 + 106 + 112, ch_Back5_0_0_Oku_Scr01_1_Py(7)), New Size(30, 600)), New Rectangle(New Point(770, 0), New Size(30, 600)), GraphicsUnit.Pixel)
 
     End Sub
 
