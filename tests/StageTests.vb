@@ -347,4 +347,27 @@ Public Class StageTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Stage 4's line of enemies 40 down to 29 enters from 1200, one every 10 ticks, so each has its
+    ''' own tick and none flies on top of another.
+    ''' </summary>
+    <Fact>
+    Public Sub Stage4LineEntersOneEnemyEveryTenTicks()
+        Using game As New Game()
+            game.Click("Stage4")
+            game("m_GameTime") = 1195
+            Dim active As Integer() = Slots(game, "ch_Teki1_1_Active")
+            Dim entered As New Dictionary(Of Integer, Integer)
+            For n As Integer = 1 To 120
+                game.Tick()
+                For k As Integer = 29 To 40
+                    If active(k) = 1 AndAlso Not entered.ContainsKey(k) Then entered(k) = Int(game, "m_GameTime")
+                Next
+            Next
+            For k As Integer = 29 To 40
+                Assert.Equal(1200 + 10 * (40 - k), entered(k))
+            Next
+        End Using
+    End Sub
+
 End Class
