@@ -47,24 +47,25 @@ Partial Public Class Form1
 				' The heading text sits 20 px right of and 3 px below the heading bar's corner at
 				' (Mx0+75, My0+27).
 				ScorePoint00 = New Point((Mx0) + 110 - 15, (My0 + 30))
+				Dim g As Graphics = Graphics.FromImage(CanvasWork)
 				
 				' The heading bar widens 20 px per step of m_GameTime from a fixed left edge. It
 				' is 0 wide at 5282 and 180 at 5291, and the full-width draw below takes over at
 				' 5292 with 200.
 				If (m_GameTime >= (211 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (220 + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 90 - 15, (My0 + 27), 20 * ((m_GameTime - (211 + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 90 - 15, (My0 + 27), 20 * ((m_GameTime - (211 + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				If (m_GameTime >= (221 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1120 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 90 - 15, (My0 + 27), 200, 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 90 - 15, (My0 + 27), 200, 22)
 				End If
 				' The heading bar mirrors its entry on the way out: 200 wide at 5762 down to 20 at
 				' 5771.
 				If (m_GameTime >= (1121 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1130 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 90 - 15, (My0 + 27), 200 - 20 * ((m_GameTime - (1121 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 90 - 15, (My0 + 27), 200 - 20 * ((m_GameTime - (1121 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				
 				If (m_GameTime >= (221 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1120 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawString("SCORE RANKING", ScoreFont00, ScoreBrush00, ScorePoint00)
+					g.DrawString("SCORE RANKING", ScoreFont00, ScoreBrush00, ScorePoint00)
 				End If
 				
 				
@@ -108,18 +109,18 @@ Partial Public Class Form1
 				' Odd rows grow leftward: x + width stays at Mx0 + 215, so the right edge holds
 				' still. At step 9 the bar spans Mx0+35 to Mx0+215.
 				If (m_GameTime >= (231 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (240 + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 210 + 5 - 20 * ((m_GameTime - (231 + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30), 20 * ((m_GameTime - (231 + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 210 + 5 - 20 * ((m_GameTime - (231 + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30), 20 * ((m_GameTime - (231 + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				' Row n starts 20 later than the row above (231, 251 ... 351) and leaves 10
 				' earlier (1110, 1100 ... 1050). Rows cascade in top-down and leave bottom-up, all
 				' before the heading starts to shrink at 5762.
 				If (m_GameTime >= (241 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1110 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 5, (My0 + 26 + 30), 200, 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 5, (My0 + 26 + 30), 200, 22)
 				End If
 				' Odd rows shrink toward that same right edge: x moves right by 20 as the width
 				' drops by 20.
 				If (m_GameTime >= (1111 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1120 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 5 + 20 * ((m_GameTime - (1111 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30), 200 - 20 * ((m_GameTime - (1111 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 5 + 20 * ((m_GameTime - (1111 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30), 200 - 20 * ((m_GameTime - (1111 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				
 				' Each text window equals its row's full-width bar window, so text only appears
@@ -128,98 +129,104 @@ Partial Public Class Form1
 					' Str puts a leading space before a non-negative number and a minus sign
 					' before a negative one. Lower rows go negative whenever m_Score is below
 					' their offset.
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawString("SC_NO_01 : " & Str(m_Score), ScoreFont01, ScoreBrush01, ScorePoint01)
+					g.DrawString("SC_NO_01 : " & Str(m_Score), ScoreFont01, ScoreBrush01, ScorePoint01)
 				End If
 				
 				' Even rows keep their left edge fixed and grow and shrink to the right, so
 				' neighbouring rows alternate direction.
 				If (m_GameTime >= (251 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (260 + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 10, (My0 + 26 + 30 + 20), 20 * ((m_GameTime - (251 + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 10, (My0 + 26 + 30 + 20), 20 * ((m_GameTime - (251 + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				If (m_GameTime >= (261 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1100 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 10, (My0 + 26 + 30 + 20), 200, 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 10, (My0 + 26 + 30 + 20), 200, 22)
 				End If
 				If (m_GameTime >= (1101 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1110 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 10, (My0 + 26 + 30 + 20), 200 - 20 * ((m_GameTime - (1101 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 10, (My0 + 26 + 30 + 20), 200 - 20 * ((m_GameTime - (1101 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				
 				If (m_GameTime >= (261 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1100 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
 					' Row n shows m_Score minus (n-1) x 322. This row reads ch_Teki1_1_MAX, but
 					' rows 3..7 use the literals 644, 966, 1288, 1610 and 1932 (2..6 x 322), so
 					' changing the constant moves only this row.
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawString("SC_NO_02 : " & Str(m_Score - ch_Teki1_1_MAX), ScoreFont01, ScoreBrush01, ScorePoint02)
+					g.DrawString("SC_NO_02 : " & Str(m_Score - ch_Teki1_1_MAX), ScoreFont01, ScoreBrush01, ScorePoint02)
 				End If
 				
 				If (m_GameTime >= (271 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (280 + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 210 + 15 - 20 * ((m_GameTime - (271 + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30 + 40), 20 * ((m_GameTime - (271 + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 210 + 15 - 20 * ((m_GameTime - (271 + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30 + 40), 20 * ((m_GameTime - (271 + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				If (m_GameTime >= (281 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1090 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 15, (My0 + 26 + 30 + 40), 200, 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 15, (My0 + 26 + 30 + 40), 200, 22)
 				End If
 				If (m_GameTime >= (1091 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1100 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 15 + 20 * ((m_GameTime - (1091 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30 + 40), 200 - 20 * ((m_GameTime - (1091 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 15 + 20 * ((m_GameTime - (1091 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30 + 40), 200 - 20 * ((m_GameTime - (1091 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				
 				If (m_GameTime >= (281 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1090 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawString("SC_NO_03 : " & Str(m_Score - 644), ScoreFont01, ScoreBrush01, ScorePoint03)
+					g.DrawString("SC_NO_03 : " & Str(m_Score - 644), ScoreFont01, ScoreBrush01, ScorePoint03)
 				End If
 				
 				If (m_GameTime >= (291 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (300 + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 20, (My0 + 26 + 30 + 60), 20 * ((m_GameTime - (291 + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 20, (My0 + 26 + 30 + 60), 20 * ((m_GameTime - (291 + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				If (m_GameTime >= (301 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1080 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 20, (My0 + 26 + 30 + 60), 200, 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 20, (My0 + 26 + 30 + 60), 200, 22)
 				End If
 				If (m_GameTime >= (1081 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1090 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 20, (My0 + 26 + 30 + 60), 200 - 20 * ((m_GameTime - (1081 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 20, (My0 + 26 + 30 + 60), 200 - 20 * ((m_GameTime - (1081 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				
 				If (m_GameTime >= (301 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1080 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawString("SC_NO_04 : " & Str(m_Score - 966), ScoreFont01, ScoreBrush01, ScorePoint04)
+					g.DrawString("SC_NO_04 : " & Str(m_Score - 966), ScoreFont01, ScoreBrush01, ScorePoint04)
 				End If
 				
 				If (m_GameTime >= (311 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (320 + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 210 + 25 - 20 * ((m_GameTime - (311 + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30 + 80), 20 * ((m_GameTime - (311 + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 210 + 25 - 20 * ((m_GameTime - (311 + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30 + 80), 20 * ((m_GameTime - (311 + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				If (m_GameTime >= (321 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1070 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 25, (My0 + 26 + 30 + 80), 200, 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 25, (My0 + 26 + 30 + 80), 200, 22)
 				End If
 				If (m_GameTime >= (1071 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1080 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 25 + 20 * ((m_GameTime - (1071 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30 + 80), 200 - 20 * ((m_GameTime - (1071 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 25 + 20 * ((m_GameTime - (1071 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30 + 80), 200 - 20 * ((m_GameTime - (1071 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				
 				If (m_GameTime >= (321 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1070 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawString("SC_NO_05 : " & Str(m_Score - 1288), ScoreFont01, ScoreBrush01, ScorePoint05)
+					g.DrawString("SC_NO_05 : " & Str(m_Score - 1288), ScoreFont01, ScoreBrush01, ScorePoint05)
 				End If
 				
 				If (m_GameTime >= (331 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (340 + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 30, (My0 + 26 + 30 + 100), 20 * ((m_GameTime - (331 + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 30, (My0 + 26 + 30 + 100), 20 * ((m_GameTime - (331 + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				If (m_GameTime >= (341 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1060 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 30, (My0 + 26 + 30 + 100), 200, 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 30, (My0 + 26 + 30 + 100), 200, 22)
 				End If
 				If (m_GameTime >= (1061 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1070 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 30, (My0 + 26 + 30 + 100), 200 - 20 * ((m_GameTime - (1061 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 30, (My0 + 26 + 30 + 100), 200 - 20 * ((m_GameTime - (1061 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				
 				If (m_GameTime >= (341 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1060 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawString("SC_NO_06 : " & Str(m_Score - 1610), ScoreFont01, ScoreBrush01, ScorePoint06)
+					g.DrawString("SC_NO_06 : " & Str(m_Score - 1610), ScoreFont01, ScoreBrush01, ScorePoint06)
 				End If
 				
 				If (m_GameTime >= (351 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (360 + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 210 + 35 - 20 * ((m_GameTime - (351 + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30 + 120), 20 * ((m_GameTime - (351 + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 210 + 35 - 20 * ((m_GameTime - (351 + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30 + 120), 20 * ((m_GameTime - (351 + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				If (m_GameTime >= (361 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1050 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 35, (My0 + 26 + 30 + 120), 200, 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 35, (My0 + 26 + 30 + 120), 200, 22)
 				End If
 				If (m_GameTime >= (1051 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1060 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 35 + 20 * ((m_GameTime - (1051 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30 + 120), 200 - 20 * ((m_GameTime - (1051 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
+					g.DrawImage(PicRanking0_1.Image, (Mx0) + 10 + 35 + 20 * ((m_GameTime - (1051 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), (My0 + 26 + 30 + 120), 200 - 20 * ((m_GameTime - (1051 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME))), 22)
 				End If
 				
 				If (m_GameTime >= (361 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1050 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					System.Drawing.Graphics.FromImage(CanvasWork).DrawString("SC_NO_07 : " & Str(m_Score - 1932), ScoreFont01, ScoreBrush01, ScorePoint07)
+					g.DrawString("SC_NO_07 : " & Str(m_Score - 1932), ScoreFont01, ScoreBrush01, ScorePoint07)
 				End If
 				
+				g.Dispose()
+				ScoreFont00.Dispose()
+				ScoreBrush00.Dispose()
+				ScoreFont01.Dispose()
+				ScoreFont02.Dispose()
+				ScoreBrush01.Dispose()
 			End If
 		End If
 	End Sub
