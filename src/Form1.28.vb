@@ -79,6 +79,8 @@ Partial Public Class Form1
                                 ' A slot whose row and stage match no branch here keeps stf at 1.
                                 ch_Teki1_1_V2_Yw_Val0_0_0_stf(ii, jj) = 0
                             End If
+                            CanvasTmp01.Dispose()
+                            myMatrix.Dispose()
                         End If
 
                         If m_Back_No = 1 And (ii >= 19 And ii <= 21) Then
@@ -100,6 +102,8 @@ Partial Public Class Form1
                                 CanvasTmp01.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Yw_Val0_0_0_x(ii, jj) - 4, ch_Teki1_1_V2_Yw_Val0_0_0_y(ii, jj) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V2_Yw_Val0_0_0_stf(ii, jj) = 0
                             End If
+                            CanvasTmp01.Dispose()
+                            myMatrix.Dispose()
                         End If
 
                         If m_Back_No = 1 And ii >= 22 And ii <= 25 Then
@@ -118,6 +122,8 @@ Partial Public Class Form1
                                 CanvasTmp01.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Yw_Val0_0_0_x(ii, jj) - 4, ch_Teki1_1_V2_Yw_Val0_0_0_y(ii, jj) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V2_Yw_Val0_0_0_stf(ii, jj) = 0
                             End If
+                            CanvasTmp01.Dispose()
+                            myMatrix.Dispose()
                         End If
 
                         ' Only row 28 gets this sprite in stage 1.
@@ -137,6 +143,8 @@ Partial Public Class Form1
                                 CanvasTmp01.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Yw_Val0_0_0_x(ii, jj) - 4, ch_Teki1_1_V2_Yw_Val0_0_0_y(ii, jj) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V2_Yw_Val0_0_0_stf(ii, jj) = 0
                             End If
+                            CanvasTmp01.Dispose()
+                            myMatrix.Dispose()
                         End If
 
                         '敵タイプ１TYPE-セットエリア１
@@ -157,6 +165,8 @@ Partial Public Class Form1
                                 CanvasTmp01.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Yw_Val0_0_0_x(ii, jj) - 4, ch_Teki1_1_V2_Yw_Val0_0_0_y(ii, jj) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V2_Yw_Val0_0_0_stf(ii, jj) = 0
                             End If
+                            CanvasTmp01.Dispose()
+                            myMatrix.Dispose()
                         End If
 
                         '敵タイプ２TYPE-セットエリア１
@@ -177,6 +187,8 @@ Partial Public Class Form1
                                 CanvasTmp01.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Yw_Val0_0_0_x(ii, jj) - 4, ch_Teki1_1_V2_Yw_Val0_0_0_y(ii, jj) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V2_Yw_Val0_0_0_stf(ii, jj) = 0
                             End If
+                            CanvasTmp01.Dispose()
+                            myMatrix.Dispose()
                         End If
 
 
@@ -198,6 +210,8 @@ Partial Public Class Form1
                                 CanvasTmp01.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Yw_Val0_0_0_x(ii, jj) - 4, ch_Teki1_1_V2_Yw_Val0_0_0_y(ii, jj) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V2_Yw_Val0_0_0_stf(ii, jj) = 0
                             End If
+                            CanvasTmp01.Dispose()
+                            myMatrix.Dispose()
                         End If
 
                         '敵タイプ５TYPE-セットエリア１
@@ -221,6 +235,8 @@ Partial Public Class Form1
                                 CanvasTmp01.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Yw_Val0_0_0_x(ii, jj) - 4, ch_Teki1_1_V2_Yw_Val0_0_0_y(ii, jj) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V2_Yw_Val0_0_0_stf(ii, jj) = 0
                             End If
+                            CanvasTmp01.Dispose()
+                            myMatrix.Dispose()
 
                         End If
 
@@ -242,6 +258,8 @@ Partial Public Class Form1
                                 CanvasTmp01.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Yw_Val0_0_0_x(ii, jj) - 4, ch_Teki1_1_V2_Yw_Val0_0_0_y(ii, jj) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V2_Yw_Val0_0_0_stf(ii, jj) = 0
                             End If
+                            CanvasTmp01.Dispose()
+                            myMatrix.Dispose()
                         End If
 
                         '敵タイプ５TYPE-セットエリア３
@@ -262,6 +280,8 @@ Partial Public Class Form1
                                 CanvasTmp01.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Yw_Val0_0_0_x(ii, jj) - 4, ch_Teki1_1_V2_Yw_Val0_0_0_y(ii, jj) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_V2_Yw_Val0_0_0_stf(ii, jj) = 0
                             End If
+                            CanvasTmp01.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
                 End If
@@ -306,6 +326,8 @@ Partial Public Class Form1
                                     CanvasTmp01.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V6_Yw_Val0_0_0_x(ii, jj) - 4, ch_Teki1_1_V6_Yw_Val0_0_0_y(ii, jj) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V6_Yw_Val0_0_0_stf(ii, jj) = 0
                                 End If
+                                CanvasTmp01.Dispose()
+                                myMatrix.Dispose()
                             End If
                         End If
                     End If
@@ -342,6 +364,8 @@ Partial Public Class Form1
                                     CanvasTmp01.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V6_Yw_Val0_0_0_x(ii, jj) - 4, ch_Teki1_1_V6_Yw_Val0_0_0_y(ii, jj) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V6_Yw_Val0_0_0_stf(ii, jj) = 0
                                 End If
+                                CanvasTmp01.Dispose()
+                                myMatrix.Dispose()
                             End If
                         End If
                     End If
@@ -378,6 +402,8 @@ Partial Public Class Form1
                                     CanvasTmp01.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V6_Yw_Val0_0_0_x(ii, jj) - 4, ch_Teki1_1_V6_Yw_Val0_0_0_y(ii, jj) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V6_Yw_Val0_0_0_stf(ii, jj) = 0
                                 End If
+                                CanvasTmp01.Dispose()
+                                myMatrix.Dispose()
                             End If
                         End If
                     End If
