@@ -63,6 +63,8 @@ Partial Public Class Form1
                                     ' it.
                                     ch_Teki1_1_V2_C_Tw_Val0_0_0_stf(i_1_1_S_Rock1, i_1_1_S_Rock2) = 0
                                 End If
+                                g.Dispose()
+                                bm.Dispose()
                             End If
                         End If
                     End If
@@ -90,6 +92,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i_1_1_S_Rock1, i_1_1_S_Rock2) - 4, ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i_1_1_S_Rock1, i_1_1_S_Rock2) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_C_Tw_Val0_0_0_stf(i_1_1_S_Rock1, i_1_1_S_Rock2) = 0
                                 End If
+                                g.Dispose()
+                                bm.Dispose()
                             End If
                         End If
                     End If
@@ -112,6 +116,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i_1_1_S_Rock1, i_1_1_S_Rock2) - 4, ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i_1_1_S_Rock1, i_1_1_S_Rock2) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_C_Tw_Val0_0_0_stf(i_1_1_S_Rock1, i_1_1_S_Rock2) = 0
                                 End If
+                                g.Dispose()
+                                bm.Dispose()
                             End If
                         End If
                     End If
@@ -135,6 +141,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i_1_1_S_Rock1, i_1_1_S_Rock2) - 4, ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i_1_1_S_Rock1, i_1_1_S_Rock2) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_C_Tw_Val0_0_0_stf(i_1_1_S_Rock1, i_1_1_S_Rock2) = 0
                                 End If
+                                g.Dispose()
+                                bm.Dispose()
                             End If
                         End If
                     End If
@@ -162,6 +170,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i_1_1_S_Rock1, i_1_1_S_Rock2) - 4, ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i_1_1_S_Rock1, i_1_1_S_Rock2) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_C_Tw_Val0_0_0_stf(i_1_1_S_Rock1, i_1_1_S_Rock2) = 0
                                 End If
+                                g.Dispose()
+                                bm.Dispose()
                             End If
                         End If
                     End If
@@ -184,6 +194,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i_1_1_S_Rock1, i_1_1_S_Rock2) - 4, ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i_1_1_S_Rock1, i_1_1_S_Rock2) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_C_Tw_Val0_0_0_stf(i_1_1_S_Rock1, i_1_1_S_Rock2) = 0
                                 End If
+                                g.Dispose()
+                                bm.Dispose()
                             End If
                         End If
                     End If
@@ -206,6 +218,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i_1_1_S_Rock1, i_1_1_S_Rock2) - 4, ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i_1_1_S_Rock1, i_1_1_S_Rock2) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_C_Tw_Val0_0_0_stf(i_1_1_S_Rock1, i_1_1_S_Rock2) = 0
                                 End If
+                                g.Dispose()
+                                bm.Dispose()
                             End If
                         End If
                     End If
@@ -233,6 +247,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i_1_1_S_Rock1, i_1_1_S_Rock2) - 4, ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i_1_1_S_Rock1, i_1_1_S_Rock2) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_C_Tw_Val0_0_0_stf(i_1_1_S_Rock1, i_1_1_S_Rock2) = 0
                                 End If
+                                g.Dispose()
+                                bm.Dispose()
                             End If
                         End If
                     End If
@@ -255,6 +271,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i_1_1_S_Rock1, i_1_1_S_Rock2) - 4, ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i_1_1_S_Rock1, i_1_1_S_Rock2) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_C_Tw_Val0_0_0_stf(i_1_1_S_Rock1, i_1_1_S_Rock2) = 0
                                 End If
+                                g.Dispose()
+                                bm.Dispose()
                             End If
                         End If
                     End If
@@ -277,6 +295,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i_1_1_S_Rock1, i_1_1_S_Rock2) - 4, ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i_1_1_S_Rock1, i_1_1_S_Rock2) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_C_Tw_Val0_0_0_stf(i_1_1_S_Rock1, i_1_1_S_Rock2) = 0
                                 End If
+                                g.Dispose()
+                                bm.Dispose()
                             End If
                         End If
                     End If
@@ -300,6 +320,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i_1_1_S_Rock1, i_1_1_S_Rock2) - 4, ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i_1_1_S_Rock1, i_1_1_S_Rock2) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_C_Tw_Val0_0_0_stf(i_1_1_S_Rock1, i_1_1_S_Rock2) = 0
                                 End If
+                                g.Dispose()
+                                bm.Dispose()
                             End If
                         End If
                     End If
