@@ -399,6 +399,7 @@ Partial Public Class Form1
                     If m_Back_No = 1 Or m_Back_No = 2 Then
                         ch_Back0_0_3_Px = (((B270 - 800) / 2) - ch_Jiki1_1_Px / 2) + (100 + 25) + 60
                     Else
+                        ch_Back0_0_3_Px = ch_Back0_0_3_Dx
                     End If
 
                     ch_Back0_0_3_Py += ch_Back0_0_3_Dy
