@@ -63,6 +63,8 @@ Partial Public Class Form1
                                     ch_Teki1_1_V2_C_Tw_Val1_0_0_stf(ch, n) = 0
 
                                 End If
+                                g.Dispose()
+                                rot.Dispose()
                                 '--------------------------------------------------------------------------------
                             End If
                         End If
@@ -96,6 +98,8 @@ Partial Public Class Form1
                                     ch_Teki1_1_V2_C_Tw_Val1_0_0_stf(ch, n) = 0
 
                                 End If
+                                g.Dispose()
+                                rot.Dispose()
                                 '--------------------------------------------------------------------------------
                             End If
                         End If
@@ -135,6 +139,8 @@ Partial Public Class Form1
                                     ch_Teki1_1_V2_C_Tw_Val1_0_0_stf(ch, n) = 0
 
                                 End If
+                                g.Dispose()
+                                rot.Dispose()
                                 '--------------------------------------------------------------------------------
                             End If
                         End If
@@ -168,6 +174,8 @@ Partial Public Class Form1
                                     ch_Teki1_1_V2_C_Tw_Val1_0_0_stf(ch, n) = 0
 
                                 End If
+                                g.Dispose()
+                                rot.Dispose()
                                 '--------------------------------------------------------------------------------
                             End If
                         End If
@@ -203,6 +211,8 @@ Partial Public Class Form1
                                     ch_Teki1_1_V2_C_Tw_Val1_0_0_stf(ch, n) = 0
 
                                 End If
+                                g.Dispose()
+                                rot.Dispose()
                                 '--------------------------------------------------------------------------------
                             End If
                         End If
@@ -236,6 +246,8 @@ Partial Public Class Form1
                                     ch_Teki1_1_V2_C_Tw_Val1_0_0_stf(ch, n) = 0
 
                                 End If
+                                g.Dispose()
+                                rot.Dispose()
                                 '--------------------------------------------------------------------------------
                             End If
                         End If
@@ -275,6 +287,8 @@ Partial Public Class Form1
                                     ch_Teki1_1_V2_C_Tw_Val1_0_0_stf(ch, n) = 0
 
                                 End If
+                                g.Dispose()
+                                rot.Dispose()
                                 '--------------------------------------------------------------------------------
                             End If
                         End If
@@ -313,6 +327,8 @@ Partial Public Class Form1
                                     ch_Teki1_1_V2_C_Tw_Val1_0_0_stf(ch, n) = 0
 
                                 End If
+                                g.Dispose()
+                                rot.Dispose()
                                 '--------------------------------------------------------------------------------
                             End If
                         End If
@@ -346,6 +362,8 @@ Partial Public Class Form1
                                     ch_Teki1_1_V2_C_Tw_Val1_0_0_stf(ch, n) = 0
 
                                 End If
+                                g.Dispose()
+                                rot.Dispose()
                                 '--------------------------------------------------------------------------------
                             End If
                         End If
@@ -379,6 +397,8 @@ Partial Public Class Form1
                                     ch_Teki1_1_V2_C_Tw_Val1_0_0_stf(ch, n) = 0
 
                                 End If
+                                g.Dispose()
+                                rot.Dispose()
                                 '--------------------------------------------------------------------------------
                             End If
                         End If
