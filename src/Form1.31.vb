@@ -99,6 +99,8 @@ Partial Public Class Form1
                                 End If
 
                             End With
+                            grWork.Dispose()
+                            tfm.Dispose()
                         End If
                     End If
                     End If
@@ -149,6 +151,8 @@ Partial Public Class Form1
                                     End If
 
                                 End With
+                                grWork.Dispose()
+                                tfm.Dispose()
                             End If
                         End If
                     End If
@@ -201,6 +205,8 @@ Partial Public Class Form1
                                     End If
 
                                 End With
+                                grWork.Dispose()
+                                tfm.Dispose()
                             End If
                         End If
                     End If
@@ -251,6 +257,8 @@ Partial Public Class Form1
                                     End If
 
                                 End With
+                                grWork.Dispose()
+                                tfm.Dispose()
                             End If
                         End If
                     End If
@@ -304,6 +312,8 @@ Partial Public Class Form1
                                     End If
 
                                 End With
+                                grWork.Dispose()
+                                tfm.Dispose()
                             End If
                         End If
                     End If
@@ -353,6 +363,8 @@ Partial Public Class Form1
                                     End If
 
                                 End With
+                                grWork.Dispose()
+                                tfm.Dispose()
                             End If
                         End If
                     End If
@@ -403,6 +415,8 @@ Partial Public Class Form1
                                     End If
 
                                 End With
+                                grWork.Dispose()
+                                tfm.Dispose()
                             End If
                         End If
                     End If
@@ -450,6 +464,8 @@ Partial Public Class Form1
                                     End If
 
                                 End With
+                                grWork.Dispose()
+                                tfm.Dispose()
                             End If
                         End If
                     End If
