@@ -73,6 +73,8 @@ Partial Public Class Form1
                                     ' those with bonbon not 0, and those outside the stage's band.
                                     ch_Teki1_1_V2_Tw_Val1_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
 
                             End If
                         End If
@@ -102,6 +104,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Tw_Val1_0_0_x(i, j) - 4, ch_Teki1_1_V2_Tw_Val1_0_0_y(i, j) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Tw_Val1_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
 
                             End If
                         End If
@@ -132,6 +136,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Tw_Val1_0_0_x(i, j) - 4, ch_Teki1_1_V2_Tw_Val1_0_0_y(i, j) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Tw_Val1_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -157,6 +163,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Tw_Val1_0_0_x(i, j) - 4, ch_Teki1_1_V2_Tw_Val1_0_0_y(i, j) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Tw_Val1_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -185,6 +193,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Tw_Val1_0_0_x(i, j) - 4, ch_Teki1_1_V2_Tw_Val1_0_0_y(i, j) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Tw_Val1_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -214,6 +224,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Tw_Val1_0_0_x(i, j) - 4, ch_Teki1_1_V2_Tw_Val1_0_0_y(i, j) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Tw_Val1_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -262,6 +274,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V4_Tw_Val0_0_0_x(i, j) - 4, ch_Teki1_1_V4_Tw_Val0_0_0_y(i, j) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V4_Tw_Val0_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
 
                             End If
                         End If
@@ -292,6 +306,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V4_Tw_Val0_0_0_x(i, j) - 4, ch_Teki1_1_V4_Tw_Val0_0_0_y(i, j) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V4_Tw_Val0_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -322,6 +338,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V4_Tw_Val0_0_0_x(i, j) - 4, ch_Teki1_1_V4_Tw_Val0_0_0_y(i, j) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V4_Tw_Val0_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -347,6 +365,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V4_Tw_Val0_0_0_x(i, j) - 4, ch_Teki1_1_V4_Tw_Val0_0_0_y(i, j) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V4_Tw_Val0_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
