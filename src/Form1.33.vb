@@ -78,6 +78,8 @@ Partial Public Class Form1
                                     '消す
                                     Me.ch_Teki1_1_V4_Tw_Val1_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
 
                             End If
 
@@ -118,6 +120,8 @@ Partial Public Class Form1
                                     '消す
                                     Me.ch_Teki1_1_V4_Tw_Val1_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
 
                             End If
 
@@ -161,6 +165,8 @@ Partial Public Class Form1
                                     '消す
                                     Me.ch_Teki1_1_V4_Tw_Val1_0_0_stf(i, j) = 0
                                 End If
+                                g2.Dispose()
+                                m2.Dispose()
 
                             End If
 
@@ -226,6 +232,8 @@ Partial Public Class Form1
                                     '消す
                                     Me.ch_Teki1_1_V4_Tw_Val1_0_0_stf(i, j) = 0
                                 End If
+                                g2.Dispose()
+                                m2.Dispose()
 
                             End If
 
@@ -283,6 +291,8 @@ Partial Public Class Form1
                                     '消す
                                     Me.ch_Teki1_1_V4_Tw_Val2_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
 
                             End If
 
@@ -340,6 +350,8 @@ Partial Public Class Form1
                                     '消す
                                     Me.ch_Teki1_1_V6_Tw_Val0_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
 
                             End If
 
@@ -385,6 +397,8 @@ Partial Public Class Form1
                                     '消す
                                     Me.ch_Teki1_1_V6_Tw_Val0_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
 
                             End If
 
@@ -432,6 +446,8 @@ Partial Public Class Form1
                                     '消す
                                     Me.ch_Teki1_1_V6_Tw_Val0_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
 
                             End If
 
@@ -472,6 +488,8 @@ Partial Public Class Form1
                                     '消す
                                     Me.ch_Teki1_1_V6_Tw_Val0_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
 
                             End If
 
@@ -517,6 +535,8 @@ Partial Public Class Form1
                                     '消す
                                     Me.ch_Teki1_1_V6_Tw_Val0_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
 
                             End If
 
@@ -564,6 +584,8 @@ Partial Public Class Form1
                                     '消す
                                     Me.ch_Teki1_1_V6_Tw_Val0_0_0_stf(i, j) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
 
                             End If
 
