@@ -65,6 +65,8 @@ Partial Public Class Form1
                                     '2022/10/02 2140a STFが有効の場合は表示
                                     ch_Teki1_1_V6_Tw_Val0_0_1_stf(cnt1, cnt2) = 0
                                 End If
+                                Gra_化.Dispose()
+                                gMat_化.Dispose()
 
                             End If
                             '2022/11/04 2211a カッコで囲む
@@ -110,6 +112,8 @@ Partial Public Class Form1
                                     '2022/10/02 2140a STFが有効の場合は表示
                                     ch_Teki1_1_V6_Tw_Val0_0_1_stf(cnt1, cnt2) = 0
                                 End If
+                                Gra_化.Dispose()
+                                gMat_化.Dispose()
 
                             End If
                             '2022/11/04 2211a カッコで囲む
@@ -155,6 +159,8 @@ Partial Public Class Form1
                                     '2022/10/02 2140a STFが有効の場合は表示
                                     ch_Teki1_1_V6_Tw_Val0_0_1_stf(cnt1, cnt2) = 0
                                 End If
+                                Gra_化.Dispose()
+                                gMat_化.Dispose()
 
                             End If
                             '2022/11/04 2211a カッコで囲む
@@ -207,6 +213,8 @@ Partial Public Class Form1
                                     '2022/10/02 2140a STFが有効の場合は表示
                                     ch_Teki1_1_V6_Tw_Val0_0_2_stf(cnt1, cnt2) = 0
                                 End If
+                                Gra_化.Dispose()
+                                gMat_化.Dispose()
 
                             End If
                             '2022/11/04 2211a カッコで囲む
@@ -252,6 +260,8 @@ Partial Public Class Form1
                                     '2022/10/02 2140a STFが有効の場合は表示
                                     ch_Teki1_1_V6_Tw_Val0_0_2_stf(cnt1, cnt2) = 0
                                 End If
+                                Gra_化.Dispose()
+                                gMat_化.Dispose()
 
                             End If
                             '2022/11/04 2211a カッコで囲む
@@ -301,6 +311,8 @@ Partial Public Class Form1
                                     '2022/10/02 2140a STFが有効の場合は表示
                                     ch_Teki1_1_V8_Tw_Val0_0_0_stf(cnt1, cnt2) = 0
                                 End If
+                                Gra_化.Dispose()
+                                gMat_化.Dispose()
 
                             End If
                             '2022/11/04 2211a カッコで囲む
@@ -352,6 +364,8 @@ Partial Public Class Form1
                                     '2022/10/02 2140a STFが有効の場合は表示
                                     ch_Teki1_1_V10_Tw_Val0_0_0_stf(cnt1, cnt2) = 0
                                 End If
+                                Gra_化.Dispose()
+                                gMat_化.Dispose()
 
                             End If
                             '2022/11/04 2211a カッコで囲む
@@ -397,6 +411,8 @@ Partial Public Class Form1
                                     '2022/10/02 2140a STFが有効の場合は表示
                                     ch_Teki1_1_V10_Tw_Val0_0_0_stf(cnt1, cnt2) = 0
                                 End If
+                                Gra_化.Dispose()
+                                gMat_化.Dispose()
 
                             End If
                             '2022/11/04 2211a カッコで囲む
@@ -446,6 +462,8 @@ Partial Public Class Form1
                                     '2022/10/02 2140a STFが有効の場合は表示
                                     ch_Teki1_1_V12_Tw_Val0_0_0_stf(cnt1, cnt2) = 0
                                 End If
+                                Gra_化.Dispose()
+                                gMat_化.Dispose()
 
                             End If
                             '2022/11/04 2211a カッコで囲む
