@@ -58,6 +58,8 @@ Partial Public Class Form1
                                     ' that is skipped keeps stf at 1 until it is next drawn.
                                     ch_Teki1_1_V2_Bw_Val0_0_0_stf(i, k) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
 
                         End If
@@ -87,6 +89,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 4, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Bw_Val0_0_0_stf(i, k) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
 
                         End If
@@ -115,6 +119,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 4, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Bw_Val0_0_0_stf(i, k) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
 
                         End If
@@ -143,6 +149,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 4, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Bw_Val0_0_0_stf(i, k) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -169,6 +177,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 4, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Bw_Val0_0_0_stf(i, k) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -195,6 +205,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 4, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Bw_Val0_0_0_stf(i, k) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -222,6 +234,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 4, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Bw_Val0_0_0_stf(i, k) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -246,6 +260,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 4, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Bw_Val0_0_0_stf(i, k) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -281,6 +297,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 4, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Bw_Val0_0_0_stf(i, k) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -305,6 +323,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 4, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V2_Bw_Val0_0_0_stf(i, k) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -346,6 +366,8 @@ Partial Public Class Form1
                                     ' frame per set.
                                     ch_Teki1_1_V6_Bw_Val0_0_0_stf(i, k) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
@@ -370,6 +392,8 @@ Partial Public Class Form1
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V6_Bw_Val0_0_0_x(i, k) - 4, ch_Teki1_1_V6_Bw_Val0_0_0_y(i, k) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V6_Bw_Val0_0_0_stf(i, k) = 0
                                 End If
+                                g.Dispose()
+                                m.Dispose()
                             End If
                         End If
                     End If
