@@ -53,6 +53,8 @@ Partial Public Class Form1
                                     ' slot is skipped.
                                     ch_Teki1_1_V6_Bw_Val1_0_0_stf(j, i) = 0
                                 End If
+                                myGraphics.Dispose()
+                                myMatrix.Dispose()
                             End If
                         End If
 
@@ -104,6 +106,8 @@ Partial Public Class Form1
                                     myGraphics.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V6_Bw_Val1_0_0_x(j, i) - 4, ch_Teki1_1_V6_Bw_Val1_0_0_y(j, i) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
                                     ch_Teki1_1_V6_Bw_Val1_0_0_stf(j, i) = 0
                                 End If
+                                myGraphics.Dispose()
+                                myMatrix.Dispose()
                             End If
                         End If
 
@@ -151,6 +155,8 @@ Partial Public Class Form1
                                 ' Resetting stf limits the flash to one drawn frame per hit.
                                 ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_stf(i) = 0
                             End If
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
 
@@ -193,6 +199,8 @@ Partial Public Class Form1
                                 myGraphics.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_x(i) - 13, ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_y(i) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_stf(i) = 0
                             End If
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
 
@@ -236,6 +244,8 @@ Partial Public Class Form1
                                 myGraphics.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_x(i) - 13, ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_y(i) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_stf(i) = 0
                             End If
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
 
@@ -271,6 +281,8 @@ Partial Public Class Form1
                                 myGraphics.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_x(i) - 13, ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_y(i) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_stf(i) = 0
                             End If
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
 
@@ -313,6 +325,8 @@ Partial Public Class Form1
                                 myGraphics.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_x(i) - 13, ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_y(i) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_stf(i) = 0
                             End If
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
 
@@ -346,6 +360,8 @@ Partial Public Class Form1
                                 myGraphics.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_x(i) - 13, ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_y(i) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_stf(i) = 0
                             End If
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
 
@@ -384,6 +400,8 @@ Partial Public Class Form1
                             myGraphics.Transform = myMatrix
                             ' 36x50 at (x-13, y-20) gives the centre (x+5, y+5), the pivot.
                             myGraphics.DrawImage(PicBsf0_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_x(i) - 13, ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_y(i) - 20), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                         End If
                     End If
@@ -415,6 +433,8 @@ Partial Public Class Form1
                             ' 18x54 at (x-4, y-22) also gives the centre (x+5, y+5), so this
                             ' taller image turns about the same point.
                             myGraphics.DrawImage(PicBsf3_0_Val03.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_x(i) - 4, ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_y(i) - 22), New Size(18, 54)), New Rectangle(New Point(0, 0), New Size(18, 54)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                         End If
                     End If
@@ -452,6 +472,8 @@ Partial Public Class Form1
                             myGraphics = Drawing.Graphics.FromImage(CanvasWork)
                             myGraphics.Transform = myMatrix
                             myGraphics.DrawImage(PicBsf0_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_x(i) - 13, ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_y(i) - 20), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                         End If
                     End If
@@ -481,6 +503,8 @@ Partial Public Class Form1
                             myGraphics = Drawing.Graphics.FromImage(CanvasWork)
                             myGraphics.Transform = myMatrix
                             myGraphics.DrawImage(PicBsf3_0_Val03.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_x(i) - 4, ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_y(i) - 22), New Size(18, 54)), New Rectangle(New Point(0, 0), New Size(18, 54)), GraphicsUnit.Pixel)
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
 
                         End If
                     End If
@@ -523,6 +547,8 @@ Partial Public Class Form1
                                 myGraphics.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_x(i) - 13, ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_y(i) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_stf(i) = 0
                             End If
+                            myGraphics.Dispose()
+                            myMatrix.Dispose()
                         End If
                     End If
 
