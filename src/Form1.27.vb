@@ -255,6 +255,8 @@ Partial Public Class Form1
                                 ' 40. A frame is 26 px wide, wider than the step, so neighbouring
                                 ' frames share columns.
                                 g.DrawImage(PicKtk2_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 8, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 19), New Size(26, 48)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_0_acnt(i, j), 0), New Size(26, 48)), GraphicsUnit.Pixel)
+                                g.Dispose()
+                                myMatrix011.Dispose()
 
 
                             End If
@@ -290,6 +292,8 @@ Partial Public Class Form1
                                 ' there. For the frame to stay inside the image, 10*acnt + 32 must
                                 ' not pass the image width.
                                 g.DrawImage(PicSt4_Ktf0_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 11, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 11), New Size(32, 32)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_0_acnt(i, j), 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                                g.Dispose()
+                                myMatrix011.Dispose()
 
 
                             End If
@@ -320,6 +324,8 @@ Partial Public Class Form1
                                 g = Graphics.FromImage(CanvasWork)
                                 g.Transform = myMatrix011
                                 g.DrawImage(PicSt4_Ktf2_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 6, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 30), New Size(22, 70)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_0_acnt(i, j), 0), New Size(22, 70)), GraphicsUnit.Pixel)
+                                g.Dispose()
+                                myMatrix011.Dispose()
 
 
                             End If
@@ -353,6 +359,8 @@ Partial Public Class Form1
                                 ' constant changes, the -27 offset must move by half the change,
                                 ' and every other use of the constant changes too.
                                 g.DrawImage(PicSt4_Ktf3_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 4, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 27), New Size(18, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_0_acnt(i, j), 0), New Size(18, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                                g.Dispose()
+                                myMatrix011.Dispose()
 
 
                             End If
@@ -386,6 +394,8 @@ Partial Public Class Form1
                                 g = Graphics.FromImage(CanvasWork)
                                 g.Transform = myMatrix011
                                 g.DrawImage(PicSt5_S_Ktf1_4_Val2_0.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 9, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 26), New Size(28, 62)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_0_acnt(i, j), 0), New Size(28, 62)), GraphicsUnit.Pixel)
+                                g.Dispose()
+                                myMatrix011.Dispose()
 
 
                             End If
@@ -435,6 +445,8 @@ Partial Public Class Form1
                                 g = Graphics.FromImage(CanvasWork)
                                 g.Transform = myMatrix011
                                 g.DrawImage(PicKtk2_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 8, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 19), New Size(26, 48)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_1_acnt(i, j), 0), New Size(26, 48)), GraphicsUnit.Pixel)
+                                g.Dispose()
+                                myMatrix011.Dispose()
 
 
                             End If
@@ -467,6 +479,8 @@ Partial Public Class Form1
                                 g = Graphics.FromImage(CanvasWork)
                                 g.Transform = myMatrix011
                                 g.DrawImage(PicSt4_Ktf0_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 11, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 11), New Size(32, 32)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_1_acnt(i, j), 0), New Size(32, 32)), GraphicsUnit.Pixel)
+                                g.Dispose()
+                                myMatrix011.Dispose()
 
 
                             End If
@@ -495,6 +509,8 @@ Partial Public Class Form1
                                 g = Graphics.FromImage(CanvasWork)
                                 g.Transform = myMatrix011
                                 g.DrawImage(PicSt4_Ktf2_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 6, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 30), New Size(22, 70)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_1_acnt(i, j), 0), New Size(22, 70)), GraphicsUnit.Pixel)
+                                g.Dispose()
+                                myMatrix011.Dispose()
 
 
                             End If
@@ -526,6 +542,8 @@ Partial Public Class Form1
                                 ' ch_Teki1_1_Bakuhatuen1_1_0_MAX and the -27 offset is half of it
                                 ' minus 5.
                                 g.DrawImage(PicSt4_Ktf3_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 4, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 27), New Size(18, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_1_acnt(i, j), 0), New Size(18, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                                g.Dispose()
+                                myMatrix011.Dispose()
 
 
                             End If
@@ -558,6 +576,8 @@ Partial Public Class Form1
                                 g = Graphics.FromImage(CanvasWork)
                                 g.Transform = myMatrix011
                                 g.DrawImage(PicSt5_S_Ktf1_4_Val2_0.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 9, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 26), New Size(28, 62)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_1_acnt(i, j), 0), New Size(28, 62)), GraphicsUnit.Pixel)
+                                g.Dispose()
+                                myMatrix011.Dispose()
 
 
                             End If
