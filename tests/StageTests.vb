@@ -225,6 +225,15 @@ Public Class StageTests
             game.Click("StageAll")
             AssertStage(game, 0, -1200)
             AssertOnlyChecked(game, "StageAll")
+
+            ' The title's far layer no longer follows the ship, as it did in stage 2.
+            game.Click("Stage2")
+            game.Tick()
+            Assert.NotEqual(0, game("ch_Back0_0_3_Px"))
+            game.Click("StageAll")
+            game("m_GameTime") = 100
+            game.Tick()
+            Assert.Equal(0, game("ch_Back0_0_3_Px"))
         End Using
     End Sub
 
