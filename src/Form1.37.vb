@@ -51,6 +51,8 @@ Partial Public Class Form1
                                 ' background stays set until that enemy is next drawn.
                                 ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_stf(i) = 0
                             End If
+                            g.Dispose()
+                            mx.Dispose()
                         End If
                     End If
                 End If
@@ -87,6 +89,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_x(i) - 13, ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_y(i) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_stf(i) = 0
                             End If
+                            g.Dispose()
+                            mx.Dispose()
                         End If
                     End If
                 End If
@@ -118,6 +122,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_x(i) - 13, ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_y(i) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_stf(i) = 0
                             End If
+                            g.Dispose()
+                            mx.Dispose()
                         End If
                     End If
                 End If
@@ -143,6 +149,8 @@ Partial Public Class Form1
                         g.Transform = mx
                         ' 22x42 copied 1:1, centred on the pivot at x+5, y+5.
                         g.DrawImage(PicBsf2_2_Val03.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_x(i) - 6, ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_y(i) - 16), New Size(22, 42)), New Rectangle(New Point(0, 0), New Size(22, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
                     End If
                 End If
             End If
@@ -165,6 +173,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mx
                         g.DrawImage(PicBsf2_2_Val03.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_x(i) - 6, ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_y(i) - 16), New Size(22, 42)), New Rectangle(New Point(0, 0), New Size(22, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
                     End If
                 End If
             End If
@@ -195,6 +205,8 @@ Partial Public Class Form1
                             ' hit.
                             ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_stf(i) = 0
                         End If
+                        g.Dispose()
+                        mx.Dispose()
                     End If
                 End If
             Next i
@@ -221,6 +233,8 @@ Partial Public Class Form1
                             g.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_x(i) - 13, ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_y(i) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                             ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_stf(i) = 0
                         End If
+                        g.Dispose()
+                        mx.Dispose()
                     End If
                 End If
             Next i
@@ -249,6 +263,8 @@ Partial Public Class Form1
                             g.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_x(i) - 13, ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_y(i) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                             ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_stf(i) = 0
                         End If
+                        g.Dispose()
+                        mx.Dispose()
                     End If
                 End If
             Next i
@@ -275,6 +291,8 @@ Partial Public Class Form1
                             g.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_x(i) - 13, ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_y(i) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                             ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_stf(i) = 0
                         End If
+                        g.Dispose()
+                        mx.Dispose()
                     End If
                 End If
             Next i
@@ -298,6 +316,8 @@ Partial Public Class Form1
                         g.Transform = mx
                         ' The 16x38 sprite is centred on the pivot: x-3+8 = x+5 and y-14+19 = y+5.
                         g.DrawImage(PicBsf2_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_x(i) - 3, ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(i) - 14), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
                     End If
                 End If
             Next i
@@ -320,6 +340,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mx
                         g.DrawImage(PicBsf2_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_x(i) - 3, ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(i) - 14), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
                     End If
                 End If
             Next i
@@ -351,6 +373,8 @@ Partial Public Class Form1
                             g.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V20_En6_Val0_0_0_x(i) - 13, ch_Teki1_1_56_St4_V20_En6_Val0_0_0_y(i) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                             ch_Teki1_1_56_St4_V20_En6_Val0_0_0_stf(i) = 0
                         End If
+                        g.Dispose()
+                        mx.Dispose()
                     End If
                 End If
             Next i
@@ -374,6 +398,8 @@ Partial Public Class Form1
                             g.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V20_En6_Val0_0_0_x(i) - 13, ch_Teki1_1_56_St4_V20_En6_Val0_0_0_y(i) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                             ch_Teki1_1_56_St4_V20_En6_Val0_0_0_stf(i) = 0
                         End If
+                        g.Dispose()
+                        mx.Dispose()
                     End If
                 End If
             Next i
