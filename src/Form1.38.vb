@@ -49,6 +49,8 @@ Partial Public Class Form1
                         ' must hold an image, because DrawImage throws ArgumentNullException on
                         ' Nothing.
                         g.DrawImage(Me.PicBsf1_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_x(i) - 7, ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_y(i) - 17), New Size(24, 44)), New Rectangle(New Point(0, 0), New Size(24, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
                 End If
@@ -77,6 +79,8 @@ Partial Public Class Form1
                         ' The 20x52 rectangle from (x-5, y-21) centres on (x-5+10, y-21+26) =
                         ' (x+5, y+5), matching the pivot.
                         g.DrawImage(Me.PicSt5_S_Ktf6_6_Val1_0.Image, New Rectangle(New Point(ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_x(i) - 5, ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_y(i) - 21), New Size(20, 52)), New Rectangle(New Point(0, 0), New Size(20, 52)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
                 End If
@@ -112,6 +116,8 @@ Partial Public Class Form1
 
                         ' The 24x42 rectangle from (x-7, y-16) centres on (x+5, y+5).
                         g.DrawImage(Me.PicBsf1_6_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_x(i) - 7, ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_y(i) - 16), New Size(24, 42)), New Rectangle(New Point(0, 0), New Size(24, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
                     End If
 
                 End If
@@ -146,6 +152,8 @@ Partial Public Class Form1
                         ' The 18x36 rectangle from (x-4, y-13) centres on (x-4+9, y-13+18) = (x+5,
                         ' y+5).
                         g.DrawImage(Me.PicBsf1_5_Val02.Image, New Rectangle(New Point(ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_x(i) - 4, ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_y(i) - 13), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
 
@@ -182,6 +190,8 @@ Partial Public Class Form1
 
                         ' The 18x36 rectangle from (x-4, y-13) is centred on the pivot (x+5, y+5).
                         g.DrawImage(Me.PicBsf1_5_Val03.Image, New Rectangle(New Point(ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_x(i) - 4, ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(i) - 13), New Size(18, 36)), New Rectangle(New Point(0, 0), New Size(18, 36)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
 
@@ -218,6 +228,8 @@ Partial Public Class Form1
                         ' The 22x42 rectangle from (x-6, y-16) centres on (x-6+11, y-16+21) =
                         ' (x+5, y+5).
                         g.DrawImage(Me.PicBsf2_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_x(i) - 6, ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_y(i) - 16), New Size(22, 42)), New Rectangle(New Point(0, 0), New Size(22, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
 
@@ -254,6 +266,8 @@ Partial Public Class Form1
                         ' The 22x42 rectangle from (x-6, y-16) centres on (x+5, y+5), the same as
                         ' the previous group.
                         g.DrawImage(Me.PicBsf2_2_Val03.Image, New Rectangle(New Point(ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_x(i) - 6, ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_y(i) - 16), New Size(22, 42)), New Rectangle(New Point(0, 0), New Size(22, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
 
@@ -290,6 +304,8 @@ Partial Public Class Form1
                         ' The 36x46 rectangle from (x-13, y-18) centres on (x-13+18, y-18+23) =
                         ' (x+5, y+5).
                         g.DrawImage(Me.PicBsf2_4_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_x(i) - 13, ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_y(i) - 18), New Size(36, 46)), New Rectangle(New Point(0, 0), New Size(36, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
 
@@ -326,6 +342,8 @@ Partial Public Class Form1
                         ' The wide 48x40 rectangle from (x-19, y-15) still centres on (x-19+24,
                         ' y-15+20) = (x+5, y+5).
                         g.DrawImage(Me.PicBsf2_5_Val02.Image, New Rectangle(New Point(ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_x(i) - 19, ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_y(i) - 15), New Size(48, 40)), New Rectangle(New Point(0, 0), New Size(48, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
 
@@ -364,6 +382,8 @@ Partial Public Class Form1
                         ' The 16x38 rectangle from (x-3, y-14) centres on (x-3+8, y-14+19) = (x+5,
                         ' y+5).
                         g.DrawImage(Me.PicBsf2_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_x(i) - 3, ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_y(i) - 14), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
                 End If
@@ -390,6 +410,8 @@ Partial Public Class Form1
                         ' The 28x58 rectangle from (x-9, y-24) centres on (x-9+14, y-24+29) =
                         ' (x+5, y+5).
                         g.DrawImage(Me.PicSt5_S_Ktf6_5_Val0_0.Image, New Rectangle(New Point(ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_x(i) - 9, ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_y(i) - 24), New Size(28, 58)), New Rectangle(New Point(0, 0), New Size(28, 58)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
                 End If
@@ -429,6 +451,8 @@ Partial Public Class Form1
                         ' The 50x50 rectangle from (x-20, y-20) centres on (x-20+25, y-20+25) =
                         ' (x+5, y+5).
                         g.DrawImage(Me.PicBsf2_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_x(i) - 20, ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_y(i) - 20), New Size(50, 50)), New Rectangle(New Point(0, 0), New Size(50, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
                 End If
@@ -455,6 +479,8 @@ Partial Public Class Form1
                         ' On background 5 this group uses the same image and rectangle as the
                         ' Val0_0_0 group.
                         g.DrawImage(Me.PicSt5_S_Ktf6_5_Val0_0.Image, New Rectangle(New Point(ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_x(i) - 9, ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_y(i) - 24), New Size(28, 58)), New Rectangle(New Point(0, 0), New Size(28, 58)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
                 End If
@@ -494,6 +520,8 @@ Partial Public Class Form1
                         ' The 46x44 rectangle from (x-18, y-17) centres on (x-18+23, y-17+22) =
                         ' (x+5, y+5).
                         g.DrawImage(Me.PicBsf2_2_Val02.Image, New Rectangle(New Point(ch_Teki1_1_56_St3_V36_Val0_0_0_x(i) - 18, ch_Teki1_1_56_St3_V36_Val0_0_0_y(i) - 17), New Size(46, 44)), New Rectangle(New Point(0, 0), New Size(46, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
                 End If
@@ -528,6 +556,8 @@ Partial Public Class Form1
                         g.Transform = mx
 
                         g.DrawImage(Me.PicBsf2_2_Val02.Image, New Rectangle(New Point(ch_Teki1_1_56_St3_V36_Val0_0_1_x(i) - 18, ch_Teki1_1_56_St3_V36_Val0_0_1_y(i) - 17), New Size(46, 44)), New Rectangle(New Point(0, 0), New Size(46, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mx.Dispose()
 
                     End If
                 End If
