@@ -29,6 +29,8 @@ Partial Public Class Form1
                             ' The destination and source rectangles are the same size, so the
                             ' sprite is drawn unscaled with its top-left corner offset from x, y.
                             g.DrawImage(PicBsf3_4_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_x(Kazu) - (11), ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_y(Kazu) - (22)), New Size(32, 54)), New Rectangle(New Point(0, 0), New Size(32, 54)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
                 End If
@@ -55,6 +57,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = mtx
                             g.DrawImage(PicBsf3_4_Val02.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_x(Kazu) - (27), ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_y(Kazu) - (25)), New Size(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 60)), New Rectangle(New Point(0, 0), New Size(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 60)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
                 End If
@@ -91,6 +95,8 @@ Partial Public Class Form1
                                 ' time stf is set to 1.
                                 ch_Teki1_1_56_St4_V3_Val0_0_0_stf(Kazu) = 0
                             End If
+                            g.Dispose()
+                            mtx.Dispose()
 
                         End If
                     End If
@@ -125,6 +131,8 @@ Partial Public Class Form1
                                 g.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V3_Val0_0_1_x(Kazu) - (13), ch_Teki1_1_56_St4_V3_Val0_0_1_y(Kazu) - (14 + 28)), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                                 ch_Teki1_1_56_St4_V3_Val0_0_1_stf(Kazu) = 0
                             End If
+                            g.Dispose()
+                            mtx.Dispose()
 
                         End If
                     End If
@@ -153,6 +161,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = mtx
                             g.DrawImage(PicBsf3_4_Val03.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_x(Kazu) - (6), ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_y(Kazu) - (23)), New Size(22, 56)), New Rectangle(New Point(0, 0), New Size(22, 56)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mtx.Dispose()
                         End If
                     End If
                 End If
@@ -178,6 +188,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicBsf3_0_Val03.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V36_Val0_0_0_x(Kazu) - (4), ch_Teki1_1_56_St4_V36_Val0_0_0_y(Kazu) - (22)), New Size(18, 54)), New Rectangle(New Point(0, 0), New Size(18, 54)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If
@@ -200,6 +212,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicBsf2_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V36_Val0_0_0_x(Kazu) - (3), ch_Teki1_1_56_St4_V36_Val0_0_0_y(Kazu) - (14)), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If
@@ -226,6 +240,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicBsf3_0_Val03.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V36_Val0_0_1_x(Kazu) - (4), ch_Teki1_1_56_St4_V36_Val0_0_1_y(Kazu) - (22)), New Size(18, 54)), New Rectangle(New Point(0, 0), New Size(18, 54)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If
@@ -246,6 +262,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicBsf2_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V36_Val0_0_1_x(Kazu) - (3), ch_Teki1_1_56_St4_V36_Val0_0_1_y(Kazu) - (14)), New Size(16, 38)), New Rectangle(New Point(0, 0), New Size(16, 38)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If
@@ -273,6 +291,8 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = mtx
                             g.DrawImage(PicBsf3_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_x(Kazu) - (16), ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_y(Kazu) - (22)), New Size(42, 54)), New Rectangle(New Point(0, 0), New Size(42, 54)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mtx.Dispose()
 
                         End If
                     End If
