@@ -103,31 +103,32 @@ Partial Public Class Form1
         If m_Back_No = 7 Then
             'タイトルの効果
             If m_GameTime >= 201 And m_GameTime <= 3800 Then
-                Graphics.FromImage(CanvasWork).DrawImage(PicBackEnd5_0_0.Image, ch_Back5_0_0_Px(0), ch_Back5_0_0_Py(0) - 1800, 800, 600)
-                Graphics.FromImage(CanvasWork).DrawImage(PicBackEnd5_0_1.Image, ch_Back5_0_0_Px(0), ch_Back5_0_0_Py(0) - 1200, 800, 600)
-                Graphics.FromImage(CanvasWork).DrawImage(PicBackEnd5_0_0.Image, ch_Back5_0_0_Px(0), ch_Back5_0_0_Py(0) - 600, 800, 600)
-                Graphics.FromImage(CanvasWork).DrawImage(PicBackEnd5_0_1.Image, ch_Back5_0_0_Px(0), ch_Back5_0_0_Py(0), 800, 600)
+                Dim gw As Graphics = Graphics.FromImage(CanvasWork)
+                gw.DrawImage(PicBackEnd5_0_0.Image, ch_Back5_0_0_Px(0), ch_Back5_0_0_Py(0) - 1800, 800, 600)
+                gw.DrawImage(PicBackEnd5_0_1.Image, ch_Back5_0_0_Px(0), ch_Back5_0_0_Py(0) - 1200, 800, 600)
+                gw.DrawImage(PicBackEnd5_0_0.Image, ch_Back5_0_0_Px(0), ch_Back5_0_0_Py(0) - 600, 800, 600)
+                gw.DrawImage(PicBackEnd5_0_1.Image, ch_Back5_0_0_Px(0), ch_Back5_0_0_Py(0), 800, 600)
 
                 '街のシルエット
                 If m_Jiki_No = 1 Then
                     ' Each ship has its own x and its own silhouette image. Ship numbers other
                     ' than 1 to 3 draw no silhouette and no portrait.
                     ch_Back5_0_0_Px(1) = 189
-                    Graphics.FromImage(CanvasWork).DrawImage(PicBackEnd5_0_2.Image, ch_Back5_0_0_Px(1), ch_Back5_0_0_Py(1), 211 * 2, 299 * 2)
+                    gw.DrawImage(PicBackEnd5_0_2.Image, ch_Back5_0_0_Px(1), ch_Back5_0_0_Py(1), 211 * 2, 299 * 2)
                 End If
                 If m_Jiki_No = 2 Then
                     ch_Back5_0_0_Px(1) = 200
-                    Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Mk0_0_0.Image, ch_Back5_0_0_Px(1), ch_Back5_0_0_Py(1), 200 * 2, 300 * 2)
+                    gw.DrawImage(PicBack1_0_0_Mk0_0_0.Image, ch_Back5_0_0_Px(1), ch_Back5_0_0_Py(1), 200 * 2, 300 * 2)
                 End If
                 If m_Jiki_No = 3 Then
                     ch_Back5_0_0_Px(1) = 80
-                    Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0_Mk0_0_0.Image, ch_Back5_0_0_Px(1), ch_Back5_0_0_Py(1), 320 * 2, 300 * 2)
+                    gw.DrawImage(PicBack2_0_0_Mk0_0_0.Image, ch_Back5_0_0_Px(1), ch_Back5_0_0_Py(1), 320 * 2, 300 * 2)
                 End If
 
                 'ビルのレーザー
                 If m_GameTime >= 1201 And m_GameTime <= 2600 Then
-                    Graphics.FromImage(CanvasWork).DrawImage(PicBackEnd5_0_3.Image, ch_Back5_0_0_Px(2), ch_Back5_0_0_Py(2), 201 * 2, 294 * 2)
-                    Graphics.FromImage(CanvasWork).DrawImage(PicBackEnd5_0_3.Image, ch_Back5_0_0_Px(3), ch_Back5_0_0_Py(3), 201 * 2, 294 * 2)
+                    gw.DrawImage(PicBackEnd5_0_3.Image, ch_Back5_0_0_Px(2), ch_Back5_0_0_Py(2), 201 * 2, 294 * 2)
+                    gw.DrawImage(PicBackEnd5_0_3.Image, ch_Back5_0_0_Px(3), ch_Back5_0_0_Py(3), 201 * 2, 294 * 2)
                 End If
 
                 'Fading　エンディングの効果
@@ -135,28 +136,29 @@ Partial Public Class Form1
                     If m_GameTime >= 2001 And m_GameTime <= 2400 Then
                         ' The size is 0.5 and 1.05 times the elapsed ticks. At 2400, 399 ticks
                         ' give CInt(199.5) = 200 by even rounding and CInt(418.95) = 419.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLayerCg14.Image, ch_Back5_0_0_Px(4), ch_Back5_0_0_Py(4), CInt(0.5 * (m_GameTime - 2001)), CInt(1.05 * (m_GameTime - 2001)))
+                        gw.DrawImage(PicLayerCg14.Image, ch_Back5_0_0_Px(4), ch_Back5_0_0_Py(4), CInt(0.5 * (m_GameTime - 2001)), CInt(1.05 * (m_GameTime - 2001)))
                     End If
                     If m_GameTime >= 2401 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLayerCg14.Image, ch_Back5_0_0_Px(4), ch_Back5_0_0_Py(4), 200, 420)
+                        gw.DrawImage(PicLayerCg14.Image, ch_Back5_0_0_Px(4), ch_Back5_0_0_Py(4), 200, 420)
                     End If
                 End If
                 If m_Jiki_No = 2 Then
                     If m_GameTime >= 2001 And m_GameTime <= 2400 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLayerCg15.Image, ch_Back5_0_0_Px(4), ch_Back5_0_0_Py(4), CInt(0.5 * (m_GameTime - 2001)), CInt(1.05 * (m_GameTime - 2001)))
+                        gw.DrawImage(PicLayerCg15.Image, ch_Back5_0_0_Px(4), ch_Back5_0_0_Py(4), CInt(0.5 * (m_GameTime - 2001)), CInt(1.05 * (m_GameTime - 2001)))
                     End If
                     If m_GameTime >= 2401 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLayerCg15.Image, ch_Back5_0_0_Px(4), ch_Back5_0_0_Py(4), 200, 420)
+                        gw.DrawImage(PicLayerCg15.Image, ch_Back5_0_0_Px(4), ch_Back5_0_0_Py(4), 200, 420)
                     End If
                 End If
                 If m_Jiki_No = 3 Then
                     If m_GameTime >= 2001 And m_GameTime <= 2400 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLayerCg16.Image, ch_Back5_0_0_Px(4), ch_Back5_0_0_Py(4), CInt(0.5 * (m_GameTime - 2001)), CInt(1.05 * (m_GameTime - 2001)))
+                        gw.DrawImage(PicLayerCg16.Image, ch_Back5_0_0_Px(4), ch_Back5_0_0_Py(4), CInt(0.5 * (m_GameTime - 2001)), CInt(1.05 * (m_GameTime - 2001)))
                     End If
                     If m_GameTime >= 2401 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicLayerCg16.Image, ch_Back5_0_0_Px(4), ch_Back5_0_0_Py(4), 200, 420)
+                        gw.DrawImage(PicLayerCg16.Image, ch_Back5_0_0_Px(4), ch_Back5_0_0_Py(4), 200, 420)
                     End If
                 End If
+                gw.Dispose()
             End If
             ' Rotated lasers are drawn after the portrait, so they lie over it.
             If m_GameTime >= 2601 And m_GameTime <= 3800 Then
@@ -167,6 +169,8 @@ Partial Public Class Form1
                 g = Graphics.FromImage(CanvasWork)
                 g.Transform = mx
                 g.DrawImage(PicBackEnd5_0_3.Image, ch_Back5_0_0_Px(2), ch_Back5_0_0_Py(2), 201 * 2, 294 * 2)
+                g.Dispose()
+                mx.Dispose()
 
                 Dim g2 As Graphics
                 Dim mx2 As New Drawing2D.Matrix
@@ -175,6 +179,8 @@ Partial Public Class Form1
                 g2 = Graphics.FromImage(CanvasWork)
                 g2.Transform = mx2
                 g2.DrawImage(PicBackEnd5_0_3.Image, ch_Back5_0_0_Px(3), ch_Back5_0_0_Py(3), 201 * 2, 294 * 2)
+                g2.Dispose()
+                mx2.Dispose()
             End If
 
             'Thank you for playing this game.
