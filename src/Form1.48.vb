@@ -187,7 +187,7 @@ Partial Public Class Form1
             If Kazu1 >= 35 Then ch_Teki1_1_V8_1_Val0_0_0_dr(Kazu0, Kazu1) = 20 * (Kazu1 - 35) * Math.PI / 180 - 0 + Math.PI + Math.Atan2((ch_Teki1_1_V8_1_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V8_1_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 30)) 'Arai
             ch_Teki1_1_V8_1_Val0_0_0_drt(Kazu0, Kazu1) = 0
             ch_Teki1_1_V8_1_Val0_0_0_acnt(Kazu0, Kazu1) = 0
-            ch_Teki1_1_V8_Val0_0_0_stf(Kazu0, Kazu1) = 1
+            ch_Teki1_1_V8_1_Val0_0_0_stf(Kazu0, Kazu1) = 1
             ch_Teki1_1_V8_1_Val0_0_0_bonbon(Kazu0, Kazu1) = 0
             ch_Teki1_1_V8_1_Val0_0_0_bonbon_cnt(Kazu0, Kazu1) = 0
             ch_Teki1_1_V8_1_Val0_0_0_active(Kazu0, Kazu1) = 1
