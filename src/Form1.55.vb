@@ -83,7 +83,7 @@ Partial Public Class Form1
 				End If
 			End If
 			
-			If m_Back_No = 4 Then
+			If m_Back_No = 4 And Not (Kazu0 >= 15 And Kazu0 <= 18) Then
 				If Kazu0 >= 22 And Kazu0 <= 25 Then
 					If Kazu1 >= 0 And Kazu1 <= 9 Then
 						ch_Teki1_1_V2_C_Tw_Val1_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 45 + 55 - 38
@@ -106,7 +106,7 @@ Partial Public Class Form1
 			
 			
 			
-			If m_Back_No = 4 Then
+			If m_Back_No = 4 And Not (Kazu0 >= 15 And Kazu0 <= 18) Then
 				If Kazu0 >= 41 And Kazu0 <= 45 Then
 					If Kazu1 >= 0 And Kazu1 <= 9 Then
 						' Left x = Px - 55 - 0.6*Rt1_2 - 2.7*Rt1_3, and right x = Px + 75 plus the
@@ -132,7 +132,7 @@ Partial Public Class Form1
 			
 			
 			
-			If m_Back_No = 4 Then
+			If m_Back_No = 4 And Not (Kazu0 >= 15 And Kazu0 <= 18) Then
 				If Kazu0 >= 46 And Kazu0 <= 48 Then
 					If Kazu1 >= 0 And Kazu1 <= 9 Then
 						' Rt1_4 enters twice, 4.2 per unit in total. Left x = Px - 20 - 1.6*Rt1_2
