@@ -56,7 +56,7 @@ Partial Public Class Form1
         End If
         If m_Back_No = 4 Then
             If ch_Teki1_1_V6_Bw_Val0_0_0_active(Kazu0, Kazu1) = 0 Then
-                If Kazu0 >= 41 Or Kazu0 <= 45 Then
+                If Kazu0 >= 41 And Kazu0 <= 45 Then
                     If Kazu1 >= 0 And Kazu1 <= 29 Then
                         ' On stage 4 the left start is Px - 190 less the Rt terms and the right
                         ' start is Px + 210 plus them, again mirrored about Px + 10. The y start
@@ -69,7 +69,7 @@ Partial Public Class Form1
                         ch_Teki1_1_V6_Bw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 32 - 123 - ch_Teki1_1_V_Val1_1_0_MAX + 95.0 - 40
                     End If
                 End If
-                If Kazu0 >= 41 Or Kazu0 <= 45 Then
+                If Kazu0 >= 41 And Kazu0 <= 45 Then
                     ch_Teki1_1_V6_Bw_Val0_0_0_dx(Kazu0, Kazu1) = 12
                     ch_Teki1_1_V6_Bw_Val0_0_0_dy(Kazu0, Kazu1) = 12
                 End If
