@@ -45,7 +45,7 @@ Partial Public Class Form1
 	Public Sub Put_Ptn_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1(ByVal ie1 As Integer)
 		' Group ie1 fires when the counter equals 10 + ie1 * 10. Ticks 10, 20 ... 100 each put one
 		' bullet in every tens-group, eight per tick.
-		If ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_cnt = 10 + ie1 * 10 Then
+		If ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_cnt = 10 + ie1 * 10 Then
 			PutTeki1_1_56_St1_V8_Yw_Enk_Val0_0_1(0 + ie1)
 			PutTeki1_1_56_St1_V8_Yw_Enk_Val0_0_1(10 + ie1)
 			PutTeki1_1_56_St1_V8_Yw_Enk_Val0_0_1(20 + ie1)
