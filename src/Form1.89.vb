@@ -336,7 +336,7 @@ Partial Public Class Form1
                     ch_Teki1_1_56_BackFire1_1_0_x(i1) += ch_Teki1_1_56_BackFire1_1_0_dx(i1) + tr1.Next(3) - tr1.Next(3)
                     ch_Teki1_1_56_BackFire1_1_0_y(i1) -= ch_Teki1_1_56_BackFire1_1_0_dy(i1)
 
-                    If ch_Teki1_1_56_BackFire1_1_0_dx(i1) = 0 Then ch_Teki1_1_56_BackFire1_1_0_dy(i1) = 20
+                    If ch_Teki1_1_56_BackFire1_1_0_dx(i1) = 0 Then ch_Teki1_1_56_BackFire1_1_0_dx(i1) = 0
                     If ch_Teki1_1_56_BackFire1_1_0_dy(i1) = 0 Then ch_Teki1_1_56_BackFire1_1_0_dy(i1) = 20
 
                     ' Besides the 100 px field margin, a flame is retired once it is above
