@@ -5,6 +5,7 @@ Imports System.Math
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
     Public ch_Jiki1_1_BonBon As Integer
+    Private Shared ReadOnly m_Teki1_1_PutRnd As New System.Random
     ''' <summary>
     ''' Parks slots 0 to 4 as inactive at the horizontal centre with y = B480 + 600. For example,
     ''' B270 = 270 gives x = 120, and B270 = 271 gives 120.5, which is stored as 120 by
@@ -197,9 +198,9 @@ Partial Public Class Form1
                 ch_Teki1_1_Toujyou_Py(ti1_1) -= ch_Teki1_1_Toujyou_Dy(ti1_1)
             End If
             If m_Back_No = 200 Or m_Back_No = 400 Or m_Back_No = 600 Or m_Back_No = 800 Then
-                ' The timer only climbs while it is 120 or below. Over frames 1-60 Mr1_1 falls by
+                ' The timer climbs to 241 and then restarts at 0. Over frames 1-60 Mr1_1 falls by
                 ' 3 each frame to -180, and over frames 61-120 it climbs back to 0.
-                If ch_Teki1_1_Toujyou_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Toujyou_Mrt1_1(ti1_1) <= 120 Then
+                If ch_Teki1_1_Toujyou_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Toujyou_Mrt1_1(ti1_1) <= 241 Then
                     ch_Teki1_1_Toujyou_Mrt1_1(ti1_1) += 1
                 End If
                 If ch_Teki1_1_Toujyou_Mrt1_1(ti1_1) >= 1 And ch_Teki1_1_Toujyou_Mrt1_1(ti1_1) <= 30 Then
@@ -330,7 +331,7 @@ Partial Public Class Form1
         Next
     End Sub
     Public Sub PutTeki1_1(ti1_1 As Integer, ADD_DX As Integer, ADD_DY As Integer)
-        Dim DRd1_1 As New System.Random
+        Dim DRd1_1 As System.Random = m_Teki1_1_PutRnd
         If ch_Teki1_1_Active(ti1_1) = 0 Then
             ' Random.Next(n) returns 0 to n - 1, so x falls between 0 and B270 - 31. If B270 is
             ' 30, x is always 0, and if B270 is below 30, Next throws ArgumentOutOfRangeException.
