@@ -441,9 +441,11 @@ Partial Public Class Form1
 
                 '自機セレクトの背景（左セレクト）書き込み
 
+                Using g As Graphics = Graphics.FromImage(CanvasWork)
+
                 If m_GameTime >= 1 And m_GameTime <= 180 Then
 
-                    Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect00.Image, 0, 0, 800, 600)
+                    g.DrawImage(PicJikiSelect00.Image, 0, 0, 800, 600)
 
                 End If
 
@@ -452,9 +454,11 @@ Partial Public Class Form1
                     ' Shrinks toward the centre while keeping 4:3. At k = m_GameTime - 181 the
                     ' offset is (20k, 15k) and the size is (800 - 40k, 600 - 30k), reaching 0 by
                     ' 40 at k = 20.
-                    Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect00.Image, 4 * 5 * (m_GameTime - 181), 3 * 5 * (m_GameTime - 181), 800 - 4 * 2 * 5 * (m_GameTime - 181), 600 - 3 * 2 * 5 * (m_GameTime - 181))
+                    g.DrawImage(PicJikiSelect00.Image, 4 * 5 * (m_GameTime - 181), 3 * 5 * (m_GameTime - 181), 800 - 4 * 2 * 5 * (m_GameTime - 181), 600 - 3 * 2 * 5 * (m_GameTime - 181))
 
                 End If
+
+                End Using
 
                 '自機のショット
                 Draw_Jiki1_1_Shot1_1(CanvasWork)
@@ -465,13 +469,15 @@ Partial Public Class Form1
 
                 '自機セレクトの選択肢
 
+                Using g As Graphics = Graphics.FromImage(CanvasWork)
+
                 If m_GameTime >= 1 And m_GameTime <= 150 Then
 
-                    If m_Jiki_No = 1 Then Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect01.Image, 0, 0, 800, 600)
+                    If m_Jiki_No = 1 Then g.DrawImage(PicJikiSelect01.Image, 0, 0, 800, 600)
 
-                    If m_Jiki_No = 2 Then Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect02.Image, 0, 0, 800, 600)
+                    If m_Jiki_No = 2 Then g.DrawImage(PicJikiSelect02.Image, 0, 0, 800, 600)
 
-                    If m_Jiki_No = 3 Then Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect03.Image, 0, 0, 800, 600)
+                    If m_Jiki_No = 3 Then g.DrawImage(PicJikiSelect03.Image, 0, 0, 800, 600)
 
                 End If
 
@@ -479,13 +485,15 @@ Partial Public Class Form1
 
                     ' Same 4:3 shrink as the background, starting 30 frames earlier. At frame 170
                     ' the panel is 40 by 30.
-                    If m_Jiki_No = 1 Then Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect01.Image, 4 * 5 * (m_GameTime - 151), 3 * 5 * (m_GameTime - 151), 800 - 4 * 2 * 5 * (m_GameTime - 151), 600 - 3 * 2 * 5 * (m_GameTime - 151))
+                    If m_Jiki_No = 1 Then g.DrawImage(PicJikiSelect01.Image, 4 * 5 * (m_GameTime - 151), 3 * 5 * (m_GameTime - 151), 800 - 4 * 2 * 5 * (m_GameTime - 151), 600 - 3 * 2 * 5 * (m_GameTime - 151))
 
-                    If m_Jiki_No = 2 Then Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect02.Image, 4 * 5 * (m_GameTime - 151), 3 * 5 * (m_GameTime - 151), 800 - 4 * 2 * 5 * (m_GameTime - 151), 600 - 3 * 2 * 5 * (m_GameTime - 151))
+                    If m_Jiki_No = 2 Then g.DrawImage(PicJikiSelect02.Image, 4 * 5 * (m_GameTime - 151), 3 * 5 * (m_GameTime - 151), 800 - 4 * 2 * 5 * (m_GameTime - 151), 600 - 3 * 2 * 5 * (m_GameTime - 151))
 
-                    If m_Jiki_No = 3 Then Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect03.Image, 4 * 5 * (m_GameTime - 151), 3 * 5 * (m_GameTime - 151), 800 - 4 * 2 * 5 * (m_GameTime - 151), 600 - 3 * 2 * 5 * (m_GameTime - 151))
+                    If m_Jiki_No = 3 Then g.DrawImage(PicJikiSelect03.Image, 4 * 5 * (m_GameTime - 151), 3 * 5 * (m_GameTime - 151), 800 - 4 * 2 * 5 * (m_GameTime - 151), 600 - 3 * 2 * 5 * (m_GameTime - 151))
 
                 End If
+
+                End Using
 
             End If
 
@@ -544,10 +552,9 @@ Partial Public Class Form1
 
             End If
 
-            If m_GameTime >= 61 And m_GameTime <= 200 Then
+            If m_GameTime >= 61 And m_GameTime <= 160 Then
 
-                ' Held open until frame 200, so from 161 on this open pair is drawn as well as the
-                ' closing pair below.
+                ' Held open until frame 160, after which the closing pair below takes over.
                 Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300 - 40, B480 - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
                 Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400 + 40, B480 - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
