@@ -26,43 +26,54 @@ Partial Public Class Form1
                 ' 202 brings the left edge back to Px.
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 1200, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 900, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 600, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 300, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 ' 598-202 puts the right ring's left edge at Px+396. The two ring centers are 396
                 ' apart in this layout.
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 1200, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 900, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 600, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 300, 404, 164)
 
 
 
                 '前から奥に向かっての流れ
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 ' Px+202-46 = Px+156, so this 92-wide pillar is centered at Px+202, the same as
                 ' the left ring. Px+754-202 = Px+552 centers the right pillar at Px+598.
                 G.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46, ch_Back0_0_1_Py - 600, 92, 600)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46, ch_Back0_0_1_Py, 92, 600)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202, ch_Back0_0_1_Py - 600, 92, 600)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202, ch_Back0_0_1_Py, 92, 600)
 
@@ -70,29 +81,38 @@ Partial Public Class Form1
                 ' Upper ring images are drawn after the pillars, so they cover the pillars. The
                 ' lower ring images were drawn before, so the pillars cover those. Moving these
                 ' calls changes which part of the ring shows in front.
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 900, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 600, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 300, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 900, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 600, 404, 164)
 
+                G.Dispose()
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 300, 404, 164)
+                G.Dispose()
 
             End If
 
@@ -249,10 +269,10 @@ Partial Public Class Form1
             End If
 
 
-            ' Closing. The shift d = m_GameTime - 4801 runs from 0 to 200, and left and right
-            ' items now move toward each other. At 5001, d = 200: the left ring edge is at Px-2
-            ' and the right at Px+398.
-            If 4801 <= m_GameTime And m_GameTime <= 5001 Then
+            ' Closing. The shift d = m_GameTime - 4801 runs from 0 to 202, and left and right
+            ' items now move toward each other. At 5003, d = 202: the left ring edge is at Px
+            ' and the right at Px+396.
+            If 4801 <= m_GameTime And m_GameTime <= 5003 Then
                 '後から手前に向かってくる流れ
                 '鳥大ヨコ
                 Dim G6 As System.Drawing.Graphics
@@ -351,7 +371,7 @@ Partial Public Class Form1
             ' No upper bound, so this closed layout stays for the rest of the stage. Its offsets
             ' repeat the 201–300 block exactly, and any change to one layout should be made in
             ' both.
-            If 5002 <= m_GameTime Then
+            If 5004 <= m_GameTime Then
 
                 Dim G As System.Drawing.Graphics
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
