@@ -61,6 +61,8 @@ Partial Public Class Form1
                                 ' again only if the flag is set to 1 once more.
                                 ch_Teki1_1_V3_Val0_0_1_stf(i, j) = 0
                             End If
+                            GrDC.Dispose()
+                            g.Dispose()
                         End If
 
                     End If
@@ -94,6 +96,8 @@ Partial Public Class Form1
                                                , GraphicsUnit.Pixel)
                                 ch_Teki1_1_V3_Val0_0_1_stf(i, j) = 0
                             End If
+                            GrDC.Dispose()
+                            g.Dispose()
                         End If
 
                     End If
@@ -133,6 +137,8 @@ Partial Public Class Form1
                                                , GraphicsUnit.Pixel)
                                 ch_Teki1_1_V3_Val0_0_1_stf(i, j) = 0
                             End If
+                            GrDC.Dispose()
+                            g.Dispose()
                         End If
 
                     End If
@@ -176,6 +182,8 @@ Partial Public Class Form1
                                                , GraphicsUnit.Pixel)
                                 ch_Teki1_1_V3_Val0_0_2_stf(i, j) = 0
                             End If
+                            GrDC.Dispose()
+                            g.Dispose()
                         End If
 
                     End If
@@ -208,6 +216,8 @@ Partial Public Class Form1
                                                , GraphicsUnit.Pixel)
                                 ch_Teki1_1_V3_Val0_0_2_stf(i, j) = 0
                             End If
+                            GrDC.Dispose()
+                            g.Dispose()
                         End If
 
                     End If
@@ -245,6 +255,8 @@ Partial Public Class Form1
                                                , GraphicsUnit.Pixel)
                                 ch_Teki1_1_V3_Val0_0_2_stf(i, j) = 0
                             End If
+                            GrDC.Dispose()
+                            g.Dispose()
                         End If
 
                     End If
@@ -301,6 +313,8 @@ Partial Public Class Form1
                                 ch_Teki1_1_V4_Val0_0_0_stf(i, j) = 0
 
                             End If
+                            GrDC.Dispose()
+                            g.Dispose()
 
                         End If
 
@@ -340,6 +354,8 @@ Partial Public Class Form1
                                                , GraphicsUnit.Pixel)
                                 ch_Teki1_1_V4_Val0_0_0_stf(i, j) = 0
                             End If
+                            GrDC.Dispose()
+                            g.Dispose()
                         End If
 
                     End If
@@ -388,6 +404,8 @@ Partial Public Class Form1
                                                    , GraphicsUnit.Pixel)
                                 ch_Teki1_1_V5_Val0_0_0_stf(i, j) = 0
                             End If
+                            GrDC.Dispose()
+                            g.Dispose()
                         End If
 
                     End If
@@ -424,6 +442,8 @@ Partial Public Class Form1
                                                    , GraphicsUnit.Pixel)
                                 ch_Teki1_1_V5_Val0_0_0_stf(i, j) = 0
                             End If
+                            GrDC.Dispose()
+                            g.Dispose()
                         End If
 
                     End If
@@ -461,6 +481,8 @@ Partial Public Class Form1
                                                           , GraphicsUnit.Pixel)
                                 ch_Teki1_1_V5_Val0_0_0_stf(i, j) = 0
                             End If
+                            GrDC.Dispose()
+                            g.Dispose()
                         End If
 
                     End If
