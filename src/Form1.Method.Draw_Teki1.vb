@@ -55,6 +55,8 @@ Partial Public Class Form1
                                                        New Size(22, 60)
                                                      ),
                                         GraphicsUnit.Pixel)
+                                g.Dispose()
+                                matrix_Teki.Dispose()
                             End If
 
                         End If
@@ -95,6 +97,8 @@ Partial Public Class Form1
                                                        New Size(28, 50)
                                                      ),
                                         GraphicsUnit.Pixel)
+                                g.Dispose()
+                                matrix_Teki.Dispose()
                             End If
 
                         End If
@@ -144,6 +148,8 @@ Partial Public Class Form1
                                                          ),
                                             GraphicsUnit.Pixel)
                                 End If
+                                g.Dispose()
+                                matrix_Teki.Dispose()
 
                             End If
 
@@ -177,6 +183,8 @@ Partial Public Class Form1
                                                            New Size(22, 54)
                                                      ),
                                         GraphicsUnit.Pixel)
+                                g.Dispose()
+                                matrix_Teki.Dispose()
 
                             End If
 
@@ -210,6 +218,8 @@ Partial Public Class Form1
                                                        New Size(24, 50)
                                                      ),
                                         GraphicsUnit.Pixel)
+                                g.Dispose()
+                                matrix_Teki.Dispose()
                             End If
                         End If
                     End If
@@ -259,6 +269,8 @@ Partial Public Class Form1
                                                        New Size(22, 60)
                                                      ),
                                         GraphicsUnit.Pixel)
+                                g.Dispose()
+                                matrix_Teki.Dispose()
                             End If
 
                         End If
@@ -297,6 +309,8 @@ Partial Public Class Form1
                                                        New Size(28, 50)
                                                      ),
                                         GraphicsUnit.Pixel)
+                                g.Dispose()
+                                matrix_Teki.Dispose()
                             End If
 
                         End If
@@ -345,6 +359,8 @@ Partial Public Class Form1
                                                          ),
                                             GraphicsUnit.Pixel)
                                 End If
+                                g.Dispose()
+                                matrix_Teki.Dispose()
 
                             End If
 
@@ -376,6 +392,8 @@ Partial Public Class Form1
                                                            New Size(22, 54)
                                                      ),
                                         GraphicsUnit.Pixel)
+                                g.Dispose()
+                                matrix_Teki.Dispose()
 
                             End If
 
@@ -407,6 +425,8 @@ Partial Public Class Form1
                                                        New Size(24, 50)
                                                      ),
                                         GraphicsUnit.Pixel)
+                                g.Dispose()
+                                matrix_Teki.Dispose()
                             End If
                         End If
                     End If
