@@ -67,6 +67,8 @@ Partial Public Class Form1
                             ' set and the label shows on the next frame that draws the slot.
                             ch_Teki1_1_56_St4_V20_En6_Val0_0_1_stf(j) = 0
                         End If
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If 'active
@@ -111,6 +113,8 @@ Partial Public Class Form1
                             g.DrawImage(PicTeki1_0_13_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(j) - 13, ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(j) - 14 - 28), New Size(36, 38)), New Rectangle(New Point(0, 0), New Size(36, 38)), GraphicsUnit.Pixel)
                             ch_Teki1_1_56_St4_V20_En6_Val0_0_1_stf(j) = 0
                         End If
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If
@@ -151,6 +155,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicBsf1_5_Val04.Image, New Rectangle(New Point(ch_Teki1_1_56_V36_Val0_0_0_x(j) - 12, ch_Teki1_1_56_V36_Val0_0_0_y(j) - 11), New Size(34, 32)), New Rectangle(New Point(0, 0), New Size(34, 32)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If 'active
@@ -185,6 +191,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicSt5_S_Ktf6_7_Val0_0.Image, New Rectangle(New Point(ch_Teki1_1_56_V36_Val0_0_0_x(j) - 9, ch_Teki1_1_56_V36_Val0_0_0_y(j) - 20), New Size(28, 50)), New Rectangle(New Point(0, 0), New Size(28, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If 'active
@@ -226,6 +234,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicBsf1_5_Val04.Image, New Rectangle(New Point(ch_Teki1_1_56_V36_Val0_0_1_x(j) - 12, ch_Teki1_1_56_V36_Val0_0_1_y(j) - 11), New Size(34, 32)), New Rectangle(New Point(0, 0), New Size(34, 32)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If 'active
@@ -259,6 +269,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicSt5_S_Ktf6_7_Val0_0.Image, New Rectangle(New Point(ch_Teki1_1_56_V36_Val0_0_1_x(j) - 9, ch_Teki1_1_56_V36_Val0_0_1_y(j) - 20), New Size(28, 50)), New Rectangle(New Point(0, 0), New Size(28, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If 'active
@@ -297,6 +309,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicBsf0_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_x(j) - 15, ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_y(j) - 17), New Size(40, 44)), New Rectangle(New Point(0, 0), New Size(40, 44)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If 'active
@@ -332,6 +346,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicSt5_S_Ktf6_1_Val0_0.Image, New Rectangle(New Point(ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_x(j) - 6, ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_y(j) - 16), New Size(22, 42)), New Rectangle(New Point(0, 0), New Size(22, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If 'active
@@ -373,6 +389,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicBsf0_0_Val02.Image, New Rectangle(New Point(ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_x(j) - 11, ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_y(j) - 16), New Size(32, 42)), New Rectangle(New Point(0, 0), New Size(32, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If 'active
@@ -407,6 +425,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicSt5_S_Ktf6_1_Val0_0.Image, New Rectangle(New Point(ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_x(j) - 6, ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_y(j) - 16), New Size(22, 42)), New Rectangle(New Point(0, 0), New Size(22, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If 'active
@@ -447,6 +467,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicBsf0_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_x(j) - 13, ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_y(j) - 20), New Size(36, 50)), New Rectangle(New Point(0, 0), New Size(36, 50)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If
@@ -486,6 +508,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicBsf0_1_Val03.Image, New Rectangle(New Point(ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_x(j) - 11, ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_y(j) - 15), New Size(32, 40)), New Rectangle(New Point(0, 0), New Size(32, 40)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If
@@ -526,6 +550,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicBsf0_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_x(j) - 18, ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_y(j) - 18), New Size(46, 46)), New Rectangle(New Point(0, 0), New Size(46, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If 'active
@@ -561,6 +587,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicSt5_S_Ktf6_4_Val0_0.Image, New Rectangle(New Point(ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_x(j) - 5, ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_y(j) - 18), New Size(20, 46)), New Rectangle(New Point(0, 0), New Size(20, 46)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If 'active
@@ -599,6 +627,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicSt5_S_Ktf6_6_Val0_0.Image, New Rectangle(New Point(ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_x(j) - 8, ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_y(j) - 19), New Size(26, 48)), New Rectangle(New Point(0, 0), New Size(26, 48)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If 'active
@@ -648,6 +678,8 @@ Partial Public Class Form1
                         If j >= 10 And j <= 19 Then
                             g.DrawImage(PicBsf1_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_x(j) - 3, ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_y(j) - 13), New Size(16, 36)), New Rectangle(New Point(0, 0), New Size(16, 36)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If
@@ -687,6 +719,8 @@ Partial Public Class Form1
 
                         '敵本体の描画
                         g.DrawImage(PicBsf1_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(j) - 6, ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(j) - 16), New Size(22, 42)), New Rectangle(New Point(0, 0), New Size(22, 42)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
 
                     End If
                 End If
