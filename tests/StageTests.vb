@@ -357,6 +357,28 @@ Public Class StageTests
     End Sub
 
     ''' <summary>
+    ''' On stage 4 enemies 15 to 18 fire each pair outward, the left shot down to the left and the
+    ''' right one down to the right, while enemies 22 to 25 fire theirs straight down.
+    ''' </summary>
+    <Fact>
+    Public Sub Stage4SideGunsFireTheirPairsOutward()
+        Using game As New Game()
+            game.Click("Stage4")
+            game("m_GameTime") = 1000
+            For Each k As Integer In {15, 22}
+                Slots(game, "ch_Teki1_1_Py")(k) = 200
+                Slots(game, "ch_Teki1_1_V2_C_Tw_Val1_0_0_cnt")(k) = 4
+            Next
+            game.Tick()
+            Dim dr As Double(,) = CType(game("ch_Teki1_1_V2_C_Tw_Val1_0_0_dr"), Double(,))
+            Assert.True(Math.Cos(dr(15, 0)) < -0.3, "left shot of enemy 15 heads " & dr(15, 0))
+            Assert.True(Math.Cos(dr(15, 10)) > 0.3, "right shot of enemy 15 heads " & dr(15, 10))
+            Assert.True(Math.Abs(Math.Cos(dr(22, 0))) < 0.1, "left shot of enemy 22 heads " & dr(22, 0))
+            Assert.True(Math.Abs(Math.Cos(dr(22, 10))) < 0.1, "right shot of enemy 22 heads " & dr(22, 10))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Stage 4's line of enemies 40 down to 29 enters from 1200, one every 10 ticks, so each has its
     ''' own tick and none flies on top of another.
     ''' </summary>
