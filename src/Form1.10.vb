@@ -71,15 +71,15 @@ Partial Public Class Form1
 		'   ■■■■■■■■■■■■	前後に移動する標準方式
 		'   ■■■■■■■■■■■■
 		If ti1_1 >= 126 And ti1_1 <= 165 Then
-			' Stages 100 to 700 lock x to the ship instead of steering: x = (B270 − 30)/2 ∓ 150 +
+			' Stages 100 to 700 lock x to the ship instead of steering: x = (m_Screen_Width − 30)/2 ∓ 150 +
 			' 250 − ship x. Every pixel the ship moves right moves this enemy one pixel left.
 			' Slots 146–165 sit 300 pixels right of 126–145 for the same ship position, and y
 			' still advances by Dy.
 			If m_Back_No >= 100 And m_Back_No <= 700 Then
 				' CInt rounds a .5 result to the nearest even integer, which can happen because
-				' (B270 − 30)/2 is a floating division.
-				If ti1_1 >= 126 And ti1_1 <= 145 Then ch_Teki1_1_Px(ti1_1) = CInt((B270 - 30) / 2 - 150 - ch_Jiki1_1_Px + 250)
-				If ti1_1 >= 146 And ti1_1 <= 165 Then ch_Teki1_1_Px(ti1_1) = CInt((B270 - 30) / 2 + 150 - ch_Jiki1_1_Px + 250)
+				' (m_Screen_Width − 30)/2 is a floating division.
+				If ti1_1 >= 126 And ti1_1 <= 145 Then ch_Teki1_1_Px(ti1_1) = CInt((m_Screen_Width - 30) / 2 - 150 - ch_Jiki1_1_Px + 250)
+				If ti1_1 >= 146 And ti1_1 <= 165 Then ch_Teki1_1_Px(ti1_1) = CInt((m_Screen_Width - 30) / 2 + 150 - ch_Jiki1_1_Px + 250)
 				ch_Teki1_1_Py(ti1_1) = ch_Teki1_1_Py(ti1_1) + ch_Teki1_1_Dy(ti1_1)
 			Else
 				If ti1_1 >= 126 And ti1_1 <= 145 Then
@@ -161,8 +161,8 @@ Partial Public Class Form1
 		'   ■■■■■■■■■■■■	前後に移動する標準方式　小さい版　初期いったん止まる版
 		If ti1_1 >= 329 And ti1_1 <= 334 Then
 			'初期いったん止まる
-			If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= B480 + 200 Then
-				' The swing advances only while y is between 80 and B480 + 200; outside that band
+			If ch_Teki1_1_Py(ti1_1) >= 80 And ch_Teki1_1_Py(ti1_1) <= m_Screen_Height + 200 Then
+				' The swing advances only while y is between 80 and m_Screen_Height + 200; outside that band
 				' Mr and its count stay as they are, but the enemy still moves by Dx, Dy. 41-frame
 				' cycle: Mr +10 over frames 1–10, held for 11–20, −10 over 21–30, held for 31–40.
 				If ch_Teki1_1_Mrt1_1(ti1_1) >= 0 And ch_Teki1_1_Mrt1_1(ti1_1) <= 41 Then ch_Teki1_1_Mrt1_1(ti1_1) = ch_Teki1_1_Mrt1_1(ti1_1) + 1
@@ -203,9 +203,9 @@ Partial Public Class Form1
 		'          ある軌道に乗り続ける　自機狙い
 		If ti1_1 >= 1660 And ti1_1 <= 1800 Then
 			If m_Back_No >= 1 And m_Back_No <= 7 Then
-				If ti1_1 >= 166 And ti1_1 <= 170 Then ch_Teki1_1_Px(ti1_1) = CInt((B270 - 30) / 2 - ch_Jiki1_1_Px + 250)
-				If ti1_1 >= 171 And ti1_1 <= 175 Then ch_Teki1_1_Px(ti1_1) = CInt((B270 - 30) / 2 - 30 - ch_Jiki1_1_Px + 250)
-				If ti1_1 >= 176 And ti1_1 <= 180 Then ch_Teki1_1_Px(ti1_1) = CInt((B270 - 30) / 2 + 30 - ch_Jiki1_1_Px + 250)
+				If ti1_1 >= 166 And ti1_1 <= 170 Then ch_Teki1_1_Px(ti1_1) = CInt((m_Screen_Width - 30) / 2 - ch_Jiki1_1_Px + 250)
+				If ti1_1 >= 171 And ti1_1 <= 175 Then ch_Teki1_1_Px(ti1_1) = CInt((m_Screen_Width - 30) / 2 - 30 - ch_Jiki1_1_Px + 250)
+				If ti1_1 >= 176 And ti1_1 <= 180 Then ch_Teki1_1_Px(ti1_1) = CInt((m_Screen_Width - 30) / 2 + 30 - ch_Jiki1_1_Px + 250)
 				ch_Teki1_1_Py(ti1_1) = ch_Teki1_1_Py(ti1_1) + ch_Teki1_1_Dy(ti1_1)
 			End If
 		End If
@@ -670,11 +670,11 @@ Partial Public Class Form1
 		
 		'----------------------------
 		'   1-5 敵のパラメータをリセット
-		If ch_Teki1_1_Px(ti1_1) <= -600 Or ch_Teki1_1_Px(ti1_1) >= B270 + 600 Or ch_Teki1_1_Py(ti1_1) <= -2600 Or ch_Teki1_1_Py(ti1_1) >= B480 + 470 Then
-			' The bounds reach 600 pixels past either side, 470 past B480 and 2600 above zero, so
+		If ch_Teki1_1_Px(ti1_1) <= -600 Or ch_Teki1_1_Px(ti1_1) >= m_Screen_Width + 600 Or ch_Teki1_1_Py(ti1_1) <= -2600 Or ch_Teki1_1_Py(ti1_1) >= m_Screen_Height + 470 Then
+			' The bounds reach 600 pixels past either side, 470 past m_Screen_Height and 2600 above zero, so
 			' a y as low as −2600 is kept without being retired. A retired slot is parked at x =
-			' (B270 − 30)/2 and y = Er6550 with Active cleared.
-			ch_Teki1_1_Px(ti1_1) = CInt((B270 - 30) / 2)
+			' (m_Screen_Width − 30)/2 and y = Er6550 with Active cleared.
+			ch_Teki1_1_Px(ti1_1) = CInt((m_Screen_Width - 30) / 2)
 			ch_Teki1_1_Py(ti1_1) = Er6550
 			ch_Teki1_1_Active(ti1_1) = 0
 		End If

@@ -127,7 +127,7 @@ Partial Public Class Form1
                 ' slides only the destination width changes, so the band is squeezed into the
                 ' growing or shrinking width rather than cropped.
                 Dim aKeisuu As Double = 0.66
-                Dim ax As Integer = B270 - 230
+                Dim ax As Integer = m_Screen_Width - 230
                 ' Kiroku01.jpg
                 If m_GameTime >= 5282 And m_GameTime <= 5301 Then
                     ' Source and destination share the same y, CInt(0.66 * 42) = 28. The rows
@@ -291,8 +291,8 @@ Partial Public Class Form1
             '******外へスクロールここまで******
             If m_GameTime >= 5301 And m_GameTime <= 5701 Then
                 ' This must stay equal to the panel offset above, or the text and the panels
-                ' separate. A B270 of 230 puts the table's left edge at x 0.
-                Dim ax As Integer = B270 - 230
+                ' separate. A m_Screen_Width of 230 puts the table's left edge at x 0.
+                Dim ax As Integer = m_Screen_Width - 230
                 Dim aFont1 As New System.Drawing.Font("Geneva", 10, FontStyle.Bold)
                 Dim aBrush1 As New SolidBrush(Color.Yellow)
                 Dim aPoint1 As New Point(18 + ax, 35)

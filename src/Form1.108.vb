@@ -26,8 +26,8 @@ Partial Public Class Form1
         If m_GameTime = 1199 Then
             ' Every line is placed from Px and Py alone, so these two values are all that must be
             ' set to restart the roll.
-            ch_StaffRoll1_1_Px = B270 / 2 - 250
-            ch_StaffRoll1_1_Py = B480 + 100
+            ch_StaffRoll1_1_Px = m_Screen_Width / 2 - 250
+            ch_StaffRoll1_1_Py = m_Screen_Height + 100
             ch_StaffRoll1_1_Dx = 0
             ch_StaffRoll1_1_Dy = 0
         End If

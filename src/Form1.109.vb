@@ -15,7 +15,7 @@ Partial Public Class Form1
         If m_Back_No = 6 Then
             '背景を黒塗り
             With Graphics.FromImage(CanvasWork)
-                .FillRectangle(Brushes.Black, 0, 0, B270, B480)
+                .FillRectangle(Brushes.Black, 0, 0, m_Screen_Width, m_Screen_Height)
             End With
         End If
 
@@ -59,7 +59,7 @@ Partial Public Class Form1
 
         ' Clears the whole canvas every call, so anything drawn earlier in the frame is lost and
         ' overlays must come after this call.
-        Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, B270, B480)
+        Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, m_Screen_Width, m_Screen_Height)
 
         If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then '1～36:UP
             Dim my_matrix As New System.Drawing.Drawing2D.Matrix
@@ -71,9 +71,9 @@ Partial Public Class Form1
             End With
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then '37～163:静止
-            ' The still phase fills B270 x B480, so it lines up with the 800x600 zoom phases only
+            ' The still phase fills m_Screen_Width x m_Screen_Height, so it lines up with the 800x600 zoom phases only
             ' when the canvas is that size.
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 0, 0, B270, B480)
+            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 0, 0, m_Screen_Width, m_Screen_Height)
         End If
 
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then '164～200:DOWN
@@ -244,24 +244,24 @@ Partial Public Class Form1
 
     'ゲームオーバーの描画処理
     Public Sub DisplayGameOverCG_Ptn1_1_1(ByVal CanvasWork As Bitmap, ByVal Img As Image)
-        ' Counter 41 to 80 grows the 400x200 portrait about the canvas centre. (B270 - 400) / 2 +
-        ' 200 equals B270 / 2, so half the width is taken off.
+        ' Counter 41 to 80 grows the 400x200 portrait about the canvas centre. (m_Screen_Width - 400) / 2 +
+        ' 200 equals m_Screen_Width / 2, so half the width is taken off.
         If ch_GameOver_Scnt >= 41 And ch_GameOver_Scnt <= 80 Then 'ズームアップ
             With Graphics.FromImage(CanvasWork)
                 ' With s = counter - 41 (0 to 39), the size is 10s x 5s, ending at 390x195.
-                .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 400) / 2 + 200 - 5 * (ch_GameOver_Scnt - 41)), CInt((B480 - 200) / 2 + 100 - 2.5 * (ch_GameOver_Scnt - 41))), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+                .DrawImage(Img, New Rectangle(New Point(CInt((m_Screen_Width - 400) / 2 + 200 - 5 * (ch_GameOver_Scnt - 41)), CInt((m_Screen_Height - 200) / 2 + 100 - 2.5 * (ch_GameOver_Scnt - 41))), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
             End With
         End If
         If ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 140 Then '顔描画
             With Graphics.FromImage(CanvasWork)
                 ' Full size, centred.
-                .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 400) / 2), CInt((B480 - 200) / 2)), New Size(400, 200)), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+                .DrawImage(Img, New Rectangle(New Point(CInt((m_Screen_Width - 400) / 2), CInt((m_Screen_Height - 200) / 2)), New Size(400, 200)), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
             End With
         End If
         If ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 180 Then 'ズームダウン
             With Graphics.FromImage(CanvasWork)
                 ' Shrinks to 10x5 at counter 180.
-                .DrawImage(Img, New Rectangle(New Point(CInt((B270 - 400) / 2 + 5 * (ch_GameOver_Scnt - 141)), CInt((B480 - 200) / 2 + 2.5 * (ch_GameOver_Scnt - 141))), New Size(400 - 10 * (ch_GameOver_Scnt - 141), 200 - 5 * (ch_GameOver_Scnt - 141))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+                .DrawImage(Img, New Rectangle(New Point(CInt((m_Screen_Width - 400) / 2 + 5 * (ch_GameOver_Scnt - 141)), CInt((m_Screen_Height - 200) / 2 + 2.5 * (ch_GameOver_Scnt - 141))), New Size(400 - 10 * (ch_GameOver_Scnt - 141), 200 - 5 * (ch_GameOver_Scnt - 141))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
             End With
         End If
         ' The reset runs after the last drawing frame. Setting ch_Jiki1_1_Active to 1 stops the
@@ -311,7 +311,7 @@ Partial Public Class Form1
         If m_Back_No >= 1 And m_Back_No <= 5 Then
             If m_GameTime >= 461 And m_GameTime <= 500 Then
                 ' The source row is 80 * (m_Back_No - 1), one 240x80 band per stage, so stage 5
-                ' reads rows 320 to 400. The zoom is centred on (400,300), not on B270/B480.
+                ' reads rows 320 to 400. The zoom is centred on (400,300), not on m_Screen_Width/m_Screen_Height.
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicStageNo1_1.Image,
                         New Rectangle(New Point(400 - (m_GameTime - 461) * 3, 300 - (m_GameTime - 461) * 1), New Size((m_GameTime - 461) * 6, (m_GameTime - 461) * 2)),
@@ -322,7 +322,7 @@ Partial Public Class Form1
                 ' Held centred on the canvas.
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicStageNo1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2)), New Size(240, 80)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
@@ -330,7 +330,7 @@ Partial Public Class Form1
                 ' At frame 610 the size is 6x2.
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicStageNo1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2 + (m_GameTime - 571) * 3), CInt((B480 - 80) / 2 + (m_GameTime - 571) * 1)), New Size(240 - (m_GameTime - 571) * 6, 80 - (m_GameTime - 571) * 2)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + (m_GameTime - 571) * 3), CInt((m_Screen_Height - 80) / 2 + (m_GameTime - 571) * 1)), New Size(240 - (m_GameTime - 571) * 6, 80 - (m_GameTime - 571) * 2)),
                         New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
@@ -346,14 +346,14 @@ Partial Public Class Form1
             If m_GameTime >= 210 And m_GameTime <= 249 Then
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicGameStart1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2 + 120 - (m_GameTime - 210) * 3), CInt((B480 - 80) / 2 + 40 - (m_GameTime - 210) * 1)), New Size((m_GameTime - 210) * 6, (m_GameTime - 210) * 2)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + 120 - (m_GameTime - 210) * 3), CInt((m_Screen_Height - 80) / 2 + 40 - (m_GameTime - 210) * 1)), New Size((m_GameTime - 210) * 6, (m_GameTime - 210) * 2)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 250 And m_GameTime <= 299 Then
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicGameStart1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2)), New Size(240, 80)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
@@ -361,13 +361,13 @@ Partial Public Class Form1
                 Dim my_matrix As New System.Drawing.Drawing2D.Matrix
                 ' 60 frames at 6 degrees each covers 0 to 354 degrees, so the return to upright at
                 ' 360 completes one turn about the canvas centre.
-                my_matrix.RotateAt(6 * (m_GameTime - 300), New Point(CInt(B270 / 2), CInt(B480 / 2))) '6度ずつ:Up
+                my_matrix.RotateAt(6 * (m_GameTime - 300), New Point(CInt(m_Screen_Width / 2), CInt(m_Screen_Height / 2))) '6度ずつ:Up
                 With Graphics.FromImage(CanvasWork)
                     ' Each Graphics.FromImage call gives a new object, so this rotation applies
                     ' only to the draw below it.
                     .Transform = my_matrix '回転を行うためのMatrixを設定する
                     .DrawImage(PicGameStart1_1.Image,
-                            New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2)), New Size(240, 80)),
+                            New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                             New Rectangle(New Point(0, 0), New Size(240, 80)),
                             GraphicsUnit.Pixel)
                 End With
@@ -375,14 +375,14 @@ Partial Public Class Form1
             If m_GameTime >= 360 And m_GameTime <= 399 Then
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicGameStart1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2)), New Size(240, 80)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 400 And m_GameTime <= 439 Then
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicGameStart1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2 + (m_GameTime - 400) * 3), CInt((B480 - 80) / 2 + (m_GameTime - 400) * 1)), New Size(240 - (m_GameTime - 400) * 6, 80 - (m_GameTime - 400) * 2)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + (m_GameTime - 400) * 3), CInt((m_Screen_Height - 80) / 2 + (m_GameTime - 400) * 1)), New Size(240 - (m_GameTime - 400) * 6, 80 - (m_GameTime - 400) * 2)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
@@ -398,25 +398,25 @@ Partial Public Class Form1
             If m_GameTime >= 3010 And m_GameTime <= 3049 Then
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicWarning1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2 + 120 - (m_GameTime - 3010) * 3), CInt((B480 - 80) / 2 + 40 - (m_GameTime - 3010) * 1)), New Size((m_GameTime - 3010) * 6, (m_GameTime - 3010) * 2)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + 120 - (m_GameTime - 3010) * 3), CInt((m_Screen_Height - 80) / 2 + 40 - (m_GameTime - 3010) * 1)), New Size((m_GameTime - 3010) * 6, (m_GameTime - 3010) * 2)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 3050 And m_GameTime <= 3099 Then
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicWarning1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2)), New Size(240, 80)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 3100 And m_GameTime <= 3159 Then
                 Dim my_matrix As New System.Drawing.Drawing2D.Matrix
-                my_matrix.RotateAt(6 * (m_GameTime - 3100), New Point(CInt(B270 / 2), CInt(B480 / 2))) '6度ずつ:Up
+                my_matrix.RotateAt(6 * (m_GameTime - 3100), New Point(CInt(m_Screen_Width / 2), CInt(m_Screen_Height / 2))) '6度ずつ:Up
                 With Graphics.FromImage(CanvasWork)
                     .Transform = my_matrix '回転を行うためのMatrixを設定する
                     .DrawImage(
                     PicWarning1_1.Image,
-                    New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2)), New Size(240, 80)),
+                    New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                     New Rectangle(New Point(0, 0), New Size(240, 80)),
                     GraphicsUnit.Pixel)
                 End With
@@ -424,7 +424,7 @@ Partial Public Class Form1
             If m_GameTime >= 3160 And m_GameTime <= 3199 Then
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicWarning1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2)), New Size(240, 80)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
@@ -432,7 +432,7 @@ Partial Public Class Form1
             If m_GameTime >= 3200 And m_GameTime <= 3239 Then
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicWarning1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2 + (m_GameTime - 3200) * 3), CInt((B480 - 80) / 2 + (m_GameTime - 3200) * 1)), New Size(240 - (m_GameTime - 3200) * 6, 80 - (m_GameTime - 3200) * 2)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + (m_GameTime - 3200) * 3), CInt((m_Screen_Height - 80) / 2 + (m_GameTime - 3200) * 1)), New Size(240 - (m_GameTime - 3200) * 6, 80 - (m_GameTime - 3200) * 2)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
@@ -447,25 +447,25 @@ Partial Public Class Form1
             If m_GameTime >= 5010 And m_GameTime <= 5049 Then
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicGameClear1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2 + 120 - (m_GameTime - 5010) * 3), CInt((B480 - 80) / 2 + 40 - (m_GameTime - 5010) * 1)), New Size((m_GameTime - 5010) * 6, (m_GameTime - 5010) * 2)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + 120 - (m_GameTime - 5010) * 3), CInt((m_Screen_Height - 80) / 2 + 40 - (m_GameTime - 5010) * 1)), New Size((m_GameTime - 5010) * 6, (m_GameTime - 5010) * 2)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 5050 And m_GameTime <= 5099 Then
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicGameClear1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2)), New Size(240, 80)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 5100 And m_GameTime <= 5159 Then
                 Dim my_matrix As New System.Drawing.Drawing2D.Matrix
-                my_matrix.RotateAt(6 * (m_GameTime - 5100), New Point(CInt(B270 / 2), CInt(B480 / 2))) '6度ずつ:Up
+                my_matrix.RotateAt(6 * (m_GameTime - 5100), New Point(CInt(m_Screen_Width / 2), CInt(m_Screen_Height / 2))) '6度ずつ:Up
                 With Graphics.FromImage(CanvasWork)
                     .Transform = my_matrix '回転を行うためのMatrixを設定する
                     .DrawImage(
                     PicGameClear1_1.Image,
-                    New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2)), New Size(240, 80)),
+                    New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                     New Rectangle(New Point(0, 0), New Size(240, 80)),
                     GraphicsUnit.Pixel)
                 End With
@@ -473,14 +473,14 @@ Partial Public Class Form1
             If m_GameTime >= 5160 And m_GameTime <= 5199 Then
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicGameClear1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2)), New Size(240, 80)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 5200 And m_GameTime <= 5239 Then
                 Graphics.FromImage(CanvasWork).DrawImage(
                         PicGameClear1_1.Image,
-                        New Rectangle(New Point(CInt((B270 - 240) / 2 + (m_GameTime - 5200) * 3), CInt((B480 - 80) / 2 + (m_GameTime - 5200) * 1)), New Size(240 - (m_GameTime - 5200) * 6, 80 - (m_GameTime - 5200) * 2)),
+                        New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + (m_GameTime - 5200) * 3), CInt((m_Screen_Height - 80) / 2 + (m_GameTime - 5200) * 1)), New Size(240 - (m_GameTime - 5200) * 6, 80 - (m_GameTime - 5200) * 2)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If

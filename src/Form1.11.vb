@@ -292,11 +292,11 @@ Partial Public Class Form1
 				End If
 				
 				
-				' Anything 100 units beyond the B270 by B480 area is parked and freed. A parked
+				' Anything 100 units beyond the m_Screen_Width by m_Screen_Height area is parked and freed. A parked
 				' slot at -5550 also matches this test every frame, so an idle slot keeps Active
 				' at 0. Active2 is not touched here, so a collected slot stays at 2 until it is
 				' spawned again.
-				If ch_Item1_1_x(i, j) <= -100 Or ch_Item1_1_x(i, j) >= B270 + 100 Or ch_Item1_1_y(i, j) <= -100 Or ch_Item1_1_y(i, j) >= B480 + 100 Then
+				If ch_Item1_1_x(i, j) <= -100 Or ch_Item1_1_x(i, j) >= m_Screen_Width + 100 Or ch_Item1_1_y(i, j) <= -100 Or ch_Item1_1_y(i, j) >= m_Screen_Height + 100 Then
 					
 					
 					ch_Item1_1_x(i, j) = -5550
@@ -322,85 +322,85 @@ Partial Public Class Form1
 	Sub Put_Ptn_Teki_No_01()
 		
 		' Each spawn fires only when m_GameTime equals its tick exactly, so a skipped tick skips
-		' that spawn, and the blocks may appear in any order. (B270 - 30) / 2 centres a 30-wide
-		' span: with B270 = 270 it gives 120.
+		' that spawn, and the blocks may appear in any order. (m_Screen_Width - 30) / 2 centres a 30-wide
+		' span: with m_Screen_Width = 270 it gives 120.
 		If m_GameTime = 340 Then
-			PutTeki1_1p(0, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(0, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		
 		If m_Back_No = 1 Or m_Back_No = 2 Then
 			If m_GameTime = 380 Then
-				PutTeki1_1p(1, ((B270 - 30) / 2) - 80, -350, 0, 4)
-				PutTeki1_1p(2, ((B270 - 30) / 2) + 80, -350, 0, 4)
+				PutTeki1_1p(1, ((m_Screen_Width - 30) / 2) - 80, -350, 0, 4)
+				PutTeki1_1p(2, ((m_Screen_Width - 30) / 2) + 80, -350, 0, 4)
 			End If
 		End If
 		
 		If m_Back_No = 3 Then
 			If m_GameTime = 380 Then
-				PutTeki1_1p(1, ((B270 - 30) / 2) - 180, -350, 0, 4)
-				PutTeki1_1p(2, ((B270 - 30) / 2) + 190, -350, 0, 4)
+				PutTeki1_1p(1, ((m_Screen_Width - 30) / 2) - 180, -350, 0, 4)
+				PutTeki1_1p(2, ((m_Screen_Width - 30) / 2) + 190, -350, 0, 4)
 			End If
 		End If
 		
 		
 		If m_GameTime = 480 Then
-			PutTeki1_1p(3, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(3, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 520 Then
-			PutTeki1_1p(4, ((B270 - 30) / 2) - 140, -350, 0, 4)
-			PutTeki1_1p(5, ((B270 - 30) / 2) + 140, -350, 0, 4)
+			PutTeki1_1p(4, ((m_Screen_Width - 30) / 2) - 140, -350, 0, 4)
+			PutTeki1_1p(5, ((m_Screen_Width - 30) / 2) + 140, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 560 Then
-			PutTeki1_1p(6, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(6, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		
 		If m_Back_No = 1 Then
 			If m_GameTime = 700 Then
-				PutTeki1_1p(7, ((B270 - 30) / 2) - 540, 200, 0, 4)
-				PutTeki1_1p(11, ((B270 - 30) / 2) + 540, 200, 0, 4)
+				PutTeki1_1p(7, ((m_Screen_Width - 30) / 2) - 540, 200, 0, 4)
+				PutTeki1_1p(11, ((m_Screen_Width - 30) / 2) + 540, 200, 0, 4)
 			End If
 		End If
 		
 		If m_Back_No = 2 Or m_Back_No = 3 Then
 			If m_GameTime = 700 Then
-				PutTeki1_1p(7, ((B270 - 30) / 2) - 720, 200, 0, 4)
-				PutTeki1_1p(11, ((B270 - 30) / 2) + 720, 200, 0, 4)
+				PutTeki1_1p(7, ((m_Screen_Width - 30) / 2) - 720, 200, 0, 4)
+				PutTeki1_1p(11, ((m_Screen_Width - 30) / 2) + 720, 200, 0, 4)
 			End If
 		End If
 		
 		
 		If m_Back_No = 1 Then
 			If m_GameTime = 780 Then
-				PutTeki1_1p(15, (B270 - 30) / 2, -350, 0, 4)
+				PutTeki1_1p(15, (m_Screen_Width - 30) / 2, -350, 0, 4)
 			End If
 			
 			If m_GameTime = 840 Then
-				PutTeki1_1p(16, ((B270 - 30) / 2) - 160, -350, 0, 4)
-				PutTeki1_1p(17, ((B270 - 30) / 2) + 160, -350, 0, 4)
+				PutTeki1_1p(16, ((m_Screen_Width - 30) / 2) - 160, -350, 0, 4)
+				PutTeki1_1p(17, ((m_Screen_Width - 30) / 2) + 160, -350, 0, 4)
 			End If
 			
 			If m_GameTime = 900 Then
-				PutTeki1_1p(18, (B270 - 30) / 2, -350, 0, 4)
+				PutTeki1_1p(18, (m_Screen_Width - 30) / 2, -350, 0, 4)
 			End If
 		End If
 		
 		If m_Back_No = 2 Or m_Back_No = 3 Then
 			' On stages 2 and 3, enemy 15 enters at tick 700 together with enemies 7 and 11.
 			If m_GameTime = 700 Then
-				PutTeki1_1p(15, (B270 - 30) / 2, -350, 0, 4)
+				PutTeki1_1p(15, (m_Screen_Width - 30) / 2, -350, 0, 4)
 			End If
 			
 			If m_GameTime = 800 Then
-				PutTeki1_1p(16, ((B270 - 30) / 2) - 300, -350, 0, 4)
-				PutTeki1_1p(17, ((B270 - 30) / 2) + 300, -350, 0, 4)
+				PutTeki1_1p(16, ((m_Screen_Width - 30) / 2) - 300, -350, 0, 4)
+				PutTeki1_1p(17, ((m_Screen_Width - 30) / 2) + 300, -350, 0, 4)
 			End If
 			
 			If m_GameTime = 900 Then
-				PutTeki1_1p(18, (B270 - 30) / 2, -350, 0, 4)
+				PutTeki1_1p(18, (m_Screen_Width - 30) / 2, -350, 0, 4)
 			End If
 		End If
 		
@@ -408,48 +408,48 @@ Partial Public Class Form1
 		
 		'ボス登場・next
 		If m_GameTime = 1000 Then
-			PutTeki1_1p(126, ((B270 - 30) / 2) - 78, -330, 0, 3)
-			PutTeki1_1p(146, ((B270 - 30) / 2) + 78, -330, 0, 3)
+			PutTeki1_1p(126, ((m_Screen_Width - 30) / 2) - 78, -330, 0, 3)
+			PutTeki1_1p(146, ((m_Screen_Width - 30) / 2) + 78, -330, 0, 3)
 		End If
 		
 		If m_GameTime = 1050 Then
-			PutTeki1_1p(127, ((B270 - 30) / 2) - 78, -330, 0, 3)
-			PutTeki1_1p(147, ((B270 - 30) / 2) + 78, -330, 0, 3)
+			PutTeki1_1p(127, ((m_Screen_Width - 30) / 2) - 78, -330, 0, 3)
+			PutTeki1_1p(147, ((m_Screen_Width - 30) / 2) + 78, -330, 0, 3)
 		End If
 		
 		If m_GameTime = 1100 Then
-			PutTeki1_1p(128, ((B270 - 30) / 2) - 78, -330, 0, 3)
-			PutTeki1_1p(148, ((B270 - 30) / 2) + 78, -330, 0, 3)
+			PutTeki1_1p(128, ((m_Screen_Width - 30) / 2) - 78, -330, 0, 3)
+			PutTeki1_1p(148, ((m_Screen_Width - 30) / 2) + 78, -330, 0, 3)
 		End If
 		
 		If m_GameTime = 1150 Then
-			PutTeki1_1p(129, ((B270 - 30) / 2) - 78, -330, 0, 3)
-			PutTeki1_1p(149, ((B270 - 30) / 2) + 78, -330, 0, 3)
+			PutTeki1_1p(129, ((m_Screen_Width - 30) / 2) - 78, -330, 0, 3)
+			PutTeki1_1p(149, ((m_Screen_Width - 30) / 2) + 78, -330, 0, 3)
 		End If
 		
 		If m_GameTime = 1200 Then
-			PutTeki1_1p(130, ((B270 - 30) / 2) - 78, -330, 0, 3)
-			PutTeki1_1p(150, ((B270 - 30) / 2) + 78, -330, 0, 3)
+			PutTeki1_1p(130, ((m_Screen_Width - 30) / 2) - 78, -330, 0, 3)
+			PutTeki1_1p(150, ((m_Screen_Width - 30) / 2) + 78, -330, 0, 3)
 		End If
 		
 		
 		If m_GameTime = 1300 Then
-			PutTeki1_1p(19, ((B270 - 30) / 2) - 70, -350, 0, 4)
+			PutTeki1_1p(19, ((m_Screen_Width - 30) / 2) - 70, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 1400 Then
-			PutTeki1_1p(20, ((B270 - 30) / 2) + 70, -350, 0, 4)
+			PutTeki1_1p(20, ((m_Screen_Width - 30) / 2) + 70, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 1500 Then
-			PutTeki1_1p(21, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(21, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		If m_Back_No = 1 Then
 			
 			If m_GameTime = 1600 Then
-				PutTeki1_1p(8, ((B270 - 30) / 2) - 540, 200, 0, 4)
-				PutTeki1_1p(12, ((B270 - 30) / 2) + 540, 200, 0, 4)
+				PutTeki1_1p(8, ((m_Screen_Width - 30) / 2) - 540, 200, 0, 4)
+				PutTeki1_1p(12, ((m_Screen_Width - 30) / 2) + 540, 200, 0, 4)
 			End If
 		End If
 		
@@ -457,27 +457,27 @@ Partial Public Class Form1
 		If m_Back_No = 2 Or m_Back_No = 3 Then
 			
 			If m_GameTime = 1600 Then
-				PutTeki1_1p(8, ((B270 - 30) / 2) - 600, 200, 0, 4)
-				PutTeki1_1p(12, ((B270 - 30) / 2) + 600, 200, 0, 4)
+				PutTeki1_1p(8, ((m_Screen_Width - 30) / 2) - 600, 200, 0, 4)
+				PutTeki1_1p(12, ((m_Screen_Width - 30) / 2) + 600, 200, 0, 4)
 			End If
 		End If
 		
 		If m_GameTime = 1600 Then
-			PutTeki1_1p(136, (B270 - 30) / 2, -330, 0, 3)
+			PutTeki1_1p(136, (m_Screen_Width - 30) / 2, -330, 0, 3)
 		End If
 		
 		If m_GameTime = 1700 Then
-			PutTeki1_1p(137, ((B270 - 30) / 2) - 98, -330, 0, 3)
-			PutTeki1_1p(157, ((B270 - 30) / 2) + 98, -330, 0, 3)
+			PutTeki1_1p(137, ((m_Screen_Width - 30) / 2) - 98, -330, 0, 3)
+			PutTeki1_1p(157, ((m_Screen_Width - 30) / 2) + 98, -330, 0, 3)
 		End If
 		
 		If m_GameTime = 1800 Then
-			PutTeki1_1p(138, ((B270 - 30) / 2) - 98, -330, 0, 3)
-			PutTeki1_1p(158, ((B270 - 30) / 2) + 98, -330, 0, 3)
+			PutTeki1_1p(138, ((m_Screen_Width - 30) / 2) - 98, -330, 0, 3)
+			PutTeki1_1p(158, ((m_Screen_Width - 30) / 2) + 98, -330, 0, 3)
 		End If
 		
 		If m_GameTime = 1900 Then
-			PutTeki1_1p(139, (B270 - 30) / 2, -330, 0, 3)
+			PutTeki1_1p(139, (m_Screen_Width - 30) / 2, -330, 0, 3)
 		End If
 		
 		
@@ -485,75 +485,75 @@ Partial Public Class Form1
 		If m_Back_No = 1 Then
 			
 			If m_GameTime = 2100 Then
-				PutTeki1_1p(22, (B270 - 30) / 2, -350, 0, 4)
+				PutTeki1_1p(22, (m_Screen_Width - 30) / 2, -350, 0, 4)
 			End If
 			
 			If m_GameTime = 2200 Then
-				PutTeki1_1p(23, ((B270 - 30) / 2) - 180, -350, 0, 4)
-				PutTeki1_1p(24, ((B270 - 30) / 2) + 180, -350, 0, 4)
+				PutTeki1_1p(23, ((m_Screen_Width - 30) / 2) - 180, -350, 0, 4)
+				PutTeki1_1p(24, ((m_Screen_Width - 30) / 2) + 180, -350, 0, 4)
 			End If
 			
 			If m_GameTime = 2300 Then
-				PutTeki1_1p(25, (B270 - 30) / 2, -350, 0, 4)
+				PutTeki1_1p(25, (m_Screen_Width - 30) / 2, -350, 0, 4)
 			End If
 		End If
 		
 		If m_Back_No = 2 Then
 			
 			If m_GameTime = 2100 Then
-				PutTeki1_1p(22, (B270 - 30) / 2, -350, 0, 4)
+				PutTeki1_1p(22, (m_Screen_Width - 30) / 2, -350, 0, 4)
 			End If
 			
 			If m_GameTime = 2220 Then
-				PutTeki1_1p(23, ((B270 - 30) / 2) - 210, -350, 0, 4)
-				PutTeki1_1p(24, ((B270 - 30) / 2) + 210, -350, 0, 4)
+				PutTeki1_1p(23, ((m_Screen_Width - 30) / 2) - 210, -350, 0, 4)
+				PutTeki1_1p(24, ((m_Screen_Width - 30) / 2) + 210, -350, 0, 4)
 			End If
 			
 			If m_GameTime = 2340 Then
-				PutTeki1_1p(25, (B270 - 30) / 2, -350, 0, 4)
+				PutTeki1_1p(25, (m_Screen_Width - 30) / 2, -350, 0, 4)
 			End If
 		End If
 		
 		If m_Back_No = 3 Then
 			
 			If m_GameTime = 2100 Then
-				PutTeki1_1p(22, (B270 - 30) / 2, -350, 0, 4)
+				PutTeki1_1p(22, (m_Screen_Width - 30) / 2, -350, 0, 4)
 			End If
 			
 			If m_GameTime = 2220 Then
-				PutTeki1_1p(23, ((B270 - 30) / 2) - 350, -350, 0, 4)
-				PutTeki1_1p(24, ((B270 - 30) / 2) + 350, -350, 0, 4)
+				PutTeki1_1p(23, ((m_Screen_Width - 30) / 2) - 350, -350, 0, 4)
+				PutTeki1_1p(24, ((m_Screen_Width - 30) / 2) + 350, -350, 0, 4)
 			End If
 			
 			If m_GameTime = 2340 Then
-				PutTeki1_1p(25, (B270 - 30) / 2, -350, 0, 4)
+				PutTeki1_1p(25, (m_Screen_Width - 30) / 2, -350, 0, 4)
 			End If
 		End If
 		
 		
 		If m_GameTime = 2460 Then
-			PutTeki1_1p(28, (B270 - 30) / 2, -330, 0, 4)
+			PutTeki1_1p(28, (m_Screen_Width - 30) / 2, -330, 0, 4)
 		End If
 		
 		If m_GameTime = 2430 Then
-			PutTeki1_1p(9, ((B270 - 30) / 2) - 540, 250, 0, 4)
-			PutTeki1_1p(13, ((B270 - 30) / 2) + 540, 250, 0, 4)
+			PutTeki1_1p(9, ((m_Screen_Width - 30) / 2) - 540, 250, 0, 4)
+			PutTeki1_1p(13, ((m_Screen_Width - 30) / 2) + 540, 250, 0, 4)
 		End If
 		
 		If m_GameTime = 2530 Then
-			PutTeki1_1p(10, ((B270 - 30) / 2) - 540, 200, 0, 4)
-			PutTeki1_1p(14, ((B270 - 30) / 2) + 540, 200, 0, 4)
+			PutTeki1_1p(10, ((m_Screen_Width - 30) / 2) - 540, 200, 0, 4)
+			PutTeki1_1p(14, ((m_Screen_Width - 30) / 2) + 540, 200, 0, 4)
 		End If
 		
 		If m_GameTime = 2630 Then
-			PutTeki1_1p(26, ((B270 - 30) / 2) - 190, -330, 0, 4)
-			PutTeki1_1p(27, ((B270 - 30) / 2) + 190, -330, 0, 4)
+			PutTeki1_1p(26, ((m_Screen_Width - 30) / 2) - 190, -330, 0, 4)
+			PutTeki1_1p(27, ((m_Screen_Width - 30) / 2) + 190, -330, 0, 4)
 		End If
 		
 		
 		
 		If m_GameTime = 3330 Then
-			PutTeki1_1p(56, ((B270 - 30) / 2) + 40, -510, 2, 2)
+			PutTeki1_1p(56, ((m_Screen_Width - 30) / 2) + 40, -510, 2, 2)
 			
 		End If
 		
@@ -574,135 +574,135 @@ Partial Public Class Form1
 	Sub Put_Ptn_Teki_No_04()
 		
 		If m_GameTime = 500 Then
-			PutTeki1_1p(15, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(15, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 600 Then
-			PutTeki1_1p(16, ((B270 - 30) / 2) - 100, -350, 0, 4)
+			PutTeki1_1p(16, ((m_Screen_Width - 30) / 2) - 100, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 700 Then
-			PutTeki1_1p(17, ((B270 - 30) / 2) + 100, -350, 0, 4)
+			PutTeki1_1p(17, ((m_Screen_Width - 30) / 2) + 100, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 800 Then
-			PutTeki1_1p(18, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(18, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 900 Then
-			PutTeki1_1p(19, ((B270 - 30) / 2) - 50, -350, 0, 4)
+			PutTeki1_1p(19, ((m_Screen_Width - 30) / 2) - 50, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 1000 Then
-			PutTeki1_1p(20, ((B270 - 30) / 2) + 50, -350, 0, 4)
+			PutTeki1_1p(20, ((m_Screen_Width - 30) / 2) + 50, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 1100 Then
-			PutTeki1_1p(21, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(21, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		
 		' Enemies 40 down to 29 enter one every 10 ticks from 1200 to 1310, all at the same point.
 		If m_GameTime = 1200 Then
-			PutTeki1_1p(40, (B270 - 30) / 2, -350, 4, 4)
+			PutTeki1_1p(40, (m_Screen_Width - 30) / 2, -350, 4, 4)
 		End If
 		
 		If m_GameTime = 1210 Then
-			PutTeki1_1p(39, (B270 - 30) / 2, -350, 4, 4)
+			PutTeki1_1p(39, (m_Screen_Width - 30) / 2, -350, 4, 4)
 		End If
 		
 		If m_GameTime = 1220 Then
-			PutTeki1_1p(38, (B270 - 30) / 2, -350, 4, 4)
+			PutTeki1_1p(38, (m_Screen_Width - 30) / 2, -350, 4, 4)
 		End If
 		
 		If m_GameTime = 1230 Then
-			PutTeki1_1p(37, (B270 - 30) / 2, -350, 4, 4)
+			PutTeki1_1p(37, (m_Screen_Width - 30) / 2, -350, 4, 4)
 		End If
 		
 		If m_GameTime = 1240 Then
-			PutTeki1_1p(36, (B270 - 30) / 2, -350, 4, 4)
+			PutTeki1_1p(36, (m_Screen_Width - 30) / 2, -350, 4, 4)
 		End If
 		
 		If m_GameTime = 1250 Then
-			PutTeki1_1p(35, (B270 - 30) / 2, -350, 4, 4)
+			PutTeki1_1p(35, (m_Screen_Width - 30) / 2, -350, 4, 4)
 		End If
 		
 		If m_GameTime = 1260 Then
-			PutTeki1_1p(34, (B270 - 30) / 2, -350, 4, 4)
+			PutTeki1_1p(34, (m_Screen_Width - 30) / 2, -350, 4, 4)
 		End If
 		
 		If m_GameTime = 1270 Then
-			PutTeki1_1p(33, (B270 - 30) / 2, -350, 4, 4)
+			PutTeki1_1p(33, (m_Screen_Width - 30) / 2, -350, 4, 4)
 		End If
 		
 		If m_GameTime = 1280 Then
-			PutTeki1_1p(32, (B270 - 30) / 2, -350, 4, 4)
+			PutTeki1_1p(32, (m_Screen_Width - 30) / 2, -350, 4, 4)
 		End If
 		
 		If m_GameTime = 1290 Then
-			PutTeki1_1p(31, (B270 - 30) / 2, -350, 4, 4)
+			PutTeki1_1p(31, (m_Screen_Width - 30) / 2, -350, 4, 4)
 		End If
 		
 		If m_GameTime = 1300 Then
-			PutTeki1_1p(30, (B270 - 30) / 2, -350, 4, 4)
+			PutTeki1_1p(30, (m_Screen_Width - 30) / 2, -350, 4, 4)
 		End If
 		
 		If m_GameTime = 1310 Then
-			PutTeki1_1p(29, (B270 - 30) / 2, -350, 4, 4)
+			PutTeki1_1p(29, (m_Screen_Width - 30) / 2, -350, 4, 4)
 		End If
 		
 		If m_GameTime = 1650 Then
-			PutTeki1_1p(22, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(22, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 1750 Then
-			PutTeki1_1p(23, ((B270 - 30) / 2) + 50, -350, 0, 4)
+			PutTeki1_1p(23, ((m_Screen_Width - 30) / 2) + 50, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 1850 Then
-			PutTeki1_1p(24, ((B270 - 30) / 2) - 50, -350, 0, 4)
+			PutTeki1_1p(24, ((m_Screen_Width - 30) / 2) - 50, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 1950 Then
-			PutTeki1_1p(25, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(25, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		
 		If m_GameTime = 2100 Then
-			PutTeki1_1p(41, (B270 - 30) / 2, -360, 0, 4)
+			PutTeki1_1p(41, (m_Screen_Width - 30) / 2, -360, 0, 4)
 		End If
 		
 		If m_GameTime = 2200 Then
-			PutTeki1_1p(42, ((B270 - 30) / 2) - 50, -360, 0, 4)
+			PutTeki1_1p(42, ((m_Screen_Width - 30) / 2) - 50, -360, 0, 4)
 		End If
 		
 		If m_GameTime = 2300 Then
-			PutTeki1_1p(43, (B270 - 30) / 2, -360, 0, 4)
+			PutTeki1_1p(43, (m_Screen_Width - 30) / 2, -360, 0, 4)
 		End If
 		
 		If m_GameTime = 2400 Then
-			PutTeki1_1p(44, ((B270 - 30) / 2) + 50, -360, 0, 4)
+			PutTeki1_1p(44, ((m_Screen_Width - 30) / 2) + 50, -360, 0, 4)
 		End If
 		
 		If m_GameTime = 2500 Then
-			PutTeki1_1p(45, (B270 - 30) / 2, -360, 0, 4)
+			PutTeki1_1p(45, (m_Screen_Width - 30) / 2, -360, 0, 4)
 		End If
 		
 		If m_GameTime = 2620 Then
-			PutTeki1_1p(46, (B270 - 30) / 2, -450, 0, 4)
+			PutTeki1_1p(46, (m_Screen_Width - 30) / 2, -450, 0, 4)
 		End If
 		
 		
 		If m_GameTime = 2760 Then
-			PutTeki1_1p(47, ((B270 - 30) / 2) + 50, -450, 0, 4)
+			PutTeki1_1p(47, ((m_Screen_Width - 30) / 2) + 50, -450, 0, 4)
 		End If
 		If m_GameTime = 2900 Then
-			PutTeki1_1p(48, (B270 - 30) / 2, -450, 0, 4)
+			PutTeki1_1p(48, (m_Screen_Width - 30) / 2, -450, 0, 4)
 		End If
 		
 		
 		If m_GameTime = 3330 Then
-			PutTeki1_1p(56, ((B270 - 30) / 2) + 40, -510, 2, 2)
+			PutTeki1_1p(56, ((m_Screen_Width - 30) / 2) + 40, -510, 2, 2)
 			
 		End If
 		
@@ -712,87 +712,87 @@ Partial Public Class Form1
 	Sub Put_Ptn_Teki_No_05()
 		
 		If m_GameTime = 500 Then
-			PutTeki1_1p(15, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(15, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 600 Then
-			PutTeki1_1p(16, ((B270 - 30) / 2) - 100, -350, 0, 4)
+			PutTeki1_1p(16, ((m_Screen_Width - 30) / 2) - 100, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 700 Then
-			PutTeki1_1p(17, ((B270 - 30) / 2) + 100, -350, 0, 4)
+			PutTeki1_1p(17, ((m_Screen_Width - 30) / 2) + 100, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 800 Then
-			PutTeki1_1p(18, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(18, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 900 Then
-			PutTeki1_1p(19, ((B270 - 30) / 2) - 50, -350, 0, 4)
+			PutTeki1_1p(19, ((m_Screen_Width - 30) / 2) - 50, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 1000 Then
-			PutTeki1_1p(20, ((B270 - 30) / 2) + 50, -350, 0, 4)
+			PutTeki1_1p(20, ((m_Screen_Width - 30) / 2) + 50, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 1100 Then
-			PutTeki1_1p(21, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(21, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		
 		If m_GameTime = 1300 Then
-			PutTeki1_1p(22, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(22, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 1450 Then
-			PutTeki1_1p(23, ((B270 - 30) / 2) + 50, -350, 0, 4)
+			PutTeki1_1p(23, ((m_Screen_Width - 30) / 2) + 50, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 1600 Then
-			PutTeki1_1p(24, ((B270 - 30) / 2) - 50, -350, 0, 4)
+			PutTeki1_1p(24, ((m_Screen_Width - 30) / 2) - 50, -350, 0, 4)
 		End If
 		
 		If m_GameTime = 1750 Then
-			PutTeki1_1p(25, (B270 - 30) / 2, -350, 0, 4)
+			PutTeki1_1p(25, (m_Screen_Width - 30) / 2, -350, 0, 4)
 		End If
 		
 		
 		If m_GameTime = 1950 Then
-			PutTeki1_1p(41, (B270 - 30) / 2, -360, 0, 4)
+			PutTeki1_1p(41, (m_Screen_Width - 30) / 2, -360, 0, 4)
 		End If
 		
 		If m_GameTime = 2100 Then
-			PutTeki1_1p(42, ((B270 - 30) / 2) - 50, -360, 0, 4)
+			PutTeki1_1p(42, ((m_Screen_Width - 30) / 2) - 50, -360, 0, 4)
 		End If
 		
 		If m_GameTime = 2250 Then
-			PutTeki1_1p(43, (B270 - 30) / 2, -360, 0, 4)
+			PutTeki1_1p(43, (m_Screen_Width - 30) / 2, -360, 0, 4)
 		End If
 		
 		If m_GameTime = 2400 Then
-			PutTeki1_1p(44, ((B270 - 30) / 2) + 50, -360, 0, 4)
+			PutTeki1_1p(44, ((m_Screen_Width - 30) / 2) + 50, -360, 0, 4)
 		End If
 		
 		If m_GameTime = 2550 Then
-			PutTeki1_1p(45, (B270 - 30) / 2, -360, 0, 4)
+			PutTeki1_1p(45, (m_Screen_Width - 30) / 2, -360, 0, 4)
 		End If
 		
 		If m_GameTime = 2620 Then
-			PutTeki1_1p(46, (B270 - 30) / 2, -450, 0, 4)
+			PutTeki1_1p(46, (m_Screen_Width - 30) / 2, -450, 0, 4)
 		End If
 		
 		
 		If m_GameTime = 2760 Then
-			PutTeki1_1p(47, ((B270 - 30) / 2) + 50, -450, 0, 4)
+			PutTeki1_1p(47, ((m_Screen_Width - 30) / 2) + 50, -450, 0, 4)
 		End If
 		If m_GameTime = 2900 Then
-			PutTeki1_1p(48, (B270 - 30) / 2, -450, 0, 4)
+			PutTeki1_1p(48, (m_Screen_Width - 30) / 2, -450, 0, 4)
 		End If
 		
 		
 		
 		If m_GameTime = 3330 Then
-			PutTeki1_1p(56, ((B270 - 30) / 2) + 40, -510, 2, 2)
+			PutTeki1_1p(56, ((m_Screen_Width - 30) / 2) + 40, -510, 2, 2)
 			
 		End If
 		

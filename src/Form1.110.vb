@@ -17,39 +17,39 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 ' The box grows by 6x2 per frame around the card's centre. At 5510 it is 0x0 and
                 ' at 5549 it is 234x78. The full 240x80 box starts at 5550.
-                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 120 - 3 * (m_GameTime - 5510), (B480 - 80) / 2 + 40 - (m_GameTime - 5510)), New Size(6 * (m_GameTime - 5510), 2 * (m_GameTime - 5510))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2 + 120 - 3 * (m_GameTime - 5510), (m_Screen_Height - 80) / 2 + 40 - (m_GameTime - 5510)), New Size(6 * (m_GameTime - 5510), 2 * (m_GameTime - 5510))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 5550 <= m_GameTime And m_GameTime <= 5599 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 ' "/" is floating-point division. The implicit conversion to Integer rounds halves
-                ' to even, so an odd B270 - 240 lands on an even x.
-                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                ' to even, so an odd m_Screen_Width - 240 lands on an even x.
+                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 5600 <= m_GameTime And m_GameTime <= 5659 Then
                 Dim mt As New Matrix()
                 ' 6 degrees per frame over 60 frames is exactly one turn, so the card is upright
                 ' again when the hold starts at 5660.
-                mt.RotateAt(6 * (m_GameTime - 5600), New Point(CInt(B270 / 2), CInt(B480 / 2)))
+                mt.RotateAt(6 * (m_GameTime - 5600), New Point(CInt(m_Screen_Width / 2), CInt(m_Screen_Height / 2)))
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 ' The transform lives only on this Graphics. The other phases create a new
                 ' Graphics, so they draw without rotation.
                 g.Transform = mt
-                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
                 mt.Dispose()
             End If
             If 5660 <= m_GameTime And m_GameTime <= 5699 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 5700 <= m_GameTime And m_GameTime <= 5739 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 ' This reverses the zoom-in. At 5739 the box is 6x2 at offset 117,39, which is
                 ' still centred.
-                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 3 * (m_GameTime - 5700), (B480 - 80) / 2 + (m_GameTime - 5700)), New Size(240 - 6 * (m_GameTime - 5700), 80 - 2 * (m_GameTime - 5700))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicNextStage1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2 + 3 * (m_GameTime - 5700), (m_Screen_Height - 80) / 2 + (m_GameTime - 5700)), New Size(240 - 6 * (m_GameTime - 5700), 80 - 2 * (m_GameTime - 5700))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
         End If
@@ -61,31 +61,31 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             If 210 <= m_GameTime And m_GameTime <= 249 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 120 - 3 * (m_GameTime - 210), (B480 - 80) / 2 + 40 - (m_GameTime - 210)), New Size(6 * (m_GameTime - 210), 2 * (m_GameTime - 210))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2 + 120 - 3 * (m_GameTime - 210), (m_Screen_Height - 80) / 2 + 40 - (m_GameTime - 210)), New Size(6 * (m_GameTime - 210), 2 * (m_GameTime - 210))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 250 <= m_GameTime And m_GameTime <= 299 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 300 <= m_GameTime And m_GameTime <= 359 Then
                 Dim mt As New Matrix()
-                mt.RotateAt(6 * (m_GameTime - 300), New Point(CInt(B270 / 2), CInt(B480 / 2)))
+                mt.RotateAt(6 * (m_GameTime - 300), New Point(CInt(m_Screen_Width / 2), CInt(m_Screen_Height / 2)))
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.Transform = mt
-                g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
                 mt.Dispose()
             End If
             If 360 <= m_GameTime And m_GameTime <= 399 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 400 <= m_GameTime And m_GameTime <= 439 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 3 * (m_GameTime - 400), (B480 - 80) / 2 + (m_GameTime - 400)), New Size(240 - 6 * (m_GameTime - 400), 80 - 2 * (m_GameTime - 400))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicFinalStage1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2 + 3 * (m_GameTime - 400), (m_Screen_Height - 80) / 2 + (m_GameTime - 400)), New Size(240 - 6 * (m_GameTime - 400), 80 - 2 * (m_GameTime - 400))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
         End If
@@ -97,31 +97,31 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             If 3010 <= m_GameTime And m_GameTime <= 3049 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 120 - 3 * (m_GameTime - 3010), (B480 - 80) / 2 + 40 - (m_GameTime - 3010)), New Size(6 * (m_GameTime - 3010), 2 * (m_GameTime - 3010))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2 + 120 - 3 * (m_GameTime - 3010), (m_Screen_Height - 80) / 2 + 40 - (m_GameTime - 3010)), New Size(6 * (m_GameTime - 3010), 2 * (m_GameTime - 3010))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 3050 <= m_GameTime And m_GameTime <= 3099 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 3100 <= m_GameTime And m_GameTime <= 3159 Then
                 Dim mt As New Matrix()
-                mt.RotateAt(6 * (m_GameTime - 3100), New Point(CInt(B270 / 2), CInt(B480 / 2)))
+                mt.RotateAt(6 * (m_GameTime - 3100), New Point(CInt(m_Screen_Width / 2), CInt(m_Screen_Height / 2)))
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.Transform = mt
-                g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
                 mt.Dispose()
             End If
             If 3160 <= m_GameTime And m_GameTime <= 3199 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 3200 <= m_GameTime And m_GameTime <= 3239 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 3 * (m_GameTime - 3200), (B480 - 80) / 2 + (m_GameTime - 3200)), New Size(240 - 6 * (m_GameTime - 3200), 80 - 2 * (m_GameTime - 3200))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicFinalWarning1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2 + 3 * (m_GameTime - 3200), (m_Screen_Height - 80) / 2 + (m_GameTime - 3200)), New Size(240 - 6 * (m_GameTime - 3200), 80 - 2 * (m_GameTime - 3200))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
         End If
@@ -134,31 +134,31 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             If 5510 <= m_GameTime And m_GameTime <= 5549 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 120 - 3 * (m_GameTime - 5510), (B480 - 80) / 2 + 40 - (m_GameTime - 5510)), New Size(6 * (m_GameTime - 5510), 2 * (m_GameTime - 5510))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2 + 120 - 3 * (m_GameTime - 5510), (m_Screen_Height - 80) / 2 + 40 - (m_GameTime - 5510)), New Size(6 * (m_GameTime - 5510), 2 * (m_GameTime - 5510))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 5550 <= m_GameTime And m_GameTime <= 5599 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 5600 <= m_GameTime And m_GameTime <= 5659 Then
                 Dim mt As New Matrix()
-                mt.RotateAt(6 * (m_GameTime - 5600), New Point(CInt(B270 / 2), CInt(B480 / 2)))
+                mt.RotateAt(6 * (m_GameTime - 5600), New Point(CInt(m_Screen_Width / 2), CInt(m_Screen_Height / 2)))
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.Transform = mt
-                g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
                 mt.Dispose()
             End If
             If 5660 <= m_GameTime And m_GameTime <= 5699 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 5700 <= m_GameTime And m_GameTime <= 5739 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 3 * (m_GameTime - 5700), (B480 - 80) / 2 + (m_GameTime - 5700)), New Size(240 - 6 * (m_GameTime - 5700), 80 - 2 * (m_GameTime - 5700))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicAllClear1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2 + 3 * (m_GameTime - 5700), (m_Screen_Height - 80) / 2 + (m_GameTime - 5700)), New Size(240 - 6 * (m_GameTime - 5700), 80 - 2 * (m_GameTime - 5700))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
         End If
@@ -170,31 +170,31 @@ Partial Public Class Form1
         If m_Back_No = 6 Then
             If 210 <= m_GameTime And m_GameTime <= 249 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 120 - 3 * (m_GameTime - 210), (B480 - 80) / 2 + 40 - (m_GameTime - 210)), New Size(6 * (m_GameTime - 210), 2 * (m_GameTime - 210))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2 + 120 - 3 * (m_GameTime - 210), (m_Screen_Height - 80) / 2 + 40 - (m_GameTime - 210)), New Size(6 * (m_GameTime - 210), 2 * (m_GameTime - 210))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 250 <= m_GameTime And m_GameTime <= 299 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 300 <= m_GameTime And m_GameTime <= 359 Then
                 Dim mt As New Matrix()
-                mt.RotateAt(6 * (m_GameTime - 300), New Point(CInt(B270 / 2), CInt(B480 / 2)))
+                mt.RotateAt(6 * (m_GameTime - 300), New Point(CInt(m_Screen_Width / 2), CInt(m_Screen_Height / 2)))
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 g.Transform = mt
-                g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
                 mt.Dispose()
             End If
             If 360 <= m_GameTime And m_GameTime <= 399 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 400 <= m_GameTime And m_GameTime <= 439 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 3 * (m_GameTime - 400), (B480 - 80) / 2 + (m_GameTime - 400)), New Size(240 - 6 * (m_GameTime - 400), 80 - 2 * (m_GameTime - 400))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicEndCg1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2 + 3 * (m_GameTime - 400), (m_Screen_Height - 80) / 2 + (m_GameTime - 400)), New Size(240 - 6 * (m_GameTime - 400), 80 - 2 * (m_GameTime - 400))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
         End If
@@ -208,18 +208,18 @@ Partial Public Class Form1
             If 461 <= m_GameTime And m_GameTime <= 500 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 ' The zoom is centred on the fixed point 400,300, while the hold and shrink centre
-                ' on B270/2, B480/2.
+                ' on m_Screen_Width/2, m_Screen_Height/2.
                 g.DrawImage(PicLayerImage1_1.Image, New Rectangle(New Point(400 - 3 * (m_GameTime - 461), 300 - (m_GameTime - 461)), New Size(6 * (m_GameTime - 461), 2 * (m_GameTime - 461))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 501 <= m_GameTime And m_GameTime <= 570 Then
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicLayerImage1_1.Image, New Rectangle(New Point((B270 - 240) / 2, (B480 - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicLayerImage1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2, (m_Screen_Height - 80) / 2), New Size(240, 80)), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
             If 571 <= m_GameTime And m_GameTime <= 610 Then '明朝体を表示
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                g.DrawImage(PicLayerImage1_1.Image, New Rectangle(New Point((B270 - 240) / 2 + 3 * (m_GameTime - 571), (B480 - 80) / 2 + (m_GameTime - 571)), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
+                g.DrawImage(PicLayerImage1_1.Image, New Rectangle(New Point((m_Screen_Width - 240) / 2 + 3 * (m_GameTime - 571), (m_Screen_Height - 80) / 2 + (m_GameTime - 571)), New Size(240 - 6 * (m_GameTime - 571), 80 - 2 * (m_GameTime - 571))), New Rectangle(New Point(0, 0), New Size(240, 80)), GraphicsUnit.Pixel)
                 g.Dispose()
             End If
         End If

@@ -3,11 +3,11 @@ Partial Public Class Form1
 
     Public Sub DrawText_CdCg01(CanvasWork As Bitmap)
 
-        ' The ending slideshow is drawn only for m_Back_No 8. The whole B270 by B480 canvas is
+        ' The ending slideshow is drawn only for m_Back_No 8. The whole m_Screen_Width by m_Screen_Height canvas is
         ' cleared to black on each call, so nothing from earlier layers shows through.
         If m_Back_No = 8 Then
 
-            Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, B270, B480)
+            Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, m_Screen_Width, m_Screen_Height)
 
             DrawCdCgFrame1_1_1(CanvasWork)
 
@@ -176,12 +176,12 @@ Partial Public Class Form1
                 If m_GameTime >= 201 Then
 
                     '---- Jikiがボス戦で最下端にいる時、プレイヤーのゲージは表示しない ----
-                    If m_Gage_Y = 450 And ((ch_Jiki1_1_Px <= 200) And (ch_Jiki1_1_Py >= B480 - 180)) Then
+                    If m_Gage_Y = 450 And ((ch_Jiki1_1_Px <= 200) And (ch_Jiki1_1_Py >= m_Screen_Height - 180)) Then
 
                     Else
 
                         ' This is reached unless the gauge is at its lowest position 450 while the
-                        ' player is in the lower-left area (x up to 200, y at or below B480 -
+                        ' player is in the lower-left area (x up to 200, y at or below m_Screen_Height -
                         ' 180), so the gauge does not cover the player there. An m_Jiki_No outside
                         ' 1 to 3 draws nothing.
                         If m_Jiki_No = 1 Then Draw_Ptn_JikiShotGage1_1_1(CanvasWork, PicGage0_1.Image, PicGage0_2.Image, PicGage0_3.Image, PicGage0_4.Image)

@@ -520,9 +520,9 @@ Partial Public Class Form1
                 PicOnScreen1.Left = 400
                 PicOnScreen1.Top = 160
 
-                ' Unlike the other three sizes, this one takes its width and height from B270 and
-                ' B480.
-                PicOnScreen1.Size = New Size(B270, B480)
+                ' Unlike the other three sizes, this one takes its width and height from m_Screen_Width and
+                ' m_Screen_Height.
+                PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
 
             End If
         End If

@@ -117,7 +117,7 @@ Partial Public Class Form1
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 263 + Suu200 Then
             Dim myGraphics As Graphics
             myGraphics = Graphics.FromImage(CanvasWork)
-            myGraphics.DrawImage(ImageCg, 0, 0, B270, B480)
+            myGraphics.DrawImage(ImageCg, 0, 0, m_Screen_Width, m_Screen_Height)
             myGraphics.Dispose()
         End If
         If m_GameTime >= 264 + Suu200 And m_GameTime <= 300 + Suu200 Then
@@ -146,7 +146,7 @@ Partial Public Class Form1
             If m_GameTime >= -599 And m_GameTime <= 0 Then
                 Dim myGraphics As Graphics
                 myGraphics = Graphics.FromImage(CanvasWork)
-                myGraphics.FillRectangle(Brushes.Black, 0, 0, B270, B480)   '2023/02/03
+                myGraphics.FillRectangle(Brushes.Black, 0, 0, m_Screen_Width, m_Screen_Height)   '2023/02/03
                 myGraphics.Dispose()
             End If
             ' With offset -599, the first card spins in from -598 to -563 and holds from -562. Its
@@ -187,7 +187,7 @@ Partial Public Class Form1
             If m_GameTime >= -1001 And m_GameTime <= -600 Then      '2023/02/03
                 Dim myGraphics As Graphics
                 myGraphics = Graphics.FromImage(CanvasWork)
-                myGraphics.FillRectangle(Brushes.Black, 0, 0, B270, B480)
+                myGraphics.FillRectangle(Brushes.Black, 0, 0, m_Screen_Width, m_Screen_Height)
                 myGraphics.Dispose()
             End If
             If m_GameTime >= -1001 And m_GameTime <= -965 Then      '2023/02/03
@@ -207,16 +207,16 @@ Partial Public Class Form1
             If m_GameTime >= -964 And m_GameTime <= -600 Then
                 Dim myGraphics As Graphics
                 myGraphics = Graphics.FromImage(CanvasWork)
-                myGraphics.DrawImage(PicStartText01.Image, 0, 0, B270, B480)
+                myGraphics.DrawImage(PicStartText01.Image, 0, 0, m_Screen_Width, m_Screen_Height)
                 myGraphics.Dispose()
             End If
 
             If m_GameTime >= -1001 And m_GameTime <= -600 Then      '2023/02/03
                 Dim myGraphics As Graphics
                 myGraphics = Graphics.FromImage(CanvasWork)
-                ' Scrolls up 10 pixels per frame from B480 + 100, so it starts below the canvas.
-                ' At -600 its top is at B480 - 3910.
-                myGraphics.DrawImage(PicStartText00.Image, 400, B480 + 100 - 10 * (m_GameTime + 1001), 400, 1200)
+                ' Scrolls up 10 pixels per frame from m_Screen_Height + 100, so it starts below the canvas.
+                ' At -600 its top is at m_Screen_Height - 3910.
+                myGraphics.DrawImage(PicStartText00.Image, 400, m_Screen_Height + 100 - 10 * (m_GameTime + 1001), 400, 1200)
                 myGraphics.Dispose()
 
             End If
@@ -235,9 +235,9 @@ Partial Public Class Form1
             If m_GameTime >= -700 And m_GameTime <= -641 Then
                 Dim myGraphics As Graphics
                 myGraphics = Graphics.FromImage(CanvasWork)
-                ' Holds the badge centred on the B270 by B480 canvas.
+                ' Holds the badge centred on the m_Screen_Width by m_Screen_Height canvas.
                 myGraphics.DrawImage(PicGoodLuck1_1.Image,
-                    New Rectangle(CInt((B270 - 240) / 2), CInt((B480 - 80) / 2), 240, 80),
+                    New Rectangle(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2), 240, 80),
                     New Rectangle(0, 0, 240, 80), GraphicsUnit.Pixel)
                 myGraphics.Dispose()
             End If
@@ -247,7 +247,7 @@ Partial Public Class Form1
                 ' Shrinks by the same 6 by 2 per frame while moving the corner by half that, so
                 ' the centre stays put. At -601 the size reaches zero (240 - 6 * 40).
                 myGraphics.DrawImage(PicGoodLuck1_1.Image,
-                    New Rectangle(CInt((B270 - 240) / 2 + 3 * (m_GameTime + 641)), CInt((B480 - 80) / 2 + (m_GameTime + 641)),
+                    New Rectangle(CInt((m_Screen_Width - 240) / 2 + 3 * (m_GameTime + 641)), CInt((m_Screen_Height - 80) / 2 + (m_GameTime + 641)),
                     240 - 6 * (m_GameTime + 641), 80 - 2 * (m_GameTime + 641)),
                     New Rectangle(0, 0, 240, 80), GraphicsUnit.Pixel)
                 myGraphics.Dispose()
@@ -517,7 +517,7 @@ Partial Public Class Form1
         If m_GameTime >= -1163 And m_GameTime <= -1000 Then
             Dim myGraphics As Graphics
             myGraphics = Graphics.FromImage(CanvasWork)
-            myGraphics.DrawImage(Img00, 0, 0, B270, B480)
+            myGraphics.DrawImage(Img00, 0, 0, m_Screen_Width, m_Screen_Height)
             myGraphics.Dispose()
         End If
         If m_GameTime >= -1200 And m_GameTime <= -1190 Then
@@ -595,7 +595,7 @@ Partial Public Class Form1
         If m_GameTime >= -1200 And m_GameTime <= -1000 And m_Back_No = 0 Then
             Dim myGraphics As Graphics
             myGraphics = Graphics.FromImage(CanvasWork)
-            myGraphics.FillRectangle(Brushes.Black, 0, 0, B270, B480)
+            myGraphics.FillRectangle(Brushes.Black, 0, 0, m_Screen_Width, m_Screen_Height)
             myGraphics.Dispose()
             If m_Back_No >= 0 Then
                 DrawOp_Cg1_1_1(CanvasWork, PicTitle01_Ptn01.Image, PicTitle01_Ptn02.Image,

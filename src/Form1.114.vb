@@ -10,7 +10,7 @@ Partial Public Class Form1
         Dim I                   'ループ用
 
         '仮想スクリーンSGの生成
-        Dim SG As New Bitmap(B270, B480)
+        Dim SG As New Bitmap(m_Screen_Width, m_Screen_Height)
         Dim SGhdc As System.Drawing.Graphics    'グラフィックスデバイスハンドル
 
         ' This check runs before m_GameTime is incremented, so InitData1_1 runs on the first tick
@@ -449,12 +449,12 @@ Partial Public Class Form1
         Call MoveTeki1_1_56_Bakuhatuen1_1_2()     '  敵爆発-弾消滅-Draw_Teki1_1_56_Bakuhatuen1_1_2 敵に当った時の爆発
 
         ' Each stage from 1 to 5 places its Toujyou object, at index stage number minus one, on
-        ' the single tick m_GameTime equals 3100. The x is (B270 - 30) / 2. For a width of 270
+        ' the single tick m_GameTime equals 3100. The x is (m_Screen_Width - 30) / 2. For a width of 270
         ' that is 120. CInt rounds halves to even, so a width of 271 gives 120.5, which becomes
-        ' 120. The y is B480 + 600, 600 beyond the bitmap height.
+        ' 120. The y is m_Screen_Height + 600, 600 beyond the bitmap height.
         If m_Back_No = 1 Then
             If m_GameTime = 3100 Then
-                PutTeki1_1_Toujyou_p(0, CInt((B270 - 30) / 2), B480 + 600, 0, 4)
+                PutTeki1_1_Toujyou_p(0, CInt((m_Screen_Width - 30) / 2), m_Screen_Height + 600, 0, 4)
             End If
             ' This is moved on every tick of the stage, including before the 3100 placement.
             Call MoveTeki1_1_Toujyou(0)  '   テスト用
@@ -462,28 +462,28 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             If m_GameTime = 3100 Then
-                PutTeki1_1_Toujyou_p(1, CInt((B270 - 30) / 2), B480 + 600, 0, 4)
+                PutTeki1_1_Toujyou_p(1, CInt((m_Screen_Width - 30) / 2), m_Screen_Height + 600, 0, 4)
             End If
             Call MoveTeki1_1_Toujyou(1)  '   テスト用
         End If
 
         If m_Back_No = 3 Then
             If m_GameTime = 3100 Then
-                PutTeki1_1_Toujyou_p(2, CInt((B270 - 30) / 2), B480 + 600, 0, 4)
+                PutTeki1_1_Toujyou_p(2, CInt((m_Screen_Width - 30) / 2), m_Screen_Height + 600, 0, 4)
             End If
             Call MoveTeki1_1_Toujyou(2)  '   テスト用
         End If
 
         If m_Back_No = 4 Then
             If m_GameTime = 3100 Then
-                PutTeki1_1_Toujyou_p(3, CInt((B270 - 30) / 2), B480 + 600, 0, 4)
+                PutTeki1_1_Toujyou_p(3, CInt((m_Screen_Width - 30) / 2), m_Screen_Height + 600, 0, 4)
             End If
             Call MoveTeki1_1_Toujyou(3)  '   テスト用
         End If
 
         If m_Back_No = 5 Then
             If m_GameTime = 3100 Then
-                PutTeki1_1_Toujyou_p(4, CInt((B270 - 30) / 2), B480 + 600, 0, 4)
+                PutTeki1_1_Toujyou_p(4, CInt((m_Screen_Width - 30) / 2), m_Screen_Height + 600, 0, 4)
             End If
             Call MoveTeki1_1_Toujyou(4)  '   テスト用
         End If
@@ -500,7 +500,7 @@ Partial Public Class Form1
                 ' even when m_GameTime is outside 200-3200. Every index this loop touches must
                 ' therefore be valid at all times. The same holds for every spawn test below,
                 ' including the fixed slot 56 and the Toujyou indexes.
-                If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iそうし) >= +100 And ch_Teki1_1_Py(iそうし) <= B480 - 100) Then
+                If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iそうし) >= +100 And ch_Teki1_1_Py(iそうし) <= m_Screen_Height - 100) Then
 
                     Call SetTeki1_1_V_Val1_1_0(iそうし)
 
@@ -525,7 +525,7 @@ Partial Public Class Form1
                 For i2 As Integer = 28 To 30
 
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
 
                         Call SetTeki1_1_V5_Val0_0_0(i2)
 
@@ -547,7 +547,7 @@ Partial Public Class Form1
                 For i2 As Integer = 0 To 6
 
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
 
                         Call SetTeki1_1_V5_Val0_0_0(i2)
 
@@ -565,7 +565,7 @@ Partial Public Class Form1
                 For i2 As Integer = 22 To 25
 
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
 
                         Call SetTeki1_1_V5_Val0_0_0(i2)
 
@@ -581,7 +581,7 @@ Partial Public Class Form1
                 For i2 As Integer = 41 To 45
 
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +90 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +90 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
 
                         ' Val0_0_1 and Val0_0_2 start together from the same slot test on the same
                         ' tick. Both are moved after the loops.
@@ -596,7 +596,7 @@ Partial Public Class Form1
                 For i2 As Integer = 46 To 48
 
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +90 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +90 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
 
                         Call SetTeki1_1_V5_Val0_0_1(i2)
                         Call SetTeki1_1_V5_Val0_0_2(i2)
@@ -615,7 +615,7 @@ Partial Public Class Form1
                 For i2 As Integer = 19 To 21
 
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +90 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +90 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
 
                         Call SetTeki1_1_V5_Val0_0_1(i2)
                         Call SetTeki1_1_V5_Val0_0_2(i2)
@@ -628,7 +628,7 @@ Partial Public Class Form1
                 For i2 As Integer = 22 To 25
 
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +90 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +90 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
 
                         Call SetTeki1_1_V5_Val0_0_1(i2)
                         Call SetTeki1_1_V5_Val0_0_2(i2)
@@ -641,7 +641,7 @@ Partial Public Class Form1
                 For i2 As Integer = 41 To 45
 
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +90 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +90 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
 
                         Call SetTeki1_1_V5_Val0_0_1(i2)
                         Call SetTeki1_1_V5_Val0_0_2(i2)
@@ -654,7 +654,7 @@ Partial Public Class Form1
                 For i2 As Integer = 46 To 48
 
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +90 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +90 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
 
                         Call SetTeki1_1_V5_Val0_0_1(i2)
                         Call SetTeki1_1_V5_Val0_0_2(i2)
@@ -674,7 +674,7 @@ Partial Public Class Form1
                 For i2 As Integer = 15 To 18
 
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
 
                         Call SetTeki1_1_V3_Val0_0_0(i2)
 
@@ -692,7 +692,7 @@ Partial Public Class Form1
                 ' Stage 2 tests two slot groups with different bands: slots 0-2 from 120, and
                 ' slots 28-30 from -20.
                 For i2 As Integer = 0 To 2
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +120 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= +120 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V3_Val0_0_0(i2)
 
                     End If
@@ -702,7 +702,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 28 To 30
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V3_Val0_0_0(i2)
 
                     End If
@@ -715,7 +715,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
                 ' This range holds one slot, so only slot 40 drives this type in stage 4.
                 For i2 As Integer = 40 To 40
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 160 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 160 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V3_Val0_0_0(i2)
 
                     End If
@@ -729,7 +729,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 41 To 45
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 90 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 90 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V3_Val0_0_1(i2)
                         Call SetTeki1_1_V3_Val0_0_2(i2)
 
@@ -739,7 +739,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 46 To 48
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V3_Val0_0_1(i2)
                         Call SetTeki1_1_V3_Val0_0_2(i2)
 
@@ -757,7 +757,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 23 To 25
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V3_Val0_0_1(i2)
                         Call SetTeki1_1_V3_Val0_0_2(i2)
 
@@ -779,7 +779,7 @@ Partial Public Class Form1
                 ' several types on the same tick, and the differing lower bounds spread them
                 ' across the band.
                 For i2 As Integer = 7 To ch_Teki1_1_MAX
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 200 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 200 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Val0_0_0(i2)
 
                     End If
@@ -796,7 +796,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 7 To ch_Teki1_1_MAX
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Val0_0_0(i2)
 
                     End If
@@ -813,7 +813,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 10 To ch_Teki1_1_MAX
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V8_Val0_0_0(i2)
                     End If
 
@@ -830,7 +830,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 26 To ch_Teki1_1_MAX
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 40 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 40 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V8_1_Val0_0_0(i2)
                     End If
 
@@ -850,7 +850,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 7 To ch_Teki1_1_MAX
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V4_Val0_0_0(i2)
 
                     End If
@@ -867,7 +867,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 3 To 6
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 120 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 120 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V4_Val0_0_0(i2)
                     End If
                 Next i2
@@ -884,7 +884,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 7 To ch_Teki1_1_MAX
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 200 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 200 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V18_En_Val0_0_0(i2)
                     End If
 
@@ -902,7 +902,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 15 To 18
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 200 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 200 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V18_108_En_Val0_0_0(i2)
                         Call SetTeki1_1_V18_108_En_Val0_0_1(i2)
                     End If
@@ -912,7 +912,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 22 To 25
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 200 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 200 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V18_108_En_Val0_0_0(i2)
                         Call SetTeki1_1_V18_108_En_Val0_0_1(i2)
                     End If
@@ -922,7 +922,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 46 To 48
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 180 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 180 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V18_108_En_Val0_0_0(i2)
                         Call SetTeki1_1_V18_108_En_Val0_0_1(i2)
                     End If
@@ -940,7 +940,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 19 To 21
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 180 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 180 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V18_108_En_Val0_0_0(i2)
                         Call SetTeki1_1_V18_108_En_Val0_0_1(i2)
                     End If
@@ -950,7 +950,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 46 To 48
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 180 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 180 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V18_108_En_Val0_0_0(i2)
                         Call SetTeki1_1_V18_108_En_Val0_0_1(i2)
                     End If
@@ -969,7 +969,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 19 To 22
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Tw_Val0_0_0(i2)
 
                     End If
@@ -982,7 +982,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 28 To 30
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Tw_Val0_0_0(i2)
 
                     End If
@@ -1000,7 +1000,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 19 To 21
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Tw_Val0_0_0(i2)
 
                     End If
@@ -1011,7 +1011,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 28 To 30
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Tw_Val0_0_0(i2)
 
                     End If
@@ -1027,7 +1027,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 22 To 25
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Tw_Val0_0_0(i2)
 
                     End If
@@ -1035,7 +1035,7 @@ Partial Public Class Form1
             End If
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 41 To 45
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 120 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 120 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Tw_Val0_0_0(i2)
 
                     End If
@@ -1049,14 +1049,14 @@ Partial Public Class Form1
             ' Unlike the other stage blocks, these two loops have no level check, so they run at
             ' every level.
             For i2 As Integer = 15 To 18
-                If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                     Call SetTeki1_1_V2_Tw_Val0_0_0(i2)
 
                 End If
             Next i2
 
             For i2 As Integer = 41 To 45
-                If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                     Call SetTeki1_1_V2_Tw_Val0_0_0(i2)
 
                 End If
@@ -1076,7 +1076,7 @@ Partial Public Class Form1
                 If Not (m_Game_Level < 3) Then
 
                     For i2 As Integer = 19 To 21
-                        If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 40 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                        If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 40 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                             Call SetTeki1_1_V2_Tw_Val1_0_0(i2)
 
                         End If
@@ -1090,7 +1090,7 @@ Partial Public Class Form1
 
                     For i2 As Integer = 28 To 30
 
-                        If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                        If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                             Call SetTeki1_1_V2_Tw_Val1_0_0(i2)
 
                         End If
@@ -1104,7 +1104,7 @@ Partial Public Class Form1
 
                     For i2 As Integer = 28 To 30
 
-                        If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                        If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                             Call SetTeki1_1_V2_Tw_Val1_0_0(i2)
 
                         End If
@@ -1119,7 +1119,7 @@ Partial Public Class Form1
                 If Not (m_Game_Level < 3) Then
 
                     For i2 As Integer = 19 To 21
-                        If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                        If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                             Call SetTeki1_1_V2_Tw_Val1_0_0(i2)
 
                         End If
@@ -1131,7 +1131,7 @@ Partial Public Class Form1
                 If Not (m_Game_Level < 3) Then
 
                     For i2 As Integer = 46 To 48
-                        If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                        If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                             Call SetTeki1_1_V2_Tw_Val1_0_0(i2)
 
                         End If
@@ -1154,7 +1154,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 28 To 30
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val0_0_0(i2)
 
                     End If
@@ -1169,7 +1169,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 19 To 25
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 40 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 40 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val0_0_0(i2)
 
                     End If
@@ -1180,7 +1180,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 28 To 30
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then '★恩讐-ちょっとちがう
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then '★恩讐-ちょっとちがう
                         Call SetTeki1_1_V2_C_Tw_Val0_0_0(i2)
                     End If
                 Next i2
@@ -1197,7 +1197,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 15 To 18
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val0_0_0(i2)
 
                     End If
@@ -1208,7 +1208,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 22 To 25
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val0_0_0(i2)
 
                     End If
@@ -1218,7 +1218,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 41 To 45
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val0_0_0(i2)
 
                     End If
@@ -1232,7 +1232,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 15 To 18
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val0_0_0(i2)
 
                     End If
@@ -1242,7 +1242,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 19 To 21
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val0_0_0(i2)
 
                     End If
@@ -1253,7 +1253,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 41 To 45
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val0_0_0(i2)
 
                     End If
@@ -1264,7 +1264,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 46 To 48
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val0_0_0(i2)
 
                     End If
@@ -1279,7 +1279,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 19 To 21
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 40 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 40 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val1_0_0(i2)
                     End If
                 Next i2
@@ -1289,7 +1289,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 28 To 30
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then '★恩讐-ちょっとちがう
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then '★恩讐-ちょっとちがう
                         Call SetTeki1_1_V2_C_Tw_Val1_0_0(i2)
 
                     End If
@@ -1303,7 +1303,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 15 To 18
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val1_0_0(i2)
 
                     End If
@@ -1315,7 +1315,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 22 To 25
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val1_0_0(i2)
 
                     End If
@@ -1326,7 +1326,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 41 To 45
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val1_0_0(i2)
 
                     End If
@@ -1336,7 +1336,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 46 To 48
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val1_0_0(i2)
 
                     End If
@@ -1350,7 +1350,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 15 To 18
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val1_0_0(i2)
 
                     End If
@@ -1362,7 +1362,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 19 To 21
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val1_0_0(i2)
 
                     End If
@@ -1373,7 +1373,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 41 To 45
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val1_0_0(i2)
 
                     End If
@@ -1384,7 +1384,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 46 To 48
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_C_Tw_Val1_0_0(i2)
 
                     End If
@@ -1401,7 +1401,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 22 To 25
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V4_Tw_Val0_0_0(i2)
 
                     End If
@@ -1415,7 +1415,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 15 To 18
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V4_Tw_Val0_0_0(i2)
 
                     End If
@@ -1429,7 +1429,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 19 To 21
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V4_Tw_Val0_0_0(i2)
 
                     End If
@@ -1439,7 +1439,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 46 To 48
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V4_Tw_Val0_0_0(i2)
 
                     End If
@@ -1454,7 +1454,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 19 To 21
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V4_Tw_Val1_0_0(i2)
 
                     End If
@@ -1464,7 +1464,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 22 To 25
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then    'これ怪しい
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then    'これ怪しい
                         Call SetTeki1_1_V4_Tw_Val1_0_0(i2)
 
                     End If
@@ -1474,7 +1474,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 46 To 48
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= B480 - 100) Then    'これ怪しい
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then    'これ怪しい
                         Call SetTeki1_1_V4_Tw_Val1_0_0(i2)
 
                     End If
@@ -1490,7 +1490,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 46 To 48
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= B480 - 100) Then    'これ怪しい
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then    'これ怪しい
                         Call SetTeki1_1_V4_Tw_Val1_0_0(i2)
 
                     End If
@@ -1509,7 +1509,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 46 To 48
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= B480 - 100) Then    'これ怪しい
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then    'これ怪しい
                         Call SetTeki1_1_V4_Tw_Val2_0_0(i2)
 
                     End If
@@ -1527,7 +1527,7 @@ Partial Public Class Form1
                 For i2 As Integer = 28 To 30
 
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Tw_Val0_0_0(i2)
                     End If
                 Next i2
@@ -1542,7 +1542,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 15 To 18
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 95 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 95 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Tw_Val0_0_0(i2)
 
                     End If
@@ -1557,7 +1557,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 15 To 18
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 30 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 30 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Tw_Val0_0_0(i2)
 
                     End If
@@ -1567,7 +1567,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 28 To 30
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Tw_Val0_0_0(i2)
                     End If
                 Next i2
@@ -1583,7 +1583,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 15 To 18
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 120 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 120 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Tw_Val0_0_0(i2)
 
                     End If
@@ -1605,7 +1605,7 @@ Partial Public Class Form1
                 For i2 As Integer = 41 To 45
                     ' The lower bound of -220 accepts Py values 200 below the -20 used by most
                     ' other tests.
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -220 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -220 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Tw_Val0_0_0(i2)
 
                     End If
@@ -1624,7 +1624,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 28 To 30
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Tw_Val0_0_1(i2)
 
                     End If
@@ -1640,7 +1640,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 15 To 18
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 50 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 50 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Tw_Val0_0_1(i2)
 
                     End If
@@ -1655,7 +1655,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 46 To 48
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 50 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 50 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Tw_Val0_0_1(i2)
 
                     End If
@@ -1670,7 +1670,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 19 To 21
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 50 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 50 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Tw_Val0_0_2(i2)
 
                     End If
@@ -1686,7 +1686,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 19 To 21
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Tw_Val0_0_2(i2)
 
                     End If
@@ -1703,7 +1703,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 22 To 25
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 95 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 95 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V8_Tw_Val0_0_0(i2)
 
                     End If
@@ -1718,7 +1718,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 22 To 25
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 95 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 95 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V10_Tw_Val0_0_0(i2)
 
                     End If
@@ -1731,7 +1731,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 41 To 45
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 95 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 95 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V10_Tw_Val0_0_0(i2)
 
                     End If
@@ -1746,7 +1746,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 22 To 25
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 95 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 95 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V12_Tw_Val0_0_0(i2)
 
                     End If
@@ -1763,7 +1763,7 @@ Partial Public Class Form1
                 ' The range 15-28 spans slots that other stage 1 types also read.
                 For i2 As Integer = 15 To 28
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 110 And ch_Teki1_1_Py(i2) <= B480 - 100) Then '★　Val0_0_0()
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 110 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then '★　Val0_0_0()
 
                         Call SetTeki1_1_V2_Yw_Val0_0_0(i2)
 
@@ -1779,7 +1779,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 15 To 18
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 10 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 10 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Yw_Val0_0_0(i2)
 
                     End If
@@ -1794,7 +1794,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 19 To 21
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Yw_Val0_0_0(i2)
 
                     End If
@@ -1805,7 +1805,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 46 To 48
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Yw_Val0_0_0(i2)
 
                     End If
@@ -1820,7 +1820,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 15 To 18
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Yw_Val0_0_0(i2)
 
                     End If
@@ -1830,7 +1830,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 19 To 21
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Yw_Val0_0_0(i2)
 
                     End If
@@ -1841,7 +1841,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 46 To 48
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 80 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Yw_Val0_0_0(i2)
 
                     End If
@@ -1856,7 +1856,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 15 To 18
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then '★恩讐-ちょっとちがう
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then '★恩讐-ちょっとちがう
                         Call SetTeki1_1_V6_Yw_Val0_0_0(i2)
 
                     End If
@@ -1871,7 +1871,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 19 To 25
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Yw_Val0_0_0(i2)
 
                     End If
@@ -1889,7 +1889,7 @@ Partial Public Class Form1
         If m_Back_No = 3 Then
             If Not (m_Game_Level < 5) Then
                 For i2 As Integer = 28 To 30
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= -20 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V36_Val0_0_0(i2)
 
                     End If
@@ -1907,7 +1907,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 15 To 18
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V36_Val0_0_0(i2)
 
                     End If
@@ -1918,7 +1918,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 22 To 25
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V36_Val0_0_0(i2)
 
                     End If
@@ -1928,7 +1928,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 41 To 45
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V36_Val0_0_0(i2)
 
                     End If
@@ -1945,7 +1945,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 15 To 18
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V36_Val0_0_0(i2)
 
                     End If
@@ -1962,7 +1962,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 46 To 48
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V40_Val0_0_0(i2)
 
                     End If
@@ -1979,7 +1979,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 19 To 21
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V40_Val0_0_0(i2)
 
                     End If
@@ -1991,7 +1991,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 22 To 25
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V40_Val0_0_0(i2)
 
                     End If
@@ -2003,7 +2003,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 41 To 45
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V40_Val0_0_0(i2)
 
                     End If
@@ -2014,7 +2014,7 @@ Partial Public Class Form1
 
                 For i2 As Integer = 46 To 48
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 60 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V40_Val0_0_0(i2)
 
                     End If
@@ -2033,7 +2033,7 @@ Partial Public Class Form1
 
                 For iいんせき1 As Integer = 15 To 18
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 140 And ch_Teki1_1_Py(iいんせき1) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 140 And ch_Teki1_1_Py(iいんせき1) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Bw_Val0_0_0(iいんせき1)
                     End If
                 Next iいんせき1
@@ -2048,7 +2048,7 @@ Partial Public Class Form1
 
                 For iいんせき1 As Integer = 19 To 21
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 160 And ch_Teki1_1_Py(iいんせき1) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 160 And ch_Teki1_1_Py(iいんせき1) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Bw_Val0_0_0(iいんせき1)
 
                     End If
@@ -2064,7 +2064,7 @@ Partial Public Class Form1
 
                 For iいんせき1 As Integer = 15 To 18
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 170 And ch_Teki1_1_Py(iいんせき1) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 170 And ch_Teki1_1_Py(iいんせき1) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Bw_Val0_0_0(iいんせき1)
 
                     End If
@@ -2076,7 +2076,7 @@ Partial Public Class Form1
 
                 For iいんせき1 As Integer = 28 To 30
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 150 And ch_Teki1_1_Py(iいんせき1) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 150 And ch_Teki1_1_Py(iいんせき1) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Bw_Val0_0_0(iいんせき1)
 
                     End If
@@ -2092,7 +2092,7 @@ Partial Public Class Form1
 
                 For iいんせき1 As Integer = 19 To 21
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 160 And ch_Teki1_1_Py(iいんせき1) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 160 And ch_Teki1_1_Py(iいんせき1) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Bw_Val0_0_0(iいんせき1)
 
                     End If
@@ -2103,7 +2103,7 @@ Partial Public Class Form1
 
                 For iいんせき1 As Integer = 22 To 25
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 100 And ch_Teki1_1_Py(iいんせき1) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 100 And ch_Teki1_1_Py(iいんせき1) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Bw_Val0_0_0(iいんせき1)
 
                     End If
@@ -2119,7 +2119,7 @@ Partial Public Class Form1
 
                 For iいんせき1 As Integer = 15 To 18
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 160 And ch_Teki1_1_Py(iいんせき1) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 160 And ch_Teki1_1_Py(iいんせき1) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Bw_Val0_0_0(iいんせき1)
 
                     End If
@@ -2131,7 +2131,7 @@ Partial Public Class Form1
 
                 For iいんせき1 As Integer = 19 To 21
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 160 And ch_Teki1_1_Py(iいんせき1) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 160 And ch_Teki1_1_Py(iいんせき1) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Bw_Val0_0_0(iいんせき1)
 
                     End If
@@ -2143,7 +2143,7 @@ Partial Public Class Form1
 
                 For iいんせき1 As Integer = 22 To 25
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 160 And ch_Teki1_1_Py(iいんせき1) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 160 And ch_Teki1_1_Py(iいんせき1) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Bw_Val0_0_0(iいんせき1)
 
                     End If
@@ -2154,7 +2154,7 @@ Partial Public Class Form1
 
                 For iいんせき1 As Integer = 46 To 48
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 160 And ch_Teki1_1_Py(iいんせき1) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(iいんせき1) >= 160 And ch_Teki1_1_Py(iいんせき1) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V2_Bw_Val0_0_0(iいんせき1)
 
                     End If
@@ -2172,7 +2172,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 28 To 30
 
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 50 And ch_Teki1_1_Py(i2) <= B480 - 100) Then    'これ怪しい
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 50 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then    'これ怪しい
                         Call SetTeki1_1_V6_Bw_Val0_0_0(i2)
 
                     End If
@@ -2186,7 +2186,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 41 To 45
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 120 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 120 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Bw_Val0_0_0(i2)
 
                     End If
@@ -2200,7 +2200,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Not (m_Game_Level < 3) Then
                 For i2 As Integer = 46 To 48
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 120 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 120 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Bw_Val1_0_0(i2)
 
                     End If
@@ -2215,7 +2215,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 For i2 As Integer = 41 To 45
-                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 120 And ch_Teki1_1_Py(i2) <= B480 - 100) Then
+                    If m_GameTime >= 200 And m_GameTime <= 3200 And (ch_Teki1_1_Py(i2) >= 120 And ch_Teki1_1_Py(i2) <= m_Screen_Height - 100) Then
                         Call SetTeki1_1_V6_Bw_Val1_0_0(i2)
 
                     End If
@@ -2235,7 +2235,7 @@ Partial Public Class Form1
                 ' Slot 56 alone gates the 56-series types, over a wider window (2030-5800) than
                 ' the 200-3200 slot waves. 5800 stops them 200 ticks before the 6000 stage change
                 ' in stages 1-5.
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +0 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +0 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St1_V2_Tw_Enk_Val0_0_0()
                 End If
 
@@ -2246,7 +2246,7 @@ Partial Public Class Form1
         If m_Back_No = 1 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +20 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +20 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St1_V2_Tw_Enk_Val0_0_1()
                 End If
 
@@ -2257,7 +2257,7 @@ Partial Public Class Form1
         If m_Back_No = 1 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +30 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +30 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St1_V4_Tw_Enk_Val0_0_0()
                 End If
 
@@ -2268,7 +2268,7 @@ Partial Public Class Form1
         If m_Back_No = 1 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +100 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +100 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St1_V2_Yw_Enk_Val0_0_0()
                 End If
 
@@ -2279,7 +2279,7 @@ Partial Public Class Form1
         If m_Back_No = 1 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +130 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +130 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St1_V8_Yw_Enk_Val0_0_0()
                 End If
 
@@ -2290,7 +2290,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St2_V2_Tw_Enk_Val0_0_0()
                 End If
 
@@ -2301,7 +2301,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St2_V6_Tw_Enk_Val0_0_0()
                 End If
 
@@ -2312,7 +2312,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St2_V4_Tw_Enk_Val0_0_0()
                 End If
 
@@ -2325,7 +2325,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Or m_Back_No = 5 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3530 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 20 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 3530 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 20 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_V36_Val0_0_0()
                 End If
 
@@ -2338,7 +2338,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +100 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +100 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St2_V2_Yw_Enk_Val0_0_0()
                 End If
 
@@ -2349,7 +2349,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +100 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +100 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     SetTeki1_1_56_St2_V2_Bw_Enk_Val0_0_0()
                 End If
 
@@ -2360,7 +2360,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +100 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +100 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St2_V2_Bw_Enk_Val0_0_1()
                 End If
 
@@ -2371,7 +2371,7 @@ Partial Public Class Form1
         If m_Back_No = 3 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St3_V2_Tw_Enk_Val0_0_0()
                 End If
 
@@ -2382,7 +2382,7 @@ Partial Public Class Form1
         If m_Back_No = 3000 Then
 
             If Not (m_Game_Level < 3) Then
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     SetTeki1_1_56_St3_V6_Tw_Enk_Val0_0_0()
                 End If
 
@@ -2394,7 +2394,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     SetTeki1_1_56_St3_V6_Tw_Enk_Val1_0_0()
                 End If
 
@@ -2406,7 +2406,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3530 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 20 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 3530 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 20 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     SetTeki1_1_56_St3_V36_Val0_0_0()
                 End If
 
@@ -2420,7 +2420,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -100 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -100 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     SetTeki1_1_56_St3_V2_Bw_Enk_Val1_0_0()
                 End If
 
@@ -2432,7 +2432,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -100 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -100 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St3_V2_Bw_Enk_Val2_0_0()
                 End If
 
@@ -2444,7 +2444,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -100 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -100 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St3_V2_Bw_Enk_Val3_0_0()
                 End If
 
@@ -2457,7 +2457,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 100 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 100 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St4_V2_Yw_Enk_Val0_0_0()
                 End If
 
@@ -2468,7 +2468,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St4_V2_Tw_Enk_Val0_0_0()
                 End If
 
@@ -2479,7 +2479,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St4_V2_Tw_Enk_Val1_0_0()
                 End If
 
@@ -2490,7 +2490,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St4_V2_Tw_Enk_Val2_0_0()
                 End If
 
@@ -2501,7 +2501,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St4_V2_Tw_Enk_Val3_0_0()
                 End If
 
@@ -2514,7 +2514,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -20 And ch_Teki1_1_Py(56) <= B480 - 10) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -20 And ch_Teki1_1_Py(56) <= m_Screen_Height - 10) Then    'これ怪しい
                     Call SetTeki1_1_56_St4_V3_Val0_0_0()
                     Call SetTeki1_1_56_St4_V3_Val0_0_1()
                 End If
@@ -2528,7 +2528,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St4_V4_Tw_Enk_Val0_0_0()
                 End If
 
@@ -2539,7 +2539,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +20 And ch_Teki1_1_Py(56) <= B480 - 90) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +20 And ch_Teki1_1_Py(56) <= m_Screen_Height - 90) Then    'これ怪しい
                     ' Both halves start together under one test.
                     Call SetTeki1_1_56_St4_V20_En6_Val0_0_0()
                     Call SetTeki1_1_56_St4_V20_En6_Val0_0_1()
@@ -2553,7 +2553,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3530 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +20 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 3530 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +20 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St4_V36_Val0_0_0()
                 End If
             End If
@@ -2565,7 +2565,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +60 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'これ怪しい
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +60 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'これ怪しい
                     Call SetTeki1_1_56_St4_V4_Yw_Enk_Val0_0_0()
                 End If
 
@@ -2580,7 +2580,7 @@ Partial Public Class Form1
             If Not (m_Game_Level < 3) Then
 
                 ' Stage 5 reuses the St1, St2, St3 and St4 types from slot 56, with its own bands.
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +0 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'V4残
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +0 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'V4残
                     Call SetTeki1_1_56_St1_V2_Tw_Enk_Val0_0_0()
                 End If
 
@@ -2591,7 +2591,7 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
 
             If Not (m_Game_Level < 3) Then
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +20 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'V8
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= +20 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'V8
                     Call SetTeki1_1_56_St1_V2_Tw_Enk_Val0_0_1()
                 End If
 
@@ -2603,7 +2603,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -30 And ch_Teki1_1_Py(56) <= B480 - 100) Then    'くちびる
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -30 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    'くちびる
                     Call SetTeki1_1_56_St1_V8_Yw_Enk_Val0_0_0()
                 End If
 
@@ -2614,7 +2614,7 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= B480 - 100) Then    '水色
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= -10 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then    '水色
                     Call SetTeki1_1_56_St1_V8_Yw_Enk_Val0_0_1()
                 End If
 
@@ -2626,7 +2626,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 100 And ch_Teki1_1_Py(56) <= B480 - 10) Then
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 100 And ch_Teki1_1_Py(56) <= m_Screen_Height - 10) Then
                     Call SetTeki1_1_56_St3_V6_Tw_Enk_Val0_0_0()
                 End If
 
@@ -2637,7 +2637,7 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 100 And ch_Teki1_1_Py(56) <= B480 - 10) Then
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 100 And ch_Teki1_1_Py(56) <= m_Screen_Height - 10) Then
                     Call SetTeki1_1_56_St3_V6_Tw_Enk_Val1_0_0()
                 End If
 
@@ -2648,7 +2648,7 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 20 And ch_Teki1_1_Py(56) <= B480 - 10) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 20 And ch_Teki1_1_Py(56) <= m_Screen_Height - 10) Then    'これ怪しい
                     Call SetTeki1_1_56_St4_V20_En6_Val0_0_0()
                     Call SetTeki1_1_56_St4_V20_En6_Val0_0_1()
                 End If
@@ -2661,7 +2661,7 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3530 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 20 And ch_Teki1_1_Py(56) <= B480 - 10) Then    'これ怪しい
+                If m_GameTime >= 3530 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 20 And ch_Teki1_1_Py(56) <= m_Screen_Height - 10) Then    'これ怪しい
                     Call SetTeki1_1_56_St4_V36_Val0_0_0()
                 End If
 
@@ -2674,7 +2674,7 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 100 And ch_Teki1_1_Py(56) <= B480 - 100) Then
+                If m_GameTime >= 2030 And m_GameTime <= 5800 And (ch_Teki1_1_Py(56) >= 100 And ch_Teki1_1_Py(56) <= m_Screen_Height - 100) Then
                     Call SetTeki1_1_56_St2_V6_Tw_Enk_Val0_0_0()
                 End If
 
@@ -2688,7 +2688,7 @@ Partial Public Class Form1
                 ' These tests read ch_Teki1_1_Toujyou_Py for the index placed at 3100 in this
                 ' stage (0 for stage 1), not a slot of ch_Teki1_1_Py. Like the placement, they
                 ' start no earlier than 3100.
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(0) >= -20 And ch_Teki1_1_Toujyou_Py(0) <= B480 - 10) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(0) >= -20 And ch_Teki1_1_Toujyou_Py(0) <= m_Screen_Height - 10) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St1_V5_Val0_0_0()
                     Call SetTeki1_1_Toujyou_56_St1_V5_Val0_0_1()
                 End If
@@ -2701,7 +2701,7 @@ Partial Public Class Form1
         If m_Back_No = 1 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(0) >= -20 And ch_Teki1_1_Toujyou_Py(0) <= B480 - 90) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(0) >= -20 And ch_Teki1_1_Toujyou_Py(0) <= m_Screen_Height - 90) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St1_V20_En6_Val0_0_0()
                     Call SetTeki1_1_Toujyou_56_St1_V20_En6_Val0_0_1()
                 End If
@@ -2716,7 +2716,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(3) >= -20 And ch_Teki1_1_Toujyou_Py(3) <= B480 - 90) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(3) >= -20 And ch_Teki1_1_Toujyou_Py(3) <= m_Screen_Height - 90) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St1_V20_En6_Val0_0_0()
                     Call SetTeki1_1_Toujyou_56_St1_V20_En6_Val0_0_1()
                 End If
@@ -2729,7 +2729,7 @@ Partial Public Class Form1
         If m_Back_No = 1 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(0) >= +20 And ch_Teki1_1_Toujyou_Py(0) <= B480 - 10) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(0) >= +20 And ch_Teki1_1_Toujyou_Py(0) <= m_Screen_Height - 10) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St1_V36_Val0_0_0()
                 End If
 
@@ -2742,7 +2742,7 @@ Partial Public Class Form1
         If m_Back_No = 4 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(3) >= +20 And ch_Teki1_1_Toujyou_Py(3) <= B480 - 10) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(3) >= +20 And ch_Teki1_1_Toujyou_Py(3) <= m_Screen_Height - 10) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St1_V36_Val0_0_0()
                 End If
 
@@ -2754,7 +2754,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(1) >= -20 And ch_Teki1_1_Toujyou_Py(1) <= B480 - 10) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(1) >= -20 And ch_Teki1_1_Toujyou_Py(1) <= m_Screen_Height - 10) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St2_V7_Val0_0_0()
                     Call SetTeki1_1_Toujyou_56_St2_V7_Val0_0_1()
                 End If
@@ -2767,7 +2767,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(1) >= -20 And ch_Teki1_1_Toujyou_Py(1) <= B480 - 90) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(1) >= -20 And ch_Teki1_1_Toujyou_Py(1) <= m_Screen_Height - 90) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St2_V30_En6_Val0_0_0()
                     Call SetTeki1_1_Toujyou_56_St2_V30_En6_Val0_0_1()
                 End If
@@ -2780,7 +2780,7 @@ Partial Public Class Form1
         If m_Back_No = 2 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(1) >= +20 And ch_Teki1_1_Toujyou_Py(1) <= B480 - 10) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(1) >= +20 And ch_Teki1_1_Toujyou_Py(1) <= m_Screen_Height - 10) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St2_V40_Val0_0_0()
                 End If
 
@@ -2793,7 +2793,7 @@ Partial Public Class Form1
         If m_Back_No = 3 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(2) >= -20 And ch_Teki1_1_Toujyou_Py(2) <= B480 - 10) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(2) >= -20 And ch_Teki1_1_Toujyou_Py(2) <= m_Screen_Height - 10) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St3_V9_Val0_0_0()
                     Call SetTeki1_1_Toujyou_56_St3_V9_Val0_0_1()
                 End If
@@ -2807,7 +2807,7 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(4) >= -20 And ch_Teki1_1_Toujyou_Py(4) <= B480 - 10) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(4) >= -20 And ch_Teki1_1_Toujyou_Py(4) <= m_Screen_Height - 10) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St3_V9_Val0_0_0()
                     Call SetTeki1_1_Toujyou_56_St3_V9_Val0_0_1()
                 End If
@@ -2820,7 +2820,7 @@ Partial Public Class Form1
         If m_Back_No = 3 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(2) >= -20 And ch_Teki1_1_Toujyou_Py(2) <= B480 - 90) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(2) >= -20 And ch_Teki1_1_Toujyou_Py(2) <= m_Screen_Height - 90) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St3_V40_En6_Val0_0_0()
                     Call SetTeki1_1_Toujyou_56_St3_V40_En6_Val0_0_1()
                 End If
@@ -2834,7 +2834,7 @@ Partial Public Class Form1
 
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(4) >= -20 And ch_Teki1_1_Toujyou_Py(4) <= B480 - 90) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(4) >= -20 And ch_Teki1_1_Toujyou_Py(4) <= m_Screen_Height - 90) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St3_V40_En6_Val0_0_0()
                     Call SetTeki1_1_Toujyou_56_St3_V40_En6_Val0_0_1()
                 End If
@@ -2848,7 +2848,7 @@ Partial Public Class Form1
         If m_Back_No = 3 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(2) >= +20 And ch_Teki1_1_Toujyou_Py(2) <= B480 - 10) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(2) >= +20 And ch_Teki1_1_Toujyou_Py(2) <= m_Screen_Height - 10) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St3_V60_Val0_0_0()
                 End If
             End If
@@ -2860,7 +2860,7 @@ Partial Public Class Form1
         If m_Back_No = 5 Then
             If Not (m_Game_Level < 3) Then
 
-                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(4) >= +20 And ch_Teki1_1_Toujyou_Py(4) <= B480 - 10) Then    'これ怪しい
+                If m_GameTime >= 3100 And m_GameTime <= 5800 And (ch_Teki1_1_Toujyou_Py(4) >= +20 And ch_Teki1_1_Toujyou_Py(4) <= m_Screen_Height - 10) Then    'これ怪しい
                     Call SetTeki1_1_Toujyou_56_St3_V60_Val0_0_0()
                 End If
 

@@ -299,7 +299,7 @@ Partial Public Class Form1
             Me.Size = New Size(816, 620)
             PicOnScreen1.Left = 0
             PicOnScreen1.Top = 0
-            PicOnScreen1.Size = New Size(B270, B480)
+            PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
         End If
 
         If igs1_1 = 1 Then
@@ -308,7 +308,7 @@ Partial Public Class Form1
             Me.Size = New Size(1616, 938)
             PicOnScreen1.Left = 400
             PicOnScreen1.Top = 160
-            PicOnScreen1.Size = New Size(B270, B480)
+            PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
         End If
 
         If igs1_1 = 2 Then
@@ -342,7 +342,7 @@ Partial Public Class Form1
             Me.Size = New Size(816, 620)
             PicOnScreen1.Left = 0
             PicOnScreen1.Top = 0
-            PicOnScreen1.Size = New Size(B270, B480)
+            PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
         End If
 
         ' Resetting to -1 makes the next double-click land on layout 0, and the double-click that

@@ -340,9 +340,9 @@ Partial Public Class Form1
                     ' After 20 frames the slot is put back at its start position and taken out of
                     ' this method's processing.
                     If ch_Teki1_1_BonBon_Cnt(Cnt) >= 20 Then
-                        ' "/" divides as Double and CInt rounds halves to even. For example, B270
+                        ' "/" divides as Double and CInt rounds halves to even. For example, m_Screen_Width
                         ' = 643 gives 306.5, which becomes 306.
-                        ch_Teki1_1_Px(Cnt) = CInt((B270 - 30) / 2)
+                        ch_Teki1_1_Px(Cnt) = CInt((m_Screen_Width - 30) / 2)
                         ch_Teki1_1_Py(Cnt) = CInt(Er6550)
                         ' Rt1_1, Rot1_1 and Rot1_2 are left as they are here.
                         ch_Teki1_1_Active(Cnt) = 2

@@ -19,8 +19,8 @@ Partial Public Class Form1
         ' bar.
         Me.PicOnScreen1.Left = 0              'PicOnScreen1をフォームの左上隅に移動する
         Me.PicOnScreen1.Top = 0
-        ' B270 gives the width and B480 the height.
-        Me.PicOnScreen1.Size = New Size(B270, B480)
+        ' m_Screen_Width gives the width and m_Screen_Height the height.
+        Me.PicOnScreen1.Size = New Size(m_Screen_Width, m_Screen_Height)
         ' With KeyPreview on, the form's key events fire before those of the focused control.
         ' Keyboard handling therefore works whichever child control holds focus.
         Me.KeyPreview = True

@@ -264,10 +264,10 @@ Partial Public Class Form1
 
                                 End If
                                 ' Laser block for m_Back_No 1 to 4, limited to Py from 90 up to
-                                ' B480 + 150. It runs after the odd m_Back_No block, so for 1 the
+                                ' m_Screen_Height + 150. It runs after the odd m_Back_No block, so for 1 the
                                 ' laser and barrel are drawn over those sprites.
                                 If m_Back_No >= 1 And m_Back_No <= 4 Then
-                                    If ch_Teki1_1_Py(T) >= 90 And ch_Teki1_1_Py(T) <= B480 + 150 Then
+                                    If ch_Teki1_1_Py(T) >= 90 And ch_Teki1_1_Py(T) <= m_Screen_Height + 150 Then
                                         If T >= 126 And T <= 145 Then
                                             Dim gm1 As New Drawing2D.Matrix()
                                             ' Rot1_1 is overwritten with the bearing here and then
@@ -666,7 +666,7 @@ Partial Public Class Form1
 
                             ' The turret is parked 2550 pixels above the canvas top, with its
                             ' Mrt1_1 and Mr1_1 cleared.
-                            ch_Teki1_1_Px(T) = (B270 - 30) / 2
+                            ch_Teki1_1_Px(T) = (m_Screen_Width - 30) / 2
                             ch_Teki1_1_Py(T) = -50 + (-2500)
                             ch_Teki1_1_Mrt1_1(T) = 0 : ch_Teki1_1_Mr1_1(T) = 0
 

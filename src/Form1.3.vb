@@ -88,9 +88,9 @@ Partial Public Class Form1
         InitTeki1_1_56_Toujyou()
         '"˜AŒč‚Ì–³“G‚Ì‰IŒč‚Ì‰Šú‰»
         For nIndex As Integer = 0 To ch_Teki1_1_MAX
-            ' Every enemy slot starts inactive at one shared point: x is (B270 - 30) / 2, e.g. 120
-            ' when B270 is 270, and y is -8550.
-            ch_Teki1_1_Px(nIndex) = ((B270 - 30) / 2)
+            ' Every enemy slot starts inactive at one shared point: x is (m_Screen_Width - 30) / 2, e.g. 120
+            ' when m_Screen_Width is 270, and y is -8550.
+            ch_Teki1_1_Px(nIndex) = ((m_Screen_Width - 30) / 2)
             ch_Teki1_1_Py(nIndex) = -8550
             ch_Teki1_1_Dx(nIndex) = 0
             ch_Teki1_1_Dy(nIndex) = 0
@@ -287,10 +287,10 @@ Partial Public Class Form1
                     End If
                     ch_Back0_0_0_Py += ch_Back0_0_0_Dy
 
-                    ' The wrap resets to 0 rather than subtracting B480, so any overshoot is
-                    ' dropped. With a speed of 5 and Py at B480 - 2, the next tick gives B480 + 3,
+                    ' The wrap resets to 0 rather than subtracting m_Screen_Height, so any overshoot is
+                    ' dropped. With a speed of 5 and Py at m_Screen_Height - 2, the next tick gives m_Screen_Height + 3,
                     ' and that becomes 0, not 3.
-                    If ch_Back0_0_0_Py >= B480 Then
+                    If ch_Back0_0_0_Py >= m_Screen_Height Then
                         ch_Back0_0_0_Py = 0
                     End If
                 Else
@@ -306,7 +306,7 @@ Partial Public Class Form1
                     End If
                     ch_Back0_0_0_Py += ch_Back0_0_0_Dy
 
-                    If ch_Back0_0_0_Py >= B480 Then
+                    If ch_Back0_0_0_Py >= m_Screen_Height Then
                         ch_Back0_0_0_Py = 0
                     End If
                 End If
@@ -316,13 +316,13 @@ Partial Public Class Form1
                     ch_Back0_0_1_Dy = 4 + m_Back_Speed_Level + 0.02 * (m_GameTime - 2501)
 
                     If m_Back_No >= 50 And m_Back_No <= 70 Then
-                        ch_Back0_0_1_Px = ((B270 - 100) / 2)
+                        ch_Back0_0_1_Px = ((m_Screen_Width - 100) / 2)
                     Else
                         ch_Back0_0_1_Px = ch_Back0_0_1_Dx
                     End If
 
                     ch_Back0_0_1_Py += ch_Back0_0_1_Dy
-                    If ch_Back0_0_1_Py >= B480 Then
+                    If ch_Back0_0_1_Py >= m_Screen_Height Then
                         ch_Back0_0_1_Py = 0
                     End If
                 Else
@@ -330,13 +330,13 @@ Partial Public Class Form1
                     ch_Back0_0_1_Dy = 4 + m_Back_Speed_Level
 
                     If m_Back_No >= 50 And m_Back_No <= 70 Then
-                        ch_Back0_0_1_Px = ((B270 - 100) / 2)
+                        ch_Back0_0_1_Px = ((m_Screen_Width - 100) / 2)
                     Else
                         ch_Back0_0_1_Px = ch_Back0_0_1_Dx
                     End If
 
                     ch_Back0_0_1_Py += ch_Back0_0_1_Dy
-                    If ch_Back0_0_1_Py >= B480 Then
+                    If ch_Back0_0_1_Py >= m_Screen_Height Then
                         ch_Back0_0_1_Py = 0
                     End If
                 End If
@@ -346,16 +346,16 @@ Partial Public Class Form1
                     ch_Back0_0_2_Dy = 6 + m_Back_Speed_Level + 0.02 * (m_GameTime - 2501)
 
                     If m_Back_No >= 5 And m_Back_No <= 7 Then
-                        ch_Back0_0_2_Px = ((B270 - 100) / 2)
+                        ch_Back0_0_2_Px = ((m_Screen_Width - 100) / 2)
                     Else
                         ch_Back0_0_2_Px = ch_Back0_0_2_Dx
                     End If
 
                     ch_Back0_0_2_Py += ch_Back0_0_2_Dy
 
-                    ' This layer wraps only after four B480 heights, so its loop is four times as
+                    ' This layer wraps only after four m_Screen_Height heights, so its loop is four times as
                     ' long as the others.
-                    If ch_Back0_0_2_Py >= B480 * 4 Then
+                    If ch_Back0_0_2_Py >= m_Screen_Height * 4 Then
                         ch_Back0_0_2_Py = 0
                     End If
                 Else
@@ -363,14 +363,14 @@ Partial Public Class Form1
                     ch_Back0_0_2_Dy = 6 + m_Back_Speed_Level
 
                     If m_Back_No >= 5 And m_Back_No <= 7 Then
-                        ch_Back0_0_2_Px = ((B270 - 100) / 2)
+                        ch_Back0_0_2_Px = ((m_Screen_Width - 100) / 2)
                     Else
                         ch_Back0_0_2_Px = ch_Back0_0_2_Dx
                     End If
 
                     ch_Back0_0_2_Py += ch_Back0_0_2_Dy
 
-                    If ch_Back0_0_2_Py >= B480 * 4 Then
+                    If ch_Back0_0_2_Py >= m_Screen_Height * 4 Then
                         ch_Back0_0_2_Py = 0
                     End If
                 End If
@@ -381,30 +381,30 @@ Partial Public Class Form1
                     If m_Back_No = 1 Or m_Back_No = 2 Then
                         ' This layer follows the player sideways at half rate in the opposite
                         ' direction: each pixel the player moves right shifts the layer half a
-                        ' pixel left. The fixed part is ((B270 - 800) / 2) + 185. While the player
+                        ' pixel left. The fixed part is ((m_Screen_Width - 800) / 2) + 185. While the player
                         ' is still at its start x of -5550, the player term adds 2775.
-                        ch_Back0_0_3_Px = (((B270 - 800) / 2) - ch_Jiki1_1_Px / 2) + (100 + 25) + 60
+                        ch_Back0_0_3_Px = (((m_Screen_Width - 800) / 2) - ch_Jiki1_1_Px / 2) + (100 + 25) + 60
                     Else
                         ch_Back0_0_3_Px = ch_Back0_0_3_Dx
                     End If
 
                     ch_Back0_0_3_Py += ch_Back0_0_3_Dy
 
-                    If ch_Back0_0_3_Py >= B480 Then
+                    If ch_Back0_0_3_Py >= m_Screen_Height Then
                         ch_Back0_0_3_Py = 0
                     End If
                 Else
                     ch_Back0_0_3_Dy = 3 + m_Back_Speed_Level
 
                     If m_Back_No = 1 Or m_Back_No = 2 Then
-                        ch_Back0_0_3_Px = (((B270 - 800) / 2) - ch_Jiki1_1_Px / 2) + (100 + 25) + 60
+                        ch_Back0_0_3_Px = (((m_Screen_Width - 800) / 2) - ch_Jiki1_1_Px / 2) + (100 + 25) + 60
                     Else
                         ch_Back0_0_3_Px = ch_Back0_0_3_Dx
                     End If
 
                     ch_Back0_0_3_Py += ch_Back0_0_3_Dy
 
-                    If ch_Back0_0_3_Py >= B480 Then
+                    If ch_Back0_0_3_Py >= m_Screen_Height Then
                         ch_Back0_0_3_Py = 0
                     End If
                 End If
@@ -432,7 +432,7 @@ Partial Public Class Form1
                     End If
                     ch_Back4_0_0_Py += ch_Back4_0_0_Dy
 
-                    If ch_Back4_0_0_Py >= B480 Then
+                    If ch_Back4_0_0_Py >= m_Screen_Height Then
                         ch_Back4_0_0_Py = 0
                     End If
                 Else
@@ -448,7 +448,7 @@ Partial Public Class Form1
                     End If
                     ch_Back4_0_0_Py += ch_Back4_0_0_Dy
 
-                    If ch_Back4_0_0_Py >= B480 Then
+                    If ch_Back4_0_0_Py >= m_Screen_Height Then
                         ch_Back4_0_0_Py = 0
                     End If
                 End If
@@ -458,13 +458,13 @@ Partial Public Class Form1
                     ch_Back4_0_1_Dy = 4 + m_Back_Speed_Level + 0.02 * (m_GameTime - 2501)
 
                     If m_Back_No >= 50 And m_Back_No <= 70 Then
-                        ch_Back4_0_1_Px = ((B270 - 100) / 2)
+                        ch_Back4_0_1_Px = ((m_Screen_Width - 100) / 2)
                     Else
                         ch_Back4_0_1_Px = ch_Back4_0_1_Dx
                     End If
 
                     ch_Back4_0_1_Py += ch_Back4_0_1_Dy
-                    If ch_Back4_0_1_Py >= B480 Then
+                    If ch_Back4_0_1_Py >= m_Screen_Height Then
                         ch_Back4_0_1_Py = 0
                     End If
                 Else
@@ -472,13 +472,13 @@ Partial Public Class Form1
                     ch_Back4_0_1_Dy = 4 + m_Back_Speed_Level
 
                     If m_Back_No >= 50 And m_Back_No <= 70 Then
-                        ch_Back4_0_1_Px = ((B270 - 100) / 2)
+                        ch_Back4_0_1_Px = ((m_Screen_Width - 100) / 2)
                     Else
                         ch_Back4_0_1_Px = ch_Back4_0_1_Dx
                     End If
 
                     ch_Back4_0_1_Py += ch_Back4_0_1_Dy
-                    If ch_Back4_0_1_Py >= B480 Then
+                    If ch_Back4_0_1_Py >= m_Screen_Height Then
                         ch_Back4_0_1_Py = 0
                     End If
                 End If
@@ -491,7 +491,7 @@ Partial Public Class Form1
 
                     ch_Back4_0_2_Py += ch_Back4_0_2_Dy
 
-                    If ch_Back4_0_2_Py >= B480 Then
+                    If ch_Back4_0_2_Py >= m_Screen_Height Then
                         ch_Back4_0_2_Py = 0
                     End If
                 Else
@@ -504,7 +504,7 @@ Partial Public Class Form1
 
                     ch_Back4_0_2_Py += ch_Back4_0_2_Dy
 
-                    If ch_Back4_0_2_Py >= B480 Then
+                    If ch_Back4_0_2_Py >= m_Screen_Height Then
                         ch_Back4_0_2_Py = 0
                     End If
                 End If
@@ -514,16 +514,16 @@ Partial Public Class Form1
                     ch_Back4_0_3_Dy = 8 + m_Back_Speed_Level + 0.02 * (m_GameTime - 2501)
 
                     If m_Back_No = 1 Or m_Back_No = 2 Then
-                        ch_Back4_0_3_Px = (((B270 - 800) / 2) - ch_Jiki1_1_Px / 2) + (100 + 25) + 60
+                        ch_Back4_0_3_Px = (((m_Screen_Width - 800) / 2) - ch_Jiki1_1_Px / 2) + (100 + 25) + 60
                     Else
                         ch_Back4_0_3_Px = ch_Back4_0_3_Dx
                     End If
 
                     ch_Back4_0_3_Py += ch_Back4_0_3_Dy
 
-                    ' The fastest layer wraps after two B480 heights and restarts at -600, so it
+                    ' The fastest layer wraps after two m_Screen_Height heights and restarts at -600, so it
                     ' comes back in from above rather than at 0.
-                    If ch_Back4_0_3_Py >= B480 * 2 Then
+                    If ch_Back4_0_3_Py >= m_Screen_Height * 2 Then
                         ch_Back4_0_3_Py = -600
                     End If
                 Else
@@ -531,14 +531,14 @@ Partial Public Class Form1
                     ch_Back4_0_3_Dy = 8 + m_Back_Speed_Level
 
                     If m_Back_No = 1 Or m_Back_No = 2 Then
-                        ch_Back4_0_3_Px = (((B270 - 800) / 2) - ch_Jiki1_1_Px / 2) + (100 + 25) + 60
+                        ch_Back4_0_3_Px = (((m_Screen_Width - 800) / 2) - ch_Jiki1_1_Px / 2) + (100 + 25) + 60
                     Else
                         ch_Back4_0_3_Px = ch_Back4_0_3_Dx
                     End If
 
                     ch_Back4_0_3_Py += ch_Back4_0_3_Dy
 
-                    If ch_Back4_0_3_Py >= B480 * 2 Then
+                    If ch_Back4_0_3_Py >= m_Screen_Height * 2 Then
                         ch_Back4_0_3_Py = -600
                     End If
                 End If
@@ -598,9 +598,9 @@ Partial Public Class Form1
                     ch_Back3_0_0_Oku_Scr01_1_Py(nIndex) += ch_Back3_0_0_Oku_Scr01_1_Dy(nIndex)
                 End If
 
-                ' On a wrap, Py goes back to 0 and Dx is cleared. Any overshoot past B480 is
+                ' On a wrap, Py goes back to 0 and Dx is cleared. Any overshoot past m_Screen_Height is
                 ' dropped.
-                If ch_Back3_0_0_Oku_Scr01_1_Py(nIndex) >= B480 Then
+                If ch_Back3_0_0_Oku_Scr01_1_Py(nIndex) >= m_Screen_Height Then
                     ch_Back3_0_0_Oku_Scr01_1_Dx(nIndex) = 0
                     ch_Back3_0_0_Oku_Scr01_1_Py(nIndex) = 0
                 End If
@@ -658,7 +658,7 @@ Partial Public Class Form1
                     ch_Back5_0_0_Oku_Scr01_1_Py(nIndex) += ch_Back5_0_0_Oku_Scr01_1_Dy(nIndex)
                 End If
 
-                If ch_Back5_0_0_Oku_Scr01_1_Py(nIndex) >= B480 Then
+                If ch_Back5_0_0_Oku_Scr01_1_Py(nIndex) >= m_Screen_Height Then
                     ch_Back5_0_0_Oku_Scr01_1_Dx(nIndex) = 0
                     ch_Back5_0_0_Oku_Scr01_1_Py(nIndex) = 0
                 End If

@@ -368,9 +368,9 @@ Partial Public Class Form1
                         ch_Teki1_1_Bakuhatuen1_1_0_dy(tCnt, Kazu) = -20
                     End If
 
-                    ' The 100-pixel margin lets a particle leave the 0..B270 by 0..B480 area
+                    ' The 100-pixel margin lets a particle leave the 0..m_Screen_Width by 0..m_Screen_Height area
                     ' completely before its slot is freed.
-                    If ch_Teki1_1_Bakuhatuen1_1_0_x(tCnt, Kazu) <= 0 - (100) Or ch_Teki1_1_Bakuhatuen1_1_0_x(tCnt, Kazu) >= B270 + (100) Or ch_Teki1_1_Bakuhatuen1_1_0_y(tCnt, Kazu) <= 0 - (100) Or ch_Teki1_1_Bakuhatuen1_1_0_y(tCnt, Kazu) >= B480 + (100) Then
+                    If ch_Teki1_1_Bakuhatuen1_1_0_x(tCnt, Kazu) <= 0 - (100) Or ch_Teki1_1_Bakuhatuen1_1_0_x(tCnt, Kazu) >= m_Screen_Width + (100) Or ch_Teki1_1_Bakuhatuen1_1_0_y(tCnt, Kazu) <= 0 - (100) Or ch_Teki1_1_Bakuhatuen1_1_0_y(tCnt, Kazu) >= m_Screen_Height + (100) Then
                         ' Freed particles go back to the same far off-screen spot that the Init
                         ' routine uses.
                         ch_Teki1_1_Bakuhatuen1_1_0_x(tCnt, Kazu) = -2550
@@ -394,9 +394,9 @@ Partial Public Class Form1
         For tCnt = 0 To ch_Teki1_1_MAX
             For Kazu = 0 To ch_Teki1_1_V_Val1_1_0_MAX
                 ' Inactive bullets are parked 2550 pixels beyond the right edge, vertically at
-                ' (B480 - 10) / 2.
-                ch_Teki1_1_V_Val1_1_0_x(tCnt, Kazu) = B270 + 2550
-                ch_Teki1_1_V_Val1_1_0_y(tCnt, Kazu) = (B480 - 10) / 2
+                ' (m_Screen_Height - 10) / 2.
+                ch_Teki1_1_V_Val1_1_0_x(tCnt, Kazu) = m_Screen_Width + 2550
+                ch_Teki1_1_V_Val1_1_0_y(tCnt, Kazu) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V_Val1_1_0_dx(tCnt, Kazu) = 0
                 ch_Teki1_1_V_Val1_1_0_dy(tCnt, Kazu) = 0
                 ch_Teki1_1_V_Val1_1_0_dr(tCnt, Kazu) = 0

@@ -56,15 +56,15 @@ Partial Public Class Form1
             'Fading　エンディングの効果
             If m_GameTime >= 2001 And m_GameTime <= 2400 Then
                 ' The offset is half the growing size drawn in DrawBack5_0_0, so the portrait
-                ' grows about a fixed centre. At tick 2400 Px is B270/2 - 99.75, close to the
+                ' grows about a fixed centre. At tick 2400 Px is m_Screen_Width/2 - 99.75, close to the
                 ' fixed value used next.
-                ch_Back5_0_0_Px(4) = CInt(B270 / 2 - 0.25 * (m_GameTime - 2001))
-                ch_Back5_0_0_Py(4) = CInt(B480 / 2 - 0.525 * (m_GameTime - 2001))
+                ch_Back5_0_0_Px(4) = CInt(m_Screen_Width / 2 - 0.25 * (m_GameTime - 2001))
+                ch_Back5_0_0_Py(4) = CInt(m_Screen_Height / 2 - 0.525 * (m_GameTime - 2001))
             End If
             If m_GameTime >= 2401 And m_GameTime <= 2500 Then
                 ' This is the final 200 x 420 size centred, which the growth reaches at tick 2400.
-                ch_Back5_0_0_Px(4) = CInt((B270 - 200) / 2)
-                ch_Back5_0_0_Py(4) = CInt((B480 - 420) / 2)
+                ch_Back5_0_0_Px(4) = CInt((m_Screen_Width - 200) / 2)
+                ch_Back5_0_0_Py(4) = CInt((m_Screen_Height - 420) / 2)
             End If
             If m_GameTime >= 2501 Then
                 ch_Back5_0_0_Cnt(4) += 1
@@ -77,8 +77,8 @@ Partial Public Class Form1
                     ch_Back5_0_0_Cn(4) -= 1
                 End If
                 If ch_Back5_0_0_Cnt(4) >= 81 Then ch_Back5_0_0_Cnt(4) = 0
-                ch_Back5_0_0_Px(4) = CInt((B270 - 200) / 2)
-                ch_Back5_0_0_Py(4) = CInt((B480 - 420) / 2 + ch_Back5_0_0_Cn(4))
+                ch_Back5_0_0_Px(4) = CInt((m_Screen_Width - 200) / 2)
+                ch_Back5_0_0_Py(4) = CInt((m_Screen_Height - 420) / 2 + ch_Back5_0_0_Cn(4))
             End If
 
             If m_GameTime >= 2601 Then
@@ -227,7 +227,7 @@ Partial Public Class Form1
             ch_Back0_0_5_Ob_Py(bob0) += ch_Back0_0_5_Ob_Dy(bob0)
 
             ' Backgrounds 1 to 8 allow a wider band, -1480 to 2880, before retiring an object.
-            ' Other backgrounds use -780 to B480.
+            ' Other backgrounds use -780 to m_Screen_Height.
             If m_Back_No >= 1 And m_Back_No <= 8 Then
                 If ch_Back0_0_5_Ob_Py(bob0) <= -1480 Or ch_Back0_0_5_Ob_Py(bob0) >= 2880 Then
                     ch_Back0_0_5_Ob_Px(bob0) = -2550
@@ -238,7 +238,7 @@ Partial Public Class Form1
                     ch_Back0_0_5_Ob_Active(bob0) = 2
                 End If
             Else
-                If ch_Back0_0_5_Ob_Py(bob0) <= -780 Or ch_Back0_0_5_Ob_Py(bob0) >= B480 Then
+                If ch_Back0_0_5_Ob_Py(bob0) <= -780 Or ch_Back0_0_5_Ob_Py(bob0) >= m_Screen_Height Then
                     ch_Back0_0_5_Ob_Px(bob0) = -2550
                     'Playerの位置
                     ch_Back0_0_5_Ob_Py(bob0) = -3550

@@ -94,14 +94,14 @@ Partial Public Class Form1
 					ch_Teki1_1_V_Val1_1_0_x(Kazu_0, Kazu_1) = ch_Teki1_1_V_Val1_1_0_x(Kazu_0, Kazu_1) + CInt(ch_Teki1_1_V_Val1_1_0_dx(Kazu_0, Kazu_1) * Math.Cos(ch_Teki1_1_V_Val1_1_0_dr(Kazu_0, Kazu_1)))
 					ch_Teki1_1_V_Val1_1_0_y(Kazu_0, Kazu_1) = ch_Teki1_1_V_Val1_1_0_y(Kazu_0, Kazu_1) + CInt(ch_Teki1_1_V_Val1_1_0_dy(Kazu_0, Kazu_1) * Math.Sin(ch_Teki1_1_V_Val1_1_0_dr(Kazu_0, Kazu_1)))
 					' The left margin is -130 while the right margin is only 30. A bullet beyond
-					' these bounds is parked at x = B270 + 2550 and half height, then made
+					' these bounds is parked at x = m_Screen_Width + 2550 and half height, then made
 					' inactive so its slot can be reused. The hit test below still runs on this
 					' same pass.
-					If ch_Teki1_1_V_Val1_1_0_x(Kazu_0, Kazu_1) <= -130 Or ch_Teki1_1_V_Val1_1_0_x(Kazu_0, Kazu_1) >= B270 + 30 Or ch_Teki1_1_V_Val1_1_0_y(Kazu_0, Kazu_1) <= -60 Or ch_Teki1_1_V_Val1_1_0_y(Kazu_0, Kazu_1) >= B480 + 60 Then
-						ch_Teki1_1_V_Val1_1_0_x(Kazu_0, Kazu_1) = B270 + 255 * 10
-						' (B480 - 10) / 2 is floating division. With Option Strict Off the result
+					If ch_Teki1_1_V_Val1_1_0_x(Kazu_0, Kazu_1) <= -130 Or ch_Teki1_1_V_Val1_1_0_x(Kazu_0, Kazu_1) >= m_Screen_Width + 30 Or ch_Teki1_1_V_Val1_1_0_y(Kazu_0, Kazu_1) <= -60 Or ch_Teki1_1_V_Val1_1_0_y(Kazu_0, Kazu_1) >= m_Screen_Height + 60 Then
+						ch_Teki1_1_V_Val1_1_0_x(Kazu_0, Kazu_1) = m_Screen_Width + 255 * 10
+						' (m_Screen_Height - 10) / 2 is floating division. With Option Strict Off the result
 						' is rounded back to Integer on assignment.
-						ch_Teki1_1_V_Val1_1_0_y(Kazu_0, Kazu_1) = (B480 - 10) / 2
+						ch_Teki1_1_V_Val1_1_0_y(Kazu_0, Kazu_1) = (m_Screen_Height - 10) / 2
 						ch_Teki1_1_V_Val1_1_0_dx(Kazu_0, Kazu_1) = 0
 						ch_Teki1_1_V_Val1_1_0_dy(Kazu_0, Kazu_1) = 0
 						ch_Teki1_1_V_Val1_1_0_active(Kazu_0, Kazu_1) = 0
@@ -132,8 +132,8 @@ Partial Public Class Form1
 	Sub InitTeki1_1_V3_Val0_0_0()
 		For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
 			For Kazu1 As Integer = 0 To 30 - 1
-				ch_Teki1_1_V3_Val0_0_0_x(Kazu0, Kazu1) = B270 + 255 * 10
-				ch_Teki1_1_V3_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+				ch_Teki1_1_V3_Val0_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 255 * 10
+				ch_Teki1_1_V3_Val0_0_0_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
 				ch_Teki1_1_V3_Val0_0_0_dx(Kazu0, Kazu1) = 0
 				ch_Teki1_1_V3_Val0_0_0_dy(Kazu0, Kazu1) = 0
 				ch_Teki1_1_V3_Val0_0_0_dr(Kazu0, Kazu1) = 0
@@ -272,9 +272,9 @@ Partial Public Class Form1
 				If ch_Teki1_1_V3_Val0_0_0_active(Kazu_0, Kazu_1) = 1 Then
 					ch_Teki1_1_V3_Val0_0_0_x(Kazu_0, Kazu_1) = ch_Teki1_1_V3_Val0_0_0_x(Kazu_0, Kazu_1) + CInt(ch_Teki1_1_V3_Val0_0_0_dx(Kazu_0, Kazu_1) * Math.Cos(ch_Teki1_1_V3_Val0_0_0_dr(Kazu_0, Kazu_1)))
 					ch_Teki1_1_V3_Val0_0_0_y(Kazu_0, Kazu_1) = ch_Teki1_1_V3_Val0_0_0_y(Kazu_0, Kazu_1) + CInt(ch_Teki1_1_V3_Val0_0_0_dy(Kazu_0, Kazu_1) * Math.Sin(ch_Teki1_1_V3_Val0_0_0_dr(Kazu_0, Kazu_1)))
-					If ch_Teki1_1_V3_Val0_0_0_x(Kazu_0, Kazu_1) <= -60 Or ch_Teki1_1_V3_Val0_0_0_x(Kazu_0, Kazu_1) >= B270 + 60 Or ch_Teki1_1_V3_Val0_0_0_y(Kazu_0, Kazu_1) <= -60 Or ch_Teki1_1_V3_Val0_0_0_y(Kazu_0, Kazu_1) >= B480 + 60 Then
-						ch_Teki1_1_V3_Val0_0_0_x(Kazu_0, Kazu_1) = B270 + 255 * 10
-						ch_Teki1_1_V3_Val0_0_0_y(Kazu_0, Kazu_1) = (B480 - 10) / 2
+					If ch_Teki1_1_V3_Val0_0_0_x(Kazu_0, Kazu_1) <= -60 Or ch_Teki1_1_V3_Val0_0_0_x(Kazu_0, Kazu_1) >= m_Screen_Width + 60 Or ch_Teki1_1_V3_Val0_0_0_y(Kazu_0, Kazu_1) <= -60 Or ch_Teki1_1_V3_Val0_0_0_y(Kazu_0, Kazu_1) >= m_Screen_Height + 60 Then
+						ch_Teki1_1_V3_Val0_0_0_x(Kazu_0, Kazu_1) = m_Screen_Width + 255 * 10
+						ch_Teki1_1_V3_Val0_0_0_y(Kazu_0, Kazu_1) = (m_Screen_Height - 10) / 2
 						ch_Teki1_1_V3_Val0_0_0_dx(Kazu_0, Kazu_1) = 0
 						ch_Teki1_1_V3_Val0_0_0_dy(Kazu_0, Kazu_1) = 0
 						ch_Teki1_1_V3_Val0_0_0_active(Kazu_0, Kazu_1) = 0
@@ -299,8 +299,8 @@ Partial Public Class Form1
 	Sub InitTeki1_1_V3_Val0_0_1()
 		For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
 			For Kazu1 As Integer = 0 To 30 - 1
-				ch_Teki1_1_V3_Val0_0_1_x(Kazu0, Kazu1) = B270 + 255 * 10
-				ch_Teki1_1_V3_Val0_0_1_y(Kazu0, Kazu1) = (B480 - 10) / 2
+				ch_Teki1_1_V3_Val0_0_1_x(Kazu0, Kazu1) = m_Screen_Width + 255 * 10
+				ch_Teki1_1_V3_Val0_0_1_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
 				ch_Teki1_1_V3_Val0_0_1_dx(Kazu0, Kazu1) = 0
 				ch_Teki1_1_V3_Val0_0_1_dy(Kazu0, Kazu1) = 0
 				ch_Teki1_1_V3_Val0_0_1_dr(Kazu0, Kazu1) = 0

@@ -103,7 +103,7 @@ Partial Public Class Form1
 
             ' For an enemy index outside the stage ranges, position, speed and direction are not
             ' written, yet the slot is still marked active. If the slot holds the parked values,
-            ' the next Move finds x past B270 + 60 and frees it.
+            ' the next Move finds x past m_Screen_Width + 60 and frees it.
             ch_Teki1_1_V3_Val0_0_1_active(Kazu0, Kazu1) = 1
 
         End If
@@ -172,15 +172,15 @@ Partial Public Class Form1
                     ' this step's new position.
                     ch_Teki1_1_V3_Val0_0_1_x(Kazu0, Kazu1) += ch_Teki1_1_V3_Val0_0_1_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V3_Val0_0_1_dr(Kazu0, Kazu1))
                     ch_Teki1_1_V3_Val0_0_1_y(Kazu0, Kazu1) += ch_Teki1_1_V3_Val0_0_1_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V3_Val0_0_1_dr(Kazu0, Kazu1))
-                    ' A 60-pixel margin past each edge of the 0..B270 by 0..B480 area lets a
+                    ' A 60-pixel margin past each edge of the 0..m_Screen_Width by 0..m_Screen_Height area lets a
                     ' bullet leave view completely before it is freed.
-                    If ch_Teki1_1_V3_Val0_0_1_x(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V3_Val0_0_1_x(Kazu0, Kazu1) >= B270 + 60 _
-                        Or ch_Teki1_1_V3_Val0_0_1_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V3_Val0_0_1_y(Kazu0, Kazu1) >= B480 + 60 Then
+                    If ch_Teki1_1_V3_Val0_0_1_x(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V3_Val0_0_1_x(Kazu0, Kazu1) >= m_Screen_Width + 60 _
+                        Or ch_Teki1_1_V3_Val0_0_1_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V3_Val0_0_1_y(Kazu0, Kazu1) >= m_Screen_Height + 60 Then
 
                         ' The slot is parked far right with zero speed and marked inactive,
                         ' matching the Init values, so Put can reuse it.
-                        ch_Teki1_1_V3_Val0_0_1_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V3_Val0_0_1_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_V3_Val0_0_1_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                        ch_Teki1_1_V3_Val0_0_1_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V3_Val0_0_1_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V3_Val0_0_1_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V3_Val0_0_1_active(Kazu0, Kazu1) = 0
@@ -219,8 +219,8 @@ Partial Public Class Form1
         For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
             For Kazu1 As Integer = 0 To 29
 
-                ch_Teki1_1_V3_Val0_0_2_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V3_Val0_0_2_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V3_Val0_0_2_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                ch_Teki1_1_V3_Val0_0_2_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V3_Val0_0_2_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V3_Val0_0_2_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V3_Val0_0_2_dr(Kazu0, Kazu1) = 0
@@ -377,11 +377,11 @@ Partial Public Class Form1
 
                     ch_Teki1_1_V3_Val0_0_2_x(Kazu0, Kazu1) += ch_Teki1_1_V3_Val0_0_2_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V3_Val0_0_2_dr(Kazu0, Kazu1))
                     ch_Teki1_1_V3_Val0_0_2_y(Kazu0, Kazu1) += ch_Teki1_1_V3_Val0_0_2_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V3_Val0_0_2_dr(Kazu0, Kazu1))
-                    If ch_Teki1_1_V3_Val0_0_2_x(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V3_Val0_0_2_x(Kazu0, Kazu1) >= B270 + 60 _
-                        Or ch_Teki1_1_V3_Val0_0_2_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V3_Val0_0_2_y(Kazu0, Kazu1) >= B480 + 60 Then
+                    If ch_Teki1_1_V3_Val0_0_2_x(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V3_Val0_0_2_x(Kazu0, Kazu1) >= m_Screen_Width + 60 _
+                        Or ch_Teki1_1_V3_Val0_0_2_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V3_Val0_0_2_y(Kazu0, Kazu1) >= m_Screen_Height + 60 Then
 
-                        ch_Teki1_1_V3_Val0_0_2_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V3_Val0_0_2_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_V3_Val0_0_2_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                        ch_Teki1_1_V3_Val0_0_2_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V3_Val0_0_2_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V3_Val0_0_2_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V3_Val0_0_2_active(Kazu0, Kazu1) = 0
@@ -416,8 +416,8 @@ Partial Public Class Form1
         For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
             For Kazu1 As Integer = 0 To 39
 
-                ch_Teki1_1_V4_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V4_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V4_Val0_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                ch_Teki1_1_V4_Val0_0_0_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V4_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V4_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V4_Val0_0_0_dr(Kazu0, Kazu1) = 0

@@ -162,12 +162,12 @@ Partial Public Class Form1
                     ch_Teki1_1_V4_Val0_0_0_x(ie0, ie1) += CInt(ch_Teki1_1_V4_Val0_0_0_dx(ie0, ie1) * Math.Cos(ch_Teki1_1_V4_Val0_0_0_dr(ie0, ie1)))
                     ch_Teki1_1_V4_Val0_0_0_y(ie0, ie1) += CInt(ch_Teki1_1_V4_Val0_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_V4_Val0_0_0_dr(ie0, ie1)))
 
-                    ' Bullets get a 60 pixel margin beyond 0..B270 and 0..B480 before they are
+                    ' Bullets get a 60 pixel margin beyond 0..m_Screen_Width and 0..m_Screen_Height before they are
                     ' dropped. A dropped slot is parked at the same spot InitTeki1_1_V5_Val0_0_0
                     ' uses, with zero speed, and is free again for PutTeki1_1_V4_Val0_0_0.
-                    If (ch_Teki1_1_V4_Val0_0_0_x(ie0, ie1) <= -60 Or ch_Teki1_1_V4_Val0_0_0_x(ie0, ie1) >= (B270 + 60) Or ch_Teki1_1_V4_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_V4_Val0_0_0_y(ie0, ie1) >= (B480 + 60)) Then
-                        ch_Teki1_1_V4_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                        ch_Teki1_1_V4_Val0_0_0_y(ie0, ie1) = CInt((B480 - 10) / 2)
+                    If (ch_Teki1_1_V4_Val0_0_0_x(ie0, ie1) <= -60 Or ch_Teki1_1_V4_Val0_0_0_x(ie0, ie1) >= (m_Screen_Width + 60) Or ch_Teki1_1_V4_Val0_0_0_y(ie0, ie1) <= -60 Or ch_Teki1_1_V4_Val0_0_0_y(ie0, ie1) >= (m_Screen_Height + 60)) Then
+                        ch_Teki1_1_V4_Val0_0_0_x(ie0, ie1) = m_Screen_Width + 2550
+                        ch_Teki1_1_V4_Val0_0_0_y(ie0, ie1) = CInt((m_Screen_Height - 10) / 2)
                         ch_Teki1_1_V4_Val0_0_0_dx(ie0, ie1) = 0
                         ch_Teki1_1_V4_Val0_0_0_dy(ie0, ie1) = 0
                         ch_Teki1_1_V4_Val0_0_0_active(ie0, ie1) = 0
@@ -205,12 +205,12 @@ Partial Public Class Form1
     Sub InitTeki1_1_V5_Val0_0_0()
 
         ' Needs V5 arrays of at least ch_Teki1_1_MAX + 1 rows by 50 columns, already allocated.
-        ' Every slot is parked at x = B270 + 2550 with zero speed, inactive, and all counters
-        ' start at 0. With B480 = 480 the parked y is CInt(470 / 2) = 235.
+        ' Every slot is parked at x = m_Screen_Width + 2550 with zero speed, inactive, and all counters
+        ' start at 0. With m_Screen_Height = 480 the parked y is CInt(470 / 2) = 235.
         For ie0 As Integer = 0 To ch_Teki1_1_MAX
             For ie1 As Integer = 0 To 49
-                ch_Teki1_1_V5_Val0_0_0_x(ie0, ie1) = B270 + 2550
-                ch_Teki1_1_V5_Val0_0_0_y(ie0, ie1) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_V5_Val0_0_0_x(ie0, ie1) = m_Screen_Width + 2550
+                ch_Teki1_1_V5_Val0_0_0_y(ie0, ie1) = CInt((m_Screen_Height - 10) / 2)
                 ch_Teki1_1_V5_Val0_0_0_dx(ie0, ie1) = 0
                 ch_Teki1_1_V5_Val0_0_0_dy(ie0, ie1) = 0
                 ch_Teki1_1_V5_Val0_0_0_dr(ie0, ie1) = 0

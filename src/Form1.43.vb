@@ -222,13 +222,13 @@ Partial Public Class Form1
                     ' axis. dr is in radians.
                     ch_Teki1_1_V5_Val0_0_0_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_V5_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V5_Val0_0_0_dr(Kazu0, Kazu1)))
                     'chack
-                    If ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 60 _
-                    Or ch_Teki1_1_V5_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V5_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
+                    If ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) >= m_Screen_Width + 60 _
+                    Or ch_Teki1_1_V5_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V5_Val0_0_0_y(Kazu0, Kazu1) >= m_Screen_Height + 60 Then
                         'disaffearance
-                        ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
+                        ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
                         ' The slash is floating-point division, and the result is rounded into an
-                        ' Integer. With B480 = 480 the parked y is 235.
-                        ch_Teki1_1_V5_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ' Integer. With m_Screen_Height = 480 the parked y is 235.
+                        ch_Teki1_1_V5_Val0_0_0_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V5_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V5_Val0_0_0_dy(Kazu0, Kazu1) = 0
                         ' Parked shots sit far right of the play area with zero speed. Clearing
@@ -265,8 +265,8 @@ Partial Public Class Form1
             For Kazu1 = 0 To 49
                 ' Puts every slot into the same parked state that MoveTeki uses when it removes a
                 ' shot.
-                ch_Teki1_1_V5_Val0_0_1_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V5_Val0_0_1_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V5_Val0_0_1_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                ch_Teki1_1_V5_Val0_0_1_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V5_Val0_0_1_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V5_Val0_0_1_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V5_Val0_0_1_dr(Kazu0, Kazu1) = 0

@@ -108,16 +108,16 @@ Partial Public Class Form1
                     ch_Teki1_1_V5_Val0_0_1_x(i0, i1) += CInt(ch_Teki1_1_V5_Val0_0_1_dx(i0, i1) * Math.Cos(ch_Teki1_1_V5_Val0_0_1_dr(i0, i1)))
                     ch_Teki1_1_V5_Val0_0_1_y(i0, i1) += CInt(ch_Teki1_1_V5_Val0_0_1_dy(i0, i1) * Math.Sin(ch_Teki1_1_V5_Val0_0_1_dr(i0, i1)))
 
-                    ' Bullets are removed only after moving 60 pixels beyond 0..B270 or 0..B480,
+                    ' Bullets are removed only after moving 60 pixels beyond 0..m_Screen_Width or 0..m_Screen_Height,
                     ' so they leave the screen fully first.
-                    If ch_Teki1_1_V5_Val0_0_1_x(i0, i1) <= -60 Or ch_Teki1_1_V5_Val0_0_1_x(i0, i1) >= B270 + 60 _
-                       Or ch_Teki1_1_V5_Val0_0_1_y(i0, i1) <= -60 Or ch_Teki1_1_V5_Val0_0_1_y(i0, i1) >= B480 + 60 Then
+                    If ch_Teki1_1_V5_Val0_0_1_x(i0, i1) <= -60 Or ch_Teki1_1_V5_Val0_0_1_x(i0, i1) >= m_Screen_Width + 60 _
+                       Or ch_Teki1_1_V5_Val0_0_1_y(i0, i1) <= -60 Or ch_Teki1_1_V5_Val0_0_1_y(i0, i1) >= m_Screen_Height + 60 Then
                         ' The parked state puts x far off to the right and y at mid height.
                         ' InitTeki1_1_V5_Val0_0_2 uses the same parked values.
-                        ch_Teki1_1_V5_Val0_0_1_x(i0, i1) = B270 + 2550
-                        ' The / operator divides as Double before CInt. For example, B480 = 480
+                        ch_Teki1_1_V5_Val0_0_1_x(i0, i1) = m_Screen_Width + 2550
+                        ' The / operator divides as Double before CInt. For example, m_Screen_Height = 480
                         ' gives 235.
-                        ch_Teki1_1_V5_Val0_0_1_y(i0, i1) = CInt((B480 - 10) / 2)
+                        ch_Teki1_1_V5_Val0_0_1_y(i0, i1) = CInt((m_Screen_Height - 10) / 2)
                         ch_Teki1_1_V5_Val0_0_1_dx(i0, i1) = 0
                         ch_Teki1_1_V5_Val0_0_1_dy(i0, i1) = 0
                         ch_Teki1_1_V5_Val0_0_1_active(i0, i1) = 0
@@ -150,8 +150,8 @@ Partial Public Class Form1
 
         For i0 As Integer = 0 To ch_Teki1_1_MAX
             For i1 As Integer = 0 To 49
-                ch_Teki1_1_V5_Val0_0_2_x(i0, i1) = B270 + 2550
-                ch_Teki1_1_V5_Val0_0_2_y(i0, i1) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_V5_Val0_0_2_x(i0, i1) = m_Screen_Width + 2550
+                ch_Teki1_1_V5_Val0_0_2_y(i0, i1) = CInt((m_Screen_Height - 10) / 2)
                 ch_Teki1_1_V5_Val0_0_2_dx(i0, i1) = 0
                 ch_Teki1_1_V5_Val0_0_2_dy(i0, i1) = 0
                 ch_Teki1_1_V5_Val0_0_2_dr(i0, i1) = 0

@@ -119,13 +119,13 @@ Public Sub MoveTeki1_1_V5_Val0_0_2()
                 ' motion is lost every frame.
                 ch_Teki1_1_V5_Val0_0_2_y(t1, t2) += CInt(ch_Teki1_1_V5_Val0_0_2_dy(t1, t2) * System.Math.Sin(ch_Teki1_1_V5_Val0_0_2_dr(t1, t2)))
                 '------------------------------------------------------------------
-                If ch_Teki1_1_V5_Val0_0_2_x(t1, t2) <= -60 Or ch_Teki1_1_V5_Val0_0_2_x(t1, t2) >= B270 + 60 Or ch_Teki1_1_V5_Val0_0_2_y(t1, t2) <= -60 Or ch_Teki1_1_V5_Val0_0_2_y(t1, t2) >= B480 + 60 Then
+                If ch_Teki1_1_V5_Val0_0_2_x(t1, t2) <= -60 Or ch_Teki1_1_V5_Val0_0_2_x(t1, t2) >= m_Screen_Width + 60 Or ch_Teki1_1_V5_Val0_0_2_y(t1, t2) <= -60 Or ch_Teki1_1_V5_Val0_0_2_y(t1, t2) >= m_Screen_Height + 60 Then
                     '----------------------------------------------------------------------------------------
-                    ch_Teki1_1_V5_Val0_0_2_x(t1, t2) = B270 + 2550 '（^^ゞ(右下画面外待機)
-                    ' (B480 - 10) / 2 is a Double and is rounded to the nearest integer on
-                    ' assignment, with halves going to even. The parked x of B270 + 2550 lies far
+                    ch_Teki1_1_V5_Val0_0_2_x(t1, t2) = m_Screen_Width + 2550 '（^^ゞ(右下画面外待機)
+                    ' (m_Screen_Height - 10) / 2 is a Double and is rounded to the nearest integer on
+                    ' assignment, with halves going to even. The parked x of m_Screen_Width + 2550 lies far
                     ' beyond the right-hand exit margin.
-                    ch_Teki1_1_V5_Val0_0_2_y(t1, t2) = (B480 - 10) / 2
+                    ch_Teki1_1_V5_Val0_0_2_y(t1, t2) = (m_Screen_Height - 10) / 2
                     '----
                     ch_Teki1_1_V5_Val0_0_2_dx(t1, t2) = 0 '0にすることが大事!
                     ch_Teki1_1_V5_Val0_0_2_dy(t1, t2) = 0 '0にすることが大事!
@@ -166,8 +166,8 @@ Public Sub InitTeki1_1_V6_Val0_0_0()
     Dim t2 As Integer
     For t1 = 0 To ch_Teki1_1_MAX
         For t2 = 0 To 35
-            ch_Teki1_1_V6_Val0_0_0_x(t1, t2) = B270 + 2550 '（^^ゞ(右下画面外待機)
-            ch_Teki1_1_V6_Val0_0_0_y(t1, t2) = (B480 - 10) / 2
+            ch_Teki1_1_V6_Val0_0_0_x(t1, t2) = m_Screen_Width + 2550 '（^^ゞ(右下画面外待機)
+            ch_Teki1_1_V6_Val0_0_0_y(t1, t2) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_V6_Val0_0_0_dx(t1, t2) = 0 '0にすることが大事!
             ch_Teki1_1_V6_Val0_0_0_dy(t1, t2) = 0 '0にすることが大事!
             ch_Teki1_1_V6_Val0_0_0_dr(t1, t2) = 0.0 '0にすることが大事!
@@ -308,10 +308,10 @@ Public Sub MoveTeki1_1_V6_Val0_0_0()
                 ' only 2 px every frame.
                 ch_Teki1_1_V6_Val0_0_0_y(t1, t2) += CInt(ch_Teki1_1_V6_Val0_0_0_dy(t1, t2) * System.Math.Sin(ch_Teki1_1_V6_Val0_0_0_dr(t1, t2)))
                 '------------------------------------------------------------------
-                If ch_Teki1_1_V6_Val0_0_0_x(t1, t2) <= -60 Or ch_Teki1_1_V6_Val0_0_0_x(t1, t2) >= B270 + 60 Or ch_Teki1_1_V6_Val0_0_0_y(t1, t2) <= -60 Or ch_Teki1_1_V6_Val0_0_0_y(t1, t2) >= B480 + 60 Then
+                If ch_Teki1_1_V6_Val0_0_0_x(t1, t2) <= -60 Or ch_Teki1_1_V6_Val0_0_0_x(t1, t2) >= m_Screen_Width + 60 Or ch_Teki1_1_V6_Val0_0_0_y(t1, t2) <= -60 Or ch_Teki1_1_V6_Val0_0_0_y(t1, t2) >= m_Screen_Height + 60 Then
                     '----------------------------------------------------------------------------------------
-                    ch_Teki1_1_V6_Val0_0_0_x(t1, t2) = B270 + 2550 '（^^ゞ(右下画面外待機)
-                    ch_Teki1_1_V6_Val0_0_0_y(t1, t2) = (B480 - 10) / 2
+                    ch_Teki1_1_V6_Val0_0_0_x(t1, t2) = m_Screen_Width + 2550 '（^^ゞ(右下画面外待機)
+                    ch_Teki1_1_V6_Val0_0_0_y(t1, t2) = (m_Screen_Height - 10) / 2
                     '----
                     ch_Teki1_1_V6_Val0_0_0_dx(t1, t2) = 0 '0にすることが大事!
                     ' PutTeki1_1_V6_Val0_0_0 refills only slots whose active flag is 0. Clearing
@@ -349,8 +349,8 @@ Public Sub InitTeki1_1_V8_Val0_0_0()
     Dim t2 As Integer
     For t1 = 0 To ch_Teki1_1_MAX
         For t2 = 0 To ch_Teki1_1_V8_Val0_0_0_MAX
-            ch_Teki1_1_V8_Val0_0_0_x(t1, t2) = B270 + 2550 '（^^ゞ(右下画面外待機)
-            ch_Teki1_1_V8_Val0_0_0_y(t1, t2) = (B480 - 10) / 2
+            ch_Teki1_1_V8_Val0_0_0_x(t1, t2) = m_Screen_Width + 2550 '（^^ゞ(右下画面外待機)
+            ch_Teki1_1_V8_Val0_0_0_y(t1, t2) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_V8_Val0_0_0_dx(t1, t2) = 0 '0にすることが大事!
             ch_Teki1_1_V8_Val0_0_0_dy(t1, t2) = 0 '0にすることが大事!
             ch_Teki1_1_V8_Val0_0_0_dr(t1, t2) = 0.0 '0にすることが大事!

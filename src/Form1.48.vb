@@ -95,14 +95,14 @@ Partial Public Class Form1
                     'Move
                     ch_Teki1_1_V8_Val0_0_0_x(i, j) += CInt(ch_Teki1_1_V8_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_V8_Val0_0_0_dr(i, j)))
                     ch_Teki1_1_V8_Val0_0_0_y(i, j) += CInt(ch_Teki1_1_V8_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V8_Val0_0_0_dr(i, j)))
-                    ' A bullet is parked once it is 60 or more past any edge of the 0..B270 by
-                    ' 0..B480 field. Clearing active lets Put reuse the slot.
-                    If ch_Teki1_1_V8_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V8_Val0_0_0_x(i, j) >= B270 + 60 Or ch_Teki1_1_V8_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V8_Val0_0_0_y(i, j) >= B480 + 60 Then
-                        ' The rest point is 2550 past the right limit at mid-height. With B480 =
+                    ' A bullet is parked once it is 60 or more past any edge of the 0..m_Screen_Width by
+                    ' 0..m_Screen_Height field. Clearing active lets Put reuse the slot.
+                    If ch_Teki1_1_V8_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V8_Val0_0_0_x(i, j) >= m_Screen_Width + 60 Or ch_Teki1_1_V8_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V8_Val0_0_0_y(i, j) >= m_Screen_Height + 60 Then
+                        ' The rest point is 2550 past the right limit at mid-height. With m_Screen_Height =
                         ' 480, (480 - 10) / 2 gives 235. The hit test below then runs on these
                         ' parked coordinates in the same tick.
-                        ch_Teki1_1_V8_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_V8_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_V8_Val0_0_0_x(i, j) = m_Screen_Width + 2550
+                        ch_Teki1_1_V8_Val0_0_0_y(i, j) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V8_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_V8_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_V8_Val0_0_0_active(i, j) = 0
@@ -133,8 +133,8 @@ Partial Public Class Form1
         For i As Integer = 0 To ch_Teki1_1_MAX
             For j As Integer = 0 To 35
                 'Move
-                ch_Teki1_1_V8_1_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_V8_1_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_V8_1_Val0_0_0_x(i, j) = m_Screen_Width + 2550
+                ch_Teki1_1_V8_1_Val0_0_0_y(i, j) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V8_1_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_V8_1_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_V8_1_Val0_0_0_dr(i, j) = 0
@@ -283,9 +283,9 @@ Partial Public Class Form1
                     'Move
                     ch_Teki1_1_V8_1_Val0_0_0_x(i, j) += CInt(ch_Teki1_1_V8_1_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_V8_1_Val0_0_0_dr(i, j)))
                     ch_Teki1_1_V8_1_Val0_0_0_y(i, j) += CInt(ch_Teki1_1_V8_1_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V8_1_Val0_0_0_dr(i, j)))
-                    If ch_Teki1_1_V8_1_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V8_1_Val0_0_0_x(i, j) >= B270 + 60 Or ch_Teki1_1_V8_1_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V8_1_Val0_0_0_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_V8_1_Val0_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_V8_1_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                    If ch_Teki1_1_V8_1_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V8_1_Val0_0_0_x(i, j) >= m_Screen_Width + 60 Or ch_Teki1_1_V8_1_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V8_1_Val0_0_0_y(i, j) >= m_Screen_Height + 60 Then
+                        ch_Teki1_1_V8_1_Val0_0_0_x(i, j) = m_Screen_Width + 2550
+                        ch_Teki1_1_V8_1_Val0_0_0_y(i, j) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V8_1_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_V8_1_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_V8_1_Val0_0_0_active(i, j) = 0
@@ -311,8 +311,8 @@ Partial Public Class Form1
         For i As Integer = 0 To ch_Teki1_1_MAX
             For j As Integer = 0 To 35
                 'Move
-                ch_Teki1_1_V18_En_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_V18_En_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_V18_En_Val0_0_0_x(i, j) = m_Screen_Width + 2550
+                ch_Teki1_1_V18_En_Val0_0_0_y(i, j) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V18_En_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_V18_En_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_V18_En_Val0_0_0_dr(i, j) = 0

@@ -15,14 +15,14 @@ Partial Public Class Form1
                     ch_Teki1_1_V18_En_Val0_0_0_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_V18_En_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V18_En_Val0_0_0_dr(Kazu0, Kazu1)))
 
                     ' A shot is removed once it is 60 pixels or more beyond any edge of the
-                    ' 0..B270 by 0..B480 area. It is parked at B270+2550, mid-height, with zero
+                    ' 0..m_Screen_Width by 0..m_Screen_Height area. It is parked at m_Screen_Width+2550, mid-height, with zero
                     ' speed.
                     If ch_Teki1_1_V18_En_Val0_0_0_x(Kazu0, Kazu1) <= -60 _
-                    Or ch_Teki1_1_V18_En_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 60 _
+                    Or ch_Teki1_1_V18_En_Val0_0_0_x(Kazu0, Kazu1) >= m_Screen_Width + 60 _
                     Or ch_Teki1_1_V18_En_Val0_0_0_y(Kazu0, Kazu1) <= -60 _
-                    Or ch_Teki1_1_V18_En_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ch_Teki1_1_V18_En_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V18_En_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                    Or ch_Teki1_1_V18_En_Val0_0_0_y(Kazu0, Kazu1) >= m_Screen_Height + 60 Then
+                        ch_Teki1_1_V18_En_Val0_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                        ch_Teki1_1_V18_En_Val0_0_0_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V18_En_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V18_En_Val0_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V18_En_Val0_0_0_active(Kazu0, Kazu1) = 0
@@ -56,8 +56,8 @@ Partial Public Class Form1
 
         For Kazu0 = 0 To ch_Teki1_1_MAX
             For Kazu1 = 0 To 107
-                ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V18_108_En_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V18_108_En_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V18_108_En_Val0_0_0_dr(Kazu0, Kazu1) = 0
@@ -84,7 +84,7 @@ Partial Public Class Form1
                 ' all Rt terms zero this places the shot at Px-40, and its _1 twin at Px+60. Any
                 ' stage and enemy range not matched here leaves x and y at the parked values from
                 ' Init or removal. The next move then takes such a shot out at once, since x stays
-                ' far beyond B270+60.
+                ' far beyond m_Screen_Width+60.
                 ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 35 - 50 - 0.3 * ch_Teki1_1_Rt1_2(Kazu0) - 0.7 * ch_Teki1_1_Rt1_3(Kazu0) - 7.6 * ch_Teki1_1_Rt1_4(Kazu0) + 45
                 ' y works out to Py-141 for both the _0 and _1 sets.
                 ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 - 24 - 88 - 74 + 50
@@ -256,11 +256,11 @@ Partial Public Class Form1
                     ' Removal happens before the hit test, so a shot that leaves this frame is
                     ' tested at its parked position.
                     If ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) <= -60 _
-                    Or ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 60 _
+                    Or ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) >= m_Screen_Width + 60 _
                     Or ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) <= -60 _
-                    Or ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                    Or ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) >= m_Screen_Height + 60 Then
+                        ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                        ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V18_108_En_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V18_108_En_Val0_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V18_108_En_Val0_0_0_active(Kazu0, Kazu1) = 0
@@ -294,8 +294,8 @@ Partial Public Class Form1
 
         For Kazu0 = 0 To ch_Teki1_1_MAX
             For Kazu1 = 0 To 107
-                ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V18_108_En_Val0_0_1_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V18_108_En_Val0_0_1_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V18_108_En_Val0_0_1_dr(Kazu0, Kazu1) = 0

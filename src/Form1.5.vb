@@ -228,20 +228,20 @@ Partial Public Class Form1
 
 			If m_Back_No >= 1 Then
 				If m_GameTime >= 1 And m_GameTime <= 200 Then
-					' B270 - 60 is also the right clamp limit, so this centres the ship in its
-					' allowed range. CInt rounds halves to even: B270 = 271 gives 211 / 2 = 105.5,
+					' m_Screen_Width - 60 is also the right clamp limit, so this centres the ship in its
+					' allowed range. CInt rounds halves to even: m_Screen_Width = 271 gives 211 / 2 = 105.5,
 					' which is stored as 106.
-					ch_Jiki1_1_Px = CInt((B270 - 60) / 2)
-					ch_Jiki1_1_Py = B480 - 100
+					ch_Jiki1_1_Px = CInt((m_Screen_Width - 60) / 2)
+					ch_Jiki1_1_Py = m_Screen_Height - 100
 				End If
 				If m_GameTime >= 201 And m_GameTime <= 220 Then
-					ch_Jiki1_1_Px = CInt((B270 - 60) / 2)
-					' Ticks 201 to 220 hold the ship 280 below B480 before it flies in.
-					ch_Jiki1_1_Py = B480 + 280
+					ch_Jiki1_1_Px = CInt((m_Screen_Width - 60) / 2)
+					' Ticks 201 to 220 hold the ship 280 below m_Screen_Height before it flies in.
+					ch_Jiki1_1_Py = m_Screen_Height + 280
 				End If
 				If m_GameTime >= 221 And m_GameTime <= 290 Then
 					' Over ticks 221 to 290 (70 ticks) the ship rises 6 a tick, 420 in all, going
-					' from B480 + 280 to B480 - 140. The clamps further down already apply during
+					' from m_Screen_Height + 280 to m_Screen_Height - 140. The clamps further down already apply during
 					' this climb.
 					ch_Jiki1_1_Dx = 0
 					If m_Back_No = 1 Or m_Back_No = 3 Or m_Back_No = 5 Or m_Back_No = 7 Then
@@ -282,30 +282,30 @@ Partial Public Class Form1
             If ch_Jiki1_1_Sx1_2 <= 0 Then ch_Jiki1_1_Sx1_2 = 0
             ch_Jiki1_1_Sy1_2 -= 1
             If ch_Jiki1_1_Sy1_2 <= 0 Then ch_Jiki1_1_Sy1_2 = 0
-            ' Clamps start at 221 so the fixed placements at ticks 1 to 220, including B480 + 280,
+            ' Clamps start at 221 so the fixed placements at ticks 1 to 220, including m_Screen_Height + 280,
             ' are not pulled back.
             If m_GameTime >= 221 Then
 				If ch_Jiki1_1_Px <= 0 Then
 					ch_Jiki1_1_Px = 0
 				End If
-				If ch_Jiki1_1_Px >= B270 - 60 Then
-					ch_Jiki1_1_Px = B270 - 60
+				If ch_Jiki1_1_Px >= m_Screen_Width - 60 Then
+					ch_Jiki1_1_Px = m_Screen_Width - 60
 				End If
 				If m_GameTime >= 221 And m_GameTime <= 3900 Then
 					If ch_Jiki1_1_Py <= 260 Then
 						ch_Jiki1_1_Py = 260
 					End If
 				End If
-				' Inside the outer check this means ticks 221 to 290. The lower limit is B480 +
-				' 320 while the ship rises in from below; from 291 it tightens to B480 - 60.
+				' Inside the outer check this means ticks 221 to 290. The lower limit is m_Screen_Height +
+				' 320 while the ship rises in from below; from 291 it tightens to m_Screen_Height - 60.
 				If m_GameTime >= 0 And m_GameTime <= 290 Then
-					If ch_Jiki1_1_Py >= B480 + 320 Then
-						ch_Jiki1_1_Py = B480 + 320
+					If ch_Jiki1_1_Py >= m_Screen_Height + 320 Then
+						ch_Jiki1_1_Py = m_Screen_Height + 320
 					End If
 				End If
 				If m_GameTime >= 291 Then
-					If ch_Jiki1_1_Py >= B480 - 60 Then
-						ch_Jiki1_1_Py = B480 - 60
+					If ch_Jiki1_1_Py >= m_Screen_Height - 60 Then
+						ch_Jiki1_1_Py = m_Screen_Height - 60
 					End If
 				End If
 			End If

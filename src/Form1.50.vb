@@ -19,18 +19,18 @@ Partial Public Class Form1
 					ch_Teki1_1_V18_108_En_Val0_0_1_x(i, j) = ch_Teki1_1_V18_108_En_Val0_0_1_x(i, j) + CInt(ch_Teki1_1_V18_108_En_Val0_0_1_dx(i, j) * Cos(ch_Teki1_1_V18_108_En_Val0_0_1_dr(i, j)))
 					ch_Teki1_1_V18_108_En_Val0_0_1_y(i, j) = ch_Teki1_1_V18_108_En_Val0_0_1_y(i, j) + CInt(ch_Teki1_1_V18_108_En_Val0_0_1_dy(i, j) * Sin(ch_Teki1_1_V18_108_En_Val0_0_1_dr(i, j)))
 					' A bullet is retired only once it is 60 pixels past any edge.
-					If ch_Teki1_1_V18_108_En_Val0_0_1_x(i, j) <= -60 Or ch_Teki1_1_V18_108_En_Val0_0_1_x(i, j) >= B270 + 60 Or ch_Teki1_1_V18_108_En_Val0_0_1_y(i, j) <= -60 Or ch_Teki1_1_V18_108_En_Val0_0_1_y(i, j) >= B480 + 60 Then
+					If ch_Teki1_1_V18_108_En_Val0_0_1_x(i, j) <= -60 Or ch_Teki1_1_V18_108_En_Val0_0_1_x(i, j) >= m_Screen_Width + 60 Or ch_Teki1_1_V18_108_En_Val0_0_1_y(i, j) <= -60 Or ch_Teki1_1_V18_108_En_Val0_0_1_y(i, j) >= m_Screen_Height + 60 Then
 						' This is the same parking spot the Init routines use. Every slot with
 						' active = 0 sits here, which is what Put expects when it reuses one.
-						ch_Teki1_1_V18_108_En_Val0_0_1_x(i, j) = B270 + 2550
-						ch_Teki1_1_V18_108_En_Val0_0_1_y(i, j) = CInt((B480 - 10) / 2)
+						ch_Teki1_1_V18_108_En_Val0_0_1_x(i, j) = m_Screen_Width + 2550
+						ch_Teki1_1_V18_108_En_Val0_0_1_y(i, j) = CInt((m_Screen_Height - 10) / 2)
 						ch_Teki1_1_V18_108_En_Val0_0_1_dx(i, j) = 0
 						ch_Teki1_1_V18_108_En_Val0_0_1_dy(i, j) = 0
 						ch_Teki1_1_V18_108_En_Val0_0_1_active(i, j) = 0
 					End If
 					' The hit test runs on the position just updated, including a bullet parked
-					' this frame. Its parked x of B270 + 2550 lines up with the hit box only if
-					' the ship's x is near B270 + 2530.
+					' this frame. Its parked x of m_Screen_Width + 2550 lines up with the hit box only if
+					' the ship's x is near m_Screen_Width + 2530.
 					If ch_Teki1_1_V18_108_En_Val0_0_1_x(i, j) > 0 Then
 						' The hit flag is raised only while the ship is active or not already hit.
 						If ch_Jiki1_1_Active = 1 Or ch_Jiki1_1_BonBon = 0 Then
@@ -56,8 +56,8 @@ Partial Public Class Form1
 		Dim ii As Integer
 		For jj = 0 To ch_Teki1_1_MAX
 			For ii = 0 To 35
-				ch_Teki1_1_V36_Val0_0_0_x(jj, ii) = B270 + 2550
-				ch_Teki1_1_V36_Val0_0_0_y(jj, ii) = CInt((B480 - 10) / 2)
+				ch_Teki1_1_V36_Val0_0_0_x(jj, ii) = m_Screen_Width + 2550
+				ch_Teki1_1_V36_Val0_0_0_y(jj, ii) = CInt((m_Screen_Height - 10) / 2)
 				ch_Teki1_1_V36_Val0_0_0_dx(jj, ii) = 0
 				ch_Teki1_1_V36_Val0_0_0_dy(jj, ii) = 0
 				ch_Teki1_1_V36_Val0_0_0_dr(jj, ii) = 0
@@ -155,11 +155,11 @@ Partial Public Class Form1
 				If ch_Teki1_1_V36_Val0_0_0_active(i, j) = 1 Then
 					ch_Teki1_1_V36_Val0_0_0_x(i, j) = ch_Teki1_1_V36_Val0_0_0_x(i, j) + CInt(ch_Teki1_1_V36_Val0_0_0_dx(i, j) * Cos(ch_Teki1_1_V36_Val0_0_0_dr(i, j)))
 					ch_Teki1_1_V36_Val0_0_0_y(i, j) = ch_Teki1_1_V36_Val0_0_0_y(i, j) + CInt(ch_Teki1_1_V36_Val0_0_0_dy(i, j) * Sin(ch_Teki1_1_V36_Val0_0_0_dr(i, j)))
-					' The right-hand bound here is B270 + 30, tighter than the 60 pixels used on
+					' The right-hand bound here is m_Screen_Width + 30, tighter than the 60 pixels used on
 					' the other edges and in the V18 and V40 moves.
-					If ch_Teki1_1_V36_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V36_Val0_0_0_x(i, j) >= B270 + 30 Or ch_Teki1_1_V36_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V36_Val0_0_0_y(i, j) >= B480 + 60 Then
-						ch_Teki1_1_V36_Val0_0_0_x(i, j) = B270 + 2550
-						ch_Teki1_1_V36_Val0_0_0_y(i, j) = CInt((B480 - 10) / 2)
+					If ch_Teki1_1_V36_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V36_Val0_0_0_x(i, j) >= m_Screen_Width + 30 Or ch_Teki1_1_V36_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V36_Val0_0_0_y(i, j) >= m_Screen_Height + 60 Then
+						ch_Teki1_1_V36_Val0_0_0_x(i, j) = m_Screen_Width + 2550
+						ch_Teki1_1_V36_Val0_0_0_y(i, j) = CInt((m_Screen_Height - 10) / 2)
 						ch_Teki1_1_V36_Val0_0_0_dx(i, j) = 0
 						ch_Teki1_1_V36_Val0_0_0_dy(i, j) = 0
 						ch_Teki1_1_V36_Val0_0_0_active(i, j) = 0
@@ -183,8 +183,8 @@ Partial Public Class Form1
 		Dim ii As Integer
 		For jj = 0 To ch_Teki1_1_MAX
 			For ii = 0 To 35
-				ch_Teki1_1_V36_Val0_0_1_x(jj, ii) = B270 + 2550
-				ch_Teki1_1_V36_Val0_0_1_y(jj, ii) = CInt((B480 - 10) / 2)
+				ch_Teki1_1_V36_Val0_0_1_x(jj, ii) = m_Screen_Width + 2550
+				ch_Teki1_1_V36_Val0_0_1_y(jj, ii) = CInt((m_Screen_Height - 10) / 2)
 				ch_Teki1_1_V36_Val0_0_1_dx(jj, ii) = 0
 				ch_Teki1_1_V36_Val0_0_1_dy(jj, ii) = 0
 				ch_Teki1_1_V36_Val0_0_1_dr(jj, ii) = 0
@@ -239,9 +239,9 @@ Partial Public Class Form1
 				If ch_Teki1_1_V36_Val0_0_1_active(i, j) = 1 Then
 					ch_Teki1_1_V36_Val0_0_1_x(i, j) = ch_Teki1_1_V36_Val0_0_1_x(i, j) + CInt(ch_Teki1_1_V36_Val0_0_1_dx(i, j) * Cos(ch_Teki1_1_V36_Val0_0_1_dr(i, j)))
 					ch_Teki1_1_V36_Val0_0_1_y(i, j) = ch_Teki1_1_V36_Val0_0_1_y(i, j) + CInt(ch_Teki1_1_V36_Val0_0_1_dy(i, j) * Sin(ch_Teki1_1_V36_Val0_0_1_dr(i, j)))
-					If ch_Teki1_1_V36_Val0_0_1_x(i, j) <= -60 Or ch_Teki1_1_V36_Val0_0_1_x(i, j) >= B270 + 30 Or ch_Teki1_1_V36_Val0_0_1_y(i, j) <= -60 Or ch_Teki1_1_V36_Val0_0_1_y(i, j) >= B480 + 60 Then
-						ch_Teki1_1_V36_Val0_0_1_x(i, j) = B270 + 2550
-						ch_Teki1_1_V36_Val0_0_1_y(i, j) = CInt((B480 - 10) / 2)
+					If ch_Teki1_1_V36_Val0_0_1_x(i, j) <= -60 Or ch_Teki1_1_V36_Val0_0_1_x(i, j) >= m_Screen_Width + 30 Or ch_Teki1_1_V36_Val0_0_1_y(i, j) <= -60 Or ch_Teki1_1_V36_Val0_0_1_y(i, j) >= m_Screen_Height + 60 Then
+						ch_Teki1_1_V36_Val0_0_1_x(i, j) = m_Screen_Width + 2550
+						ch_Teki1_1_V36_Val0_0_1_y(i, j) = CInt((m_Screen_Height - 10) / 2)
 						ch_Teki1_1_V36_Val0_0_1_dx(i, j) = 0
 						ch_Teki1_1_V36_Val0_0_1_dy(i, j) = 0
 						ch_Teki1_1_V36_Val0_0_1_active(i, j) = 0
@@ -264,8 +264,8 @@ Partial Public Class Form1
 		Dim ii As Integer
 		For jj = 0 To ch_Teki1_1_MAX
 			For ii = 0 To 39
-				ch_Teki1_1_V40_Val0_0_0_x(jj, ii) = B270 + 2550
-				ch_Teki1_1_V40_Val0_0_0_y(jj, ii) = CInt((B480 - 10) / 2)
+				ch_Teki1_1_V40_Val0_0_0_x(jj, ii) = m_Screen_Width + 2550
+				ch_Teki1_1_V40_Val0_0_0_y(jj, ii) = CInt((m_Screen_Height - 10) / 2)
 				ch_Teki1_1_V40_Val0_0_0_dx(jj, ii) = 0
 				ch_Teki1_1_V40_Val0_0_0_dy(jj, ii) = 0
 				ch_Teki1_1_V40_Val0_0_0_dr(jj, ii) = 0
@@ -367,9 +367,9 @@ Partial Public Class Form1
 				If ch_Teki1_1_V40_Val0_0_0_active(i, j) = 1 Then
 					ch_Teki1_1_V40_Val0_0_0_x(i, j) = ch_Teki1_1_V40_Val0_0_0_x(i, j) + CInt(ch_Teki1_1_V40_Val0_0_0_dx(i, j) * Cos(ch_Teki1_1_V40_Val0_0_0_dr(i, j)))
 					ch_Teki1_1_V40_Val0_0_0_y(i, j) = ch_Teki1_1_V40_Val0_0_0_y(i, j) + CInt(ch_Teki1_1_V40_Val0_0_0_dy(i, j) * Sin(ch_Teki1_1_V40_Val0_0_0_dr(i, j)))
-					If ch_Teki1_1_V40_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V40_Val0_0_0_x(i, j) >= B270 + 60 Or ch_Teki1_1_V40_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V40_Val0_0_0_y(i, j) >= B480 + 60 Then
-						ch_Teki1_1_V40_Val0_0_0_x(i, j) = B270 + 2550
-						ch_Teki1_1_V40_Val0_0_0_y(i, j) = CInt((B480 - 10) / 2)
+					If ch_Teki1_1_V40_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V40_Val0_0_0_x(i, j) >= m_Screen_Width + 60 Or ch_Teki1_1_V40_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V40_Val0_0_0_y(i, j) >= m_Screen_Height + 60 Then
+						ch_Teki1_1_V40_Val0_0_0_x(i, j) = m_Screen_Width + 2550
+						ch_Teki1_1_V40_Val0_0_0_y(i, j) = CInt((m_Screen_Height - 10) / 2)
 						ch_Teki1_1_V40_Val0_0_0_dx(i, j) = 0
 						ch_Teki1_1_V40_Val0_0_0_dy(i, j) = 0
 						ch_Teki1_1_V40_Val0_0_0_active(i, j) = 0
@@ -392,8 +392,8 @@ Partial Public Class Form1
 		Dim ii As Integer
 		For jj = 0 To ch_Teki1_1_MAX
 			For ii = 0 To 39
-				ch_Teki1_1_V40_Val0_0_1_x(jj, ii) = B270 + 2550
-				ch_Teki1_1_V40_Val0_0_1_y(jj, ii) = CInt((B480 - 10) / 2)
+				ch_Teki1_1_V40_Val0_0_1_x(jj, ii) = m_Screen_Width + 2550
+				ch_Teki1_1_V40_Val0_0_1_y(jj, ii) = CInt((m_Screen_Height - 10) / 2)
 				ch_Teki1_1_V40_Val0_0_1_dx(jj, ii) = 0
 				ch_Teki1_1_V40_Val0_0_1_dy(jj, ii) = 0
 				ch_Teki1_1_V40_Val0_0_1_dr(jj, ii) = 0

@@ -104,16 +104,16 @@ Partial Public Class Form1
                         CInt(ch_Teki1_1_V40_Val0_0_1_dy(Kazu0, Kazu1) * _
                         Math.Sin(ch_Teki1_1_V40_Val0_0_1_dr(Kazu0, Kazu1)))
                     If ch_Teki1_1_V40_Val0_0_1_x(Kazu0, Kazu1) <= -60 Or _
-                        ch_Teki1_1_V40_Val0_0_1_x(Kazu0, Kazu1) >= B270 + 60 Or _
+                        ch_Teki1_1_V40_Val0_0_1_x(Kazu0, Kazu1) >= m_Screen_Width + 60 Or _
                         ch_Teki1_1_V40_Val0_0_1_y(Kazu0, Kazu1) <= -60 Or _
-                        ch_Teki1_1_V40_Val0_0_1_y(Kazu0, Kazu1) >= B480 + 60 Then
+                        ch_Teki1_1_V40_Val0_0_1_y(Kazu0, Kazu1) >= m_Screen_Height + 60 Then
                         ' A removed bullet is parked far right with zero speed and active 0, which
                         ' frees the slot for PutTeki1_1_V40_Val0_0_1. It still reaches the hit
                         ' test below in this same pass, using the parked coordinates.
-                        ch_Teki1_1_V40_Val0_0_1_x(Kazu0, Kazu1) = B270 + 2550
+                        ch_Teki1_1_V40_Val0_0_1_x(Kazu0, Kazu1) = m_Screen_Width + 2550
                         ' "/" is floating division and the result is rounded on assignment. For
-                        ' example, B480 = 481 gives 235.5, which is stored as 236.
-                        ch_Teki1_1_V40_Val0_0_1_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ' example, m_Screen_Height = 481 gives 235.5, which is stored as 236.
+                        ch_Teki1_1_V40_Val0_0_1_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V40_Val0_0_1_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V40_Val0_0_1_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V40_Val0_0_1_active(Kazu0, Kazu1) = 0
@@ -154,8 +154,8 @@ Partial Public Class Form1
         '   Teki1_1_V2_Yw_Val0_0_0
         For Kazu0 = 0 To ch_Teki1_1_MAX
             For Kazu1 = 0 To 19
-                ch_Teki1_1_V2_Yw_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V2_Yw_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V2_Yw_Val0_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                ch_Teki1_1_V2_Yw_Val0_0_0_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V2_Yw_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V2_Yw_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V2_Yw_Val0_0_0_dr(Kazu0, Kazu1) = 0

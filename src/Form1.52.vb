@@ -96,16 +96,16 @@ Partial Public Class Form1
                     ' move only in y.
                     ch_Teki1_1_V2_Yw_Val0_0_0_x(Kazu0, Kazu1) += CInt(ch_Teki1_1_V2_Yw_Val0_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V2_Yw_Val0_0_0_dr(Kazu0, Kazu1)))
                     ch_Teki1_1_V2_Yw_Val0_0_0_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_V2_Yw_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V2_Yw_Val0_0_0_dr(Kazu0, Kazu1)))
-                    ' A shot is kept until it is more than 60 pixels past any edge of the 0..B270
-                    ' by 0..B480 field.
-                    If ch_Teki1_1_V2_Yw_Val0_0_0_x(Kazu0, Kazu1) <= 0 - 60 Or ch_Teki1_1_V2_Yw_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 60 Or ch_Teki1_1_V2_Yw_Val0_0_0_y(Kazu0, Kazu1) <= 0 - 60 Or ch_Teki1_1_V2_Yw_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ' A dead shot is parked far to the right (B270 + 2550) at mid-height and
+                    ' A shot is kept until it is more than 60 pixels past any edge of the 0..m_Screen_Width
+                    ' by 0..m_Screen_Height field.
+                    If ch_Teki1_1_V2_Yw_Val0_0_0_x(Kazu0, Kazu1) <= 0 - 60 Or ch_Teki1_1_V2_Yw_Val0_0_0_x(Kazu0, Kazu1) >= m_Screen_Width + 60 Or ch_Teki1_1_V2_Yw_Val0_0_0_y(Kazu0, Kazu1) <= 0 - 60 Or ch_Teki1_1_V2_Yw_Val0_0_0_y(Kazu0, Kazu1) >= m_Screen_Height + 60 Then
+                        ' A dead shot is parked far to the right (m_Screen_Width + 2550) at mid-height and
                         ' its speed is zeroed. The hit test below needs active = 1, so a parked
                         ' shot can never hit the ship.
-                        ch_Teki1_1_V2_Yw_Val0_0_0_x(Kazu0, Kazu1) = B270 + 30 * 85
+                        ch_Teki1_1_V2_Yw_Val0_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 30 * 85
                         ' Dividing with / gives a Double, which is rounded when stored in the
-                        ' Integer. For example, B480 = 480 gives 235.
-                        ch_Teki1_1_V2_Yw_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ' Integer. For example, m_Screen_Height = 480 gives 235.
+                        ch_Teki1_1_V2_Yw_Val0_0_0_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V2_Yw_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V2_Yw_Val0_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V2_Yw_Val0_0_0_active(Kazu0, Kazu1) = 0
@@ -141,8 +141,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_V6_Yw_Val0_0_0()
         For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
             For Kazu1 As Integer = 0 To 59
-                ch_Teki1_1_V6_Yw_Val0_0_0_x(Kazu0, Kazu1) = B270 + 30 * 85
-                ch_Teki1_1_V6_Yw_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V6_Yw_Val0_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 30 * 85
+                ch_Teki1_1_V6_Yw_Val0_0_0_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V6_Yw_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V6_Yw_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V6_Yw_Val0_0_0_dr(Kazu0, Kazu1) = 0

@@ -189,12 +189,12 @@ Partial Public Class Form1
 
 
                     '--- 画面外判定 ---
-                    If ch_Teki1_1_V6_Yw_Val0_0_0_x(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V6_Yw_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 60 Or ch_Teki1_1_V6_Yw_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V6_Yw_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ' A bullet more than 60 px outside 0..B270 or 0..B480 is parked far to the
+                    If ch_Teki1_1_V6_Yw_Val0_0_0_x(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V6_Yw_Val0_0_0_x(Kazu0, Kazu1) >= m_Screen_Width + 60 Or ch_Teki1_1_V6_Yw_Val0_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V6_Yw_Val0_0_0_y(Kazu0, Kazu1) >= m_Screen_Height + 60 Then
+                        ' A bullet more than 60 px outside 0..m_Screen_Width or 0..m_Screen_Height is parked far to the
                         ' right with zero speed and marked inactive, which frees its slot. These
                         ' are the same parked values that Init uses.
-                        ch_Teki1_1_V6_Yw_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V6_Yw_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_V6_Yw_Val0_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                        ch_Teki1_1_V6_Yw_Val0_0_0_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V6_Yw_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V6_Yw_Val0_0_0_dy(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V6_Yw_Val0_0_0_active(Kazu0, Kazu1) = 0
@@ -234,10 +234,10 @@ Partial Public Class Form1
 
         For Kazu0 = 0 To ch_Teki1_1_MAX
             For Kazu1 = 0 To 19
-                ' The bullet is parked B270 + 2550 to the right and halfway down at (B480 - 10) /
+                ' The bullet is parked m_Screen_Width + 2550 to the right and halfway down at (m_Screen_Height - 10) /
                 ' 2, far outside the area the move routine keeps.
-                ch_Teki1_1_V2_C_Tw_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V2_C_Tw_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V2_C_Tw_Val0_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                ch_Teki1_1_V2_C_Tw_Val0_0_0_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V2_C_Tw_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V2_C_Tw_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V2_C_Tw_Val0_0_0_dr(Kazu0, Kazu1) = 0

@@ -201,14 +201,14 @@ Public Sub MoveTeki1_1_V2_C_Tw_Val0_0_0()
 
                 ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i, ii) += CInt(ch_Teki1_1_V2_C_Tw_Val0_0_0_dy(i, ii) * Math.Sin(ch_Teki1_1_V2_C_Tw_Val0_0_0_dr(i, ii)))
 
-                ' Off screen means more than 60 outside 0..B270 across or 0..B480 down. The slot
-                ' is parked at B270 + 2550, well past that edge, with zero speed and active 0, so
+                ' Off screen means more than 60 outside 0..m_Screen_Width across or 0..m_Screen_Height down. The slot
+                ' is parked at m_Screen_Width + 2550, well past that edge, with zero speed and active 0, so
                 ' it is skipped until set active again.
-                If ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i, ii) <= -60 Or ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i, ii) >= (B270 + 60) Or ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i, ii) <= -60 Or ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i, ii) >= (B480 + 60) Then
-                    ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i, ii) = B270 + 2550
-                    ' / yields a Double and CInt rounds half to even: B480 = 481 gives 235.5,
+                If ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i, ii) <= -60 Or ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i, ii) >= (m_Screen_Width + 60) Or ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i, ii) <= -60 Or ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i, ii) >= (m_Screen_Height + 60) Then
+                    ch_Teki1_1_V2_C_Tw_Val0_0_0_x(i, ii) = m_Screen_Width + 2550
+                    ' / yields a Double and CInt rounds half to even: m_Screen_Height = 481 gives 235.5,
                     ' stored as 236.
-                    ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i, ii) = CInt((B480 - 10) / 2)
+                    ch_Teki1_1_V2_C_Tw_Val0_0_0_y(i, ii) = CInt((m_Screen_Height - 10) / 2)
                     ch_Teki1_1_V2_C_Tw_Val0_0_0_dx(i, ii) = 0
                     ch_Teki1_1_V2_C_Tw_Val0_0_0_dy(i, ii) = 0
                     ch_Teki1_1_V2_C_Tw_Val0_0_0_active(i, ii) = 0
@@ -241,8 +241,8 @@ Public Sub InitTeki1_1_V2_C_Tw_Val1_0_0()
     Dim ii As Integer
     For i = 0 To ch_Teki1_1_MAX
         For ii = 0 To 19
-            ch_Teki1_1_V2_C_Tw_Val1_0_0_x(i, ii) = B270 + 2550
-            ch_Teki1_1_V2_C_Tw_Val1_0_0_y(i, ii) = CInt((B480 - 10) / 2)
+            ch_Teki1_1_V2_C_Tw_Val1_0_0_x(i, ii) = m_Screen_Width + 2550
+            ch_Teki1_1_V2_C_Tw_Val1_0_0_y(i, ii) = CInt((m_Screen_Height - 10) / 2)
             ch_Teki1_1_V2_C_Tw_Val1_0_0_dx(i, ii) = 0
             ch_Teki1_1_V2_C_Tw_Val1_0_0_dy(i, ii) = 0
             ch_Teki1_1_V2_C_Tw_Val1_0_0_dr(i, ii) = 0

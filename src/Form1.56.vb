@@ -227,15 +227,15 @@ Partial Public Class Form1
                     ch_Teki1_1_V2_C_Tw_Val1_0_0_y(i, n) += CInt(ch_Teki1_1_V2_C_Tw_Val1_0_0_dy(i, n) * Math.Sin(ch_Teki1_1_V2_C_Tw_Val1_0_0_dr(i, n)))
 
                     ' The 60-pixel margin past each edge lets a bullet leave the view completely
-                    ' before it is retired. B270 bounds x and B480 bounds y.
-                    If ch_Teki1_1_V2_C_Tw_Val1_0_0_x(i, n) <= -60 Or ch_Teki1_1_V2_C_Tw_Val1_0_0_x(i, n) >= B270 + 60 Or _
-                        ch_Teki1_1_V2_C_Tw_Val1_0_0_y(i, n) <= -60 Or ch_Teki1_1_V2_C_Tw_Val1_0_0_y(i, n) >= B480 + 60 Then
+                    ' before it is retired. m_Screen_Width bounds x and m_Screen_Height bounds y.
+                    If ch_Teki1_1_V2_C_Tw_Val1_0_0_x(i, n) <= -60 Or ch_Teki1_1_V2_C_Tw_Val1_0_0_x(i, n) >= m_Screen_Width + 60 Or _
+                        ch_Teki1_1_V2_C_Tw_Val1_0_0_y(i, n) <= -60 Or ch_Teki1_1_V2_C_Tw_Val1_0_0_y(i, n) >= m_Screen_Height + 60 Then
                         ' Parks the slot far right of the field with zero speed. dr and drt keep
                         ' their values here, so whatever reactivates the slot must set them.
-                        ch_Teki1_1_V2_C_Tw_Val1_0_0_x(i, n) = B270 + (850 * 3)
-                        ' Example: B480 = 480 gives 470 / 2 = 235; B480 = 481 gives 235.5, which
+                        ch_Teki1_1_V2_C_Tw_Val1_0_0_x(i, n) = m_Screen_Width + (850 * 3)
+                        ' Example: m_Screen_Height = 480 gives 470 / 2 = 235; m_Screen_Height = 481 gives 235.5, which
                         ' rounds to 236.
-                        ch_Teki1_1_V2_C_Tw_Val1_0_0_y(i, n) = CInt((B480 - 10) / 2)
+                        ch_Teki1_1_V2_C_Tw_Val1_0_0_y(i, n) = CInt((m_Screen_Height - 10) / 2)
                         ch_Teki1_1_V2_C_Tw_Val1_0_0_dx(i, n) = 0
                         ch_Teki1_1_V2_C_Tw_Val1_0_0_dy(i, n) = 0
                         ch_Teki1_1_V2_C_Tw_Val1_0_0_active(i, n) = 0
@@ -275,8 +275,8 @@ Partial Public Class Form1
         Dim i, n As Integer
         For i = 0 To ch_Teki1_1_MAX Step 1
             For n = 0 To 19 Step 1
-                ch_Teki1_1_V2_Tw_Val0_0_0_x(i, n) = B270 + (850 * 3)
-                ch_Teki1_1_V2_Tw_Val0_0_0_y(i, n) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_V2_Tw_Val0_0_0_x(i, n) = m_Screen_Width + (850 * 3)
+                ch_Teki1_1_V2_Tw_Val0_0_0_y(i, n) = CInt((m_Screen_Height - 10) / 2)
                 ch_Teki1_1_V2_Tw_Val0_0_0_dx(i, n) = 0
                 ch_Teki1_1_V2_Tw_Val0_0_0_dy(i, n) = 0
                 ch_Teki1_1_V2_Tw_Val0_0_0_dr(i, n) = 0

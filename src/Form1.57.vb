@@ -299,14 +299,14 @@ Partial Public Class Form1
                     ' on about the third frame.
                     ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_V2_Tw_Val0_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V2_Tw_Val0_0_0_dr(Kazu0, Kazu1)))
 
-                    ' A shot is removed only once it is 60 or more past any edge of the 0..B270 by
-                    ' 0..B480 area, so it can leave the drawn view before disappearing.
-                    If ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) >= B270 + 60 Or ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) <= -60 _
-                    Or ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ' Removed shots are parked at x = B270 + 2550 and mid-height. For example,
-                        ' B480 = 480 gives y = 235, speed 0 and inactive.
-                        ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt((B480 - 10) / 2)
+                    ' A shot is removed only once it is 60 or more past any edge of the 0..m_Screen_Width by
+                    ' 0..m_Screen_Height area, so it can leave the drawn view before disappearing.
+                    If ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) >= m_Screen_Width + 60 Or ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) <= -60 _
+                    Or ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) >= m_Screen_Height + 60 Then
+                        ' Removed shots are parked at x = m_Screen_Width + 2550 and mid-height. For example,
+                        ' m_Screen_Height = 480 gives y = 235, speed 0 and inactive.
+                        ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt((m_Screen_Height - 10) / 2)
 
                         ch_Teki1_1_V2_Tw_Val0_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V2_Tw_Val0_0_0_dy(Kazu0, Kazu1) = 0
@@ -352,8 +352,8 @@ Partial Public Class Form1
             For Kazu1 = 0 To 19
 
                 '(ÃÞ°À21)
-                ch_Teki1_1_V2_Tw_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V2_Tw_Val1_0_0_y(Kazu0, Kazu1) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_V2_Tw_Val1_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                ch_Teki1_1_V2_Tw_Val1_0_0_y(Kazu0, Kazu1) = CInt((m_Screen_Height - 10) / 2)
 
                 ch_Teki1_1_V2_Tw_Val1_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V2_Tw_Val1_0_0_dy(Kazu0, Kazu1) = 0

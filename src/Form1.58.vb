@@ -238,13 +238,13 @@ Partial Public Class Form1
                     ch_Teki1_1_V2_Tw_Val1_0_0_x(Kazu0, Kazu1) += CInt(ch_Teki1_1_V2_Tw_Val1_0_0_dx(Kazu0, Kazu1) * Math.Cos(ch_Teki1_1_V2_Tw_Val1_0_0_dr(Kazu0, Kazu1)))
                     ch_Teki1_1_V2_Tw_Val1_0_0_y(Kazu0, Kazu1) += CInt(ch_Teki1_1_V2_Tw_Val1_0_0_dy(Kazu0, Kazu1) * Math.Sin(ch_Teki1_1_V2_Tw_Val1_0_0_dr(Kazu0, Kazu1)))
 
-                    ' Shots get a 60 pixel margin beyond the 0 to B270 by 0 to B480 area before
+                    ' Shots get a 60 pixel margin beyond the 0 to m_Screen_Width by 0 to m_Screen_Height area before
                     ' being parked.
-                    If ch_Teki1_1_V2_Tw_Val1_0_0_x(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V2_Tw_Val1_0_0_x(Kazu0, Kazu1) >= B270 + 60 Or ch_Teki1_1_V2_Tw_Val1_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V2_Tw_Val1_0_0_y(Kazu0, Kazu1) >= B480 + 60 Then
-                        ' This is the same idle spot the init routine uses. With B480 = 480 the y
+                    If ch_Teki1_1_V2_Tw_Val1_0_0_x(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V2_Tw_Val1_0_0_x(Kazu0, Kazu1) >= m_Screen_Width + 60 Or ch_Teki1_1_V2_Tw_Val1_0_0_y(Kazu0, Kazu1) <= -60 Or ch_Teki1_1_V2_Tw_Val1_0_0_y(Kazu0, Kazu1) >= m_Screen_Height + 60 Then
+                        ' This is the same idle spot the init routine uses. With m_Screen_Height = 480 the y
                         ' value is 235.
-                        ch_Teki1_1_V2_Tw_Val1_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                        ch_Teki1_1_V2_Tw_Val1_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                        ch_Teki1_1_V2_Tw_Val1_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                        ch_Teki1_1_V2_Tw_Val1_0_0_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V2_Tw_Val1_0_0_dx(Kazu0, Kazu1) = 0
                         ch_Teki1_1_V2_Tw_Val1_0_0_dy(Kazu0, Kazu1) = 0
                         ' Clearing active frees the slot for the next volley.
@@ -281,8 +281,8 @@ Partial Public Class Form1
         For Kazu0 As Integer = 0 To ch_Teki1_1_MAX
             For Kazu1 As Integer = 0 To 39
 
-                ch_Teki1_1_V4_Tw_Val0_0_0_x(Kazu0, Kazu1) = B270 + 2550
-                ch_Teki1_1_V4_Tw_Val0_0_0_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ch_Teki1_1_V4_Tw_Val0_0_0_x(Kazu0, Kazu1) = m_Screen_Width + 2550
+                ch_Teki1_1_V4_Tw_Val0_0_0_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V4_Tw_Val0_0_0_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V4_Tw_Val0_0_0_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V4_Tw_Val0_0_0_dr(Kazu0, Kazu1) = 0

@@ -214,17 +214,17 @@ Partial Public Class Form1
 
                     '②敵が移動範囲外のとき終了する。
                     If (ch_Teki1_1_V4_Tw_Val0_0_0_x(i0, i1) <= -60 Or _
-                        ch_Teki1_1_V4_Tw_Val0_0_0_x(i0, i1) >= B270 + 60 Or _
+                        ch_Teki1_1_V4_Tw_Val0_0_0_x(i0, i1) >= m_Screen_Width + 60 Or _
                         ch_Teki1_1_V4_Tw_Val0_0_0_y(i0, i1) <= -60 Or _
-                        ch_Teki1_1_V4_Tw_Val0_0_0_y(i0, i1) >= B480 + 60) Then
+                        ch_Teki1_1_V4_Tw_Val0_0_0_y(i0, i1) >= m_Screen_Height + 60) Then
                         ' Parks the slot at the same place InitTeki1_1_V4_Tw_Val1_0_0 uses. dr and
                         ' drt keep their last values. A slot made active again without a new x
-                        ' would be culled on its next call, because B270 + 2550 is past the B270 +
+                        ' would be culled on its next call, because m_Screen_Width + 2550 is past the m_Screen_Width +
                         ' 60 margin.
-                        ch_Teki1_1_V4_Tw_Val0_0_0_x(i0, i1) = B270 + 2550
-                        ' / is floating division, so with B480 = 480 this is CInt(235.0) = 235. An
-                        ' odd B480 gives a .5 value, which CInt rounds to the even integer.
-                        ch_Teki1_1_V4_Tw_Val0_0_0_y(i0, i1) = CInt((B480 - 10) / 2)
+                        ch_Teki1_1_V4_Tw_Val0_0_0_x(i0, i1) = m_Screen_Width + 2550
+                        ' / is floating division, so with m_Screen_Height = 480 this is CInt(235.0) = 235. An
+                        ' odd m_Screen_Height gives a .5 value, which CInt rounds to the even integer.
+                        ch_Teki1_1_V4_Tw_Val0_0_0_y(i0, i1) = CInt((m_Screen_Height - 10) / 2)
                         ch_Teki1_1_V4_Tw_Val0_0_0_dx(i0, i1) = 0
                         ch_Teki1_1_V4_Tw_Val0_0_0_dy(i0, i1) = 0
                         ch_Teki1_1_V4_Tw_Val0_0_0_active(i0, i1) = 0
@@ -275,8 +275,8 @@ Partial Public Class Form1
         ' timers and explosion state.
         For i0 = 0 To ch_Teki1_1_MAX
             For i1 = 0 To 39
-                ch_Teki1_1_V4_Tw_Val1_0_0_x(i0, i1) = B270 + 2550 '敵のX座標(0～39)
-                ch_Teki1_1_V4_Tw_Val1_0_0_y(i0, i1) = CInt((B480 - 10) / 2) '敵のY座標(0～39)
+                ch_Teki1_1_V4_Tw_Val1_0_0_x(i0, i1) = m_Screen_Width + 2550 '敵のX座標(0～39)
+                ch_Teki1_1_V4_Tw_Val1_0_0_y(i0, i1) = CInt((m_Screen_Height - 10) / 2) '敵のY座標(0～39)
                 ch_Teki1_1_V4_Tw_Val1_0_0_dx(i0, i1) = 0 '敵の移動量X(0～39)
                 ch_Teki1_1_V4_Tw_Val1_0_0_dy(i0, i1) = 0 '敵の移動量Y(0～39)
                 ch_Teki1_1_V4_Tw_Val1_0_0_dr(i0, i1) = 0 '敵の移動方向(ラジアン)(0～39)

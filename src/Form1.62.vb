@@ -198,16 +198,16 @@ Partial Public Class Form1
 
                     ' A bullet may go 60 pixels past any edge before it is retired, so a bullet
                     ' that is partly off screen keeps flying.
-                    If ch_Teki1_1_V4_Tw_Val1_0_0_x(ch_i, ch_j) <= -60 Or ch_Teki1_1_V4_Tw_Val1_0_0_x(ch_i, ch_j) >= B270 + 60 Or
-                        ch_Teki1_1_V4_Tw_Val1_0_0_y(ch_i, ch_j) <= -60 Or ch_Teki1_1_V4_Tw_Val1_0_0_y(ch_i, ch_j) >= B480 + 60 Then
+                    If ch_Teki1_1_V4_Tw_Val1_0_0_x(ch_i, ch_j) <= -60 Or ch_Teki1_1_V4_Tw_Val1_0_0_x(ch_i, ch_j) >= m_Screen_Width + 60 Or
+                        ch_Teki1_1_V4_Tw_Val1_0_0_y(ch_i, ch_j) <= -60 Or ch_Teki1_1_V4_Tw_Val1_0_0_y(ch_i, ch_j) >= m_Screen_Height + 60 Then
 
                         ' A retired bullet is parked far to the right with zero speed and marked
                         ' inactive. This is the same resting state the init routine gives a fresh
                         ' slot.
-                        ch_Teki1_1_V4_Tw_Val1_0_0_x(ch_i, ch_j) = B270 + 2550
+                        ch_Teki1_1_V4_Tw_Val1_0_0_x(ch_i, ch_j) = m_Screen_Width + 2550
                         ' "/" is floating division, and assigning the result to an Integer rounds
-                        ' half to even. An odd B480 such as 481 gives 236.
-                        ch_Teki1_1_V4_Tw_Val1_0_0_y(ch_i, ch_j) = (B480 - 10) / 2
+                        ' half to even. An odd m_Screen_Height such as 481 gives 236.
+                        ch_Teki1_1_V4_Tw_Val1_0_0_y(ch_i, ch_j) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V4_Tw_Val1_0_0_dx(ch_i, ch_j) = 0
                         ch_Teki1_1_V4_Tw_Val1_0_0_dy(ch_i, ch_j) = 0
                         ch_Teki1_1_V4_Tw_Val1_0_0_active(ch_i, ch_j) = 0
@@ -254,8 +254,8 @@ Partial Public Class Form1
         Do
             ch_j = 0
             Do
-                ch_Teki1_1_V4_Tw_Val2_0_0_x(ch_i, ch_j) = B270 + 2550
-                ch_Teki1_1_V4_Tw_Val2_0_0_y(ch_i, ch_j) = (B480 - 10) / 2
+                ch_Teki1_1_V4_Tw_Val2_0_0_x(ch_i, ch_j) = m_Screen_Width + 2550
+                ch_Teki1_1_V4_Tw_Val2_0_0_y(ch_i, ch_j) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V4_Tw_Val2_0_0_dx(ch_i, ch_j) = 0
                 ch_Teki1_1_V4_Tw_Val2_0_0_dy(ch_i, ch_j) = 0
                 ch_Teki1_1_V4_Tw_Val2_0_0_dr(ch_i, ch_j) = 0
@@ -451,11 +451,11 @@ Partial Public Class Form1
                     ch_Teki1_1_V4_Tw_Val2_0_0_x(ch_i, ch_j) += CInt(ch_Teki1_1_V4_Tw_Val2_0_0_dx(ch_i, ch_j) * Math.Cos(ch_Teki1_1_V4_Tw_Val2_0_0_dr(ch_i, ch_j)))
                     ch_Teki1_1_V4_Tw_Val2_0_0_y(ch_i, ch_j) += CInt(ch_Teki1_1_V4_Tw_Val2_0_0_dy(ch_i, ch_j) * Math.Sin(ch_Teki1_1_V4_Tw_Val2_0_0_dr(ch_i, ch_j)))
 
-                    If ch_Teki1_1_V4_Tw_Val2_0_0_x(ch_i, ch_j) <= -60 Or ch_Teki1_1_V4_Tw_Val2_0_0_x(ch_i, ch_j) >= B270 + 60 Or
-                        ch_Teki1_1_V4_Tw_Val2_0_0_y(ch_i, ch_j) <= -60 Or ch_Teki1_1_V4_Tw_Val2_0_0_y(ch_i, ch_j) >= B480 + 60 Then
+                    If ch_Teki1_1_V4_Tw_Val2_0_0_x(ch_i, ch_j) <= -60 Or ch_Teki1_1_V4_Tw_Val2_0_0_x(ch_i, ch_j) >= m_Screen_Width + 60 Or
+                        ch_Teki1_1_V4_Tw_Val2_0_0_y(ch_i, ch_j) <= -60 Or ch_Teki1_1_V4_Tw_Val2_0_0_y(ch_i, ch_j) >= m_Screen_Height + 60 Then
 
-                        ch_Teki1_1_V4_Tw_Val2_0_0_x(ch_i, ch_j) = B270 + 2550
-                        ch_Teki1_1_V4_Tw_Val2_0_0_y(ch_i, ch_j) = (B480 - 10) / 2
+                        ch_Teki1_1_V4_Tw_Val2_0_0_x(ch_i, ch_j) = m_Screen_Width + 2550
+                        ch_Teki1_1_V4_Tw_Val2_0_0_y(ch_i, ch_j) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V4_Tw_Val2_0_0_dx(ch_i, ch_j) = 0
                         ch_Teki1_1_V4_Tw_Val2_0_0_dy(ch_i, ch_j) = 0
                         ch_Teki1_1_V4_Tw_Val2_0_0_active(ch_i, ch_j) = 0

@@ -17,8 +17,8 @@ Partial Public Class Form1
 	''' <summary>
 	''' Resets all 323 x 60 slots (enemies 0 to ch_Teki1_1_MAX, slots 0 to 59) and the wave
 	''' counters. The arrays must already be allocated to at least these bounds. Every shot is
-	''' parked at x = B270 + 2550 and y = Round((B480 - 10) / 2). Math.Round rounds half to even:
-	''' B480 = 485 gives 237.5, stored as 238, and B480 = 487 gives 238.5, also stored as 238.
+	''' parked at x = m_Screen_Width + 2550 and y = Round((m_Screen_Height - 10) / 2). Math.Round rounds half to even:
+	''' m_Screen_Height = 485 gives 237.5, stored as 238, and m_Screen_Height = 487 gives 238.5, also stored as 238.
 	''' </summary>
 	Public Sub InitTeki1_1_V6_Tw_Val0_0_0()
 		
@@ -27,8 +27,8 @@ Partial Public Class Form1
 		
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To 59
-                ch_Teki1_1_V6_Tw_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_V6_Tw_Val0_0_0_y(i, j) = System.Math.Round((B480 - 10) / 2)
+                ch_Teki1_1_V6_Tw_Val0_0_0_x(i, j) = m_Screen_Width + 2550
+                ch_Teki1_1_V6_Tw_Val0_0_0_y(i, j) = System.Math.Round((m_Screen_Height - 10) / 2)
                 ch_Teki1_1_V6_Tw_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_V6_Tw_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_V6_Tw_Val0_0_0_dr(i, j) = 0

@@ -245,16 +245,16 @@ Partial Public Class Form1
                     ch_Teki1_1_V6_Tw_Val0_0_0_y(ii, jj) += CInt(ch_Teki1_1_V6_Tw_Val0_0_0_dy(ii, jj) * Math.Sin(ch_Teki1_1_V6_Tw_Val0_0_0_dr(ii, jj)))
 
                     ' Parking happens after the move and before the hit test. A bullet 60 or more
-                    ' pixels past any edge of the area from 0 to B270 and 0 to B480 is moved away
+                    ' pixels past any edge of the area from 0 to m_Screen_Width and 0 to m_Screen_Height is moved away
                     ' before it is tested against the ship.
-                    If ch_Teki1_1_V6_Tw_Val0_0_0_x(ii, jj) <= -60 Or ch_Teki1_1_V6_Tw_Val0_0_0_x(ii, jj) >= B270 + 60 Or
-                   ch_Teki1_1_V6_Tw_Val0_0_0_y(ii, jj) <= -60 Or ch_Teki1_1_V6_Tw_Val0_0_0_y(ii, jj) >= B480 + 60 Then
+                    If ch_Teki1_1_V6_Tw_Val0_0_0_x(ii, jj) <= -60 Or ch_Teki1_1_V6_Tw_Val0_0_0_x(ii, jj) >= m_Screen_Width + 60 Or
+                   ch_Teki1_1_V6_Tw_Val0_0_0_y(ii, jj) <= -60 Or ch_Teki1_1_V6_Tw_Val0_0_0_y(ii, jj) >= m_Screen_Height + 60 Then
                         ' The hit test below still runs on this frame for a parked bullet. Its x
-                        ' of B270 + 2550 falls inside the ship box only if ch_Jiki1_1_Px lies
-                        ' between B270 + 2505 and B270 + 2535. For y, B480 = 481 gives CInt(471 /
+                        ' of m_Screen_Width + 2550 falls inside the ship box only if ch_Jiki1_1_Px lies
+                        ' between m_Screen_Width + 2505 and m_Screen_Width + 2535. For y, m_Screen_Height = 481 gives CInt(471 /
                         ' 2) = CInt(235.5) = 236.
-                        ch_Teki1_1_V6_Tw_Val0_0_0_x(ii, jj) = B270 + 2550
-                        ch_Teki1_1_V6_Tw_Val0_0_0_y(ii, jj) = CInt((B480 - 10) / 2)
+                        ch_Teki1_1_V6_Tw_Val0_0_0_x(ii, jj) = m_Screen_Width + 2550
+                        ch_Teki1_1_V6_Tw_Val0_0_0_y(ii, jj) = CInt((m_Screen_Height - 10) / 2)
                         ch_Teki1_1_V6_Tw_Val0_0_0_dx(ii, jj) = 0
                         ch_Teki1_1_V6_Tw_Val0_0_0_dy(ii, jj) = 0
                         ch_Teki1_1_V6_Tw_Val0_0_0_active(ii, jj) = 0

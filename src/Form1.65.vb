@@ -13,10 +13,10 @@ Partial Public Class Form1
 
             For Kazu1 = 0 To 59
 
-                ch_Teki1_1_V6_Tw_Val0_0_1_x(Kazu0, Kazu1) = B270 + 2550
+                ch_Teki1_1_V6_Tw_Val0_0_1_x(Kazu0, Kazu1) = m_Screen_Width + 2550
                 ' The division is floating point and the result is rounded into an Integer, so
-                ' with B480 = 480 this gives 470 / 2 = 235.
-                ch_Teki1_1_V6_Tw_Val0_0_1_y(Kazu0, Kazu1) = (B480 - 10) / 2
+                ' with m_Screen_Height = 480 this gives 470 / 2 = 235.
+                ch_Teki1_1_V6_Tw_Val0_0_1_y(Kazu0, Kazu1) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V6_Tw_Val0_0_1_dx(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V6_Tw_Val0_0_1_dy(Kazu0, Kazu1) = 0
                 ch_Teki1_1_V6_Tw_Val0_0_1_dr(Kazu0, Kazu1) = 0

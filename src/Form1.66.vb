@@ -253,12 +253,12 @@ Partial Public Class Form1
                     ch_Teki1_1_V6_Tw_Val0_0_1_y(p, i) += CInt(ch_Teki1_1_V6_Tw_Val0_0_1_dy(p, i) * Math.Sin(ch_Teki1_1_V6_Tw_Val0_0_1_dr(p, i)))
                     ' Bullets get a 60-pixel margin beyond each edge before removal, so a bullet
                     ' partly off screen keeps flying.
-                    If ch_Teki1_1_V6_Tw_Val0_0_1_x(p, i) <= 0 - 60 Or ch_Teki1_1_V6_Tw_Val0_0_1_x(p, i) >= B270 + 60 Or ch_Teki1_1_V6_Tw_Val0_0_1_y(p, i) <= 0 - 60 Or ch_Teki1_1_V6_Tw_Val0_0_1_y(p, i) >= B480 + 60 Then
+                    If ch_Teki1_1_V6_Tw_Val0_0_1_x(p, i) <= 0 - 60 Or ch_Teki1_1_V6_Tw_Val0_0_1_x(p, i) >= m_Screen_Width + 60 Or ch_Teki1_1_V6_Tw_Val0_0_1_y(p, i) <= 0 - 60 Or ch_Teki1_1_V6_Tw_Val0_0_1_y(p, i) >= m_Screen_Height + 60 Then
                         ' Parks the bullet far right and vertically centred, stopped and inactive.
-                        ' With B480 = 480 the y is (480 - 10) / 2 = 235. The init routine uses the
+                        ' With m_Screen_Height = 480 the y is (480 - 10) / 2 = 235. The init routine uses the
                         ' same spot.
-                        ch_Teki1_1_V6_Tw_Val0_0_1_x(p, i) = (B270 + (2550 * 1))
-                        ch_Teki1_1_V6_Tw_Val0_0_1_y(p, i) = (B480 - 10) / 2
+                        ch_Teki1_1_V6_Tw_Val0_0_1_x(p, i) = (m_Screen_Width + (2550 * 1))
+                        ch_Teki1_1_V6_Tw_Val0_0_1_y(p, i) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V6_Tw_Val0_0_1_dx(p, i) = 0
                         ch_Teki1_1_V6_Tw_Val0_0_1_dy(p, i) = 0
                         ch_Teki1_1_V6_Tw_Val0_0_1_active(p, i) = 0
@@ -290,7 +290,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Resets every slot of set 2 to the parked, inactive state and clears each p's counter. The
-    ''' arrays must be allocated first. B270 and B480 must already hold their values, because the
+    ''' arrays must be allocated first. m_Screen_Width and m_Screen_Height must already hold their values, because the
     ''' park position is computed from them.
     ''' </summary>
     Public Sub InitTeki1_1_V6_Tw_Val0_0_2()
@@ -298,10 +298,10 @@ Partial Public Class Form1
         Dim i As Integer
         For p = 0 To ch_Teki1_1_MAX
             For i = 0 To 59
-                ch_Teki1_1_V6_Tw_Val0_0_2_x(p, i) = (B270 + (2550 * 1))
+                ch_Teki1_1_V6_Tw_Val0_0_2_x(p, i) = (m_Screen_Width + (2550 * 1))
                 ' "/" divides as Double, and the assignment rounds to Integer with halves going to
-                ' even. B480 = 481 gives 235.5, which rounds to 236.
-                ch_Teki1_1_V6_Tw_Val0_0_2_y(p, i) = (B480 - 10) / 2
+                ' even. m_Screen_Height = 481 gives 235.5, which rounds to 236.
+                ch_Teki1_1_V6_Tw_Val0_0_2_y(p, i) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V6_Tw_Val0_0_2_dx(p, i) = 0
                 ch_Teki1_1_V6_Tw_Val0_0_2_dy(p, i) = 0
                 ch_Teki1_1_V6_Tw_Val0_0_2_dr(p, i) = 0.0

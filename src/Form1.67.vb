@@ -311,14 +311,14 @@ Partial Public Class Form1
                     ch_Teki1_1_V6_Tw_Val0_0_2_x(i, j) += CInt(ch_Teki1_1_V6_Tw_Val0_0_2_dx(i, j) * Math.Cos(ch_Teki1_1_V6_Tw_Val0_0_2_dr(i, j)))
                     ch_Teki1_1_V6_Tw_Val0_0_2_y(i, j) += CInt(ch_Teki1_1_V6_Tw_Val0_0_2_dy(i, j) * Math.Sin(ch_Teki1_1_V6_Tw_Val0_0_2_dr(i, j)))
 
-                    ' A bullet more than 60 past any edge is parked at x = B270 + 2550 and
+                    ' A bullet more than 60 past any edge is parked at x = m_Screen_Width + 2550 and
                     ' stopped. The hit test below still runs on that same frame, so the parked
                     ' point must stay outside the ship's box.
-                    If ch_Teki1_1_V6_Tw_Val0_0_2_x(i, j) <= -60 Or ch_Teki1_1_V6_Tw_Val0_0_2_x(i, j) >= B270 + 60 Or ch_Teki1_1_V6_Tw_Val0_0_2_y(i, j) <= -60 Or ch_Teki1_1_V6_Tw_Val0_0_2_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_V6_Tw_Val0_0_2_x(i, j) = B270 + 2550
+                    If ch_Teki1_1_V6_Tw_Val0_0_2_x(i, j) <= -60 Or ch_Teki1_1_V6_Tw_Val0_0_2_x(i, j) >= m_Screen_Width + 60 Or ch_Teki1_1_V6_Tw_Val0_0_2_y(i, j) <= -60 Or ch_Teki1_1_V6_Tw_Val0_0_2_y(i, j) >= m_Screen_Height + 60 Then
+                        ch_Teki1_1_V6_Tw_Val0_0_2_x(i, j) = m_Screen_Width + 2550
                         ' / is floating division, and the result is rounded on assignment; for
-                        ' example, B480 = 480 gives 235.
-                        ch_Teki1_1_V6_Tw_Val0_0_2_y(i, j) = (B480 - 10) / 2
+                        ' example, m_Screen_Height = 480 gives 235.
+                        ch_Teki1_1_V6_Tw_Val0_0_2_y(i, j) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V6_Tw_Val0_0_2_dx(i, j) = 0
                         ch_Teki1_1_V6_Tw_Val0_0_2_dy(i, j) = 0
 
@@ -356,8 +356,8 @@ Partial Public Class Form1
 
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To 79
-                ch_Teki1_1_V8_Tw_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_V8_Tw_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                ch_Teki1_1_V8_Tw_Val0_0_0_x(i, j) = m_Screen_Width + 2550
+                ch_Teki1_1_V8_Tw_Val0_0_0_y(i, j) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V8_Tw_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_V8_Tw_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_V8_Tw_Val0_0_0_dr(i, j) = 0

@@ -210,9 +210,9 @@ Partial Public Class Form1
                     ch_Teki1_1_V8_Tw_Val0_0_0_y(ie2, ie1) += CInt(ch_Teki1_1_V8_Tw_Val0_0_0_dy(ie2, ie1) * Math.Sin(ch_Teki1_1_V8_Tw_Val0_0_0_dr(ie2, ie1)))
 
                     '検証
-                    If (ch_Teki1_1_V8_Tw_Val0_0_0_x(ie2, ie1) <= -60 Or ch_Teki1_1_V8_Tw_Val0_0_0_x(ie2, ie1) >= (B270 + 60) Or ch_Teki1_1_V8_Tw_Val0_0_0_y(ie2, ie1) <= -60 Or ch_Teki1_1_V8_Tw_Val0_0_0_y(ie2, ie1) >= (B480 + 60)) Then
-                        ch_Teki1_1_V8_Tw_Val0_0_0_x(ie2, ie1) = B270 + 2550
-                        ch_Teki1_1_V8_Tw_Val0_0_0_y(ie2, ie1) = (B480 - 10) / 2
+                    If (ch_Teki1_1_V8_Tw_Val0_0_0_x(ie2, ie1) <= -60 Or ch_Teki1_1_V8_Tw_Val0_0_0_x(ie2, ie1) >= (m_Screen_Width + 60) Or ch_Teki1_1_V8_Tw_Val0_0_0_y(ie2, ie1) <= -60 Or ch_Teki1_1_V8_Tw_Val0_0_0_y(ie2, ie1) >= (m_Screen_Height + 60)) Then
+                        ch_Teki1_1_V8_Tw_Val0_0_0_x(ie2, ie1) = m_Screen_Width + 2550
+                        ch_Teki1_1_V8_Tw_Val0_0_0_y(ie2, ie1) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V8_Tw_Val0_0_0_dx(ie2, ie1) = 0
                         ch_Teki1_1_V8_Tw_Val0_0_0_dy(ie2, ie1) = 0
                         ch_Teki1_1_V8_Tw_Val0_0_0_active(ie2, ie1) = 0
@@ -253,8 +253,8 @@ Partial Public Class Form1
 
                 ' Parked slots sit far past the right edge with zero speed and active = 0. The Put
                 ' routines only refill slots in this state.
-                ch_Teki1_1_V10_Tw_Val0_0_0_x(ie2, ie1) = B270 + 2550
-                ch_Teki1_1_V10_Tw_Val0_0_0_y(ie2, ie1) = (B480 - 10) / 2
+                ch_Teki1_1_V10_Tw_Val0_0_0_x(ie2, ie1) = m_Screen_Width + 2550
+                ch_Teki1_1_V10_Tw_Val0_0_0_y(ie2, ie1) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V10_Tw_Val0_0_0_dx(ie2, ie1) = 0
                 ch_Teki1_1_V10_Tw_Val0_0_0_dy(ie2, ie1) = 0
                 ch_Teki1_1_V10_Tw_Val0_0_0_dr(ie2, ie1) = 0

@@ -135,15 +135,15 @@ Partial Public Class Form1
                     ch_Teki1_1_V10_Tw_Val0_0_0_x(i, j) += CInt(ch_Teki1_1_V10_Tw_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_V10_Tw_Val0_0_0_dr(i, j)))
                     ch_Teki1_1_V10_Tw_Val0_0_0_y(i, j) += CInt(ch_Teki1_1_V10_Tw_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V10_Tw_Val0_0_0_dr(i, j)))
 
-                    ' A bullet more than 60 pixels past any edge of the 0..B270 by 0..B480 area is
+                    ' A bullet more than 60 pixels past any edge of the 0..m_Screen_Width by 0..m_Screen_Height area is
                     ' parked far to the right, stopped and made inactive, which frees its slot for
                     ' reuse.
-                    If (ch_Teki1_1_V10_Tw_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V10_Tw_Val0_0_0_x(i, j) >= B270 + 60 Or
-                        ch_Teki1_1_V10_Tw_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V10_Tw_Val0_0_0_y(i, j) >= B480 + 60) Then
-                        ch_Teki1_1_V10_Tw_Val0_0_0_x(i, j) = B270 + 2550
-                        ' (B480 - 10) / 2 is floating division and CInt rounds half to even. For
-                        ' example, B480 = 480 gives 235, and 481 gives 236 (235.5 rounds to 236).
-                        ch_Teki1_1_V10_Tw_Val0_0_0_y(i, j) = CInt((B480 - 10) / 2)
+                    If (ch_Teki1_1_V10_Tw_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V10_Tw_Val0_0_0_x(i, j) >= m_Screen_Width + 60 Or
+                        ch_Teki1_1_V10_Tw_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V10_Tw_Val0_0_0_y(i, j) >= m_Screen_Height + 60) Then
+                        ch_Teki1_1_V10_Tw_Val0_0_0_x(i, j) = m_Screen_Width + 2550
+                        ' (m_Screen_Height - 10) / 2 is floating division and CInt rounds half to even. For
+                        ' example, m_Screen_Height = 480 gives 235, and 481 gives 236 (235.5 rounds to 236).
+                        ch_Teki1_1_V10_Tw_Val0_0_0_y(i, j) = CInt((m_Screen_Height - 10) / 2)
                         ch_Teki1_1_V10_Tw_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_V10_Tw_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_V10_Tw_Val0_0_0_active(i, j) = 0
@@ -185,8 +185,8 @@ Partial Public Class Form1
         Dim j As Integer
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To 119
-                ch_Teki1_1_V12_Tw_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_V12_Tw_Val0_0_0_y(i, j) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_V12_Tw_Val0_0_0_x(i, j) = m_Screen_Width + 2550
+                ch_Teki1_1_V12_Tw_Val0_0_0_y(i, j) = CInt((m_Screen_Height - 10) / 2)
                 ch_Teki1_1_V12_Tw_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_V12_Tw_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_V12_Tw_Val0_0_0_dr(i, j) = 0

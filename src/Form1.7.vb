@@ -1352,7 +1352,7 @@ Partial Public Class Form1
 				ch_Jiki1_1_Shot1_1_Py(iShot) = ch_Jiki1_1_Shot1_1_Py(iShot) + CInt(ch_Jiki1_1_Shot1_1_Dy(iShot) * Math.Sin(ch_Jiki1_1_Shot1_1_Dr(iShot)))
 				
 				'Shot画面外なら消滅(Active＝0)
-				If ch_Jiki1_1_Shot1_1_Px(iShot) <= -130 Or ch_Jiki1_1_Shot1_1_Px(iShot) >= B270 + 100 Or ch_Jiki1_1_Shot1_1_Py(iShot) <= -100 Or ch_Jiki1_1_Shot1_1_Py(iShot) >= B480 + 400 Then
+				If ch_Jiki1_1_Shot1_1_Px(iShot) <= -130 Or ch_Jiki1_1_Shot1_1_Px(iShot) >= m_Screen_Width + 100 Or ch_Jiki1_1_Shot1_1_Py(iShot) <= -100 Or ch_Jiki1_1_Shot1_1_Py(iShot) >= m_Screen_Height + 400 Then
 					
 					' Active is cleared below, but the enemy loop further down still runs for this
 					' shot in the same frame. Moving the shot to -5550,-5550 first makes those hit

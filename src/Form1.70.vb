@@ -159,11 +159,11 @@ Partial Public Class Form1
                     ch_Teki1_1_V12_Tw_Val0_0_0_x(i, j) += CInt(ch_Teki1_1_V12_Tw_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_V12_Tw_Val0_0_0_dr(i, j)))
                     ch_Teki1_1_V12_Tw_Val0_0_0_y(i, j) += CInt(ch_Teki1_1_V12_Tw_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V12_Tw_Val0_0_0_dr(i, j)))
                     ' A bullet must pass 60 pixels beyond either edge before it counts as gone.
-                    If ch_Teki1_1_V12_Tw_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V12_Tw_Val0_0_0_x(i, j) >= B270 + 60 Or ch_Teki1_1_V12_Tw_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V12_Tw_Val0_0_0_y(i, j) >= B480 + 60 Then
-                        ' Parked far to the right at mid-height: B480 = 480 gives y = 235.
+                    If ch_Teki1_1_V12_Tw_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V12_Tw_Val0_0_0_x(i, j) >= m_Screen_Width + 60 Or ch_Teki1_1_V12_Tw_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V12_Tw_Val0_0_0_y(i, j) >= m_Screen_Height + 60 Then
+                        ' Parked far to the right at mid-height: m_Screen_Height = 480 gives y = 235.
                         ' InitTeki1_1_V2_Bw_Val0_0_0 uses the same spot.
-                        ch_Teki1_1_V12_Tw_Val0_0_0_x(i, j) = B270 + (2550)
-                        ch_Teki1_1_V12_Tw_Val0_0_0_y(i, j) = CInt((B480 - 10) / 2)
+                        ch_Teki1_1_V12_Tw_Val0_0_0_x(i, j) = m_Screen_Width + (2550)
+                        ch_Teki1_1_V12_Tw_Val0_0_0_y(i, j) = CInt((m_Screen_Height - 10) / 2)
                         ' Zeroed speeds keep a parked bullet still.
                         ch_Teki1_1_V12_Tw_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_V12_Tw_Val0_0_0_dy(i, j) = 0
@@ -202,8 +202,8 @@ Partial Public Class Form1
         Dim j As Integer
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To 19
-                ch_Teki1_1_V2_Bw_Val0_0_0_x(i, j) = B270 + 2550
-                ch_Teki1_1_V2_Bw_Val0_0_0_y(i, j) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_V2_Bw_Val0_0_0_x(i, j) = m_Screen_Width + 2550
+                ch_Teki1_1_V2_Bw_Val0_0_0_y(i, j) = CInt((m_Screen_Height - 10) / 2)
                 ch_Teki1_1_V2_Bw_Val0_0_0_dx(i, j) = 0
                 ch_Teki1_1_V2_Bw_Val0_0_0_dy(i, j) = 0
                 ch_Teki1_1_V2_Bw_Val0_0_0_dr(i, j) = 0

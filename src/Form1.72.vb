@@ -316,16 +316,16 @@ Partial Public Class Form1
 					ch_Teki1_1_V2_Bw_Val0_0_0_x(tzi, ze) = ch_Teki1_1_V2_Bw_Val0_0_0_x(tzi, ze) + CInt(ch_Teki1_1_V2_Bw_Val0_0_0_dx(tzi, ze) * Math.Cos(ch_Teki1_1_V2_Bw_Val0_0_0_dr(tzi, ze)))
 					ch_Teki1_1_V2_Bw_Val0_0_0_y(tzi, ze) = ch_Teki1_1_V2_Bw_Val0_0_0_y(tzi, ze) + CInt(ch_Teki1_1_V2_Bw_Val0_0_0_dy(tzi, ze) * Math.Sin(ch_Teki1_1_V2_Bw_Val0_0_0_dr(tzi, ze)))
 					
-					' Bullets are removed only once they are 60 px beyond the B270 × B480 area.
+					' Bullets are removed only once they are 60 px beyond the m_Screen_Width × m_Screen_Height area.
 					' This lets them leave the screen fully before they disappear.
-					If ch_Teki1_1_V2_Bw_Val0_0_0_x(tzi, ze) <= -60 Or ch_Teki1_1_V2_Bw_Val0_0_0_x(tzi, ze) >= B270 + 60 Or ch_Teki1_1_V2_Bw_Val0_0_0_y(tzi, ze) <= -60 Or ch_Teki1_1_V2_Bw_Val0_0_0_y(tzi, ze) >= B480 + 60 Then
+					If ch_Teki1_1_V2_Bw_Val0_0_0_x(tzi, ze) <= -60 Or ch_Teki1_1_V2_Bw_Val0_0_0_x(tzi, ze) >= m_Screen_Width + 60 Or ch_Teki1_1_V2_Bw_Val0_0_0_y(tzi, ze) <= -60 Or ch_Teki1_1_V2_Bw_Val0_0_0_y(tzi, ze) >= m_Screen_Height + 60 Then
 						' A removed bullet is parked far to the right with zero speed and active =
 						' 0, so the outer test skips it from then on. InitTeki1_1_V6 uses the same
 						' parking spot.
-						ch_Teki1_1_V2_Bw_Val0_0_0_x(tzi, ze) = B270 + 2550
-						' The division is floating point before CInt. For example, B480 = 480
+						ch_Teki1_1_V2_Bw_Val0_0_0_x(tzi, ze) = m_Screen_Width + 2550
+						' The division is floating point before CInt. For example, m_Screen_Height = 480
 						' gives 235.
-						ch_Teki1_1_V2_Bw_Val0_0_0_y(tzi, ze) = CInt((B480 - 10) / 2)
+						ch_Teki1_1_V2_Bw_Val0_0_0_y(tzi, ze) = CInt((m_Screen_Height - 10) / 2)
 						ch_Teki1_1_V2_Bw_Val0_0_0_dx(tzi, ze) = 0
 						ch_Teki1_1_V2_Bw_Val0_0_0_dy(tzi, ze) = 0
 						ch_Teki1_1_V2_Bw_Val0_0_0_active(tzi, ze) = 0
@@ -368,8 +368,8 @@ Partial Public Class Form1
 		
 		For tzi = 0 To ch_Teki1_1_MAX
 			For ze = 0 To 59
-				ch_Teki1_1_V6_Bw_Val0_0_0_x(tzi, ze) = B270 + 2550
-				ch_Teki1_1_V6_Bw_Val0_0_0_y(tzi, ze) = CInt((B480 - 10) / 2)
+				ch_Teki1_1_V6_Bw_Val0_0_0_x(tzi, ze) = m_Screen_Width + 2550
+				ch_Teki1_1_V6_Bw_Val0_0_0_y(tzi, ze) = CInt((m_Screen_Height - 10) / 2)
 				ch_Teki1_1_V6_Bw_Val0_0_0_dx(tzi, ze) = 0
 				ch_Teki1_1_V6_Bw_Val0_0_0_dy(tzi, ze) = 0
 				ch_Teki1_1_V6_Bw_Val0_0_0_dr(tzi, ze) = 0

@@ -216,13 +216,13 @@ Partial Public Class Form1
                     ch_Teki1_1_V6_Bw_Val0_0_0_y(i, j) += CInt(ch_Teki1_1_V6_Bw_Val0_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V6_Bw_Val0_0_0_dr(i, j)))
 
                     ' Leaving the area by more than 60 pixels on any side frees the slot. The
-                    ' bullet is parked at B270 + 2550 with zero speed and marked inactive, so
+                    ' bullet is parked at m_Screen_Width + 2550 with zero speed and marked inactive, so
                     ' spawning can reuse it.
-                    If ch_Teki1_1_V6_Bw_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V6_Bw_Val0_0_0_x(i, j) >= B270 + 60 Or ch_Teki1_1_V6_Bw_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V6_Bw_Val0_0_0_y(i, j) >= B480 + 60 Then
-                        ch_Teki1_1_V6_Bw_Val0_0_0_x(i, j) = B270 + 2550
+                    If ch_Teki1_1_V6_Bw_Val0_0_0_x(i, j) <= -60 Or ch_Teki1_1_V6_Bw_Val0_0_0_x(i, j) >= m_Screen_Width + 60 Or ch_Teki1_1_V6_Bw_Val0_0_0_y(i, j) <= -60 Or ch_Teki1_1_V6_Bw_Val0_0_0_y(i, j) >= m_Screen_Height + 60 Then
+                        ch_Teki1_1_V6_Bw_Val0_0_0_x(i, j) = m_Screen_Width + 2550
                         ' The division yields a Double that is rounded into the Integer array on
                         ' assignment.
-                        ch_Teki1_1_V6_Bw_Val0_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_V6_Bw_Val0_0_0_y(i, j) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V6_Bw_Val0_0_0_dx(i, j) = 0
                         ch_Teki1_1_V6_Bw_Val0_0_0_dy(i, j) = 0
                         ch_Teki1_1_V6_Bw_Val0_0_0_active(i, j) = 0
@@ -254,8 +254,8 @@ Partial Public Class Form1
     Sub InitTeki1_1_V6_Bw_Val1_0_0()
         For I As Integer = 0 To ch_Teki1_1_MAX
             For j As Integer = 0 To 59
-                ch_Teki1_1_V6_Bw_Val1_0_0_x(I, j) = B270 + 2550
-                ch_Teki1_1_V6_Bw_Val1_0_0_y(I, j) = (B480 - 10) / 2
+                ch_Teki1_1_V6_Bw_Val1_0_0_x(I, j) = m_Screen_Width + 2550
+                ch_Teki1_1_V6_Bw_Val1_0_0_y(I, j) = (m_Screen_Height - 10) / 2
                 ch_Teki1_1_V6_Bw_Val1_0_0_dx(I, j) = 0
                 ch_Teki1_1_V6_Bw_Val1_0_0_dy(I, j) = 0
                 ch_Teki1_1_V6_Bw_Val1_0_0_dr(I, j) = 0

@@ -266,14 +266,14 @@ Partial Public Class Form1
                     ' At speed 13 and 225 degrees, CInt(-9.19) gives -9 on each axis.
                     ch_Teki1_1_V6_Bw_Val1_0_0_x(i, j) += CInt(ch_Teki1_1_V6_Bw_Val1_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_V6_Bw_Val1_0_0_dr(i, j)))
                     ch_Teki1_1_V6_Bw_Val1_0_0_y(i, j) += CInt(ch_Teki1_1_V6_Bw_Val1_0_0_dy(i, j) * Math.Sin(ch_Teki1_1_V6_Bw_Val1_0_0_dr(i, j)))
-                    ' A bullet is dropped only once it is 60 pixels past an edge of the 0 to B270
-                    ' by 0 to B480 field. Bullets spawned or curving up to that margin outside
+                    ' A bullet is dropped only once it is 60 pixels past an edge of the 0 to m_Screen_Width
+                    ' by 0 to m_Screen_Height field. Bullets spawned or curving up to that margin outside
                     ' stay alive.
-                    If ch_Teki1_1_V6_Bw_Val1_0_0_x(i, j) <= 0 - 60 Or ch_Teki1_1_V6_Bw_Val1_0_0_x(i, j) >= B270 + 60 Or ch_Teki1_1_V6_Bw_Val1_0_0_y(i, j) <= 0 - 60 Or ch_Teki1_1_V6_Bw_Val1_0_0_y(i, j) >= B480 + 60 Then
+                    If ch_Teki1_1_V6_Bw_Val1_0_0_x(i, j) <= 0 - 60 Or ch_Teki1_1_V6_Bw_Val1_0_0_x(i, j) >= m_Screen_Width + 60 Or ch_Teki1_1_V6_Bw_Val1_0_0_y(i, j) <= 0 - 60 Or ch_Teki1_1_V6_Bw_Val1_0_0_y(i, j) >= m_Screen_Height + 60 Then
                         ' The bullet is parked far right of the field with zero speed. Setting
                         ' active to 0 frees the slot for the next PutTeki1_1_V6_Bw_Val1_0_0 call.
-                        ch_Teki1_1_V6_Bw_Val1_0_0_x(i, j) = B270 + 2550
-                        ch_Teki1_1_V6_Bw_Val1_0_0_y(i, j) = (B480 - 10) / 2
+                        ch_Teki1_1_V6_Bw_Val1_0_0_x(i, j) = m_Screen_Width + 2550
+                        ch_Teki1_1_V6_Bw_Val1_0_0_y(i, j) = (m_Screen_Height - 10) / 2
                         ch_Teki1_1_V6_Bw_Val1_0_0_dx(i, j) = 0
                         ch_Teki1_1_V6_Bw_Val1_0_0_dy(i, j) = 0
                         ch_Teki1_1_V6_Bw_Val1_0_0_active(i, j) = 0
@@ -306,8 +306,8 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_56_St1_V2_Tw_Enk_Val0_0_0()
         For i As Integer = 0 To 19
-            ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_x(i) = B270 + 2550
-            ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_y(i) = (B480 - 10) / 2
+            ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_x(i) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_y(i) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_dx(i) = 0
             ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_dy(i) = 0
             ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_dr(i) = 0

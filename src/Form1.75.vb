@@ -5,7 +5,7 @@ Partial Public Class Form1
     Public ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_cnt As Integer
     Public ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_cnt As Integer
     ''' <summary>
-    ''' The play field is (ch_Mp_Max_X + 1) * m_Mj by (ch_Mp_Max_Y + 1) * m_Mj, 800 by 600 like B270 and B480.
+    ''' The play field is (ch_Mp_Max_X + 1) * m_Mj by (ch_Mp_Max_Y + 1) * m_Mj, 800 by 600 like m_Screen_Width and m_Screen_Height.
     ''' </summary>
     Public m_Mj As Integer = 40
     Public ch_Mp_Max_X As Integer = 19

@@ -5,14 +5,14 @@ Partial Public Class Form1
     Public ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_cnt As Integer
 
     ''' <summary>
-    ''' Parks all 20 slots at x = B270 + 2550, mid-height and inactive, then zeroes the wave
+    ''' Parks all 20 slots at x = m_Screen_Width + 2550, mid-height and inactive, then zeroes the wave
     ''' counter, so the first wave comes on the tenth Set call.
     ''' </summary>
     Sub InitTeki1_1_56_St1_V2_Yw_Enk_Val0_0_0()
 
         For cnt As Integer = 0 To 19
-            ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_x(cnt) = B270 + 2550
-            ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_y(cnt) = (B480 - 10) / 2
+            ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_x(cnt) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_y(cnt) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_dx(cnt) = 0
             ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_dy(cnt) = 0
             ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_dr(cnt) = 0
@@ -146,9 +146,9 @@ Partial Public Class Form1
                 ' Leaving the area widened by 60 on every side parks the shot at its starting
                 ' off-screen spot and frees the slot. dr and drt are not cleared here; the next
                 ' Put sets them.
-                If ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_x(cnt) <= -60 Or ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_x(cnt) >= B270 + 60 Or ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_y(cnt) <= -60 Or ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_y(cnt) >= B480 + 60 Then
-                    ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_x(cnt) = B270 + 2550
-                    ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_y(cnt) = (B480 - 10) / 2
+                If ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_x(cnt) <= -60 Or ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_x(cnt) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_y(cnt) <= -60 Or ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_y(cnt) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_x(cnt) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_y(cnt) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_dx(cnt) = 0
                     ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_dy(cnt) = 0
                     ch_Teki1_1_56_St1_V2_Yw_Enk_Val0_0_0_active(cnt) = 0
@@ -180,8 +180,8 @@ Partial Public Class Form1
     Sub InitTeki1_1_56_St1_V8_Yw_Enk_Val0_0_0()
 
         For cnt As Integer = 0 To 79
-            ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_x(cnt) = B270 + 2550
-            ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_y(cnt) = (B480 - 10) / 2
+            ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_x(cnt) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_y(cnt) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_dx(cnt) = 0
             ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_dy(cnt) = 0
             ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_dr(cnt) = 0
@@ -374,9 +374,9 @@ Partial Public Class Form1
                 ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_x(cnt) = ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_x(cnt) + CInt(ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_dx(cnt) * Math.Cos(ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_dr(cnt)))
                 ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_y(cnt) = ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_y(cnt) + CInt(ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_dy(cnt) * Math.Sin(ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_dr(cnt)))
 
-                If ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_x(cnt) <= -60 Or ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_x(cnt) >= B270 + 60 Or ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_y(cnt) <= -60 Or ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_y(cnt) >= B480 + 60 Then
-                    ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_x(cnt) = B270 + 2550
-                    ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_y(cnt) = (B480 - 10) / 2
+                If ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_x(cnt) <= -60 Or ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_x(cnt) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_y(cnt) <= -60 Or ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_y(cnt) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_x(cnt) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_y(cnt) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_dx(cnt) = 0
                     ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_dy(cnt) = 0
                     ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_0_active(cnt) = 0
@@ -405,8 +405,8 @@ Partial Public Class Form1
     Sub InitTeki1_1_56_St1_V8_Yw_Enk_Val0_0_1()
 
         For cnt As Integer = 0 To 79
-            ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_x(cnt) = B270 + 2550
-            ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_y(cnt) = (B480 - 10) / 2
+            ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_x(cnt) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_y(cnt) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_dx(cnt) = 0
             ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_dy(cnt) = 0
             ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_dr(cnt) = 0

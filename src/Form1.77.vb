@@ -160,10 +160,10 @@ Partial Public Class Form1
 				ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_y(Kazu1) += CInt(ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_dy(Kazu1) * Math.Sin(ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_dr(Kazu1)))
 
 				' The 60-pixel margin lets a bullet leave the screen fully before removal. It is
-				' then parked at B270 + 2550 with zero speed and freed for reuse.
-				If ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_x(Kazu1) <= -60 Or ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_x(Kazu1) >= B270 + 60 Or ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_y(Kazu1) <= -60 Or ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_y(Kazu1) >= B480 + 60 Then
-					ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_x(Kazu1) = B270 + 2550
-					ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_y(Kazu1) = CInt((B480 - 10) / 2)
+				' then parked at m_Screen_Width + 2550 with zero speed and freed for reuse.
+				If ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_x(Kazu1) <= -60 Or ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_x(Kazu1) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_y(Kazu1) <= -60 Or ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_y(Kazu1) >= m_Screen_Height + 60 Then
+					ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_x(Kazu1) = m_Screen_Width + 2550
+					ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_y(Kazu1) = CInt((m_Screen_Height - 10) / 2)
 					ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_dx(Kazu1) = 0
 					ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_dy(Kazu1) = 0
 					ch_Teki1_1_56_St1_V8_Yw_Enk_Val0_0_1_active(Kazu1) = 0
@@ -197,8 +197,8 @@ Partial Public Class Form1
 
 		For Kazu1 As Integer = 0 To 19
 
-			ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_x(Kazu1) = B270 + 2550
-			ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_y(Kazu1) = CInt((B480 - 10) / 2)
+			ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_x(Kazu1) = m_Screen_Width + 2550
+			ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_y(Kazu1) = CInt((m_Screen_Height - 10) / 2)
 			ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_dx(Kazu1) = 0
 			ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_dy(Kazu1) = 0
 			ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_dr(Kazu1) = 0
@@ -291,9 +291,9 @@ Partial Public Class Form1
 				ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_x(Kazu1) += CInt(ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_dx(Kazu1) * Math.Cos(ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_dr(Kazu1)))
 				ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_y(Kazu1) += CInt(ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_dy(Kazu1) * Math.Sin(ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_dr(Kazu1)))
 
-				If ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_x(Kazu1) <= -60 Or ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_x(Kazu1) >= B270 + 60 Or ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_y(Kazu1) <= -60 Or ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_y(Kazu1) >= B480 + 60 Then
-					ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_x(Kazu1) = B270 + 2550
-					ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_y(Kazu1) = CInt((B480 - 10) / 2)
+				If ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_x(Kazu1) <= -60 Or ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_x(Kazu1) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_y(Kazu1) <= -60 Or ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_y(Kazu1) >= m_Screen_Height + 60 Then
+					ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_x(Kazu1) = m_Screen_Width + 2550
+					ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_y(Kazu1) = CInt((m_Screen_Height - 10) / 2)
 					ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_dx(Kazu1) = 0
 					ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_dy(Kazu1) = 0
 					ch_Teki1_1_56_St2_V2_Tw_Enk_Val0_0_0_active(Kazu1) = 0
@@ -319,8 +319,8 @@ Partial Public Class Form1
 
 		For Kazu1 As Integer = 0 To 39
 
-			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(Kazu1) = B270 + 2550
-			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(Kazu1) = CInt((B480 - 10) / 2)
+			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(Kazu1) = m_Screen_Width + 2550
+			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(Kazu1) = CInt((m_Screen_Height - 10) / 2)
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dx(Kazu1) = 0
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dy(Kazu1) = 0
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dr(Kazu1) = 0

@@ -69,12 +69,12 @@ Partial Public Class Form1
                 ' changing.
                 ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(i1) += CInt(ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dx(i1) * Math.Cos(ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dr(i1)))
                 ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(i1) += CInt(ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dy(i1) * Math.Sin(ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dr(i1)))
-                ' A bullet is cleared only after it passes 60 pixels outside the 0..B270 by
-                ' 0..B480 area.
-                If ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(i1) <= -60 Or ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(i1) >= B270 + 60 Or ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(i1) <= -60 Or ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(i1) >= B480 + 60 Then
+                ' A bullet is cleared only after it passes 60 pixels outside the 0..m_Screen_Width by
+                ' 0..m_Screen_Height area.
+                If ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(i1) <= -60 Or ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(i1) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(i1) <= -60 Or ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(i1) >= m_Screen_Height + 60 Then
                     ' These are the same parking values Init uses.
-                    ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(i1) = B270 + 255 * 10
-                    ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(i1) = (B480 - 10) / 2
+                    ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(i1) = m_Screen_Width + 255 * 10
+                    ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(i1) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dx(i1) = 0
                     ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dy(i1) = 0
                     ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_active(i1) = 0
@@ -97,12 +97,12 @@ Partial Public Class Form1
     End Sub
     ''' <summary>
     ''' Parks all 60 slots off to the right, inactive, and zeroes the pattern counter, so the arrays
-    ''' need at least 60 elements. For example, B480 = 480 gives a parked y of 235.
+    ''' need at least 60 elements. For example, m_Screen_Height = 480 gives a parked y of 235.
     ''' </summary>
     Sub InitTeki1_1_56_St2_V6_Tw_Enk_Val0_0_0()
         For i2 = 0 To 59
-            ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_x(i2) = B270 + 255 * 10
-            ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_y(i2) = (B480 - 10) / 2
+            ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_x(i2) = m_Screen_Width + 255 * 10
+            ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_y(i2) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_dx(i2) = 0
             ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_dy(i2) = 0
             ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_dr(i2) = 0

@@ -152,13 +152,13 @@ Partial Public Class Form1
                 ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_x(i0_01) += ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_dx(i0_01) * Math.Cos(ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_dr(i0_01))
                 ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_y(i0_01) += ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_dy(i0_01) * Math.Sin(ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_dr(i0_01))
 
-                ' Bounds carry a 60-pixel margin beyond 0..B270 and 0..B480 on every side.
-                If ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_x(i0_01) <= -60 Or ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_x(i0_01) >= B270 + 60 Or
-                   ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_y(i0_01) <= -60 Or ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_y(i0_01) >= B480 + 60 Then
+                ' Bounds carry a 60-pixel margin beyond 0..m_Screen_Width and 0..m_Screen_Height on every side.
+                If ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_x(i0_01) <= -60 Or ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_x(i0_01) >= m_Screen_Width + 60 Or
+                   ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_y(i0_01) <= -60 Or ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_y(i0_01) >= m_Screen_Height + 60 Then
                     ' The parked slot sits far right of the field at mid-height with zero speed.
                     ' dr and drt keep their values.
-                    ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_x(i0_01) = B270 + 2550
-                    ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_y(i0_01) = (B480 - 10) / 2
+                    ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_x(i0_01) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_y(i0_01) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_dx(i0_01) = 0
                     ch_Teki1_1_56_St2_V6_Tw_Enk_Val0_0_0_dy(i0_01) = 0
                     ' active = 0 frees the slot for the spawner. The hit test below still runs
@@ -195,8 +195,8 @@ Partial Public Class Form1
         Dim i0_01 As Integer
 
         For i0_01 = 0 To 35
-            ch_Teki1_1_56_V36_Val0_0_0_x(i0_01) = B270 + 2550
-            ch_Teki1_1_56_V36_Val0_0_0_y(i0_01) = (B480 - 10) / 2
+            ch_Teki1_1_56_V36_Val0_0_0_x(i0_01) = m_Screen_Width + 2550
+            ch_Teki1_1_56_V36_Val0_0_0_y(i0_01) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_V36_Val0_0_0_dx(i0_01) = 0
             ch_Teki1_1_56_V36_Val0_0_0_dy(i0_01) = 0
             ch_Teki1_1_56_V36_Val0_0_0_dr(i0_01) = 0
@@ -323,10 +323,10 @@ Partial Public Class Form1
                 ch_Teki1_1_56_V36_Val0_0_0_x(i0_01) += ch_Teki1_1_56_V36_Val0_0_0_dx(i0_01) * Math.Cos(ch_Teki1_1_56_V36_Val0_0_0_dr(i0_01))
                 ch_Teki1_1_56_V36_Val0_0_0_y(i0_01) += ch_Teki1_1_56_V36_Val0_0_0_dy(i0_01) * Math.Sin(ch_Teki1_1_56_V36_Val0_0_0_dr(i0_01))
 
-                If ch_Teki1_1_56_V36_Val0_0_0_x(i0_01) <= -60 Or ch_Teki1_1_56_V36_Val0_0_0_x(i0_01) >= B270 + 60 Or
-               ch_Teki1_1_56_V36_Val0_0_0_y(i0_01) <= -60 Or ch_Teki1_1_56_V36_Val0_0_0_y(i0_01) >= B480 + 60 Then
-                    ch_Teki1_1_56_V36_Val0_0_0_x(i0_01) = B270 + 2550
-                    ch_Teki1_1_56_V36_Val0_0_0_y(i0_01) = (B480 - 10) / 2
+                If ch_Teki1_1_56_V36_Val0_0_0_x(i0_01) <= -60 Or ch_Teki1_1_56_V36_Val0_0_0_x(i0_01) >= m_Screen_Width + 60 Or
+               ch_Teki1_1_56_V36_Val0_0_0_y(i0_01) <= -60 Or ch_Teki1_1_56_V36_Val0_0_0_y(i0_01) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_56_V36_Val0_0_0_x(i0_01) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_V36_Val0_0_0_y(i0_01) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_V36_Val0_0_0_dx(i0_01) = 0
                     ch_Teki1_1_56_V36_Val0_0_0_dy(i0_01) = 0
                     ch_Teki1_1_56_V36_Val0_0_0_active(i0_01) = 0
@@ -355,8 +355,8 @@ Partial Public Class Form1
         Dim i0_01 As Integer
 
         For i0_01 = 0 To 35
-            ch_Teki1_1_56_V36_Val0_0_1_x(i0_01) = B270 + 2550
-            ch_Teki1_1_56_V36_Val0_0_1_y(i0_01) = (B480 - 10) / 2
+            ch_Teki1_1_56_V36_Val0_0_1_x(i0_01) = m_Screen_Width + 2550
+            ch_Teki1_1_56_V36_Val0_0_1_y(i0_01) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_V36_Val0_0_1_dx(i0_01) = 0
             ch_Teki1_1_56_V36_Val0_0_1_dy(i0_01) = 0
             ch_Teki1_1_56_V36_Val0_0_1_dr(i0_01) = 0
@@ -434,10 +434,10 @@ Partial Public Class Form1
                 ch_Teki1_1_56_V36_Val0_0_1_x(i0_01) += ch_Teki1_1_56_V36_Val0_0_1_dx(i0_01) * Math.Cos(ch_Teki1_1_56_V36_Val0_0_1_dr(i0_01))
                 ch_Teki1_1_56_V36_Val0_0_1_y(i0_01) += ch_Teki1_1_56_V36_Val0_0_1_dy(i0_01) * Math.Sin(ch_Teki1_1_56_V36_Val0_0_1_dr(i0_01))
 
-                If ch_Teki1_1_56_V36_Val0_0_1_x(i0_01) <= -60 Or ch_Teki1_1_56_V36_Val0_0_1_x(i0_01) >= B270 + 60 Or
-               ch_Teki1_1_56_V36_Val0_0_1_y(i0_01) <= -60 Or ch_Teki1_1_56_V36_Val0_0_1_y(i0_01) >= B480 + 60 Then
-                    ch_Teki1_1_56_V36_Val0_0_1_x(i0_01) = B270 + 2550
-                    ch_Teki1_1_56_V36_Val0_0_1_y(i0_01) = (B480 - 10) / 2
+                If ch_Teki1_1_56_V36_Val0_0_1_x(i0_01) <= -60 Or ch_Teki1_1_56_V36_Val0_0_1_x(i0_01) >= m_Screen_Width + 60 Or
+               ch_Teki1_1_56_V36_Val0_0_1_y(i0_01) <= -60 Or ch_Teki1_1_56_V36_Val0_0_1_y(i0_01) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_56_V36_Val0_0_1_x(i0_01) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_V36_Val0_0_1_y(i0_01) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_V36_Val0_0_1_dx(i0_01) = 0
                     ch_Teki1_1_56_V36_Val0_0_1_dy(i0_01) = 0
                     ch_Teki1_1_56_V36_Val0_0_1_active(i0_01) = 0

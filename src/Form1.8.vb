@@ -55,8 +55,8 @@ Partial Public Class Form1
                         ' A zero Dy is replaced after the move, so such a spark rises 20 px a
                         ' frame from the next call on.
                         If ch_Jiki1_1_Stb1_1_Shot1_1_Dy(k, a, i) = 0 Then ch_Jiki1_1_Stb1_1_Shot1_1_Dy(k, a, i) = -20
-                        ' These sparks are dropped 100 px beyond WG1366 by HG768, not the B270 by
-                        ' B480 area the rays use.
+                        ' These sparks are dropped 100 px beyond WG1366 by HG768, not the m_Screen_Width by
+                        ' m_Screen_Height area the rays use.
                         If ch_Jiki1_1_Stb1_1_Shot1_1_Px(k, a, i) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_1_Px(k, a, i) >= WG1366 + 100 Or ch_Jiki1_1_Stb1_1_Shot1_1_Py(k, a, i) <= -100 Or ch_Jiki1_1_Stb1_1_Shot1_1_Py(k, a, i) >= HG768 + 100 Then
 
                             ch_Jiki1_1_Stb1_1_Shot1_1_Px(k, a, i) = -2550
@@ -315,18 +315,18 @@ Partial Public Class Form1
                                 End If
                             End If
                             If sp_bl_1y_Ray2_ww1_x(k, j) > _
-                              B270 + 800 Or _
+                              m_Screen_Width + 800 Or _
                                 sp_bl_1y_Ray2_ww1_x(k, j) < -800 Or _
                                 sp_bl_1y_Ray2_ww1_y(k, j) > _
-                                B480 + 800 Or _
+                                m_Screen_Height + 800 Or _
                                 sp_bl_1y_Ray2_ww1_y(k, j) < -800 Then
                                 sp_bl_1y_Ray2_ww1_active(k, j) = 2
                                 sp_bl_1y_Ray2_ww1_rot(k, j) = 0
                                 If sp_bl_1y_Ray2_ww1_x(k, 19) > _
-                                  B270 + 800 Or _
+                                  m_Screen_Width + 800 Or _
                                     sp_bl_1y_Ray2_ww1_x(k, 19) < -800 Or _
                                     sp_bl_1y_Ray2_ww1_y(k, 19) > _
-                                    B480 + 800 Or _
+                                    m_Screen_Height + 800 Or _
                                     sp_bl_1y_Ray2_ww1_y(k, 19) < -800 Then
                                     sp_bl_1y_Ray2_ww1_active(k, 19) = 2
                                     bl_Ray2_ww1_Set_Active(k) = 2
@@ -354,12 +354,12 @@ Partial Public Class Form1
     Sub PutJiki1_1_Lock1_1()
         For k = 0 To ch_Teki1_1_MAX
 
-            ' The marker shows only while the enemy centre lies in x 0 to B270 - 30 and y 30 to
-            ' B480 + 72; leaving that box hides it but keeps cnt and cn.
+            ' The marker shows only while the enemy centre lies in x 0 to m_Screen_Width - 30 and y 30 to
+            ' m_Screen_Height + 72; leaving that box hides it but keeps cnt and cn.
             If ch_Teki1_1_Px(k) + 15 >= 0 And _
-                ch_Teki1_1_Px(k) + 15 <= B270 - 30 And _
+                ch_Teki1_1_Px(k) + 15 <= m_Screen_Width - 30 And _
                 ch_Teki1_1_Py(k) + 15 >= 30 And _
-                ch_Teki1_1_Py(k) + 15 <= B480 + 72 Then
+                ch_Teki1_1_Py(k) + 15 <= m_Screen_Height + 72 Then
                 ' A marker is raised only for an enemy whose BonBon is 0; one already shown stays
                 ' up while the enemy remains in the box.
                 If ch_Jiki1_1_Lock1_1_Active(k) = 0 And _
@@ -453,9 +453,9 @@ Partial Public Class Form1
                         If ch_Jiki1_1_Stb1_1_RayShot1_1_Dx(k, i, j) >= -4 And ch_Jiki1_1_Stb1_1_RayShot1_1_Dx(k, i, j) <= 0 Then ch_Jiki1_1_Stb1_1_RayShot1_1_Dx(k, i, j) = -20
                         If ch_Jiki1_1_Stb1_1_RayShot1_1_Dy(k, i, j) = 0 Then ch_Jiki1_1_Stb1_1_RayShot1_1_Dy(k, i, j) = 0
                         If ch_Jiki1_1_Stb1_1_RayShot1_1_Px(k, i, j) <= -100 Or _
-                                ch_Jiki1_1_Stb1_1_RayShot1_1_Px(k, i, j) >= B270 + 100 Or _
+                                ch_Jiki1_1_Stb1_1_RayShot1_1_Px(k, i, j) >= m_Screen_Width + 100 Or _
                                 ch_Jiki1_1_Stb1_1_RayShot1_1_Py(k, i, j) <= -100 Or _
-                                ch_Jiki1_1_Stb1_1_RayShot1_1_Py(k, i, j) >= B480 + 100 Then
+                                ch_Jiki1_1_Stb1_1_RayShot1_1_Py(k, i, j) >= m_Screen_Height + 100 Then
                             ch_Jiki1_1_Stb1_1_RayShot1_1_Px(k, i, j) = -2550  'X座標
                             ch_Jiki1_1_Stb1_1_RayShot1_1_Py(k, i, j) = -3550  'Y座標
                             ' 2 marks a spent spark: it is neither moved nor respawned until a ray
@@ -529,9 +529,9 @@ Partial Public Class Form1
                 End If
 
                 If ch_Jiki1_1_Bakuhatuen1_1_0_x(k) <= -100 Or _
-                    ch_Jiki1_1_Bakuhatuen1_1_0_x(k) >= B270 + 100 Or _
+                    ch_Jiki1_1_Bakuhatuen1_1_0_x(k) >= m_Screen_Width + 100 Or _
                     ch_Jiki1_1_Bakuhatuen1_1_0_y(k) <= -100 Or _
-                    ch_Jiki1_1_Bakuhatuen1_1_0_y(k) >= B480 + 100 Then
+                    ch_Jiki1_1_Bakuhatuen1_1_0_y(k) >= m_Screen_Height + 100 Then
                     ch_Jiki1_1_Bakuhatuen1_1_0_x(k) = -2550         'X座標
                     ch_Jiki1_1_Bakuhatuen1_1_0_y(k) = -3550         'Y座標
                     ch_Jiki1_1_Bakuhatuen1_1_0_active(k) = 0

@@ -18,9 +18,9 @@ Partial Public Class Form1
         For ie = 0 To 19
 
             ' Free slots are parked far to the right with zero speed. The Double result of the y
-            ' expression is rounded to Integer, e.g. B480 = 480 gives 235.
-            ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_x(ie) = B270 + 2550
-            ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_y(ie) = (B480 - 10) / 2
+            ' expression is rounded to Integer, e.g. m_Screen_Height = 480 gives 235.
+            ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_x(ie) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_y(ie) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_dx(ie) = 0
             ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_dy(ie) = 0
             ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_dr(ie) = 0
@@ -189,17 +189,17 @@ Partial Public Class Form1
                 ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_x(ie) += CInt(ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_dx(ie) * Math.Cos(ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_dr(ie)))
                 ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_y(ie) += CInt(ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_dy(ie) * Math.Sin(ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_dr(ie)))
 
-                ' Yw shots are freed 60 pixels past any edge, with B270 and B480 as the right and
+                ' Yw shots are freed 60 pixels past any edge, with m_Screen_Width and m_Screen_Height as the right and
                 ' bottom limits.
                 If ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_x(ie) <= -60 _
-                    Or ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_x(ie) >= B270 + 60 _
+                    Or ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_x(ie) >= m_Screen_Width + 60 _
                     Or ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_y(ie) <= -60 _
-                    Or ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_y(ie) >= B480 + 60 Then
+                    Or ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_y(ie) >= m_Screen_Height + 60 Then
 
                     ' This parks the slot exactly as Init does, so Put treats it like a fresh
                     ' slot.
-                    ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_x(ie) = B270 + 2550
-                    ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_y(ie) = (B480 - 10) / 2
+                    ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_x(ie) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_y(ie) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_dx(ie) = 0
                     ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_dy(ie) = 0
                     ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_active(ie) = 0
@@ -241,8 +241,8 @@ Partial Public Class Form1
 
         For ie = 0 To 19
 
-            ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_x(ie) = B270 + 2550
-            ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_y(ie) = (B480 - 10) / 2
+            ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_x(ie) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_y(ie) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_dx(ie) = 0
             ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_dy(ie) = 0
             ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_dr(ie) = 0
@@ -390,12 +390,12 @@ Partial Public Class Form1
                 ' The horizontal margin is 260 rather than 60, so Bw shots may loop farther beyond
                 ' the sides before being freed. The vertical margin stays 60.
                 If ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_x(ie) <= -260 _
-                    Or ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_x(ie) >= B270 + 260 _
+                    Or ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_x(ie) >= m_Screen_Width + 260 _
                     Or ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_y(ie) <= -60 _
-                    Or ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_y(ie) >= B480 + 60 Then
+                    Or ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_y(ie) >= m_Screen_Height + 60 Then
 
-                    ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_x(ie) = B270 + 2550
-                    ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_y(ie) = (B480 - 10) / 2
+                    ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_x(ie) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_y(ie) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_dx(ie) = 0
                     ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_dy(ie) = 0
                     ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_active(ie) = 0
@@ -433,8 +433,8 @@ Partial Public Class Form1
 
         For ie = 0 To 19
 
-            ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_x(ie) = B270 + 2550
-            ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(ie) = (B480 - 10) / 2
+            ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_x(ie) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(ie) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_dx(ie) = 0
             ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_dy(ie) = 0
             ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_dr(ie) = 0

@@ -50,11 +50,11 @@ Partial Public Class Form1
 				ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(i) += CInt(ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_dy(i) * Math.Sin(ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_dr(i)))
 				' This wave keeps a 260-pixel margin left and right instead of 60, so bullets stay
 				' live further out to the sides.
-				If ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_x(i) <= -260 Or ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_x(i) >= B270 + 260 Or ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(i) <= -60 Or ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(i) >= B480 + 60 Then
+				If ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_x(i) <= -260 Or ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_x(i) >= m_Screen_Width + 260 Or ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(i) <= -60 Or ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(i) >= m_Screen_Height + 60 Then
 					' Cleared bullets are parked far right of the play area with zero speed. Put
 					' only reuses a slot whose active flag is 0.
-					ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_x(i) = B270 + 2550
-					ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(i) = (B480 - 10) / 2
+					ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_x(i) = m_Screen_Width + 2550
+					ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(i) = (m_Screen_Height - 10) / 2
 					ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_dx(i) = 0
 					ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_dy(i) = 0
 					ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_active(i) = 0
@@ -83,8 +83,8 @@ Partial Public Class Form1
 	Public Sub InitTeki1_1_56_St3_V2_Tw_Enk_Val0_0_0()
 		Dim i As Integer
 		For i = 0 To 19
-			ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_x(i) = B270 + 2550
-			ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_y(i) = (B480 - 10) / 2
+			ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_x(i) = m_Screen_Width + 2550
+			ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_y(i) = (m_Screen_Height - 10) / 2
 			ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_dx(i) = 0
 			ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_dy(i) = 0
 			ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_dr(i) = 0
@@ -201,9 +201,9 @@ Partial Public Class Form1
 				
 				ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_x(i) += CInt(ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_dx(i) * Math.Cos(ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_dr(i)))
 				ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_y(i) += CInt(ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_dy(i) * Math.Sin(ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_dr(i)))
-				If ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_x(i) >= B270 + 60 Or ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_y(i) >= B480 + 60 Then
-					ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_x(i) = B270 + 2550
-					ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_y(i) = (B480 - 10) / 2
+				If ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_x(i) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_y(i) >= m_Screen_Height + 60 Then
+					ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_x(i) = m_Screen_Width + 2550
+					ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_y(i) = (m_Screen_Height - 10) / 2
 					ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_dx(i) = 0
 					ch_Teki1_1_56_St3_V2_Tw_Enk_Val0_0_0_dy(i) = 0
 					
@@ -224,8 +224,8 @@ Partial Public Class Form1
 	Public Sub InitTeki1_1_56_St3_V2_Bw_Enk_Val1_0_0()
 		Dim i As Integer
 		For i = 0 To 19
-			ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_x(i) = B270 + 2550
-			ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_y(i) = (B480 - 10) / 2
+			ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_x(i) = m_Screen_Width + 2550
+			ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_y(i) = (m_Screen_Height - 10) / 2
 			ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_dx(i) = 0
 			ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_dy(i) = 0
 			ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_dr(i) = 0
@@ -346,9 +346,9 @@ Partial Public Class Form1
 				ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_y(i) += CInt(ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_dy(i) * Math.Sin(ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_dr(i)))
 				' The -y margin here is -160 instead of -60, so these bullets, which start moving
 				' toward -y, stay live 100 pixels further before being cleared.
-				If ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_x(i) <= -60 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_x(i) >= B270 + 60 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_y(i) <= -160 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_y(i) >= B480 + 60 Then
-					ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_x(i) = B270 + 2550
-					ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_y(i) = (B480 - 10) / 2
+				If ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_x(i) <= -60 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_x(i) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_y(i) <= -160 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_y(i) >= m_Screen_Height + 60 Then
+					ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_x(i) = m_Screen_Width + 2550
+					ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_y(i) = (m_Screen_Height - 10) / 2
 					ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_dx(i) = 0
 					ch_Teki1_1_56_St3_V2_Bw_Enk_Val1_0_0_dy(i) = 0
 					
@@ -369,8 +369,8 @@ Partial Public Class Form1
 	Public Sub InitTeki1_1_56_St3_V2_Bw_Enk_Val2_0_0()
 		Dim i As Integer
 		For i = 0 To 19
-			ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_x(i) = B270 + 2550
-			ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_y(i) = (B480 - 10) / 2
+			ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_x(i) = m_Screen_Width + 2550
+			ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_y(i) = (m_Screen_Height - 10) / 2
 			ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_dx(i) = 0
 			ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_dy(i) = 0
 			ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_dr(i) = 0

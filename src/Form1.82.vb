@@ -128,13 +128,13 @@ Partial Public Class Form1
                 '===================================================
                 ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_x(Kazu1) += CInt(ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_dx(Kazu1) * Cos(ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_dr(Kazu1)))
                 ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_y(Kazu1) += CInt(ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_dy(Kazu1) * Sin(ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_dr(Kazu1)))
-                ' Leaving the band from -60 to B270 + 60 in x, or -160 to B480 + 60 in y, parks
+                ' Leaving the band from -60 to m_Screen_Width + 60 in x, or -160 to m_Screen_Height + 60 in y, parks
                 ' the bullet far right of the field. This frees its slot for a later Put call.
-                If (ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_x(Kazu1) <= -60 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_x(Kazu1) >= B270 + 60 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_y(Kazu1) <= -160 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_y(Kazu1) >= B480 + 60) Then
-                    ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_x(Kazu1) = B270 + 2550
-                    ' CInt rounds halves to even, so an odd B480 - 10 gives the even neighbour;
+                If (ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_x(Kazu1) <= -60 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_x(Kazu1) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_y(Kazu1) <= -160 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_y(Kazu1) >= m_Screen_Height + 60) Then
+                    ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_x(Kazu1) = m_Screen_Width + 2550
+                    ' CInt rounds halves to even, so an odd m_Screen_Height - 10 gives the even neighbour;
                     ' 475 / 2 = 237.5 becomes 238.
-                    ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_y(Kazu1) = CInt((B480 - 10) / 2)
+                    ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_y(Kazu1) = CInt((m_Screen_Height - 10) / 2)
                     ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_dx(Kazu1) = 0
                     ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_dy(Kazu1) = 0
                     ch_Teki1_1_56_St3_V2_Bw_Enk_Val2_0_0_active(Kazu1) = 0
@@ -163,8 +163,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_56_St3_V2_Bw_Enk_Val3_0_0()
         Dim Kazu1 As Integer
         For Kazu1 = 0 To 19
-            ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_x(Kazu1) = B270 + 2550
-            ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_y(Kazu1) = CInt((B480 - 10) / 2)
+            ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_x(Kazu1) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_y(Kazu1) = CInt((m_Screen_Height - 10) / 2)
             ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_dx(Kazu1) = 0
             ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_dy(Kazu1) = 0
             ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_dr(Kazu1) = 0
@@ -271,9 +271,9 @@ Partial Public Class Form1
                 '===================================================
                 ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_x(Kazu1) += CInt(ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_dx(Kazu1) * Cos(ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_dr(Kazu1)))
                 ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_y(Kazu1) += CInt(ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_dy(Kazu1) * Sin(ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_dr(Kazu1)))
-                If (ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_x(Kazu1) <= -60 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_x(Kazu1) >= B270 + 60 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_y(Kazu1) <= -160 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_y(Kazu1) >= B480 + 60) Then
-                    ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_x(Kazu1) = B270 + 2550
-                    ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_y(Kazu1) = CInt((B480 - 10) / 2)
+                If (ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_x(Kazu1) <= -60 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_x(Kazu1) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_y(Kazu1) <= -160 Or ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_y(Kazu1) >= m_Screen_Height + 60) Then
+                    ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_x(Kazu1) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_y(Kazu1) = CInt((m_Screen_Height - 10) / 2)
                     ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_dx(Kazu1) = 0
                     ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_dy(Kazu1) = 0
                     ch_Teki1_1_56_St3_V2_Bw_Enk_Val3_0_0_active(Kazu1) = 0
@@ -298,8 +298,8 @@ Partial Public Class Form1
         Dim Kazu1 As Integer
 
         For Kazu1 = 0 To 59
-            ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_x(Kazu1) = B270 + 2550
-            ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_y(Kazu1) = CInt((B480 - 10) / 2)
+            ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_x(Kazu1) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_y(Kazu1) = CInt((m_Screen_Height - 10) / 2)
             ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_dx(Kazu1) = 0
             ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_dy(Kazu1) = 0
             ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_dr(Kazu1) = 0

@@ -181,14 +181,14 @@ Partial Public Class Form1
 
                 ' The 60-pixel margin lets bullets leave the view completely before they are
                 ' freed.
-                If ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_x(ie1) <= -60 Or ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_x(ie1) >= B270 + 60 _
-                Or ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_y(ie1) <= -60 Or ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_y(ie1) >= B480 + 60 Then
+                If ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_x(ie1) <= -60 Or ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_x(ie1) >= m_Screen_Width + 60 _
+                Or ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_y(ie1) <= -60 Or ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_y(ie1) >= m_Screen_Height + 60 Then
                     ' A freed slot is parked far to the right with zero speed. The Put routines
                     ' can then reuse it once active is 0.
-                    ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_x(ie1) = B270 + 2550
-                    ' Integer division here goes through Double and rounds to even. B480=481 gives
+                    ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_x(ie1) = m_Screen_Width + 2550
+                    ' Integer division here goes through Double and rounds to even. m_Screen_Height=481 gives
                     ' 235.5, which rounds to 236.
-                    ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_y(ie1) = (B480 - 10) / 2
+                    ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_y(ie1) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_dx(ie1) = 0
                     ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_dy(ie1) = 0
                     ch_Teki1_1_56_St3_V6_Tw_Enk_Val0_0_0_active(ie1) = 0
@@ -219,8 +219,8 @@ Partial Public Class Form1
     ''' </summary>
     Sub InitTeki1_1_56_St3_V6_Tw_Enk_Val1_0_0()
         For ie1 As Integer = 0 To 59
-            ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_x(ie1) = B270 + 2550
-            ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_y(ie1) = (B480 - 10) / 2
+            ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_x(ie1) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_y(ie1) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_dx(ie1) = 0
             ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_dy(ie1) = 0
             ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_dr(ie1) = 0

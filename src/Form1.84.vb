@@ -17,11 +17,11 @@ Partial Public Class Form1
         Dim ie1 As Integer = 0
 
         While ie1 <= 35
-            ch_Teki1_1_56_St3_V36_Val0_0_0_X(ie1) = B270 + 85 * 30
+            ch_Teki1_1_56_St3_V36_Val0_0_0_X(ie1) = m_Screen_Width + 85 * 30
             ' The slash is floating division, and assigning the result to an Integer rounds it,
-            ' with ties going to even. B480 = 480 gives 235, and B480 = 481 gives 235.5, which
+            ' with ties going to even. m_Screen_Height = 480 gives 235, and m_Screen_Height = 481 gives 235.5, which
             ' becomes 236.
-            ch_Teki1_1_56_St3_V36_Val0_0_0_Y(ie1) = (B480 - 10) / 2
+            ch_Teki1_1_56_St3_V36_Val0_0_0_Y(ie1) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St3_V36_Val0_0_0_dX(ie1) = 0
             ch_Teki1_1_56_St3_V36_Val0_0_0_dY(ie1) = 0
             ch_Teki1_1_56_St3_V36_Val0_0_0_dR(ie1) = 0
@@ -112,12 +112,12 @@ Partial Public Class Form1
                 ch_Teki1_1_56_St3_V36_Val0_0_0_x(ie1) = ch_Teki1_1_56_St3_V36_Val0_0_0_x(ie1) + CInt(ch_Teki1_1_56_St3_V36_Val0_0_0_dx(ie1) * Cos(ch_Teki1_1_56_St3_V36_Val0_0_0_dr(ie1)))
                 ch_Teki1_1_56_St3_V36_Val0_0_0_y(ie1) = ch_Teki1_1_56_St3_V36_Val0_0_0_y(ie1) + CInt(ch_Teki1_1_56_St3_V36_Val0_0_0_dy(ie1) * Sin(ch_Teki1_1_56_St3_V36_Val0_0_0_dr(ie1)))
 
-                ' A bullet may go 60 pixels past each edge, from -60 up to B270 + 60 and B480 +
+                ' A bullet may go 60 pixels past each edge, from -60 up to m_Screen_Width + 60 and m_Screen_Height +
                 ' 60, before it is returned to the parked, idle state.
-                If ch_Teki1_1_56_St3_V36_Val0_0_0_x(ie1) <= -60 Or ch_Teki1_1_56_St3_V36_Val0_0_0_x(ie1) >= B270 + 60 Or ch_Teki1_1_56_St3_V36_Val0_0_0_y(ie1) <= -60 Or ch_Teki1_1_56_St3_V36_Val0_0_0_y(ie1) >= B480 + 60 Then
-                    ' Parking at B270 + 2550 puts an idle bullet far beyond the right reset bound.
-                    ch_Teki1_1_56_St3_V36_Val0_0_0_x(ie1) = B270 + 85 * 30
-                    ch_Teki1_1_56_St3_V36_Val0_0_0_y(ie1) = (B480 - 10) / 2
+                If ch_Teki1_1_56_St3_V36_Val0_0_0_x(ie1) <= -60 Or ch_Teki1_1_56_St3_V36_Val0_0_0_x(ie1) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St3_V36_Val0_0_0_y(ie1) <= -60 Or ch_Teki1_1_56_St3_V36_Val0_0_0_y(ie1) >= m_Screen_Height + 60 Then
+                    ' Parking at m_Screen_Width + 2550 puts an idle bullet far beyond the right reset bound.
+                    ch_Teki1_1_56_St3_V36_Val0_0_0_x(ie1) = m_Screen_Width + 85 * 30
+                    ch_Teki1_1_56_St3_V36_Val0_0_0_y(ie1) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St3_V36_Val0_0_0_dx(ie1) = 0
                     ch_Teki1_1_56_St3_V36_Val0_0_0_dy(ie1) = 0
                     ch_Teki1_1_56_St3_V36_Val0_0_0_Active(ie1) = 0
@@ -153,8 +153,8 @@ Partial Public Class Form1
         Dim ie1 As Integer = 0
 
         While ie1 <= 35
-            ch_Teki1_1_56_St3_V36_Val0_0_1_X(ie1) = B270 + 85 * 30
-            ch_Teki1_1_56_St3_V36_Val0_0_1_Y(ie1) = (B480 - 10) / 2
+            ch_Teki1_1_56_St3_V36_Val0_0_1_X(ie1) = m_Screen_Width + 85 * 30
+            ch_Teki1_1_56_St3_V36_Val0_0_1_Y(ie1) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St3_V36_Val0_0_1_dX(ie1) = 0
             ch_Teki1_1_56_St3_V36_Val0_0_1_dY(ie1) = 0
             ch_Teki1_1_56_St3_V36_Val0_0_1_dR(ie1) = 0
@@ -209,9 +209,9 @@ Partial Public Class Form1
                 ch_Teki1_1_56_St3_V36_Val0_0_1_x(ie1) = ch_Teki1_1_56_St3_V36_Val0_0_1_x(ie1) + CInt(ch_Teki1_1_56_St3_V36_Val0_0_1_dx(ie1) * Cos(ch_Teki1_1_56_St3_V36_Val0_0_1_dr(ie1)))
                 ch_Teki1_1_56_St3_V36_Val0_0_1_y(ie1) = ch_Teki1_1_56_St3_V36_Val0_0_1_y(ie1) + CInt(ch_Teki1_1_56_St3_V36_Val0_0_1_dy(ie1) * Sin(ch_Teki1_1_56_St3_V36_Val0_0_1_dr(ie1)))
 
-                If ch_Teki1_1_56_St3_V36_Val0_0_1_x(ie1) <= -60 Or ch_Teki1_1_56_St3_V36_Val0_0_1_x(ie1) >= B270 + 60 Or ch_Teki1_1_56_St3_V36_Val0_0_1_y(ie1) <= -60 Or ch_Teki1_1_56_St3_V36_Val0_0_1_y(ie1) >= B480 + 60 Then
-                    ch_Teki1_1_56_St3_V36_Val0_0_1_x(ie1) = B270 + 85 * 30
-                    ch_Teki1_1_56_St3_V36_Val0_0_1_y(ie1) = (B480 - 10) / 2
+                If ch_Teki1_1_56_St3_V36_Val0_0_1_x(ie1) <= -60 Or ch_Teki1_1_56_St3_V36_Val0_0_1_x(ie1) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St3_V36_Val0_0_1_y(ie1) <= -60 Or ch_Teki1_1_56_St3_V36_Val0_0_1_y(ie1) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_56_St3_V36_Val0_0_1_x(ie1) = m_Screen_Width + 85 * 30
+                    ch_Teki1_1_56_St3_V36_Val0_0_1_y(ie1) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St3_V36_Val0_0_1_dx(ie1) = 0
                     ch_Teki1_1_56_St3_V36_Val0_0_1_dy(ie1) = 0
                     ch_Teki1_1_56_St3_V36_Val0_0_1_Active(ie1) = 0
@@ -242,8 +242,8 @@ Partial Public Class Form1
         Dim ie1 As Integer = 0
 
         While ie1 <= 19
-            ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_X(ie1) = B270 + 85 * 30
-            ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_Y(ie1) = (B480 - 10) / 2
+            ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_X(ie1) = m_Screen_Width + 85 * 30
+            ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_Y(ie1) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_dX(ie1) = 0
             ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_dY(ie1) = 0
             ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_dR(ie1) = 0
@@ -415,9 +415,9 @@ Partial Public Class Form1
                 ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_x(ie1) = ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_x(ie1) + CInt(ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_dx(ie1) * Cos(ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_dr(ie1)))
                 ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_y(ie1) = ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_y(ie1) + CInt(ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_dy(ie1) * Sin(ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_dr(ie1)))
 
-                If ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_x(ie1) <= -60 Or ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_x(ie1) >= B270 + 60 Or ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_y(ie1) <= -60 Or ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_y(ie1) >= B480 + 60 Then
-                    ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_x(ie1) = B270 + 85 * 30
-                    ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_y(ie1) = (B480 - 10) / 2
+                If ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_x(ie1) <= -60 Or ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_x(ie1) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_y(ie1) <= -60 Or ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_y(ie1) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_x(ie1) = m_Screen_Width + 85 * 30
+                    ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_y(ie1) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_dx(ie1) = 0
                     ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_dy(ie1) = 0
                     ch_Teki1_1_56_St3_V6_Tw_Enk_Val1_0_0_Active(ie1) = 0

@@ -52,14 +52,14 @@ Partial Public Class Form1
                 ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_x(i1) += CInt(ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_dx(i1) * Math.Cos(ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_dr(i1)))
                 ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_y(i1) += CInt(ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_dy(i1) * Math.Sin(ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_dr(i1)))
 
-                ' The limits leave a 60 px margin outside 0..B270 and 0..B480; a bullet is retired
+                ' The limits leave a 60 px margin outside 0..m_Screen_Width and 0..m_Screen_Height; a bullet is retired
                 ' only beyond that margin.
-                If ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_x(i1) <= -60 Or ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_x(i1) >= B270 + 60 Or _
-                ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_y(i1) <= -60 Or ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_y(i1) >= B480 + 60 Then
-                    ' The parked x of B270 + 2550 lies far past the B270 + 60 limit, and the
+                If ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_x(i1) <= -60 Or ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_x(i1) >= m_Screen_Width + 60 Or _
+                ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_y(i1) <= -60 Or ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_y(i1) >= m_Screen_Height + 60 Then
+                    ' The parked x of m_Screen_Width + 2550 lies far past the m_Screen_Width + 60 limit, and the
                     ' speeds are zeroed so a parked slot does not drift.
-                    ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_x(i1) = B270 + 50 * 51
-                    ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_y(i1) = (B480 - 10) / 2
+                    ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_x(i1) = m_Screen_Width + 50 * 51
+                    ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_y(i1) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_dx(i1) = 0
                     ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_dy(i1) = 0
                     ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_active(i1) = 0
@@ -93,8 +93,8 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_56_St4_V2_Tw_Enk_Val0_0_0()
         For i1 As Integer = 0 To 19
-            ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_x(i1) = B270 + 50 * 51
-            ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_y(i1) = (B480 - 10) / 2
+            ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_x(i1) = m_Screen_Width + 50 * 51
+            ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_y(i1) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_dx(i1) = 0
             ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_dy(i1) = 0
             ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_dr(i1) = 0
@@ -215,10 +215,10 @@ Partial Public Class Form1
                 ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_x(i1) += CInt(ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_dx(i1) * Math.Cos(ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_dr(i1)))
                 ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_y(i1) += CInt(ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_dy(i1) * Math.Sin(ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_dr(i1)))
 
-                If ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_x(i1) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_x(i1) >= B270 + 60 Or _
-                ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_y(i1) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_y(i1) >= B480 + 60 Then
-                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_x(i1) = B270 + 50 * 51
-                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_y(i1) = (B480 - 10) / 2
+                If ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_x(i1) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_x(i1) >= m_Screen_Width + 60 Or _
+                ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_y(i1) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_y(i1) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_x(i1) = m_Screen_Width + 50 * 51
+                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_y(i1) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_dx(i1) = 0
                     ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_dy(i1) = 0
                     ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_active(i1) = 0
@@ -243,8 +243,8 @@ Partial Public Class Form1
 #Region "Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0"
     Public Sub InitTeki1_1_56_St4_V2_Tw_Enk_Val1_0_0()
         For i1 As Integer = 0 To 19
-            ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_x(i1) = B270 + 50 * 51
-            ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_y(i1) = (B480 - 10) / 2
+            ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_x(i1) = m_Screen_Width + 50 * 51
+            ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_y(i1) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_dx(i1) = 0
             ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_dy(i1) = 0
             ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_dr(i1) = 0
@@ -341,10 +341,10 @@ Partial Public Class Form1
                 ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_x(i1) += CInt(ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_dx(i1) * Math.Cos(ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_dr(i1)))
                 ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_y(i1) += CInt(ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_dy(i1) * Math.Sin(ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_dr(i1)))
 
-                If ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_x(i1) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_x(i1) >= B270 + 60 Or _
-                ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_y(i1) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_y(i1) >= B480 + 60 Then
-                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_x(i1) = B270 + 50 * 51
-                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_y(i1) = (B480 - 10) / 2
+                If ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_x(i1) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_x(i1) >= m_Screen_Width + 60 Or _
+                ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_y(i1) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_y(i1) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_x(i1) = m_Screen_Width + 50 * 51
+                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_y(i1) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_dx(i1) = 0
                     ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_dy(i1) = 0
                     ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_active(i1) = 0
@@ -369,8 +369,8 @@ Partial Public Class Form1
 #Region "Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0"
     Public Sub InitTeki1_1_56_St4_V2_Tw_Enk_Val2_0_0()
         For i1 As Integer = 0 To 19
-            ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_x(i1) = B270 + 50 * 51
-            ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_y(i1) = (B480 - 10) / 2
+            ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_x(i1) = m_Screen_Width + 50 * 51
+            ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_y(i1) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_dx(i1) = 0
             ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_dy(i1) = 0
             ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_dr(i1) = 0

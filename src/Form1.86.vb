@@ -45,11 +45,11 @@ Partial Public Class Form1
                 ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_y(i_mtk) += CInt(ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_dy(i_mtk) * Math.Sin(ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_dr(i_mtk)))
                 ' The 60-pixel margin lets a bullet leave the screen fully before its slot is
                 ' freed.
-                If (ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_x(i_mtk) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_x(i_mtk) >= B270 + 60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_y(i_mtk) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_y(i_mtk) >= B480 + 60) Then
+                If (ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_x(i_mtk) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_x(i_mtk) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_y(i_mtk) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_y(i_mtk) >= m_Screen_Height + 60) Then
                     ' This is the same parking spot that Init uses. A slot is free again only once
                     ' active is 0.
-                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_x(i_mtk) = B270 + 2550
-                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_y(i_mtk) = CInt((B480 - 10) / 2)
+                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_x(i_mtk) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_y(i_mtk) = CInt((m_Screen_Height - 10) / 2)
                     ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_dx(i_mtk) = 0
                     ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_dy(i_mtk) = 0
                     ch_Teki1_1_56_St4_V2_Tw_Enk_Val2_0_0_active(i_mtk) = 0
@@ -73,14 +73,14 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Parks all 20 slots off to the right and resets the schedule. It must run before Set or Move.
-    ''' With B480 = 481, y is CInt(235.5) = 236.
+    ''' With m_Screen_Height = 481, y is CInt(235.5) = 236.
     ''' </summary>
     Public Sub InitTeki1_1_56_St4_V2_Tw_Enk_Val3_0_0()
         Dim i_itk As Integer
 
         For i_itk = 0 To 19
-            ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_x(i_itk) = B270 + 2550
-            ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_y(i_itk) = CInt((B480 - 10) / 2)
+            ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_x(i_itk) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_y(i_itk) = CInt((m_Screen_Height - 10) / 2)
             ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_dx(i_itk) = 0
             ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_dy(i_itk) = 0
             ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_dr(i_itk) = 0
@@ -195,9 +195,9 @@ Partial Public Class Form1
 
                 ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_x(i_mtk) += CInt(ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_dx(i_mtk) * Math.Cos(ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_dr(i_mtk)))
                 ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_y(i_mtk) += CInt(ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_dy(i_mtk) * Math.Sin(ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_dr(i_mtk)))
-                If (ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_x(i_mtk) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_x(i_mtk) >= B270 + 60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_y(i_mtk) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_y(i_mtk) >= B480 + 60) Then
-                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_x(i_mtk) = B270 + 2550
-                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_y(i_mtk) = CInt((B480 - 10) / 2)
+                If (ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_x(i_mtk) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_x(i_mtk) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_y(i_mtk) <= -60 Or ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_y(i_mtk) >= m_Screen_Height + 60) Then
+                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_x(i_mtk) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_y(i_mtk) = CInt((m_Screen_Height - 10) / 2)
                     ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_dx(i_mtk) = 0
                     ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_dy(i_mtk) = 0
                     ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_active(i_mtk) = 0
@@ -229,8 +229,8 @@ Partial Public Class Form1
         Dim i_itk As Integer
 
         For i_itk = 0 To 30 - 1
-            ch_Teki1_1_56_St4_V3_Val0_0_0_x(i_itk) = B270 + 2550
-            ch_Teki1_1_56_St4_V3_Val0_0_0_y(i_itk) = CInt((B480 - 10) / 2)
+            ch_Teki1_1_56_St4_V3_Val0_0_0_x(i_itk) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St4_V3_Val0_0_0_y(i_itk) = CInt((m_Screen_Height - 10) / 2)
             ch_Teki1_1_56_St4_V3_Val0_0_0_dx(i_itk) = 0
             ch_Teki1_1_56_St4_V3_Val0_0_0_dy(i_itk) = 0
             ch_Teki1_1_56_St4_V3_Val0_0_0_dr(i_itk) = 0
@@ -398,9 +398,9 @@ Partial Public Class Form1
             If (ch_Teki1_1_56_St4_V3_Val0_0_0_active(i_mtk) = 1) Then
                 ch_Teki1_1_56_St4_V3_Val0_0_0_x(i_mtk) += CInt(ch_Teki1_1_56_St4_V3_Val0_0_0_dx(i_mtk) * Math.Cos(ch_Teki1_1_56_St4_V3_Val0_0_0_dr(i_mtk)))
                 ch_Teki1_1_56_St4_V3_Val0_0_0_y(i_mtk) += CInt(ch_Teki1_1_56_St4_V3_Val0_0_0_dy(i_mtk) * Math.Sin(ch_Teki1_1_56_St4_V3_Val0_0_0_dr(i_mtk)))
-                If (ch_Teki1_1_56_St4_V3_Val0_0_0_x(i_mtk) <= -60 Or ch_Teki1_1_56_St4_V3_Val0_0_0_x(i_mtk) >= B270 + 60 Or ch_Teki1_1_56_St4_V3_Val0_0_0_y(i_mtk) <= -60 Or ch_Teki1_1_56_St4_V3_Val0_0_0_y(i_mtk) >= B480 + 60) Then
-                    ch_Teki1_1_56_St4_V3_Val0_0_0_x(i_mtk) = B270 + 2550
-                    ch_Teki1_1_56_St4_V3_Val0_0_0_y(i_mtk) = CInt((B480 - 10) / 2)
+                If (ch_Teki1_1_56_St4_V3_Val0_0_0_x(i_mtk) <= -60 Or ch_Teki1_1_56_St4_V3_Val0_0_0_x(i_mtk) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St4_V3_Val0_0_0_y(i_mtk) <= -60 Or ch_Teki1_1_56_St4_V3_Val0_0_0_y(i_mtk) >= m_Screen_Height + 60) Then
+                    ch_Teki1_1_56_St4_V3_Val0_0_0_x(i_mtk) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_St4_V3_Val0_0_0_y(i_mtk) = CInt((m_Screen_Height - 10) / 2)
                     ch_Teki1_1_56_St4_V3_Val0_0_0_dx(i_mtk) = 0
                     ch_Teki1_1_56_St4_V3_Val0_0_0_dy(i_mtk) = 0
                     ch_Teki1_1_56_St4_V3_Val0_0_0_active(i_mtk) = 0
@@ -432,8 +432,8 @@ Partial Public Class Form1
         Dim i_itk As Integer
 
         For i_itk = 0 To 30 - 1
-            ch_Teki1_1_56_St4_V3_Val0_0_1_x(i_itk) = B270 + 2550
-            ch_Teki1_1_56_St4_V3_Val0_0_1_y(i_itk) = CInt((B480 - 10) / 2)
+            ch_Teki1_1_56_St4_V3_Val0_0_1_x(i_itk) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St4_V3_Val0_0_1_y(i_itk) = CInt((m_Screen_Height - 10) / 2)
             ch_Teki1_1_56_St4_V3_Val0_0_1_dx(i_itk) = 0
             ch_Teki1_1_56_St4_V3_Val0_0_1_dy(i_itk) = 0
             ch_Teki1_1_56_St4_V3_Val0_0_1_dr(i_itk) = 0

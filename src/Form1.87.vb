@@ -135,9 +135,9 @@ Partial Public Class Form1
 				ch_Teki1_1_56_St4_V3_Val0_0_1_x(i) += CInt(ch_Teki1_1_56_St4_V3_Val0_0_1_dx(i) * System.Math.Cos(ch_Teki1_1_56_St4_V3_Val0_0_1_dr(i)))
 				ch_Teki1_1_56_St4_V3_Val0_0_1_y(i) += CInt(ch_Teki1_1_56_St4_V3_Val0_0_1_dy(i) * System.Math.Sin(ch_Teki1_1_56_St4_V3_Val0_0_1_dr(i)))
 				'---------Screen Out -----------------------------
-				If ch_Teki1_1_56_St4_V3_Val0_0_1_x(i) <= 0 - 60 Or ch_Teki1_1_56_St4_V3_Val0_0_1_x(i) >= B270 + 60 Or ch_Teki1_1_56_St4_V3_Val0_0_1_y(i) <= 0 - 60 Or ch_Teki1_1_56_St4_V3_Val0_0_1_y(i) >= B480 + 60 Then
-					ch_Teki1_1_56_St4_V3_Val0_0_1_x(i) = B270 + 2550
-					ch_Teki1_1_56_St4_V3_Val0_0_1_y(i) = (B480 - 10) / 2
+				If ch_Teki1_1_56_St4_V3_Val0_0_1_x(i) <= 0 - 60 Or ch_Teki1_1_56_St4_V3_Val0_0_1_x(i) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St4_V3_Val0_0_1_y(i) <= 0 - 60 Or ch_Teki1_1_56_St4_V3_Val0_0_1_y(i) >= m_Screen_Height + 60 Then
+					ch_Teki1_1_56_St4_V3_Val0_0_1_x(i) = m_Screen_Width + 2550
+					ch_Teki1_1_56_St4_V3_Val0_0_1_y(i) = (m_Screen_Height - 10) / 2
 					ch_Teki1_1_56_St4_V3_Val0_0_1_dx(i) = 0
 					ch_Teki1_1_56_St4_V3_Val0_0_1_dy(i) = 0
 					ch_Teki1_1_56_St4_V3_Val0_0_1_active(i) = 0
@@ -164,8 +164,8 @@ Partial Public Class Form1
 		For i As Integer = 0 To 39
 			' Each slot is parked off to the right with zero speed and active cleared, so it
 			' neither moves nor collides until Put launches it.
-			ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_x(i) = B270 + 2550
-			ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_y(i) = (B480 - 10) / 2
+			ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_x(i) = m_Screen_Width + 2550
+			ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_y(i) = (m_Screen_Height - 10) / 2
 			ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_dx(i) = 0
 			ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_dy(i) = 0
 			ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_dr(i) = 0
@@ -298,9 +298,9 @@ Partial Public Class Form1
 				ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_x(i) += CInt(ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_dx(i) * System.Math.Cos(ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_dr(i)))
 				ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_y(i) += CInt(ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_dy(i) * System.Math.Sin(ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_dr(i)))
 				'------------------------------------
-				If ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_x(i) <= 0 - 60 Or ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_x(i) >= B270 + 60 Or ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_y(i) <= 0 - 60 Or ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_y(i) >= B480 + 60 Then
-					ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_x(i) = B270 + 2550
-					ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_y(i) = (B480 - 10) / 2
+				If ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_x(i) <= 0 - 60 Or ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_x(i) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_y(i) <= 0 - 60 Or ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_y(i) >= m_Screen_Height + 60 Then
+					ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_x(i) = m_Screen_Width + 2550
+					ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_y(i) = (m_Screen_Height - 10) / 2
 					ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_dx(i) = 0
 					ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_dy(i) = 0
 					ch_Teki1_1_56_St4_V4_Tw_Enk_Val0_0_0_active(i) = 0
@@ -324,8 +324,8 @@ Partial Public Class Form1
 	Public Sub InitTeki1_1_56_St4_V20_En6_Val0_0_0()
 		'---------------------------
 		For i As Integer = 0 To 119
-			ch_Teki1_1_56_St4_V20_En6_Val0_0_0_x(i) = B270 + 2550
-			ch_Teki1_1_56_St4_V20_En6_Val0_0_0_y(i) = (B480 - 10) / 2
+			ch_Teki1_1_56_St4_V20_En6_Val0_0_0_x(i) = m_Screen_Width + 2550
+			ch_Teki1_1_56_St4_V20_En6_Val0_0_0_y(i) = (m_Screen_Height - 10) / 2
 			ch_Teki1_1_56_St4_V20_En6_Val0_0_0_dx(i) = 0
 			ch_Teki1_1_56_St4_V20_En6_Val0_0_0_dy(i) = 0
 			ch_Teki1_1_56_St4_V20_En6_Val0_0_0_dr(i) = 0

@@ -69,11 +69,11 @@ Partial Public Class Form1
 				ch_Teki1_1_56_St4_V20_En6_Val0_0_0_x(i) = ch_Teki1_1_56_St4_V20_En6_Val0_0_0_x(i) + CInt(ch_Teki1_1_56_St4_V20_En6_Val0_0_0_dx(i) * System.Math.Cos(ch_Teki1_1_56_St4_V20_En6_Val0_0_0_dr(i)))
 				ch_Teki1_1_56_St4_V20_En6_Val0_0_0_y(i) = ch_Teki1_1_56_St4_V20_En6_Val0_0_0_y(i) + CInt(ch_Teki1_1_56_St4_V20_En6_Val0_0_0_dy(i) * System.Math.Sin(ch_Teki1_1_56_St4_V20_En6_Val0_0_0_dr(i)))
 				' The 60-pixel margin lets a bullet drift fully off screen before it is removed.
-				If ch_Teki1_1_56_St4_V20_En6_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_56_St4_V20_En6_Val0_0_0_x(i) >= B270 + 60 Or ch_Teki1_1_56_St4_V20_En6_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_56_St4_V20_En6_Val0_0_0_y(i) >= B480 + 60 Then
+				If ch_Teki1_1_56_St4_V20_En6_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_56_St4_V20_En6_Val0_0_0_x(i) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St4_V20_En6_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_56_St4_V20_En6_Val0_0_0_y(i) >= m_Screen_Height + 60 Then
 					' Parking far right of the field keeps the slot off screen until Put reuses
 					' it.
-					ch_Teki1_1_56_St4_V20_En6_Val0_0_0_x(i) = B270 + 2550
-					ch_Teki1_1_56_St4_V20_En6_Val0_0_0_y(i) = CInt(((B480 - 10) / 2))
+					ch_Teki1_1_56_St4_V20_En6_Val0_0_0_x(i) = m_Screen_Width + 2550
+					ch_Teki1_1_56_St4_V20_En6_Val0_0_0_y(i) = CInt(((m_Screen_Height - 10) / 2))
 					ch_Teki1_1_56_St4_V20_En6_Val0_0_0_dx(i) = 0
 					ch_Teki1_1_56_St4_V20_En6_Val0_0_0_dy(i) = 0
 					ch_Teki1_1_56_St4_V20_En6_Val0_0_0_active(i) = 0
@@ -102,8 +102,8 @@ Partial Public Class Form1
 	Public Sub InitTeki1_1_56_St4_V20_En6_Val0_0_1()
 		Dim i As Integer
 		For i = 0 To 119
-			ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(i) = B270 + 2550
-			ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(i) = CInt(((B480 - 10) / 2))
+			ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(i) = m_Screen_Width + 2550
+			ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(i) = CInt(((m_Screen_Height - 10) / 2))
 			ch_Teki1_1_56_St4_V20_En6_Val0_0_1_dx(i) = 0
 			ch_Teki1_1_56_St4_V20_En6_Val0_0_1_dy(i) = 0
 			ch_Teki1_1_56_St4_V20_En6_Val0_0_1_dr(i) = 0
@@ -221,9 +221,9 @@ Partial Public Class Form1
 			If ch_Teki1_1_56_St4_V20_En6_Val0_0_1_active(i) = 1 Then
 				ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(i) = ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(i) + CInt(ch_Teki1_1_56_St4_V20_En6_Val0_0_1_dx(i) * System.Math.Cos(ch_Teki1_1_56_St4_V20_En6_Val0_0_1_dr(i)))
 				ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(i) = ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(i) + CInt(ch_Teki1_1_56_St4_V20_En6_Val0_0_1_dy(i) * System.Math.Sin(ch_Teki1_1_56_St4_V20_En6_Val0_0_1_dr(i)))
-				If ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(i) <= -60 Or ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(i) >= B270 + 60 Or ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(i) <= -60 Or ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(i) >= B480 + 60 Then
-					ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(i) = B270 + 2550
-					ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(i) = CInt(((B480 - 10) / 2))
+				If ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(i) <= -60 Or ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(i) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(i) <= -60 Or ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(i) >= m_Screen_Height + 60 Then
+					ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(i) = m_Screen_Width + 2550
+					ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(i) = CInt(((m_Screen_Height - 10) / 2))
 					ch_Teki1_1_56_St4_V20_En6_Val0_0_1_dx(i) = 0
 					ch_Teki1_1_56_St4_V20_En6_Val0_0_1_dy(i) = 0
 					ch_Teki1_1_56_St4_V20_En6_Val0_0_1_active(i) = 0
@@ -246,8 +246,8 @@ Partial Public Class Form1
 	Public Sub InitTeki1_1_56_St4_V36_Val0_0_0()
 		Dim i As Integer
 		For i = 0 To 35
-			ch_Teki1_1_56_St4_V36_Val0_0_0_x(i) = B270 + 2550
-			ch_Teki1_1_56_St4_V36_Val0_0_0_y(i) = CInt(((B480 - 10) / 2))
+			ch_Teki1_1_56_St4_V36_Val0_0_0_x(i) = m_Screen_Width + 2550
+			ch_Teki1_1_56_St4_V36_Val0_0_0_y(i) = CInt(((m_Screen_Height - 10) / 2))
 			ch_Teki1_1_56_St4_V36_Val0_0_0_dx(i) = 0
 			ch_Teki1_1_56_St4_V36_Val0_0_0_dy(i) = 0
 			ch_Teki1_1_56_St4_V36_Val0_0_0_dr(i) = 0
@@ -327,9 +327,9 @@ Partial Public Class Form1
 			If ch_Teki1_1_56_St4_V36_Val0_0_0_active(i) = 1 Then
 				ch_Teki1_1_56_St4_V36_Val0_0_0_x(i) = ch_Teki1_1_56_St4_V36_Val0_0_0_x(i) + CInt(ch_Teki1_1_56_St4_V36_Val0_0_0_dx(i) * System.Math.Cos(ch_Teki1_1_56_St4_V36_Val0_0_0_dr(i)))
 				ch_Teki1_1_56_St4_V36_Val0_0_0_y(i) = ch_Teki1_1_56_St4_V36_Val0_0_0_y(i) + CInt(ch_Teki1_1_56_St4_V36_Val0_0_0_dy(i) * System.Math.Sin(ch_Teki1_1_56_St4_V36_Val0_0_0_dr(i)))
-				If ch_Teki1_1_56_St4_V36_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_56_St4_V36_Val0_0_0_x(i) >= B270 + 60 Or ch_Teki1_1_56_St4_V36_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_56_St4_V36_Val0_0_0_y(i) >= B480 + 60 Then
-					ch_Teki1_1_56_St4_V36_Val0_0_0_x(i) = B270 + 2550
-					ch_Teki1_1_56_St4_V36_Val0_0_0_y(i) = CInt(((B480 - 10) / 2))
+				If ch_Teki1_1_56_St4_V36_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_56_St4_V36_Val0_0_0_x(i) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St4_V36_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_56_St4_V36_Val0_0_0_y(i) >= m_Screen_Height + 60 Then
+					ch_Teki1_1_56_St4_V36_Val0_0_0_x(i) = m_Screen_Width + 2550
+					ch_Teki1_1_56_St4_V36_Val0_0_0_y(i) = CInt(((m_Screen_Height - 10) / 2))
 					ch_Teki1_1_56_St4_V36_Val0_0_0_dx(i) = 0
 					ch_Teki1_1_56_St4_V36_Val0_0_0_dy(i) = 0
 					ch_Teki1_1_56_St4_V36_Val0_0_0_active(i) = 0
@@ -354,8 +354,8 @@ Partial Public Class Form1
 	Public Sub InitTeki1_1_56_St4_V36_Val0_0_1()
 		Dim i As Integer
 		For i = 0 To 35
-			ch_Teki1_1_56_St4_V36_Val0_0_1_x(i) = B270 + 2550
-			ch_Teki1_1_56_St4_V36_Val0_0_1_y(i) = CInt(((B480 - 10) / 2))
+			ch_Teki1_1_56_St4_V36_Val0_0_1_x(i) = m_Screen_Width + 2550
+			ch_Teki1_1_56_St4_V36_Val0_0_1_y(i) = CInt(((m_Screen_Height - 10) / 2))
 			ch_Teki1_1_56_St4_V36_Val0_0_1_dx(i) = 0
 			ch_Teki1_1_56_St4_V36_Val0_0_1_dy(i) = 0
 			ch_Teki1_1_56_St4_V36_Val0_0_1_dr(i) = 0
@@ -403,9 +403,9 @@ Partial Public Class Form1
 			If ch_Teki1_1_56_St4_V36_Val0_0_1_active(i) = 1 Then
 				ch_Teki1_1_56_St4_V36_Val0_0_1_x(i) = ch_Teki1_1_56_St4_V36_Val0_0_1_x(i) + CInt(ch_Teki1_1_56_St4_V36_Val0_0_1_dx(i) * System.Math.Cos(ch_Teki1_1_56_St4_V36_Val0_0_1_dr(i)))
 				ch_Teki1_1_56_St4_V36_Val0_0_1_y(i) = ch_Teki1_1_56_St4_V36_Val0_0_1_y(i) + CInt(ch_Teki1_1_56_St4_V36_Val0_0_1_dy(i) * System.Math.Sin(ch_Teki1_1_56_St4_V36_Val0_0_1_dr(i)))
-				If ch_Teki1_1_56_St4_V36_Val0_0_1_x(i) <= -60 Or ch_Teki1_1_56_St4_V36_Val0_0_1_x(i) >= B270 + 60 Or ch_Teki1_1_56_St4_V36_Val0_0_1_y(i) <= -60 Or ch_Teki1_1_56_St4_V36_Val0_0_1_y(i) >= B480 + 60 Then
-					ch_Teki1_1_56_St4_V36_Val0_0_1_x(i) = B270 + 2550
-					ch_Teki1_1_56_St4_V36_Val0_0_1_y(i) = CInt(((B480 - 10) / 2))
+				If ch_Teki1_1_56_St4_V36_Val0_0_1_x(i) <= -60 Or ch_Teki1_1_56_St4_V36_Val0_0_1_x(i) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St4_V36_Val0_0_1_y(i) <= -60 Or ch_Teki1_1_56_St4_V36_Val0_0_1_y(i) >= m_Screen_Height + 60 Then
+					ch_Teki1_1_56_St4_V36_Val0_0_1_x(i) = m_Screen_Width + 2550
+					ch_Teki1_1_56_St4_V36_Val0_0_1_y(i) = CInt(((m_Screen_Height - 10) / 2))
 					ch_Teki1_1_56_St4_V36_Val0_0_1_dx(i) = 0
 					ch_Teki1_1_56_St4_V36_Val0_0_1_dy(i) = 0
 					ch_Teki1_1_56_St4_V36_Val0_0_1_active(i) = 0
@@ -428,8 +428,8 @@ Partial Public Class Form1
 	Public Sub InitTeki1_1_56_St4_V4_Yw_Enk_Val0_0_0()
 		Dim i As Integer
 		For i = 0 To 39
-			ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_x(i) = B270 + 2550
-			ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_y(i) = CInt(((B480 - 10) / 2))
+			ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_x(i) = m_Screen_Width + 2550
+			ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_y(i) = CInt(((m_Screen_Height - 10) / 2))
 			ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_dx(i) = 0
 			ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_dy(i) = 0
 			ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_dr(i) = 0

@@ -223,13 +223,13 @@ Partial Public Class Form1
                                                               CInt(ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_dy(tm1) *
                                                               Math.Sin(ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_dr(tm1)))
 
-                ' A bullet more than 60 px outside the B270 by B480 field is parked far right with
+                ' A bullet more than 60 px outside the m_Screen_Width by m_Screen_Height field is parked far right with
                 ' zero speed and freed. PutTeki restores dx and dy to 8 on reuse.
-                If ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_x(tm1) <= -60 Or ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_x(tm1) >= B270 + 60 Or
-                   ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_y(tm1) <= -60 Or ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_y(tm1) >= B480 + 60 Then
+                If ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_x(tm1) <= -60 Or ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_x(tm1) >= m_Screen_Width + 60 Or
+                   ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_y(tm1) <= -60 Or ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_y(tm1) >= m_Screen_Height + 60 Then
 
-                    ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_x(tm1) = B270 + 2550
-                    ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_y(tm1) = (B480 - 10) / 2
+                    ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_x(tm1) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_y(tm1) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_dx(tm1) = 0
                     ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_dy(tm1) = 0
                     ch_Teki1_1_56_St4_V4_Yw_Enk_Val0_0_0_active(tm1) = 0
@@ -342,9 +342,9 @@ Partial Public Class Form1
                     ' Besides the 100 px field margin, a flame is retired once it is above
                     ' Py(56)-433, which is 338 px above its spawn height of Py(56)-95.
                     If ch_Teki1_1_56_BackFire1_1_0_x(i1) <= -100 Or
-                       ch_Teki1_1_56_BackFire1_1_0_x(i1) >= B270 + 100 Or
+                       ch_Teki1_1_56_BackFire1_1_0_x(i1) >= m_Screen_Width + 100 Or
                        ch_Teki1_1_56_BackFire1_1_0_y(i1) <= -100 Or
-                       ch_Teki1_1_56_BackFire1_1_0_y(i1) >= B480 + 100 Or
+                       ch_Teki1_1_56_BackFire1_1_0_y(i1) >= m_Screen_Height + 100 Or
                        ch_Teki1_1_56_BackFire1_1_0_y(i1) <= ch_Teki1_1_Py(56) - 115 - 98 - 220 Then
 
                         ch_Teki1_1_56_BackFire1_1_0_x(i1) = -2550
@@ -418,9 +418,9 @@ Partial Public Class Form1
                 If ch_Teki1_1_56_Bakuhatuen1_1_0_dy(i1) = 0 Then ch_Teki1_1_56_Bakuhatuen1_1_0_dy(i1) = -20
 
                 If ch_Teki1_1_56_Bakuhatuen1_1_0_x(i1) <= -100 Or
-                   ch_Teki1_1_56_Bakuhatuen1_1_0_x(i1) >= B270 + 100 Or
+                   ch_Teki1_1_56_Bakuhatuen1_1_0_x(i1) >= m_Screen_Width + 100 Or
                    ch_Teki1_1_56_Bakuhatuen1_1_0_y(i1) <= -100 Or
-                   ch_Teki1_1_56_Bakuhatuen1_1_0_y(i1) >= B480 + 100 Then
+                   ch_Teki1_1_56_Bakuhatuen1_1_0_y(i1) >= m_Screen_Height + 100 Then
 
                     ch_Teki1_1_56_Bakuhatuen1_1_0_x(i1) = -2550
                     ch_Teki1_1_56_Bakuhatuen1_1_0_y(i1) = -3550
@@ -485,9 +485,9 @@ Partial Public Class Form1
                 If ch_Teki1_1_56_Bakuhatuen1_1_1_dy(i1) = 0 Then ch_Teki1_1_56_Bakuhatuen1_1_1_dy(i1) = -20
 
                 If ch_Teki1_1_56_Bakuhatuen1_1_1_x(i1) <= -100 Or
-                   ch_Teki1_1_56_Bakuhatuen1_1_1_x(i1) >= B270 + 100 Or
+                   ch_Teki1_1_56_Bakuhatuen1_1_1_x(i1) >= m_Screen_Width + 100 Or
                    ch_Teki1_1_56_Bakuhatuen1_1_1_y(i1) <= -100 Or
-                   ch_Teki1_1_56_Bakuhatuen1_1_1_y(i1) >= B480 + 100 Then
+                   ch_Teki1_1_56_Bakuhatuen1_1_1_y(i1) >= m_Screen_Height + 100 Then
 
                     ch_Teki1_1_56_Bakuhatuen1_1_1_x(i1) = -2550
                     ch_Teki1_1_56_Bakuhatuen1_1_1_y(i1) = -3550
@@ -549,9 +549,9 @@ Partial Public Class Form1
                 If ch_Teki1_1_56_Bakuhatuen1_1_2_dy(i1) = 0 Then ch_Teki1_1_56_Bakuhatuen1_1_2_dy(i1) = -20
 
                 If ch_Teki1_1_56_Bakuhatuen1_1_2_x(i1) <= -100 Or
-                   ch_Teki1_1_56_Bakuhatuen1_1_2_x(i1) >= B270 + 100 Or
+                   ch_Teki1_1_56_Bakuhatuen1_1_2_x(i1) >= m_Screen_Width + 100 Or
                    ch_Teki1_1_56_Bakuhatuen1_1_2_y(i1) <= -100 Or
-                   ch_Teki1_1_56_Bakuhatuen1_1_2_y(i1) >= B480 + 100 Then
+                   ch_Teki1_1_56_Bakuhatuen1_1_2_y(i1) >= m_Screen_Height + 100 Then
 
                     ch_Teki1_1_56_Bakuhatuen1_1_2_x(i1) = -2550
                     ch_Teki1_1_56_Bakuhatuen1_1_2_y(i1) = -3550
@@ -574,8 +574,8 @@ Partial Public Class Form1
 
         For i1 = 0 To 49
 
-            ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_x(i1) = B270 + 2550
-            ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_y(i1) = (B480 - 10) / 2
+            ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_x(i1) = m_Screen_Width + 2550
+            ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_y(i1) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_dx(i1) = 0
             ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_dy(i1) = 0
             ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_dr(i1) = 0 * Math.PI / 180

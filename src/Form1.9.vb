@@ -7,16 +7,16 @@ Partial Public Class Form1
     Public ch_Jiki1_1_BonBon As Integer
     Private Shared ReadOnly m_Teki1_1_PutRnd As New System.Random
     ''' <summary>
-    ''' Parks slots 0 to 4 as inactive at the horizontal centre with y = B480 + 600. For example,
-    ''' B270 = 270 gives x = 120, and B270 = 271 gives 120.5, which is stored as 120 by
+    ''' Parks slots 0 to 4 as inactive at the horizontal centre with y = m_Screen_Height + 600. For example,
+    ''' m_Screen_Width = 270 gives x = 120, and m_Screen_Width = 271 gives 120.5, which is stored as 120 by
     ''' round-half-even. Acnt1_1 and Acn1_1 are left unchanged here and are set by
     ''' PutTeki1_1_Toujyou_p.
     ''' </summary>
     Public Sub InitTeki1_1_56_Toujyou()
 
         For ti1_1 As Integer = 0 To 4
-            ch_Teki1_1_Toujyou_Px(ti1_1) = (B270 - 30) / 2
-            ch_Teki1_1_Toujyou_Py(ti1_1) = B480 + 600
+            ch_Teki1_1_Toujyou_Px(ti1_1) = (m_Screen_Width - 30) / 2
+            ch_Teki1_1_Toujyou_Py(ti1_1) = m_Screen_Height + 600
             ch_Teki1_1_Toujyou_Dx(ti1_1) = 0
             ch_Teki1_1_Toujyou_Dy(ti1_1) = 0
             ch_Teki1_1_Toujyou_BonBon(ti1_1) = 0
@@ -192,9 +192,9 @@ Partial Public Class Form1
                 End If
                 ' The x position is pinned to the centre on every frame, so PUT_PX and Dx have no
                 ' lasting effect for slots 0 to 4 on these backgrounds. Only Py changes, by -Dy,
-                ' so a positive Dy moves the craft up. For example, with B480 = 480 and Dy = 5, a
+                ' so a positive Dy moves the craft up. For example, with m_Screen_Height = 480 and Dy = 5, a
                 ' craft starting at 1080 reaches -800 after 376 frames and is then reset.
-                ch_Teki1_1_Toujyou_Px(ti1_1) = (B270 - 30) / 2
+                ch_Teki1_1_Toujyou_Px(ti1_1) = (m_Screen_Width - 30) / 2
                 ch_Teki1_1_Toujyou_Py(ti1_1) -= ch_Teki1_1_Toujyou_Dy(ti1_1)
             End If
             If m_Back_No = 200 Or m_Back_No = 400 Or m_Back_No = 600 Or m_Back_No = 800 Then
@@ -233,10 +233,10 @@ Partial Public Class Form1
                 ch_Teki1_1_Toujyou_Py(ti1_1) += ch_Teki1_1_Toujyou_Dy(ti1_1) * 2 * Sin(PI + ch_Teki1_1_Toujyou_Mr1_1(ti1_1) * PI / 180)
             End If
         End If
-        ' The reset margins are 600 sideways and 800 vertically. The start Py of B480 + 600 set by
+        ' The reset margins are 600 sideways and 800 vertically. The start Py of m_Screen_Height + 600 set by
         ' Init lies inside the 800 margin, so a parked slot is not reset on its first check.
-        If ch_Teki1_1_Toujyou_Px(ti1_1) <= -600 Or ch_Teki1_1_Toujyou_Px(ti1_1) >= B270 + 600 Or ch_Teki1_1_Toujyou_Py(ti1_1) <= -800 Or ch_Teki1_1_Toujyou_Py(ti1_1) >= B480 + 800 Then
-            ch_Teki1_1_Toujyou_Px(ti1_1) = (B270 - 30) / 2
+        If ch_Teki1_1_Toujyou_Px(ti1_1) <= -600 Or ch_Teki1_1_Toujyou_Px(ti1_1) >= m_Screen_Width + 600 Or ch_Teki1_1_Toujyou_Py(ti1_1) <= -800 Or ch_Teki1_1_Toujyou_Py(ti1_1) >= m_Screen_Height + 800 Then
+            ch_Teki1_1_Toujyou_Px(ti1_1) = (m_Screen_Width - 30) / 2
             ' Er6550 is an Object converted at run time under Option Strict Off. Nothing becomes
             ' 0, and a value that is not numeric throws InvalidCastException. Setting Active to 0
             ' frees the slot so PutTeki1_1_Toujyou_p can use it again.
@@ -256,7 +256,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_Hou_305_317_0()
         For ti1_1 As Integer = 305 To 307
-            ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 '位置x座標
+            ch_Teki1_1_Px(ti1_1) = (m_Screen_Width - 30) / 2 '位置x座標
             ch_Teki1_1_Py(ti1_1) = -500 '位置y座標
             ch_Teki1_1_Dx(ti1_1) = 0 '移動スピード(基本数値)
             ch_Teki1_1_Dy(ti1_1) = 0 '移動スピード(基本数値)
@@ -296,7 +296,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_Hou_305_317()
         For ti1_1 As Integer = 305 To 307
-            ch_Teki1_1_Px(ti1_1) = (B270 - 30) / 2 '位置x座標
+            ch_Teki1_1_Px(ti1_1) = (m_Screen_Width - 30) / 2 '位置x座標
             ch_Teki1_1_Py(ti1_1) = -500 '位置y座標
             ch_Teki1_1_Dx(ti1_1) = 0 '移動スピード(基本数値)
             ch_Teki1_1_Dy(ti1_1) = 0 '移動スピード(基本数値)
@@ -333,9 +333,9 @@ Partial Public Class Form1
     Public Sub PutTeki1_1(ti1_1 As Integer, ADD_DX As Integer, ADD_DY As Integer)
         Dim DRd1_1 As System.Random = m_Teki1_1_PutRnd
         If ch_Teki1_1_Active(ti1_1) = 0 Then
-            ' Random.Next(n) returns 0 to n - 1, so x falls between 0 and B270 - 31. If B270 is
-            ' 30, x is always 0, and if B270 is below 30, Next throws ArgumentOutOfRangeException.
-            ch_Teki1_1_Px(ti1_1) = DRd1_1.Next(B270 - 30) '位置x座標
+            ' Random.Next(n) returns 0 to n - 1, so x falls between 0 and m_Screen_Width - 31. If m_Screen_Width is
+            ' 30, x is always 0, and if m_Screen_Width is below 30, Next throws ArgumentOutOfRangeException.
+            ch_Teki1_1_Px(ti1_1) = DRd1_1.Next(m_Screen_Width - 30) '位置x座標
             ch_Teki1_1_Py(ti1_1) = -500 '位置y座標
             ch_Teki1_1_Dx(ti1_1) = ADD_DX '移動スピード(基本数値)
             ch_Teki1_1_Dy(ti1_1) = ADD_DY '移動スピード(基本数値)

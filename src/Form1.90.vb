@@ -153,13 +153,13 @@ Partial Public Class Form1
                 ' by about 1 per frame instead of by a fraction.
                 ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_x(i) += CInt(ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_dx(i) * Math.Cos(ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_dr(i))) '移動
                 ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_y(i) += CInt(ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_dy(i) * Math.Sin(ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_dr(i))) '移動
-                ' A bullet is dropped once it is 60 or more past any edge, with B270 and B480 as
+                ' A bullet is dropped once it is 60 or more past any edge, with m_Screen_Width and m_Screen_Height as
                 ' the far bounds. This lets it leave the view fully before it is removed.
-                If (ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_x(i) >= (B270 + 60) Or ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_y(i) >= (B480 + 60)) Then
+                If (ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_x(i) >= (m_Screen_Width + 60) Or ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_y(i) >= (m_Screen_Height + 60)) Then
                     ' A parked slot is moved far to the right with its speed set to zero, so it
                     ' stays still and out of view until Put reuses it.
-                    ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_x(i) = (B270 + 2550)
-                    ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_y(i) = (B480 - 10) / 2
+                    ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_x(i) = (m_Screen_Width + 2550)
+                    ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_y(i) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_dx(i) = 0
                     ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_dy(i) = 0
                     ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_active(i) = 0
@@ -193,8 +193,8 @@ Partial Public Class Form1
         Dim j As Integer
         For j = 0 To 49 Step +1
             ' Parked slots use the same off-screen spot and zero speed as bullets removed in Move.
-            ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_x(j) = (B270 + 2550)
-            ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_y(j) = (B480 - 10) / 2
+            ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_x(j) = (m_Screen_Width + 2550)
+            ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_y(j) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_dx(j) = 0
             ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_dy(j) = 0
             ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_dr(j) = 0
@@ -340,9 +340,9 @@ Partial Public Class Form1
             If (ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_active(i) = 1) Then
                 ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_x(i) += CInt(ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_dx(i) * Math.Cos(ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_dr(i))) '移動
                 ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_y(i) += CInt(ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_dy(i) * Math.Sin(ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_dr(i))) '移動
-                If (ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_x(i) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_x(i) >= (B270 + 60) Or ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_y(i) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_y(i) >= (B480 + 60)) Then
-                    ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_x(i) = (B270 + 2550)
-                    ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_y(i) = (B480 - 10) / 2
+                If (ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_x(i) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_x(i) >= (m_Screen_Width + 60) Or ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_y(i) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_y(i) >= (m_Screen_Height + 60)) Then
+                    ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_x(i) = (m_Screen_Width + 2550)
+                    ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_y(i) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_dx(i) = 0
                     ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_dy(i) = 0
                     ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_active(i) = 0
@@ -368,8 +368,8 @@ Partial Public Class Form1
         Dim j As Integer
         ' This group has 120 slots, indices 0 to 119, unlike the 50 used by each wave above.
         For j = 0 To 119 Step +1
-            ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_x(j) = (B270 + 2550)
-            ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_y(j) = (B480 - 10) / 2
+            ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_x(j) = (m_Screen_Width + 2550)
+            ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_y(j) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_dx(j) = 0
             ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_dy(j) = 0
             ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_dr(j) = 0

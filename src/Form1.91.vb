@@ -123,9 +123,9 @@ Partial Public Class Form1
                 ' A bullet more than 60 pixels beyond any edge is recycled. It is parked far right
                 ' of the playfield with zero speed and marked inactive, so a later wave can reuse
                 ' the slot.
-                If ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_x(I5) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_x(I5) >= B270 + 60 Or ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_y(I5) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_y(I5) >= B480 + 60 Then
-                    ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_x(I5) = B270 + 2550
-                    ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_y(I5) = (B480 - 10) / 2
+                If ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_x(I5) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_x(I5) >= m_Screen_Width + 60 Or ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_y(I5) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_y(I5) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_x(I5) = m_Screen_Width + 2550
+                    ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_y(I5) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_dx(I5) = 0
                     ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_dy(I5) = 0
                     ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_0_active(I5) = 0
@@ -157,8 +157,8 @@ Partial Public Class Form1
     Sub InitTeki1_1_Toujyou_56_St1_V20_En6_Val0_0_1()
 
         For I5 As Integer = 0 To 119
-            ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_x(I5) = B270 + 2550
-            ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_y(I5) = (B480 - 10) / 2
+            ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_x(I5) = m_Screen_Width + 2550
+            ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_y(I5) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_dx(I5) = 0
             ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_dy(I5) = 0
             ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_dr(I5) = 0
@@ -274,9 +274,9 @@ Partial Public Class Form1
             If ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_active(I5) = 1 Then
                 ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_x(I5) += CInt(ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_dx(I5) * Cos(ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_dr(I5)))
                 ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_y(I5) += CInt(ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_dy(I5) * Sin(ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_dr(I5)))
-                If ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_x(I5) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_x(I5) >= B270 + 60 Or ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_y(I5) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_y(I5) >= B480 + 60 Then
-                    ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_x(I5) = B270 + 2550
-                    ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_y(I5) = (B480 - 10) / 2
+                If ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_x(I5) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_x(I5) >= m_Screen_Width + 60 Or ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_y(I5) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_y(I5) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_x(I5) = m_Screen_Width + 2550
+                    ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_y(I5) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_dx(I5) = 0
                     ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_dy(I5) = 0
                     ch_Teki1_1_Toujyou_56_St1_V20_En6_Val0_0_1_active(I5) = 0
@@ -302,8 +302,8 @@ Partial Public Class Form1
     Sub InitTeki1_1_Toujyou_56_St1_V36_Val0_0_0()
 
         For I5 As Integer = 0 To 35
-            ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_x(I5) = B270 + 2550
-            ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_y(I5) = (B480 - 10) / 2
+            ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_x(I5) = m_Screen_Width + 2550
+            ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_y(I5) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_dx(I5) = 0
             ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_dy(I5) = 0
             ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_dr(I5) = 0
@@ -382,9 +382,9 @@ Partial Public Class Form1
             If ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_active(I5) = 1 Then
                 ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_x(I5) += CInt(ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_dx(I5) * Cos(ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_dr(I5)))
                 ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_y(I5) += CInt(ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_dy(I5) * Sin(ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_dr(I5)))
-                If ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_x(I5) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_x(I5) >= B270 + 60 Or ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_y(I5) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_y(I5) >= B480 + 60 Then
-                    ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_x(I5) = B270 + 2550
-                    ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_y(I5) = (B480 - 10) / 2
+                If ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_x(I5) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_x(I5) >= m_Screen_Width + 60 Or ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_y(I5) <= -60 Or ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_y(I5) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_x(I5) = m_Screen_Width + 2550
+                    ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_y(I5) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_dx(I5) = 0
                     ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_dy(I5) = 0
                     ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_0_active(I5) = 0
@@ -409,8 +409,8 @@ Partial Public Class Form1
     Sub InitTeki1_1_Toujyou_56_St1_V36_Val0_0_1()
 
         For I5 As Integer = 0 To 35
-            ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_x(I5) = B270 + 2550
-            ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_y(I5) = (B480 - 10) / 2
+            ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_x(I5) = m_Screen_Width + 2550
+            ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_y(I5) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_dx(I5) = 0
             ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_dy(I5) = 0
             ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_dr(I5) = 0

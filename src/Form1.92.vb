@@ -60,16 +60,16 @@ Partial Public Class Form1
                 ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_y(i) += CInt(ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_dy(i) * Math.Sin(ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_dr(i)))
 
                 ' A bullet is retired once it is 60 beyond any edge, meaning x outside -60 to
-                ' B270+60 or y outside -60 to B480+60. Reaching either limit counts as outside.
-                If ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_x(i) <= (0 - 60) Or ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_x(i) >= B270 + 60 _
-                    Or ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_y(i) <= (0 - 60) Or ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_y(i) >= B480 + 60 Then
+                ' m_Screen_Width+60 or y outside -60 to m_Screen_Height+60. Reaching either limit counts as outside.
+                If ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_x(i) <= (0 - 60) Or ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_x(i) >= m_Screen_Width + 60 _
+                    Or ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_y(i) <= (0 - 60) Or ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_y(i) >= m_Screen_Height + 60 Then
 
                     ' A retired bullet is parked far to the right of the play area with zero
-                    ' speed, the same place Init uses. (B480 - 10) / 2 is a Double that Option
+                    ' speed, the same place Init uses. (m_Screen_Height - 10) / 2 is a Double that Option
                     ' Strict Off turns back into an Integer with banker's rounding. For example,
-                    ' B480 = 481 gives 235.5, which becomes 236.
-                    ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_x(i) = B270 + 2550
-                    ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_y(i) = (B480 - 10) / 2
+                    ' m_Screen_Height = 481 gives 235.5, which becomes 236.
+                    ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_x(i) = m_Screen_Width + 2550
+                    ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_y(i) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_dx(i) = 0
                     ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_dy(i) = 0
                     ch_Teki1_1_Toujyou_56_St1_V36_Val0_0_1_active(i) = 0
@@ -96,7 +96,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This parks all 70 slots and clears the wave counter. B270 and B480 must already hold their
+    ''' This parks all 70 slots and clears the wave counter. m_Screen_Width and m_Screen_Height must already hold their
     ''' values, because the park position is derived from them.
     ''' </summary>
     Public Sub InitTeki1_1_Toujyou_56_St2_V7_Val0_0_0()
@@ -104,8 +104,8 @@ Partial Public Class Form1
         Dim i As Integer
 
         For i = 0 To 69
-            ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_x(i) = B270 + 2550
-            ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_y(i) = (B480 - 10) / 2
+            ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_x(i) = m_Screen_Width + 2550
+            ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_y(i) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_dx(i) = 0
             ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_dy(i) = 0
             ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_dr(i) = 0
@@ -297,11 +297,11 @@ Partial Public Class Form1
                 ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_x(i) += CInt(ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_dx(i) * Math.Cos(ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_dr(i)))
                 ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_y(i) += CInt(ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_dy(i) * Math.Sin(ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_dr(i)))
 
-                If ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_x(i) <= (0 - 60) Or ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_x(i) >= B270 + 60 _
-                        Or ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_y(i) <= (0 - 60) Or ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_y(i) >= B480 + 60 Then
+                If ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_x(i) <= (0 - 60) Or ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_x(i) >= m_Screen_Width + 60 _
+                        Or ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_y(i) <= (0 - 60) Or ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_y(i) >= m_Screen_Height + 60 Then
 
-                    ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_x(i) = B270 + 2550
-                    ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_y(i) = (B480 - 10) / 2
+                    ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_x(i) = m_Screen_Width + 2550
+                    ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_y(i) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_dx(i) = 0
                     ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_dy(i) = 0
                     ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_active(i) = 0
@@ -333,8 +333,8 @@ Partial Public Class Form1
         Dim i As Integer
 
         For i = 0 To 69
-            ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_x(i) = B270 + 2550
-            ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_y(i) = (B480 - 10) / 2
+            ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_x(i) = m_Screen_Width + 2550
+            ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_y(i) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_dx(i) = 0
             ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_dy(i) = 0
             ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_dr(i) = 0

@@ -133,15 +133,15 @@ Partial Public Class Form1
                 ' on x and CInt(-6.29) = -6 on y.
                 ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_x(Index) = ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_x(Index) + CInt(ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_dx(Index) * Math.Cos(ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_dr(Index)))
                 ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_y(Index) = ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_y(Index) + CInt(ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_dy(Index) * Math.Sin(ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_dr(Index)))
-                ' Cull with a 60-pixel margin outside 0 to B270 by 0 to B480. A bullet exactly at
-                ' -60 or at B270 + 60 is already culled.
-                If ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_x(Index) <= -60 Or ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_x(Index) >= (B270 + 60) Or ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_y(Index) <= -60 Or ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_y(Index) >= (B480 + 60) Then
-                    ' Parked slots sit 2550 past B270, far outside the cull box, with zero speed.
+                ' Cull with a 60-pixel margin outside 0 to m_Screen_Width by 0 to m_Screen_Height. A bullet exactly at
+                ' -60 or at m_Screen_Width + 60 is already culled.
+                If ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_x(Index) <= -60 Or ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_x(Index) >= (m_Screen_Width + 60) Or ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_y(Index) <= -60 Or ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_y(Index) >= (m_Screen_Height + 60) Then
+                    ' Parked slots sit 2550 past m_Screen_Width, far outside the cull box, with zero speed.
                     ' They stay there until they are put again.
-                    ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_x(Index) = B270 + 2550
-                    ' "/" yields a Double and the Integer assignment rounds half to even. B480 =
-                    ' 480 gives 235, while B480 = 481 gives 235.5, which becomes 236.
-                    ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_y(Index) = (B480 - 10) / 2
+                    ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_x(Index) = m_Screen_Width + 2550
+                    ' "/" yields a Double and the Integer assignment rounds half to even. m_Screen_Height =
+                    ' 480 gives 235, while m_Screen_Height = 481 gives 235.5, which becomes 236.
+                    ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_y(Index) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_dx(Index) = 0
                     ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_dy(Index) = 0
                     ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_active(Index) = 0
@@ -173,8 +173,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_Toujyou_56_St2_V30_En6_Val0_0_0()
         Dim Index As Integer
         For Index = 0 To 179
-            ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_x(Index) = B270 + 2550
-            ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_y(Index) = (B480 - 10) / 2
+            ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_x(Index) = m_Screen_Width + 2550
+            ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_y(Index) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_dx(Index) = 0
             ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_dy(Index) = 0
             ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_dr(Index) = 0
@@ -288,9 +288,9 @@ Partial Public Class Form1
             If ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_active(Index) = 1 Then
                 ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_x(Index) = ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_x(Index) + CInt(ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_dx(Index) * Math.Cos(ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_dr(Index)))
                 ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_y(Index) = ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_y(Index) + CInt(ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_dy(Index) * Math.Sin(ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_dr(Index)))
-                If ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_x(Index) <= -60 Or ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_x(Index) >= (B270 + 60) Or ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_y(Index) <= -60 Or ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_y(Index) >= (B480 + 60) Then
-                    ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_x(Index) = B270 + 2550
-                    ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_y(Index) = (B480 - 10) / 2
+                If ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_x(Index) <= -60 Or ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_x(Index) >= (m_Screen_Width + 60) Or ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_y(Index) <= -60 Or ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_y(Index) >= (m_Screen_Height + 60) Then
+                    ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_x(Index) = m_Screen_Width + 2550
+                    ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_y(Index) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_dx(Index) = 0
                     ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_dy(Index) = 0
                     ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_0_active(Index) = 0
@@ -311,8 +311,8 @@ Partial Public Class Form1
     Public Sub InitTeki1_1_Toujyou_56_St2_V30_En6_Val0_0_1()
         Dim Index As Integer
         For Index = 0 To 179
-            ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_x(Index) = B270 + 2550
-            ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_y(Index) = (B480 - 10) / 2
+            ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_x(Index) = m_Screen_Width + 2550
+            ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_y(Index) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_dx(Index) = 0
             ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_dy(Index) = 0
             ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_dr(Index) = 0

@@ -45,14 +45,14 @@ Partial Public Class Form1
                 '       「もし Teki(ie1).X が Teki の大きさを超えた位置まで
                 '       　移動したら（つまり、窓の外）」
                 If ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_x(ie1) <= -60 _
-                    Or ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_x(ie1) >= B270 + 60 _
+                    Or ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_x(ie1) >= m_Screen_Width + 60 _
                     Or ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_y(ie1) <= -60 _
-                    Or ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_y(ie1) >= B480 + 60 Then
+                    Or ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_y(ie1) >= m_Screen_Height + 60 Then
                     '       Teki(ie1) を消滅(Deactivate)する。
-                    ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_x(ie1) = B270 + 2550
-                    ' Parked slots rest far to the right at B270 + 2550. CInt of a Double halves
-                    ' to even, so if B480 were 481, (481 - 10) / 2 = 235.5 would give 236.
-                    ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_y(ie1) = CInt((B480 - 10) / 2)
+                    ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_x(ie1) = m_Screen_Width + 2550
+                    ' Parked slots rest far to the right at m_Screen_Width + 2550. CInt of a Double halves
+                    ' to even, so if m_Screen_Height were 481, (481 - 10) / 2 = 235.5 would give 236.
+                    ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_y(ie1) = CInt((m_Screen_Height - 10) / 2)
                     ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_dx(ie1) = 0
                     ch_Teki1_1_Toujyou_56_St2_V30_En6_Val0_0_1_dy(ie1) = 0
                     ' Movement runs before the bounds test and the hit test runs after it, so the
@@ -95,8 +95,8 @@ Partial Public Class Form1
     ' arrays need an upper bound of at least 39.
     Dim i1 As Integer
     For i1 = 0 To 39
-        ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_x(i1) = B270 + 2550
-        ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_y(i1) = CInt((B480 - 10) / 2)
+        ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_x(i1) = m_Screen_Width + 2550
+        ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_y(i1) = CInt((m_Screen_Height - 10) / 2)
         ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_dx(i1) = 0
         ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_dy(i1) = 0
         ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_dr(i1) = 0
@@ -237,12 +237,12 @@ Partial Public Class Form1
             '       「もし Teki(ie1).X が Teki の大きさを超えた位置まで
             '       　移動したら（つまり、窓の外）」
             If ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_x(ie1) <= -60 _
-                Or ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_x(ie1) >= B270 + 60 _
+                Or ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_x(ie1) >= m_Screen_Width + 60 _
                 Or ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_y(ie1) <= -60 _
-                Or ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_y(ie1) >= B480 + 60 Then
+                Or ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_y(ie1) >= m_Screen_Height + 60 Then
                 '       Teki(ie1) を消滅(Deactivate)する。
-                ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_x(ie1) = B270 + 2550
-                ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_y(ie1) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_x(ie1) = m_Screen_Width + 2550
+                ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_y(ie1) = CInt((m_Screen_Height - 10) / 2)
                 ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_dx(ie1) = 0
                 ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_dy(ie1) = 0
                 ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_0_active(ie1) = 0 '    = 1( Active ) or 0( Deactive )
@@ -278,8 +278,8 @@ Partial Public Class Form1
     ' spawned alongside _0 from Put_Ptn.
     Dim i1 As Integer
     For i1 = 0 To 39
-        ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_x(i1) = B270 + 2550
-        ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_y(i1) = CInt((B480 - 10) / 2)
+        ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_x(i1) = m_Screen_Width + 2550
+        ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_y(i1) = CInt((m_Screen_Height - 10) / 2)
         ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_dx(i1) = 0
         ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_dy(i1) = 0
         ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_dr(i1) = 0
@@ -357,12 +357,12 @@ Partial Public Class Form1
             '       「もし Teki(ie1).X が Teki の大きさを超えた位置まで
             '       　移動したら（つまり、窓の外）」
             If ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_x(ie1) <= -60 _
-                Or ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_x(ie1) >= B270 + 60 _
+                Or ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_x(ie1) >= m_Screen_Width + 60 _
                 Or ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_y(ie1) <= -60 _
-                Or ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_y(ie1) >= B480 + 60 Then
+                Or ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_y(ie1) >= m_Screen_Height + 60 Then
                 '       Teki(ie1) を消滅(Deactivate)する。
-                ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_x(ie1) = B270 + 2550
-                ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_y(ie1) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_x(ie1) = m_Screen_Width + 2550
+                ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_y(ie1) = CInt((m_Screen_Height - 10) / 2)
                 ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_dx(ie1) = 0
                 ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_dy(ie1) = 0
                 ch_Teki1_1_Toujyou_56_St2_V40_Val0_0_1_active(ie1) = 0 '    = 1( Active ) or 0( Deactive )
@@ -397,8 +397,8 @@ Partial Public Class Form1
     ' least 89.
     Dim i1 As Integer
     For i1 = 0 To 89
-        ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_x(i1) = B270 + 2550
-        ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_y(i1) = CInt((B480 - 10) / 2)
+        ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_x(i1) = m_Screen_Width + 2550
+        ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_y(i1) = CInt((m_Screen_Height - 10) / 2)
         ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_dx(i1) = 0
         ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_dy(i1) = 0
         ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_dr(i1) = 0
@@ -662,12 +662,12 @@ Partial Public Class Form1
             '       「もし Teki(ie1).X が Teki の大きさを超えた位置まで
             '       　移動したら（つまり、窓の外）」
             If ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_x(ie1) <= -60 _
-                Or ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_x(ie1) >= B270 + 60 _
+                Or ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_x(ie1) >= m_Screen_Width + 60 _
                 Or ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_y(ie1) <= -60 _
-                Or ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_y(ie1) >= B480 + 60 Then
+                Or ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_y(ie1) >= m_Screen_Height + 60 Then
                 '       Teki(ie1) を消滅(Deactivate)する。
-                ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_x(ie1) = B270 + 2550
-                ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_y(ie1) = CInt((B480 - 10) / 2)
+                ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_x(ie1) = m_Screen_Width + 2550
+                ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_y(ie1) = CInt((m_Screen_Height - 10) / 2)
                 ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_dx(ie1) = 0
                 ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_dy(ie1) = 0
                 ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_active(ie1) = 0 '    = 1( Active ) or 0( Deactive )
@@ -702,8 +702,8 @@ Partial Public Class Form1
     ' matching the _0 formation field for field.
     Dim i1 As Integer
     For i1 = 0 To 89
-        ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_x(i1) = B270 + 2550
-        ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_y(i1) = CInt((B480 - 10) / 2)
+        ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_x(i1) = m_Screen_Width + 2550
+        ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_y(i1) = CInt((m_Screen_Height - 10) / 2)
         ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_dx(i1) = 0
         ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_dy(i1) = 0
         ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_dr(i1) = 0

@@ -151,12 +151,12 @@ Partial Public Class Form1
                 ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_x(i) += CInt(ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_dx(i) * Math.Cos(ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_dr(i)))
                 ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_y(i) += CInt(ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_dy(i) * Math.Sin(ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_dr(i)))
 
-                ' A bullet is dropped only once it is 60 or more pixels past an edge of the B270
-                ' by B480 area. It is then parked far to the right with zero speed and marked
+                ' A bullet is dropped only once it is 60 or more pixels past an edge of the m_Screen_Width
+                ' by m_Screen_Height area. It is then parked far to the right with zero speed and marked
                 ' inactive, which frees the slot for Put.
-                If ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_x(i) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_x(i) >= B270 + 60 Or ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_y(i) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_y(i) >= B480 + 60 Then
-                    ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_x(i) = B270 + 2550
-                    ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_y(i) = (B480 - 10) / 2
+                If ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_x(i) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_x(i) >= m_Screen_Width + 60 Or ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_y(i) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_y(i) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_x(i) = m_Screen_Width + 2550
+                    ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_y(i) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_dx(i) = 0
                     ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_dy(i) = 0
                     ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_active(i) = 0
@@ -189,8 +189,8 @@ Partial Public Class Form1
     ''' </summary>
     Sub InitTeki1_1_Toujyou_56_St3_V40_En6_Val0_0_0()
         For i As Integer = 0 To 240 - 1
-            ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_x(i) = B270 + 2550
-            ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_y(i) = (B480 - 10) / 2
+            ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_x(i) = m_Screen_Width + 2550
+            ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_y(i) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_dx(i) = 0
             ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_dy(i) = 0
             ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_dr(i) = 0
@@ -310,9 +310,9 @@ Partial Public Class Form1
                 ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_x(i) += CInt(ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_dx(i) * Math.Cos(ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_dr(i)))
                 ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_y(i) += CInt(ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_dy(i) * Math.Sin(ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_dr(i)))
 
-                If ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_x(i) >= B270 + 60 Or ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_y(i) >= B480 + 60 Then
-                    ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_x(i) = B270 + 2550
-                    ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_y(i) = (B480 - 10) / 2
+                If ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_x(i) >= m_Screen_Width + 60 Or ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_y(i) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_x(i) = m_Screen_Width + 2550
+                    ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_y(i) = (m_Screen_Height - 10) / 2
                     ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_dx(i) = 0
                     ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_dy(i) = 0
                     ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_0_active(i) = 0
@@ -333,8 +333,8 @@ Partial Public Class Form1
 
     Sub InitTeki1_1_Toujyou_56_St3_V40_En6_Val0_0_1()
         For i As Integer = 0 To 240 - 1
-            ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_x(i) = B270 + 2550
-            ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_y(i) = (B480 - 10) / 2
+            ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_x(i) = m_Screen_Width + 2550
+            ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_y(i) = (m_Screen_Height - 10) / 2
             ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_dx(i) = 0
             ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_dy(i) = 0
             ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_dr(i) = 0

@@ -21,15 +21,15 @@ Partial Public Class Form1
 
                 ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_y(cnt) += CInt(ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_dy(cnt) * Math.Sin(ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_dr(cnt)))
 
-                ' The field is B270 by B480, with a 60 pixel margin on every side, so a shot
+                ' The field is m_Screen_Width by m_Screen_Height, with a 60 pixel margin on every side, so a shot
                 ' disappears fully before it is dropped.
-                If ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_x(cnt) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_x(cnt) >= B270 + 60 Or ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_y(cnt) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_y(cnt) >= B480 + 60 Then
+                If ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_x(cnt) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_x(cnt) >= m_Screen_Width + 60 Or ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_y(cnt) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_y(cnt) >= m_Screen_Height + 60 Then
 
                     ' Parked far to the right of the field with zero speed, the state Init gives
                     ' every slot.
-                    ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_x(cnt) = B270 + 2550
+                    ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_x(cnt) = m_Screen_Width + 2550
 
-                    ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_y(cnt) = CInt((B480 - 10) / 2)
+                    ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_y(cnt) = CInt((m_Screen_Height - 10) / 2)
 
                     ch_Teki1_1_Toujyou_56_St3_V40_En6_Val0_0_1_dx(cnt) = 0
 
@@ -74,9 +74,9 @@ Partial Public Class Form1
 
         For cnt = 0 To 59
 
-            ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_x(cnt) = B270 + 2550
+            ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_x(cnt) = m_Screen_Width + 2550
 
-            ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(cnt) = CInt((B480 - 10) / 2)
+            ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(cnt) = CInt((m_Screen_Height - 10) / 2)
 
             ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_dx(cnt) = 0
 
@@ -229,11 +229,11 @@ Partial Public Class Form1
 
                 ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(cnt) += CInt(ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_dy(cnt) * Math.Sin(ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_dr(cnt)))
 
-                If ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_x(cnt) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_x(cnt) >= B270 + 60 Or ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(cnt) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(cnt) >= B480 + 60 Then
+                If ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_x(cnt) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_x(cnt) >= m_Screen_Width + 60 Or ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(cnt) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(cnt) >= m_Screen_Height + 60 Then
 
-                    ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_x(cnt) = B270 + 2550
+                    ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_x(cnt) = m_Screen_Width + 2550
 
-                    ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(cnt) = CInt((B480 - 10) / 2)
+                    ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(cnt) = CInt((m_Screen_Height - 10) / 2)
 
                     ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_dx(cnt) = 0
 
@@ -273,9 +273,9 @@ Partial Public Class Form1
 
         For cnt = 0 To 59
 
-            ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_x(cnt) = B270 + 2550
+            ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_x(cnt) = m_Screen_Width + 2550
 
-            ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(cnt) = CInt((B480 - 10) / 2)
+            ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(cnt) = CInt((m_Screen_Height - 10) / 2)
 
             ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_dx(cnt) = 0
 
@@ -369,11 +369,11 @@ Partial Public Class Form1
 
                 ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(cnt) += CInt(ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_dy(cnt) * Math.Sin(ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_dr(cnt)))
 
-                If ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_x(cnt) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_x(cnt) >= B270 + 60 Or ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(cnt) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(cnt) >= B480 + 60 Then
+                If ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_x(cnt) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_x(cnt) >= m_Screen_Width + 60 Or ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(cnt) <= -60 Or ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(cnt) >= m_Screen_Height + 60 Then
 
-                    ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_x(cnt) = B270 + 2550
+                    ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_x(cnt) = m_Screen_Width + 2550
 
-                    ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(cnt) = CInt((B480 - 10) / 2)
+                    ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(cnt) = CInt((m_Screen_Height - 10) / 2)
 
                     ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_dx(cnt) = 0
 
@@ -416,9 +416,9 @@ Partial Public Class Form1
 
             If m_GameTime >= 1 And m_GameTime <= 170 Then
 
-                ch_Jiki1_1_Px = CInt((B270 - 60) / 2)  '左に止まっている自機
+                ch_Jiki1_1_Px = CInt((m_Screen_Width - 60) / 2)  '左に止まっている自機
 
-                ch_Jiki1_1_Py = B480 - 60 - 80
+                ch_Jiki1_1_Py = m_Screen_Height - 60 - 80
 
             End If
 
@@ -426,10 +426,10 @@ Partial Public Class Form1
             ' starts climbing at 151.
             If m_GameTime >= 151 And m_GameTime <= 200 Then
 
-                ch_Jiki1_1_Px = CInt((B270 - 60) / 2)  '発進した自機(真ん中に移動)
+                ch_Jiki1_1_Px = CInt((m_Screen_Width - 60) / 2)  '発進した自機(真ん中に移動)
 
                 ' Climbs 15 pixels per frame, for example 735 pixels above the start by frame 200.
-                ch_Jiki1_1_Py = B480 - 60 - 80 - 3 * 5 * (m_GameTime - 151)
+                ch_Jiki1_1_Py = m_Screen_Height - 60 - 80 - 3 * 5 * (m_GameTime - 151)
 
             End If
 
@@ -512,14 +512,14 @@ Partial Public Class Form1
             If m_GameTime >= 1 And m_GameTime <= 200 Then
 
                 '発進した自機
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect04.Image, New Rectangle(New Point(300, B480 - 172), New Size(200, 104)), New Rectangle(New Point(0, 0), New Size(200, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect04.Image, New Rectangle(New Point(300, m_Screen_Height - 172), New Size(200, 104)), New Rectangle(New Point(0, 0), New Size(200, 104)), GraphicsUnit.Pixel)
 
             End If
 
             If m_GameTime >= 201 And m_GameTime <= 600 Then
 
                 ' Sinks 1 pixel per frame from frame 201 and is 400 pixels lower by frame 600.
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect04.Image, New Rectangle(New Point(300, B480 - 172 + (m_GameTime - 201)), New Size(200, 104)), New Rectangle(New Point(0, 0), New Size(200, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect04.Image, New Rectangle(New Point(300, m_Screen_Height - 172 + (m_GameTime - 201)), New Size(200, 104)), New Rectangle(New Point(0, 0), New Size(200, 104)), GraphicsUnit.Pixel)
 
             End If
 
@@ -537,27 +537,27 @@ Partial Public Class Form1
 
                 ' The left and right halves of the 200-wide booster image are drawn as separate
                 ' 100-wide pieces at 300 and 400.
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300, B480 - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400, B480 - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
             End If
 
             If m_GameTime >= 21 And m_GameTime <= 60 Then
 
                 ' The halves part by 1 pixel per frame each and are 40 apart at frame 60.
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300 - (m_GameTime - 21), B480 - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300 - (m_GameTime - 21), m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400 + (m_GameTime - 21), B480 - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400 + (m_GameTime - 21), m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
             End If
 
             If m_GameTime >= 61 And m_GameTime <= 160 Then
 
                 ' Held open until frame 160, after which the closing pair below takes over.
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300 - 40, B480 - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300 - 40, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400 + 40, B480 - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400 + 40, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
             End If
 
@@ -565,26 +565,26 @@ Partial Public Class Form1
 
                 ' Closes at 2 pixels per frame. At frame 180 each half is 2 pixels from the joined
                 ' position.
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300 - 40 + 2 * (m_GameTime - 161), B480 - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300 - 40 + 2 * (m_GameTime - 161), m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400 + 40 - 2 * (m_GameTime - 161), B480 - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400 + 40 - 2 * (m_GameTime - 161), m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
             End If
 
             If m_GameTime >= 181 And m_GameTime <= 200 Then
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300, B480 - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400, B480 - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
             End If
 
             If m_GameTime >= 201 And m_GameTime <= 600 Then
 
                 ' Both halves sink together at the same rate as the ship.
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300, B480 - 172 + (m_GameTime - 201)), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300, m_Screen_Height - 172 + (m_GameTime - 201)), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400, B480 - 172 + (m_GameTime - 201)), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400, m_Screen_Height - 172 + (m_GameTime - 201)), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
             End If
 

@@ -57,12 +57,8 @@ Partial Public Class Form1
     ''' longer matches it.
     ''' </summary>
     Private HG768 As Integer = 768
-    ''' <summary>
-    ''' B270 holds 800 and B480 holds 600. The digits in these names do not match the values, so go
-    ''' by the values.
-    ''' </summary>
-    Private B270 As Integer = 800
-    Private B480 As Integer = 600
+    Private m_Screen_Width As Integer = 800
+    Private m_Screen_Height As Integer = 600
 
     'shot_typeNo
     Dim igs1_1 As Integer = -1
