@@ -94,9 +94,7 @@ Partial Public Class Form1
             If ch_Teki1_1_V5_Val0_0_0_cnt(Kazu0) = 100 Then
                 PutTeki1_1_V5_Val0_0_0(Kazu0, 45)
                 PutTeki1_1_V5_Val0_0_0(Kazu0, 46)
-                ' This constant is 47, which keeps the slot run 45 to 49 complete. Changing the
-                ' constant moves this shot to another slot.
-                PutTeki1_1_V5_Val0_0_0(Kazu0, ch_Teki1_1_V8_Val0_0_0_MAX)
+                PutTeki1_1_V5_Val0_0_0(Kazu0, 47)
                 PutTeki1_1_V5_Val0_0_0(Kazu0, 48)
                 PutTeki1_1_V5_Val0_0_0(Kazu0, 49)
             End If
@@ -194,7 +192,7 @@ Partial Public Class Form1
             If ch_Teki1_1_V5_Val0_0_0_cnt(Kazu0) = 180 Then
                 PutTeki1_1_V5_Val0_0_0(Kazu0, 45)
                 PutTeki1_1_V5_Val0_0_0(Kazu0, 46)
-                PutTeki1_1_V5_Val0_0_0(Kazu0, ch_Teki1_1_V8_Val0_0_0_MAX)
+                PutTeki1_1_V5_Val0_0_0(Kazu0, 47)
                 PutTeki1_1_V5_Val0_0_0(Kazu0, 48)
                 PutTeki1_1_V5_Val0_0_0(Kazu0, 49)
             End If

@@ -74,9 +74,7 @@ Partial Public Class Form1
             If ch_Teki1_1_V5_Val0_0_1_cnt(Kazu0) = 100 Then
                 PutTeki1_1_V5_Val0_0_1(Kazu0, 45)
                 PutTeki1_1_V5_Val0_0_1(Kazu0, 46)
-                ' This passes 47 as the slot index, so changing ch_Teki1_1_V8_Val0_0_0_MAX also
-                ' changes which slot this volley fills.
-                PutTeki1_1_V5_Val0_0_1(Kazu0, ch_Teki1_1_V8_Val0_0_0_MAX)
+                PutTeki1_1_V5_Val0_0_1(Kazu0, 47)
                 PutTeki1_1_V5_Val0_0_1(Kazu0, 48)
                 PutTeki1_1_V5_Val0_0_1(Kazu0, 49)
             End If

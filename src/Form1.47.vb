@@ -81,9 +81,7 @@ Public Sub SetTeki1_1_V5_Val0_0_2(ByVal Kazu0 As Integer)
         If ch_Teki1_1_V5_Val0_0_2_cnt(Kazu0) = 100 Then
             PutTeki1_1_V5_Val0_0_2(Kazu0, 45)
             PutTeki1_1_V5_Val0_0_2(Kazu0, 46)
-            ' ch_Teki1_1_V8_Val0_0_0_MAX is 47, so this call fills slot 47, between 46 and 48.
-            ' Changing that constant also changes which slot this burst fills.
-            PutTeki1_1_V5_Val0_0_2(Kazu0, ch_Teki1_1_V8_Val0_0_0_MAX)
+            PutTeki1_1_V5_Val0_0_2(Kazu0, 47)
             PutTeki1_1_V5_Val0_0_2(Kazu0, 48)
             PutTeki1_1_V5_Val0_0_2(Kazu0, 49)
         End If

@@ -275,10 +275,10 @@ Partial Public Class Form1
                         ' ship every tick. This aim point uses Px+25, while the firing aim uses
                         ' Px+30.
                         If ch_Teki1_1_V8_1_Val0_0_0_drt(i, j) >= 41 And ch_Teki1_1_V8_1_Val0_0_0_drt(i, j) <= 70 Then ch_Teki1_1_V8_1_Val0_0_0_dr(i, j) = Math.PI + Math.Atan2(ch_Teki1_1_V8_1_Val0_0_0_y(i, j) + 5 - (ch_Jiki1_1_Py + 30), ch_Teki1_1_V8_1_Val0_0_0_x(i, j) + 5 - (ch_Jiki1_1_Px + 25))
-                        ' Once drt reaches ch_Teki1_1_V_Val1_1_0_MAX it is held at 72 (it climbs
+                        ' Once drt reaches 71 it is held at 72 (it climbs
                         ' to 73 and is set back). The 41-70 window never opens again, so each
                         ' bullet turns only once in its flight.
-                        If ch_Teki1_1_V8_1_Val0_0_0_drt(i, j) >= ch_Teki1_1_V_Val1_1_0_MAX Then ch_Teki1_1_V8_1_Val0_0_0_drt(i, j) = 72
+                        If ch_Teki1_1_V8_1_Val0_0_0_drt(i, j) >= 71 Then ch_Teki1_1_V8_1_Val0_0_0_drt(i, j) = 72
                     End If
                     'Move
                     ch_Teki1_1_V8_1_Val0_0_0_x(i, j) += CInt(ch_Teki1_1_V8_1_Val0_0_0_dx(i, j) * Math.Cos(ch_Teki1_1_V8_1_Val0_0_0_dr(i, j)))

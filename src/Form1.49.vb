@@ -145,7 +145,7 @@ Partial Public Class Form1
                 ch_Teki1_1_V18_108_En_Val0_0_0_dr(Kazu0, Kazu1) = 20 * (Kazu1 - 36) * Math.PI / 180 + Math.PI + Math.Atan2((ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 30))
             End If
 
-            If Kazu1 >= 54 And Kazu1 <= ch_Teki1_1_V_Val1_1_0_MAX Then
+            If Kazu1 >= 54 And Kazu1 <= 71 Then
                 ch_Teki1_1_V18_108_En_Val0_0_0_dr(Kazu0, Kazu1) = 20 * (Kazu1 - 54) * Math.PI / 180 + Math.PI + Math.Atan2((ch_Teki1_1_V18_108_En_Val0_0_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V18_108_En_Val0_0_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 30))
             End If
 
@@ -201,7 +201,7 @@ Partial Public Class Form1
 
             If ch_Teki1_1_V18_108_En_Val0_0_0_cnt(Kazu0) = 35 Then
                 Dim Kazu1 As Integer
-                For Kazu1 = 54 To ch_Teki1_1_V_Val1_1_0_MAX
+                For Kazu1 = 54 To 71
                     PutTeki1_1_V18_108_En_Val0_0_0(Kazu0, Kazu1)
                 Next
             End If
@@ -366,7 +366,7 @@ Partial Public Class Form1
                 ch_Teki1_1_V18_108_En_Val0_0_1_dr(Kazu0, Kazu1) = 20 * (Kazu1 - 36) * Math.PI / 180 + Math.PI + Math.Atan2((ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 30))
             End If
 
-            If Kazu1 >= 54 And Kazu1 <= ch_Teki1_1_V_Val1_1_0_MAX Then
+            If Kazu1 >= 54 And Kazu1 <= 71 Then
                 ch_Teki1_1_V18_108_En_Val0_0_1_dr(Kazu0, Kazu1) = 20 * (Kazu1 - 54) * Math.PI / 180 + Math.PI + Math.Atan2((ch_Teki1_1_V18_108_En_Val0_0_1_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V18_108_En_Val0_0_1_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 30))
             End If
 
@@ -419,7 +419,7 @@ Partial Public Class Form1
 
             If ch_Teki1_1_V18_108_En_Val0_0_1_cnt(Kazu0) = 35 Then
                 Dim Kazu1 As Integer
-                For Kazu1 = 54 To ch_Teki1_1_V_Val1_1_0_MAX
+                For Kazu1 = 54 To 71
                     PutTeki1_1_V18_108_En_Val0_0_1(Kazu0, Kazu1)
                 Next
             End If

@@ -204,7 +204,7 @@ Partial Public Class Form1
     ''' 0 to 69 and the second 0 to 322, so passing a value above 69 as the first index throws
     ''' IndexOutOfRangeException.
     ''' </summary>
-    Dim ch_Jiki1_1_Shot1_1_Stb(69, 322) As Integer
+    Dim ch_Jiki1_1_Shot1_1_Stb(69, ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' Class-level Dim fields are Private, but these two are Public and can be read or changed from
     ''' outside the form.
@@ -213,83 +213,83 @@ Partial Public Class Form1
     Public ch_Jiki1_2_Shot1_1_No As Integer = 1
 
     'Jiki1_1_Stb1_1_Shot1_1
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Px(322, 69, 7) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Px(ch_Teki1_1_MAX, 69, 7) As Integer
     ''' <summary>
     ''' Like Px above, each of these six arrays holds 323 × 70 × 8 = 180,880 Integers. That is
     ''' 723,520 bytes apiece and 4,341,120 bytes for the six. Each is far above 85,000 bytes, so the
     ''' runtime places it on the large object heap.
     ''' </summary>
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Py(322, 69, 7) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Dx(322, 69, 7) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Dy(322, 69, 7) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Active(322, 69, 7) As Integer
-    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Sxyct(322, 69, 7) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Py(ch_Teki1_1_MAX, 69, 7) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Dx(ch_Teki1_1_MAX, 69, 7) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Dy(ch_Teki1_1_MAX, 69, 7) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Active(ch_Teki1_1_MAX, 69, 7) As Integer
+    Dim ch_Jiki1_1_Stb1_1_Shot1_1_Sxyct(ch_Teki1_1_MAX, 69, 7) As Integer
 
     'Jiki1_1_Bakuhatuen1_1
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_x(128) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_x(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
     ''' <summary>
     ''' This group has bound 128, so it holds 129 entries, indices 0 to 128, unlike the bounds
     ''' ending in 9 elsewhere. A loop that stops at 127 never reaches the last entry.
     ''' </summary>
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_y(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dx(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dy(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dr(128) As Double
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_drt(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_acnt(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_bonbon(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_bonbon_cnt(128) As Integer
-    Dim ch_Jiki1_1_Bakuhatuen1_1_0_active(128) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_y(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dx(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dy(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_dr(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Double
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_drt(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_acnt(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_bonbon(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_bonbon_cnt(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Jiki1_1_Bakuhatuen1_1_0_active(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) As Integer
     Dim ch_Jiki1_1_Bakuhatuen1_1_0_cnt As Integer
 
     'Jiki1_1_Lock1_1
-    Dim ch_Jiki1_1_Lock1_1_x(322) As Integer
+    Dim ch_Jiki1_1_Lock1_1_x(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' The Lock arrays have 323 entries, indices 0 to 322, the same bound as the 322-row tables, so
     ''' an index valid for one is valid for the other.
     ''' </summary>
-    Dim ch_Jiki1_1_Lock1_1_y(322) As Integer
-    Dim ch_Jiki1_1_Lock1_1_cnt(322) As Integer
-    Dim ch_Jiki1_1_Lock1_1_cn(322) As Integer
-    Dim ch_Jiki1_1_Lock1_1_Active(322) As Integer
+    Dim ch_Jiki1_1_Lock1_1_y(ch_Teki1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Lock1_1_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Lock1_1_cn(ch_Teki1_1_MAX) As Integer
+    Dim ch_Jiki1_1_Lock1_1_Active(ch_Teki1_1_MAX) As Integer
 
     'Jiki1_1_Ray2_ww1_
-    Dim sp_bl_1y_Ray2_ww1_x(322, 21) As Double
+    Dim sp_bl_1y_Ray2_ww1_x(ch_Teki1_1_MAX, 21) As Double
     ''' <summary>
     ''' The Ray2 tables share bounds (322, 21), giving 323 × 22 = 7,106 entries each. Each Double
     ''' table takes 56,848 bytes.
     ''' </summary>
-    Dim sp_bl_1y_Ray2_ww1_y(322, 21) As Double
-    Dim sp_bl_1y_Ray2_ww1_active(322, 21) As Integer
-    Dim bl_Ray2_ww1_Dr(322, 21) As Double
-    Dim bl_Ray2_ww1_Dr2(322, 21) As Double
-    Dim bl_Ray2_ww1_D_Mt(322, 21) As Double
-    Dim sp_bl_1y_Ray2_ww1_rot(322, 21) As Double
-    Dim bl_Ray2_ww1_dx(322, 21) As Double
-    Dim bl_Ray2_ww1_dy(322, 21) As Double
-    Dim bl_Ray2_ww1_D_Mv(322, 21) As Double
+    Dim sp_bl_1y_Ray2_ww1_y(ch_Teki1_1_MAX, 21) As Double
+    Dim sp_bl_1y_Ray2_ww1_active(ch_Teki1_1_MAX, 21) As Integer
+    Dim bl_Ray2_ww1_Dr(ch_Teki1_1_MAX, 21) As Double
+    Dim bl_Ray2_ww1_Dr2(ch_Teki1_1_MAX, 21) As Double
+    Dim bl_Ray2_ww1_D_Mt(ch_Teki1_1_MAX, 21) As Double
+    Dim sp_bl_1y_Ray2_ww1_rot(ch_Teki1_1_MAX, 21) As Double
+    Dim bl_Ray2_ww1_dx(ch_Teki1_1_MAX, 21) As Double
+    Dim bl_Ray2_ww1_dy(ch_Teki1_1_MAX, 21) As Double
+    Dim bl_Ray2_ww1_D_Mv(ch_Teki1_1_MAX, 21) As Double
     ''' <summary>
     ''' These one-dimensional Ray2 arrays have 323 entries, one per first index of the (322, 21)
     ''' tables.
     ''' </summary>
-    Dim bl_Ray2_ww1_St(322) As Integer
-    Dim bl_Ray2_ww1_Set_Active(322) As Integer
-    Dim bl_Ray2_ww1_On(322) As Double
-    Dim bl_Ray2_ww1_Suugi100(322) As Double
-    Dim bl_Ray2_ww1_Suugi100_2(322) As Double
-    Dim ch_jiki1_Ray2_ww1_x(322) As Double
-    Dim ch_jiki1_Ray2_ww1_y(322) As Double
-    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Px(322, 21, 7) As Integer
+    Dim bl_Ray2_ww1_St(ch_Teki1_1_MAX) As Integer
+    Dim bl_Ray2_ww1_Set_Active(ch_Teki1_1_MAX) As Integer
+    Dim bl_Ray2_ww1_On(ch_Teki1_1_MAX) As Double
+    Dim bl_Ray2_ww1_Suugi100(ch_Teki1_1_MAX) As Double
+    Dim bl_Ray2_ww1_Suugi100_2(ch_Teki1_1_MAX) As Double
+    Dim ch_jiki1_Ray2_ww1_x(ch_Teki1_1_MAX) As Double
+    Dim ch_jiki1_Ray2_ww1_y(ch_Teki1_1_MAX) As Double
+    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Px(ch_Teki1_1_MAX, 21, 7) As Integer
     ''' <summary>
     ''' Like Px above, each of these six arrays holds 323 × 22 × 8 = 56,848 Integers, or 227,392
     ''' bytes. The first two bounds match the (322, 21) Ray2 tables, so one pair of indices is valid
     ''' for both.
     ''' </summary>
-    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Py(322, 21, 7) As Integer
-    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Dx(322, 21, 7) As Integer
-    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Dy(322, 21, 7) As Integer
-    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Active(322, 21, 7) As Integer
-    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Sxyct(322, 21, 7) As Integer
+    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Py(ch_Teki1_1_MAX, 21, 7) As Integer
+    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Dx(ch_Teki1_1_MAX, 21, 7) As Integer
+    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Dy(ch_Teki1_1_MAX, 21, 7) As Integer
+    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Active(ch_Teki1_1_MAX, 21, 7) As Integer
+    Dim ch_Jiki1_1_Stb1_1_RayShot1_1_Sxyct(ch_Teki1_1_MAX, 21, 7) As Integer
 
     'Teki1_1_Toujyou_
     Dim ch_Teki1_1_Toujyou_Px(4) As Integer
@@ -538,636 +538,636 @@ Partial Public Class Form1
     Dim ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_active(59) As Integer
 
     'Teki1_1_
-    Dim ch_Teki1_1_Px(322) As Integer
+    Dim ch_Teki1_1_Px(ch_Teki1_1_MAX) As Integer
     ''' <summary>
     ''' The Teki1_1_ arrays hold 323 entries, indices 0 to 322. Every two-dimensional table that
     ''' follows uses 322 as its first bound, so an index valid here is valid for their first
     ''' dimension.
     ''' </summary>
-    Dim ch_Teki1_1_Py(322) As Integer
-    Dim ch_Teki1_1_Dx(322) As Integer
-    Dim ch_Teki1_1_Dy(322) As Integer
-    Dim ch_Teki1_1_BonBon(322) As Integer
-    Dim ch_Teki1_1_BonBon_Cnt(322) As Integer
-    Dim ch_Teki1_1_Active(322) As Integer
-    Dim ch_Teki1_1_Mrt1_1(322) As Integer
-    Dim ch_Teki1_1_Mr1_1(322) As Integer
-    Dim ch_Teki1_1_Drt1_1(322) As Integer
-    Dim ch_Teki1_1_Dr1_1(322) As Integer
-    Dim ch_Teki1_1_Rt1_1(322) As Integer
-    Dim ch_Teki1_1_Rot1_1(322) As Integer
-    Dim ch_Teki1_1_Rt1_2(322) As Integer
-    Dim ch_Teki1_1_Rot1_2(322) As Integer
-    Dim ch_Teki1_1_Rt1_3(322) As Integer
-    Dim ch_Teki1_1_Rot1_3(322) As Integer
-    Dim ch_Teki1_1_Rt1_4(322) As Integer
-    Dim ch_Teki1_1_Rt1_5(322) As Integer
-    Dim ch_Teki1_1_Rt1_6(322) As Integer
-    Dim ch_Teki1_1_Rt1_7(322) As Integer
-    Dim ch_Teki1_1_Rt1_8(322) As Integer
-    Dim ch_Teki1_1_Rt1_9(322) As Integer
-    Dim ch_Teki1_1_Sxyt1_1(322) As Integer
-    Dim ch_Teki1_1_Sx1_1(322) As Integer
-    Dim ch_Teki1_1_Sx1_2(322) As Integer
-    Dim ch_Teki1_1_Sy1_1(322) As Integer
-    Dim ch_Teki1_1_Sy1_2(322) As Integer
-    Dim ch_Teki1_1_BkfCt1_1(322) As Integer
-    Dim ch_Teki1_1_BkfCnt1_1(322) As Integer
-    Dim ch_Teki1_1_Acnt1_1(322) As Integer
-    Dim ch_Teki1_1_Acn1_1(322) As Integer
+    Dim ch_Teki1_1_Py(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Dx(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Dy(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BonBon(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BonBon_Cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Active(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Mrt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Mr1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Drt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Dr1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rot1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_2(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rot1_2(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_3(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rot1_3(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_4(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_5(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_6(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_7(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_8(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Rt1_9(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Sxyt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Sx1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Sx1_2(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Sy1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Sy1_2(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BkfCt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_BkfCnt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Acnt1_1(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_Acn1_1(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_x(322, 64) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_x(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
     ''' <summary>
     ''' Each array in this group has 323 × 65 = 20,995 entries. The Double dr array takes 167,960
     ''' bytes.
     ''' </summary>
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_y(322, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_dx(322, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_dy(322, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_dr(322, 64) As Double
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_drt(322, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_acnt(322, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_bonbon(322, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_bonbon_cnt(322, 64) As Integer
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_active(322, 64) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_y(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Double
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_active(ch_Teki1_1_MAX, ch_Teki1_1_Bakuhatuen1_1_0_MAX) As Integer
     ''' <summary>
     ''' This cnt array is one-dimensional, with 323 entries, one per first index of the (322, 64)
     ''' tables above it. It takes that first index only. The cnt arrays after the later tables
     ''' follow the same rule.
     ''' </summary>
-    Dim ch_Teki1_1_Bakuhatuen1_1_0_cnt(322) As Integer
+    Dim ch_Teki1_1_Bakuhatuen1_1_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_M_Val1_1_0
-    Dim ch_Teki1_1_M_Val1_1_0_x(322, 16) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_x(ch_Teki1_1_MAX, 16) As Integer
     ''' <summary>
     ''' Each array here has 323 × 17 = 5,491 entries, and the second index runs 0 to 16.
     ''' </summary>
-    Dim ch_Teki1_1_M_Val1_1_0_y(322, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_0_dx(322, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_0_dy(322, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_0_dr(322, 16) As Double
-    Dim ch_Teki1_1_M_Val1_1_0_drt(322, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_0_acnt(322, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_0_bonbon(322, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_0_bonbon_cnt(322, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_0_active(322, 16) As Integer
-    Dim ch_Teki1_1_M_Val1_1_0_cnt(322) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_y(ch_Teki1_1_MAX, 16) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_dx(ch_Teki1_1_MAX, 16) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_dy(ch_Teki1_1_MAX, 16) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_dr(ch_Teki1_1_MAX, 16) As Double
+    Dim ch_Teki1_1_M_Val1_1_0_drt(ch_Teki1_1_MAX, 16) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_acnt(ch_Teki1_1_MAX, 16) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_bonbon(ch_Teki1_1_MAX, 16) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_bonbon_cnt(ch_Teki1_1_MAX, 16) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_active(ch_Teki1_1_MAX, 16) As Integer
+    Dim ch_Teki1_1_M_Val1_1_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V_Val1_1_0
-    Dim ch_Teki1_1_V_Val1_1_0_x(322, 71) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_x(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
     ''' <summary>
     ''' Each array here has 323 × 72 = 23,256 entries, and the second index runs 0 to 71.
     ''' </summary>
-    Dim ch_Teki1_1_V_Val1_1_0_y(322, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_dx(322, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_dy(322, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_dr(322, 71) As Double
-    Dim ch_Teki1_1_V_Val1_1_0_drt(322, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_acnt(322, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_stf(322, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_bonbon(322, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_bonbon_cnt(322, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_active(322, 71) As Integer
-    Dim ch_Teki1_1_V_Val1_1_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_y(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Double
+    Dim ch_Teki1_1_V_Val1_1_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_active(ch_Teki1_1_MAX, ch_Teki1_1_V_Val1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_V_Val1_1_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V3_
-    Dim ch_Teki1_1_V3_Val0_0_0_x(322, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_0_x(ch_Teki1_1_MAX, 29) As Integer
     ''' <summary>
     ''' The V3 tables have 30 slots per first index, 323 × 30 = 9,690 entries per array. They come
     ''' in three sets, Val0_0_0, Val0_0_1 and Val0_0_2, and each set has its own cnt array.
     ''' </summary>
-    Dim ch_Teki1_1_V3_Val0_0_0_y(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_0_dx(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_0_dy(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_0_dr(322, 29) As Double
-    Dim ch_Teki1_1_V3_Val0_0_0_drt(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_0_acnt(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_0_stf(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_0_bonbon(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_0_bonbon_cnt(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_0_active(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_0_cnt(322) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_1_x(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_1_y(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_1_dx(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_1_dy(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_1_dr(322, 29) As Double
-    Dim ch_Teki1_1_V3_Val0_0_1_drt(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_1_acnt(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_1_stf(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_1_bonbon(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_1_bonbon_cnt(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_1_active(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_1_cnt(322) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_2_x(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_2_y(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_2_dx(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_2_dy(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_2_dr(322, 29) As Double
-    Dim ch_Teki1_1_V3_Val0_0_2_drt(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_2_acnt(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_2_stf(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_2_bonbon(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_2_bonbon_cnt(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_2_active(322, 29) As Integer
-    Dim ch_Teki1_1_V3_Val0_0_2_cnt(322) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_0_y(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_0_dx(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_0_dy(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_0_dr(ch_Teki1_1_MAX, 29) As Double
+    Dim ch_Teki1_1_V3_Val0_0_0_drt(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_0_acnt(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_0_stf(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_0_bonbon(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_0_active(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_1_x(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_1_y(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_1_dx(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_1_dy(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_1_dr(ch_Teki1_1_MAX, 29) As Double
+    Dim ch_Teki1_1_V3_Val0_0_1_drt(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_1_acnt(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_1_stf(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_1_bonbon(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_1_active(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_2_x(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_2_y(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_2_dx(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_2_dy(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_2_dr(ch_Teki1_1_MAX, 29) As Double
+    Dim ch_Teki1_1_V3_Val0_0_2_drt(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_2_acnt(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_2_stf(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_2_bonbon(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_2_bonbon_cnt(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_2_active(ch_Teki1_1_MAX, 29) As Integer
+    Dim ch_Teki1_1_V3_Val0_0_2_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V4_
-    Dim ch_Teki1_1_V4_Val0_0_0_x(322, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_0_x(ch_Teki1_1_MAX, 39) As Integer
     ''' <summary>
     ''' The V4 tables have 40 slots per first index, 12,920 entries per array, in two sets that each
     ''' have a cnt array.
     ''' </summary>
-    Dim ch_Teki1_1_V4_Val0_0_0_y(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_0_dx(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_0_dy(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_0_dr(322, 39) As Double
-    Dim ch_Teki1_1_V4_Val0_0_0_drt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_0_acnt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_0_stf(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_0_bonbon(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_0_bonbon_cnt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_0_active(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_0_cnt(322) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_1_x(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_1_y(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_1_dx(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_1_dy(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_1_dr(322, 39) As Double
-    Dim ch_Teki1_1_V4_Val0_0_1_drt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_1_acnt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_1_stf(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_1_bonbon(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_1_bonbon_cnt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_1_active(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Val0_0_1_cnt(322) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_0_y(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_0_dx(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_0_dy(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_0_dr(ch_Teki1_1_MAX, 39) As Double
+    Dim ch_Teki1_1_V4_Val0_0_0_drt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_0_acnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_0_stf(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_0_bonbon(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_0_active(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_1_x(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_1_y(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_1_dx(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_1_dy(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_1_dr(ch_Teki1_1_MAX, 39) As Double
+    Dim ch_Teki1_1_V4_Val0_0_1_drt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_1_acnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_1_stf(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_1_bonbon(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_1_active(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V5_
-    Dim ch_Teki1_1_V5_Val0_0_0_x(322, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_0_x(ch_Teki1_1_MAX, 49) As Integer
     ''' <summary>
     ''' The V5 tables have 50 slots per first index, 16,150 entries per array, in three sets.
     ''' </summary>
-    Dim ch_Teki1_1_V5_Val0_0_0_y(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_0_dx(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_0_dy(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_0_dr(322, 49) As Double
-    Dim ch_Teki1_1_V5_Val0_0_0_drt(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_0_acnt(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_0_stf(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_0_bonbon(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_0_bonbon_cnt(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_0_active(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_0_cnt(322) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_1_x(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_1_y(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_1_dx(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_1_dy(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_1_dr(322, 49) As Double
-    Dim ch_Teki1_1_V5_Val0_0_1_drt(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_1_acnt(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_1_stf(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_1_bonbon(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_1_bonbon_cnt(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_1_active(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_1_cnt(322) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_2_x(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_2_y(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_2_dx(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_2_dy(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_2_dr(322, 49) As Double
-    Dim ch_Teki1_1_V5_Val0_0_2_drt(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_2_acnt(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_2_stf(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_2_bonbon(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_2_bonbon_cnt(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_2_active(322, 49) As Integer
-    Dim ch_Teki1_1_V5_Val0_0_2_cnt(322) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_0_y(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_0_dx(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_0_dy(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_0_dr(ch_Teki1_1_MAX, 49) As Double
+    Dim ch_Teki1_1_V5_Val0_0_0_drt(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_0_acnt(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_0_stf(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_0_bonbon(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_0_active(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_1_x(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_1_y(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_1_dx(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_1_dy(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_1_dr(ch_Teki1_1_MAX, 49) As Double
+    Dim ch_Teki1_1_V5_Val0_0_1_drt(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_1_acnt(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_1_stf(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_1_bonbon(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_1_active(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_2_x(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_2_y(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_2_dx(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_2_dy(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_2_dr(ch_Teki1_1_MAX, 49) As Double
+    Dim ch_Teki1_1_V5_Val0_0_2_drt(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_2_acnt(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_2_stf(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_2_bonbon(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_2_bonbon_cnt(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_2_active(ch_Teki1_1_MAX, 49) As Integer
+    Dim ch_Teki1_1_V5_Val0_0_2_cnt(ch_Teki1_1_MAX) As Integer
 
 
     'Teki1_1_V6_
-    Dim ch_Teki1_1_V6_Val0_0_0_x(322, 35) As Integer
+    Dim ch_Teki1_1_V6_Val0_0_0_x(ch_Teki1_1_MAX, 35) As Integer
     ''' <summary>
     ''' The V6 tables have 36 slots per first index, 11,628 entries per array.
     ''' </summary>
-    Dim ch_Teki1_1_V6_Val0_0_0_y(322, 35) As Integer
-    Dim ch_Teki1_1_V6_Val0_0_0_dx(322, 35) As Integer
-    Dim ch_Teki1_1_V6_Val0_0_0_dy(322, 35) As Integer
-    Dim ch_Teki1_1_V6_Val0_0_0_dr(322, 35) As Double
-    Dim ch_Teki1_1_V6_Val0_0_0_drt(322, 35) As Integer
-    Dim ch_Teki1_1_V6_Val0_0_0_acnt(322, 35) As Integer
-    Dim ch_Teki1_1_V6_Val0_0_0_stf(322, 35) As Integer
-    Dim ch_Teki1_1_V6_Val0_0_0_bonbon(322, 35) As Integer
-    Dim ch_Teki1_1_V6_Val0_0_0_bonbon_cnt(322, 35) As Integer
-    Dim ch_Teki1_1_V6_Val0_0_0_active(322, 35) As Integer
-    Dim ch_Teki1_1_V6_Val0_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V6_Val0_0_0_y(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V6_Val0_0_0_dx(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V6_Val0_0_0_dy(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V6_Val0_0_0_dr(ch_Teki1_1_MAX, 35) As Double
+    Dim ch_Teki1_1_V6_Val0_0_0_drt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V6_Val0_0_0_acnt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V6_Val0_0_0_stf(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V6_Val0_0_0_bonbon(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V6_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V6_Val0_0_0_active(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V6_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V8_
-    Dim ch_Teki1_1_V8_Val0_0_0_x(322, 47) As Integer
+    Dim ch_Teki1_1_V8_Val0_0_0_x(ch_Teki1_1_MAX, ch_Teki1_1_V8_Val0_0_0_MAX) As Integer
     ''' <summary>
     ''' The V8 tables have 48 slots per first index, 15,504 entries per array.
     ''' </summary>
-    Dim ch_Teki1_1_V8_Val0_0_0_y(322, 47) As Integer
-    Dim ch_Teki1_1_V8_Val0_0_0_dx(322, 47) As Integer
-    Dim ch_Teki1_1_V8_Val0_0_0_dy(322, 47) As Integer
-    Dim ch_Teki1_1_V8_Val0_0_0_dr(322, 47) As Double
-    Dim ch_Teki1_1_V8_Val0_0_0_drt(322, 47) As Integer
-    Dim ch_Teki1_1_V8_Val0_0_0_acnt(322, 47) As Integer
-    Dim ch_Teki1_1_V8_Val0_0_0_stf(322, 47) As Integer
-    Dim ch_Teki1_1_V8_Val0_0_0_bonbon(322, 47) As Integer
-    Dim ch_Teki1_1_V8_Val0_0_0_bonbon_cnt(322, 47) As Integer
-    Dim ch_Teki1_1_V8_Val0_0_0_active(322, 47) As Integer
-    Dim ch_Teki1_1_V8_Val0_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V8_Val0_0_0_y(ch_Teki1_1_MAX, ch_Teki1_1_V8_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V8_Val0_0_0_dx(ch_Teki1_1_MAX, ch_Teki1_1_V8_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V8_Val0_0_0_dy(ch_Teki1_1_MAX, ch_Teki1_1_V8_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V8_Val0_0_0_dr(ch_Teki1_1_MAX, ch_Teki1_1_V8_Val0_0_0_MAX) As Double
+    Dim ch_Teki1_1_V8_Val0_0_0_drt(ch_Teki1_1_MAX, ch_Teki1_1_V8_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V8_Val0_0_0_acnt(ch_Teki1_1_MAX, ch_Teki1_1_V8_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V8_Val0_0_0_stf(ch_Teki1_1_MAX, ch_Teki1_1_V8_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V8_Val0_0_0_bonbon(ch_Teki1_1_MAX, ch_Teki1_1_V8_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V8_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, ch_Teki1_1_V8_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V8_Val0_0_0_active(ch_Teki1_1_MAX, ch_Teki1_1_V8_Val0_0_0_MAX) As Integer
+    Dim ch_Teki1_1_V8_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V8_1_
-    Dim ch_Teki1_1_V8_1_Val0_0_0_x(322, 35) As Integer
+    Dim ch_Teki1_1_V8_1_Val0_0_0_x(ch_Teki1_1_MAX, 35) As Integer
     ''' <summary>
     ''' V8_1 has 36 slots per first index, not the 48 of V8 above, so V8 loop bounds do not fit it.
     ''' </summary>
-    Dim ch_Teki1_1_V8_1_Val0_0_0_y(322, 35) As Integer
-    Dim ch_Teki1_1_V8_1_Val0_0_0_dx(322, 35) As Integer
-    Dim ch_Teki1_1_V8_1_Val0_0_0_dy(322, 35) As Integer
-    Dim ch_Teki1_1_V8_1_Val0_0_0_dr(322, 35) As Double
-    Dim ch_Teki1_1_V8_1_Val0_0_0_drt(322, 35) As Integer
-    Dim ch_Teki1_1_V8_1_Val0_0_0_acnt(322, 35) As Integer
-    Dim ch_Teki1_1_V8_1_Val0_0_0_stf(322, 35) As Integer
-    Dim ch_Teki1_1_V8_1_Val0_0_0_bonbon(322, 35) As Integer
-    Dim ch_Teki1_1_V8_1_Val0_0_0_bonbon_cnt(322, 35) As Integer
-    Dim ch_Teki1_1_V8_1_Val0_0_0_active(322, 35) As Integer
-    Dim ch_Teki1_1_V8_1_Val0_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V8_1_Val0_0_0_y(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V8_1_Val0_0_0_dx(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V8_1_Val0_0_0_dy(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V8_1_Val0_0_0_dr(ch_Teki1_1_MAX, 35) As Double
+    Dim ch_Teki1_1_V8_1_Val0_0_0_drt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V8_1_Val0_0_0_acnt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V8_1_Val0_0_0_stf(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V8_1_Val0_0_0_bonbon(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V8_1_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V8_1_Val0_0_0_active(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V8_1_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V18_
-    Dim ch_Teki1_1_V18_En_Val0_0_0_x(322, 35) As Integer
+    Dim ch_Teki1_1_V18_En_Val0_0_0_x(ch_Teki1_1_MAX, 35) As Integer
     ''' <summary>
     ''' V18_En has 36 slots per first index, 11,628 entries per array.
     ''' </summary>
-    Dim ch_Teki1_1_V18_En_Val0_0_0_y(322, 35) As Integer
-    Dim ch_Teki1_1_V18_En_Val0_0_0_dx(322, 35) As Integer
-    Dim ch_Teki1_1_V18_En_Val0_0_0_dy(322, 35) As Integer
-    Dim ch_Teki1_1_V18_En_Val0_0_0_dr(322, 35) As Double
-    Dim ch_Teki1_1_V18_En_Val0_0_0_drt(322, 35) As Integer
-    Dim ch_Teki1_1_V18_En_Val0_0_0_acnt(322, 35) As Integer
-    Dim ch_Teki1_1_V18_En_Val0_0_0_stf(322, 35) As Integer
-    Dim ch_Teki1_1_V18_En_Val0_0_0_bonbon(322, 35) As Integer
-    Dim ch_Teki1_1_V18_En_Val0_0_0_bonbon_cnt(322, 35) As Integer
-    Dim ch_Teki1_1_V18_En_Val0_0_0_active(322, 35) As Integer
-    Dim ch_Teki1_1_V18_En_Val0_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V18_En_Val0_0_0_y(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V18_En_Val0_0_0_dx(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V18_En_Val0_0_0_dy(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V18_En_Val0_0_0_dr(ch_Teki1_1_MAX, 35) As Double
+    Dim ch_Teki1_1_V18_En_Val0_0_0_drt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V18_En_Val0_0_0_acnt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V18_En_Val0_0_0_stf(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V18_En_Val0_0_0_bonbon(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V18_En_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V18_En_Val0_0_0_active(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V18_En_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     ''' <summary>
     ''' V18_108 has 108 slots per first index, 34,884 entries per array. Each Integer array takes
     ''' 139,536 bytes and each dr array 279,072 bytes.
     ''' </summary>
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_x(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_y(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_dx(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_dy(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_dr(322, 107) As Double
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_drt(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_acnt(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_stf(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_bonbon(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_bonbon_cnt(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_active(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_0_cnt(322) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_x(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_y(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_dx(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_dy(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_dr(322, 107) As Double
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_drt(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_acnt(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_stf(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_bonbon(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_bonbon_cnt(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_active(322, 107) As Integer
-    Dim ch_Teki1_1_V18_108_En_Val0_0_1_cnt(322) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_x(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_y(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_dx(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_dy(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_dr(ch_Teki1_1_MAX, 107) As Double
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_drt(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_acnt(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_stf(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_bonbon(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_active(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_x(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_y(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_dx(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_dy(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_dr(ch_Teki1_1_MAX, 107) As Double
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_drt(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_acnt(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_stf(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_bonbon(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_active(ch_Teki1_1_MAX, 107) As Integer
+    Dim ch_Teki1_1_V18_108_En_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V36_
-    Dim ch_Teki1_1_V36_Val0_0_0_x(322, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_x(ch_Teki1_1_MAX, 35) As Integer
     ''' <summary>
     ''' V36 has 36 slots per first index and no stf array.
     ''' </summary>
-    Dim ch_Teki1_1_V36_Val0_0_0_y(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_dx(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_dy(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_dr(322, 35) As Double
-    Dim ch_Teki1_1_V36_Val0_0_0_drt(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_acnt(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_bonbon(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_bonbon_cnt(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_active(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_0_cnt(322) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_x(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_y(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_dx(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_dy(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_dr(322, 35) As Double
-    Dim ch_Teki1_1_V36_Val0_0_1_drt(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_acnt(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_bonbon(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_bonbon_cnt(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_active(322, 35) As Integer
-    Dim ch_Teki1_1_V36_Val0_0_1_cnt(322) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_y(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_dx(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_dy(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_dr(ch_Teki1_1_MAX, 35) As Double
+    Dim ch_Teki1_1_V36_Val0_0_0_drt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_acnt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_bonbon(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_active(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_x(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_y(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_dx(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_dy(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_dr(ch_Teki1_1_MAX, 35) As Double
+    Dim ch_Teki1_1_V36_Val0_0_1_drt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_acnt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_bonbon(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_active(ch_Teki1_1_MAX, 35) As Integer
+    Dim ch_Teki1_1_V36_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V40_
-    Dim ch_Teki1_1_V40_Val0_0_0_x(322, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_0_x(ch_Teki1_1_MAX, 39) As Integer
     ''' <summary>
     ''' V40 has the same 40 slots as V4 but no stf array, so code shared between the two cannot
     ''' touch stf.
     ''' </summary>
-    Dim ch_Teki1_1_V40_Val0_0_0_y(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_0_dx(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_0_dy(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_0_dr(322, 39) As Double
-    Dim ch_Teki1_1_V40_Val0_0_0_drt(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_0_acnt(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_0_bonbon(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_0_bonbon_cnt(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_0_active(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_0_cnt(322) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_1_x(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_1_y(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_1_dx(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_1_dy(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_1_dr(322, 39) As Double
-    Dim ch_Teki1_1_V40_Val0_0_1_drt(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_1_acnt(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_1_bonbon(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_1_bonbon_cnt(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_1_active(322, 39) As Integer
-    Dim ch_Teki1_1_V40_Val0_0_1_cnt(322) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_0_y(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_0_dx(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_0_dy(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_0_dr(ch_Teki1_1_MAX, 39) As Double
+    Dim ch_Teki1_1_V40_Val0_0_0_drt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_0_acnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_0_bonbon(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_0_active(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_1_x(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_1_y(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_1_dx(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_1_dy(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_1_dr(ch_Teki1_1_MAX, 39) As Double
+    Dim ch_Teki1_1_V40_Val0_0_1_drt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_1_acnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_1_bonbon(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_1_active(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V40_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V2_C_Tw_
-    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_x(322, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_x(ch_Teki1_1_MAX, 19) As Integer
     ''' <summary>
     ''' V2_C_Tw has 20 slots per first index, 6,460 entries per array, in two sets, Val0 and Val1.
     ''' </summary>
-    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_y(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_dx(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_dy(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_dr(322, 19) As Double
-    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_drt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_acnt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_stf(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_bonbon(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_bonbon_cnt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_active(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_cnt(322) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_x(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_y(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_dx(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_dy(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_dr(322, 19) As Double
-    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_drt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_acnt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_stf(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_bonbon(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_bonbon_cnt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_active(322, 19) As Integer
-    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_y(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_dx(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_dy(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_dr(ch_Teki1_1_MAX, 19) As Double
+    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_drt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_acnt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_stf(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_bonbon(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_active(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_x(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_y(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_dx(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_dy(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_dr(ch_Teki1_1_MAX, 19) As Double
+    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_drt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_acnt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_stf(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_bonbon(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_bonbon_cnt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_active(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_C_Tw_Val1_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V2_Tw_
-    Dim ch_Teki1_1_V2_Tw_Val0_0_0_x(322, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val0_0_0_x(ch_Teki1_1_MAX, 19) As Integer
     ''' <summary>
     ''' V2_Tw has 20 slots per first index, in two sets, Val0 and Val1.
     ''' </summary>
-    Dim ch_Teki1_1_V2_Tw_Val0_0_0_y(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val0_0_0_dx(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val0_0_0_dy(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val0_0_0_dr(322, 19) As Double
-    Dim ch_Teki1_1_V2_Tw_Val0_0_0_drt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val0_0_0_acnt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val0_0_0_stf(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val0_0_0_bonbon(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val0_0_0_bonbon_cnt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val0_0_0_active(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val0_0_0_cnt(322) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val1_0_0_x(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val1_0_0_y(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val1_0_0_dx(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val1_0_0_dy(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val1_0_0_dr(322, 19) As Double
-    Dim ch_Teki1_1_V2_Tw_Val1_0_0_drt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val1_0_0_acnt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val1_0_0_stf(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val1_0_0_bonbon(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val1_0_0_bonbon_cnt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val1_0_0_active(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Tw_Val1_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val0_0_0_y(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val0_0_0_dx(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val0_0_0_dy(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val0_0_0_dr(ch_Teki1_1_MAX, 19) As Double
+    Dim ch_Teki1_1_V2_Tw_Val0_0_0_drt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val0_0_0_acnt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val0_0_0_stf(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val0_0_0_bonbon(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val0_0_0_active(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val1_0_0_x(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val1_0_0_y(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val1_0_0_dx(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val1_0_0_dy(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val1_0_0_dr(ch_Teki1_1_MAX, 19) As Double
+    Dim ch_Teki1_1_V2_Tw_Val1_0_0_drt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val1_0_0_acnt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val1_0_0_stf(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val1_0_0_bonbon(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val1_0_0_bonbon_cnt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val1_0_0_active(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Tw_Val1_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V4_Tw_
-    Dim ch_Teki1_1_V4_Tw_Val0_0_0_x(322, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val0_0_0_x(ch_Teki1_1_MAX, 39) As Integer
     ''' <summary>
     ''' V4_Tw has 40 slots per first index, in three sets, Val0, Val1 and Val2.
     ''' </summary>
-    Dim ch_Teki1_1_V4_Tw_Val0_0_0_y(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val0_0_0_dx(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val0_0_0_dy(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val0_0_0_dr(322, 39) As Double
-    Dim ch_Teki1_1_V4_Tw_Val0_0_0_drt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val0_0_0_acnt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val0_0_0_stf(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val0_0_0_bonbon(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val0_0_0_bonbon_cnt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val0_0_0_active(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val0_0_0_cnt(322) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val1_0_0_x(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val1_0_0_y(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val1_0_0_dx(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val1_0_0_dy(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val1_0_0_dr(322, 39) As Double
-    Dim ch_Teki1_1_V4_Tw_Val1_0_0_drt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val1_0_0_acnt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val1_0_0_stf(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val1_0_0_bonbon(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val1_0_0_bonbon_cnt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val1_0_0_active(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val1_0_0_cnt(322) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val2_0_0_x(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val2_0_0_y(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val2_0_0_dx(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val2_0_0_dy(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val2_0_0_dr(322, 39) As Double
-    Dim ch_Teki1_1_V4_Tw_Val2_0_0_drt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val2_0_0_acnt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val2_0_0_stf(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val2_0_0_bonbon(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val2_0_0_bonbon_cnt(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val2_0_0_active(322, 39) As Integer
-    Dim ch_Teki1_1_V4_Tw_Val2_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val0_0_0_y(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val0_0_0_dx(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val0_0_0_dy(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val0_0_0_dr(ch_Teki1_1_MAX, 39) As Double
+    Dim ch_Teki1_1_V4_Tw_Val0_0_0_drt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val0_0_0_acnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val0_0_0_stf(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val0_0_0_bonbon(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val0_0_0_active(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val1_0_0_x(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val1_0_0_y(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val1_0_0_dx(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val1_0_0_dy(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val1_0_0_dr(ch_Teki1_1_MAX, 39) As Double
+    Dim ch_Teki1_1_V4_Tw_Val1_0_0_drt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val1_0_0_acnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val1_0_0_stf(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val1_0_0_bonbon(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val1_0_0_bonbon_cnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val1_0_0_active(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val1_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val2_0_0_x(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val2_0_0_y(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val2_0_0_dx(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val2_0_0_dy(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val2_0_0_dr(ch_Teki1_1_MAX, 39) As Double
+    Dim ch_Teki1_1_V4_Tw_Val2_0_0_drt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val2_0_0_acnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val2_0_0_stf(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val2_0_0_bonbon(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val2_0_0_bonbon_cnt(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val2_0_0_active(ch_Teki1_1_MAX, 39) As Integer
+    Dim ch_Teki1_1_V4_Tw_Val2_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V6_Tw_
-    Dim ch_Teki1_1_V6_Tw_Val0_0_0_x(322, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_0_x(ch_Teki1_1_MAX, 59) As Integer
     ''' <summary>
     ''' V6_Tw has 60 slots per first index, 19,380 entries per array, in three sets.
     ''' </summary>
-    Dim ch_Teki1_1_V6_Tw_Val0_0_0_y(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_0_dx(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_0_dy(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_0_dr(322, 59) As Double
-    Dim ch_Teki1_1_V6_Tw_Val0_0_0_drt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_0_acnt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_0_stf(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_0_bonbon(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_0_bonbon_cnt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_0_active(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_0_cnt(322) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_1_x(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_1_y(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_1_dx(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_1_dy(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_1_dr(322, 59) As Double
-    Dim ch_Teki1_1_V6_Tw_Val0_0_1_drt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_1_acnt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_1_stf(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_1_bonbon(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_1_bonbon_cnt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_1_active(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_1_cnt(322) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_2_x(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_2_y(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_2_dx(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_2_dy(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_2_dr(322, 59) As Double
-    Dim ch_Teki1_1_V6_Tw_Val0_0_2_drt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_2_acnt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_2_stf(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_2_bonbon(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_2_bonbon_cnt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_2_active(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Tw_Val0_0_2_cnt(322) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_0_y(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_0_dx(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_0_dy(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_0_dr(ch_Teki1_1_MAX, 59) As Double
+    Dim ch_Teki1_1_V6_Tw_Val0_0_0_drt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_0_acnt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_0_stf(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_0_bonbon(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_0_active(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_1_x(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_1_y(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_1_dx(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_1_dy(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_1_dr(ch_Teki1_1_MAX, 59) As Double
+    Dim ch_Teki1_1_V6_Tw_Val0_0_1_drt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_1_acnt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_1_stf(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_1_bonbon(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_1_bonbon_cnt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_1_active(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_1_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_2_x(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_2_y(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_2_dx(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_2_dy(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_2_dr(ch_Teki1_1_MAX, 59) As Double
+    Dim ch_Teki1_1_V6_Tw_Val0_0_2_drt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_2_acnt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_2_stf(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_2_bonbon(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_2_bonbon_cnt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_2_active(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Tw_Val0_0_2_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V8_Tw_
-    Dim ch_Teki1_1_V8_Tw_Val0_0_0_x(322, 79) As Integer
+    Dim ch_Teki1_1_V8_Tw_Val0_0_0_x(ch_Teki1_1_MAX, 79) As Integer
     ''' <summary>
     ''' V8_Tw has 80 slots per first index, 25,840 entries per array.
     ''' </summary>
-    Dim ch_Teki1_1_V8_Tw_Val0_0_0_y(322, 79) As Integer
-    Dim ch_Teki1_1_V8_Tw_Val0_0_0_dx(322, 79) As Integer
-    Dim ch_Teki1_1_V8_Tw_Val0_0_0_dy(322, 79) As Integer
-    Dim ch_Teki1_1_V8_Tw_Val0_0_0_dr(322, 79) As Double
-    Dim ch_Teki1_1_V8_Tw_Val0_0_0_drt(322, 79) As Integer
-    Dim ch_Teki1_1_V8_Tw_Val0_0_0_acnt(322, 79) As Integer
-    Dim ch_Teki1_1_V8_Tw_Val0_0_0_stf(322, 79) As Integer
-    Dim ch_Teki1_1_V8_Tw_Val0_0_0_bonbon(322, 79) As Integer
-    Dim ch_Teki1_1_V8_Tw_Val0_0_0_bonbon_cnt(322, 79) As Integer
-    Dim ch_Teki1_1_V8_Tw_Val0_0_0_active(322, 79) As Integer
-    Dim ch_Teki1_1_V8_Tw_Val0_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V8_Tw_Val0_0_0_y(ch_Teki1_1_MAX, 79) As Integer
+    Dim ch_Teki1_1_V8_Tw_Val0_0_0_dx(ch_Teki1_1_MAX, 79) As Integer
+    Dim ch_Teki1_1_V8_Tw_Val0_0_0_dy(ch_Teki1_1_MAX, 79) As Integer
+    Dim ch_Teki1_1_V8_Tw_Val0_0_0_dr(ch_Teki1_1_MAX, 79) As Double
+    Dim ch_Teki1_1_V8_Tw_Val0_0_0_drt(ch_Teki1_1_MAX, 79) As Integer
+    Dim ch_Teki1_1_V8_Tw_Val0_0_0_acnt(ch_Teki1_1_MAX, 79) As Integer
+    Dim ch_Teki1_1_V8_Tw_Val0_0_0_stf(ch_Teki1_1_MAX, 79) As Integer
+    Dim ch_Teki1_1_V8_Tw_Val0_0_0_bonbon(ch_Teki1_1_MAX, 79) As Integer
+    Dim ch_Teki1_1_V8_Tw_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 79) As Integer
+    Dim ch_Teki1_1_V8_Tw_Val0_0_0_active(ch_Teki1_1_MAX, 79) As Integer
+    Dim ch_Teki1_1_V8_Tw_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V10_Tw_
-    Dim ch_Teki1_1_V10_Tw_Val0_0_0_x(322, 99) As Integer
+    Dim ch_Teki1_1_V10_Tw_Val0_0_0_x(ch_Teki1_1_MAX, 99) As Integer
     ''' <summary>
     ''' V10_Tw has 100 slots per first index, 32,300 entries per array.
     ''' </summary>
-    Dim ch_Teki1_1_V10_Tw_Val0_0_0_y(322, 99) As Integer
-    Dim ch_Teki1_1_V10_Tw_Val0_0_0_dx(322, 99) As Integer
-    Dim ch_Teki1_1_V10_Tw_Val0_0_0_dy(322, 99) As Integer
-    Dim ch_Teki1_1_V10_Tw_Val0_0_0_dr(322, 99) As Double
-    Dim ch_Teki1_1_V10_Tw_Val0_0_0_drt(322, 99) As Integer
-    Dim ch_Teki1_1_V10_Tw_Val0_0_0_acnt(322, 99) As Integer
-    Dim ch_Teki1_1_V10_Tw_Val0_0_0_stf(322, 99) As Integer
-    Dim ch_Teki1_1_V10_Tw_Val0_0_0_bonbon(322, 99) As Integer
-    Dim ch_Teki1_1_V10_Tw_Val0_0_0_bonbon_cnt(322, 99) As Integer
-    Dim ch_Teki1_1_V10_Tw_Val0_0_0_active(322, 99) As Integer
-    Dim ch_Teki1_1_V10_Tw_Val0_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V10_Tw_Val0_0_0_y(ch_Teki1_1_MAX, 99) As Integer
+    Dim ch_Teki1_1_V10_Tw_Val0_0_0_dx(ch_Teki1_1_MAX, 99) As Integer
+    Dim ch_Teki1_1_V10_Tw_Val0_0_0_dy(ch_Teki1_1_MAX, 99) As Integer
+    Dim ch_Teki1_1_V10_Tw_Val0_0_0_dr(ch_Teki1_1_MAX, 99) As Double
+    Dim ch_Teki1_1_V10_Tw_Val0_0_0_drt(ch_Teki1_1_MAX, 99) As Integer
+    Dim ch_Teki1_1_V10_Tw_Val0_0_0_acnt(ch_Teki1_1_MAX, 99) As Integer
+    Dim ch_Teki1_1_V10_Tw_Val0_0_0_stf(ch_Teki1_1_MAX, 99) As Integer
+    Dim ch_Teki1_1_V10_Tw_Val0_0_0_bonbon(ch_Teki1_1_MAX, 99) As Integer
+    Dim ch_Teki1_1_V10_Tw_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 99) As Integer
+    Dim ch_Teki1_1_V10_Tw_Val0_0_0_active(ch_Teki1_1_MAX, 99) As Integer
+    Dim ch_Teki1_1_V10_Tw_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V12_Tw_
-    Dim ch_Teki1_1_V12_Tw_Val0_0_0_x(322, 119) As Integer
+    Dim ch_Teki1_1_V12_Tw_Val0_0_0_x(ch_Teki1_1_MAX, 119) As Integer
     ''' <summary>
     ''' V12_Tw has 120 slots per first index, 38,760 entries per array. Each Integer array takes
     ''' 155,040 bytes and the dr array 310,080 bytes.
     ''' </summary>
-    Dim ch_Teki1_1_V12_Tw_Val0_0_0_y(322, 119) As Integer
-    Dim ch_Teki1_1_V12_Tw_Val0_0_0_dx(322, 119) As Integer
-    Dim ch_Teki1_1_V12_Tw_Val0_0_0_dy(322, 119) As Integer
-    Dim ch_Teki1_1_V12_Tw_Val0_0_0_dr(322, 119) As Double
-    Dim ch_Teki1_1_V12_Tw_Val0_0_0_drt(322, 119) As Integer
-    Dim ch_Teki1_1_V12_Tw_Val0_0_0_acnt(322, 119) As Integer
-    Dim ch_Teki1_1_V12_Tw_Val0_0_0_stf(322, 119) As Integer
-    Dim ch_Teki1_1_V12_Tw_Val0_0_0_bonbon(322, 119) As Integer
-    Dim ch_Teki1_1_V12_Tw_Val0_0_0_bonbon_cnt(322, 119) As Integer
-    Dim ch_Teki1_1_V12_Tw_Val0_0_0_active(322, 119) As Integer
-    Dim ch_Teki1_1_V12_Tw_Val0_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V12_Tw_Val0_0_0_y(ch_Teki1_1_MAX, 119) As Integer
+    Dim ch_Teki1_1_V12_Tw_Val0_0_0_dx(ch_Teki1_1_MAX, 119) As Integer
+    Dim ch_Teki1_1_V12_Tw_Val0_0_0_dy(ch_Teki1_1_MAX, 119) As Integer
+    Dim ch_Teki1_1_V12_Tw_Val0_0_0_dr(ch_Teki1_1_MAX, 119) As Double
+    Dim ch_Teki1_1_V12_Tw_Val0_0_0_drt(ch_Teki1_1_MAX, 119) As Integer
+    Dim ch_Teki1_1_V12_Tw_Val0_0_0_acnt(ch_Teki1_1_MAX, 119) As Integer
+    Dim ch_Teki1_1_V12_Tw_Val0_0_0_stf(ch_Teki1_1_MAX, 119) As Integer
+    Dim ch_Teki1_1_V12_Tw_Val0_0_0_bonbon(ch_Teki1_1_MAX, 119) As Integer
+    Dim ch_Teki1_1_V12_Tw_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 119) As Integer
+    Dim ch_Teki1_1_V12_Tw_Val0_0_0_active(ch_Teki1_1_MAX, 119) As Integer
+    Dim ch_Teki1_1_V12_Tw_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V2_Yw_
-    Dim ch_Teki1_1_V2_Yw_Val0_0_0_x(322, 19) As Integer
+    Dim ch_Teki1_1_V2_Yw_Val0_0_0_x(ch_Teki1_1_MAX, 19) As Integer
     ''' <summary>
     ''' V2_Yw has 20 slots per first index.
     ''' </summary>
-    Dim ch_Teki1_1_V2_Yw_Val0_0_0_y(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Yw_Val0_0_0_dx(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Yw_Val0_0_0_dy(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Yw_Val0_0_0_dr(322, 19) As Double
-    Dim ch_Teki1_1_V2_Yw_Val0_0_0_drt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Yw_Val0_0_0_acnt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Yw_Val0_0_0_stf(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Yw_Val0_0_0_bonbon(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Yw_Val0_0_0_bonbon_cnt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Yw_Val0_0_0_active(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Yw_Val0_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V2_Yw_Val0_0_0_y(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Yw_Val0_0_0_dx(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Yw_Val0_0_0_dy(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Yw_Val0_0_0_dr(ch_Teki1_1_MAX, 19) As Double
+    Dim ch_Teki1_1_V2_Yw_Val0_0_0_drt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Yw_Val0_0_0_acnt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Yw_Val0_0_0_stf(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Yw_Val0_0_0_bonbon(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Yw_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Yw_Val0_0_0_active(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Yw_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V6_Yw_
-    Dim ch_Teki1_1_V6_Yw_Val0_0_0_x(322, 59) As Integer
+    Dim ch_Teki1_1_V6_Yw_Val0_0_0_x(ch_Teki1_1_MAX, 59) As Integer
     ''' <summary>
     ''' V6_Yw has 60 slots per first index.
     ''' </summary>
-    Dim ch_Teki1_1_V6_Yw_Val0_0_0_y(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Yw_Val0_0_0_dx(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Yw_Val0_0_0_dy(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Yw_Val0_0_0_dr(322, 59) As Double
-    Dim ch_Teki1_1_V6_Yw_Val0_0_0_drt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Yw_Val0_0_0_acnt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Yw_Val0_0_0_stf(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Yw_Val0_0_0_bonbon(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Yw_Val0_0_0_bonbon_cnt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Yw_Val0_0_0_active(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Yw_Val0_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V6_Yw_Val0_0_0_y(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Yw_Val0_0_0_dx(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Yw_Val0_0_0_dy(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Yw_Val0_0_0_dr(ch_Teki1_1_MAX, 59) As Double
+    Dim ch_Teki1_1_V6_Yw_Val0_0_0_drt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Yw_Val0_0_0_acnt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Yw_Val0_0_0_stf(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Yw_Val0_0_0_bonbon(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Yw_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Yw_Val0_0_0_active(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Yw_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V2_Bw_
-    Dim ch_Teki1_1_V2_Bw_Val0_0_0_x(322, 19) As Integer
+    Dim ch_Teki1_1_V2_Bw_Val0_0_0_x(ch_Teki1_1_MAX, 19) As Integer
     ''' <summary>
     ''' V2_Bw has 20 slots per first index.
     ''' </summary>
-    Dim ch_Teki1_1_V2_Bw_Val0_0_0_y(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Bw_Val0_0_0_dx(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Bw_Val0_0_0_dy(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Bw_Val0_0_0_dr(322, 19) As Double
-    Dim ch_Teki1_1_V2_Bw_Val0_0_0_drt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Bw_Val0_0_0_acnt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Bw_Val0_0_0_stf(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Bw_Val0_0_0_bonbon(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Bw_Val0_0_0_bonbon_cnt(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Bw_Val0_0_0_active(322, 19) As Integer
-    Dim ch_Teki1_1_V2_Bw_Val0_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V2_Bw_Val0_0_0_y(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Bw_Val0_0_0_dx(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Bw_Val0_0_0_dy(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Bw_Val0_0_0_dr(ch_Teki1_1_MAX, 19) As Double
+    Dim ch_Teki1_1_V2_Bw_Val0_0_0_drt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Bw_Val0_0_0_acnt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Bw_Val0_0_0_stf(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Bw_Val0_0_0_bonbon(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Bw_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Bw_Val0_0_0_active(ch_Teki1_1_MAX, 19) As Integer
+    Dim ch_Teki1_1_V2_Bw_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_V6_Bw_
-    Dim ch_Teki1_1_V6_Bw_Val0_0_0_x(322, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val0_0_0_x(ch_Teki1_1_MAX, 59) As Integer
     ''' <summary>
     ''' V6_Bw has 60 slots per first index, in two sets, Val0 and Val1.
     ''' </summary>
-    Dim ch_Teki1_1_V6_Bw_Val0_0_0_y(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val0_0_0_dx(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val0_0_0_dy(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val0_0_0_dr(322, 59) As Double
-    Dim ch_Teki1_1_V6_Bw_Val0_0_0_drt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val0_0_0_acnt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val0_0_0_stf(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val0_0_0_bonbon(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val0_0_0_bonbon_cnt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val0_0_0_active(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val0_0_0_cnt(322) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val1_0_0_x(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val1_0_0_y(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val1_0_0_dx(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val1_0_0_dy(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val1_0_0_dr(322, 59) As Double
-    Dim ch_Teki1_1_V6_Bw_Val1_0_0_drt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val1_0_0_acnt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val1_0_0_stf(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val1_0_0_bonbon(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val1_0_0_bonbon_cnt(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val1_0_0_active(322, 59) As Integer
-    Dim ch_Teki1_1_V6_Bw_Val1_0_0_cnt(322) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val0_0_0_y(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val0_0_0_dx(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val0_0_0_dy(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val0_0_0_dr(ch_Teki1_1_MAX, 59) As Double
+    Dim ch_Teki1_1_V6_Bw_Val0_0_0_drt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val0_0_0_acnt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val0_0_0_stf(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val0_0_0_bonbon(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val0_0_0_bonbon_cnt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val0_0_0_active(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val0_0_0_cnt(ch_Teki1_1_MAX) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val1_0_0_x(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val1_0_0_y(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val1_0_0_dx(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val1_0_0_dy(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val1_0_0_dr(ch_Teki1_1_MAX, 59) As Double
+    Dim ch_Teki1_1_V6_Bw_Val1_0_0_drt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val1_0_0_acnt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val1_0_0_stf(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val1_0_0_bonbon(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val1_0_0_bonbon_cnt(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val1_0_0_active(ch_Teki1_1_MAX, 59) As Integer
+    Dim ch_Teki1_1_V6_Bw_Val1_0_0_cnt(ch_Teki1_1_MAX) As Integer
 
     'Teki1_1_56_BackFire1_1
     Dim ch_Teki1_1_56_BackFire1_1_0_x(99) As Integer
@@ -1187,20 +1187,20 @@ Partial Public Class Form1
 
     'Teki1_1_56_Bakuhatuen1_1
     Const ch_Teki1_1_56_Bakuhatuen1_1_0_MAX As Integer = 319
-    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_x(319) As Integer
+    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_x(ch_Teki1_1_56_Bakuhatuen1_1_0_MAX) As Integer
     ''' <summary>
     ''' The 56_Bakuhatuen sets differ in length: _0 has 320 entries, while _1 and _2 have 160 each.
     ''' A loop bounded by _0's length overruns _1 and _2 from index 160 on.
     ''' </summary>
-    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_y(319) As Integer
-    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_dx(319) As Integer
-    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_dy(319) As Integer
-    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_dr(319) As Double
-    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_drt(319) As Integer
-    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_acnt(319) As Integer
-    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_bonbon(319) As Integer
-    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_bonbon_cnt(319) As Integer
-    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_active(319) As Integer
+    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_y(ch_Teki1_1_56_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_dx(ch_Teki1_1_56_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_dy(ch_Teki1_1_56_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_dr(ch_Teki1_1_56_Bakuhatuen1_1_0_MAX) As Double
+    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_drt(ch_Teki1_1_56_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_acnt(ch_Teki1_1_56_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_bonbon(ch_Teki1_1_56_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_bonbon_cnt(ch_Teki1_1_56_Bakuhatuen1_1_0_MAX) As Integer
+    Dim ch_Teki1_1_56_Bakuhatuen1_1_0_active(ch_Teki1_1_56_Bakuhatuen1_1_0_MAX) As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_0_cnt As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_1_x(159) As Integer
     Dim ch_Teki1_1_56_Bakuhatuen1_1_1_y(159) As Integer
@@ -1615,22 +1615,22 @@ Partial Public Class Form1
     ''' The Item tables have 9 slots per first index, indices 0 to 8, so 323 × 9 = 2,907 entries per
     ''' array.
     ''' </summary>
-    Dim ch_Item1_1_x(322, 8) As Integer
-    Dim ch_Item1_1_y(322, 8) As Integer
-    Dim ch_Item1_1_dx(322, 8) As Integer
-    Dim ch_Item1_1_dy(322, 8) As Integer
-    Dim ch_Item1_1_cnt1_1(322, 8) As Integer
-    Dim ch_Item1_1_cn1_1(322, 8) As Integer
-    Dim ch_Item1_1_drt1_1(322, 8) As Integer
-    Dim ch_Item1_1_dr1_1(322, 8) As Double
-    Dim ch_Item1_1_acnt(322, 8) As Integer
-    Dim ch_Item1_1_acn(322, 8) As Integer
-    Dim ch_Item1_1_Active(322, 8) As Integer
+    Dim ch_Item1_1_x(ch_Teki1_1_MAX, 8) As Integer
+    Dim ch_Item1_1_y(ch_Teki1_1_MAX, 8) As Integer
+    Dim ch_Item1_1_dx(ch_Teki1_1_MAX, 8) As Integer
+    Dim ch_Item1_1_dy(ch_Teki1_1_MAX, 8) As Integer
+    Dim ch_Item1_1_cnt1_1(ch_Teki1_1_MAX, 8) As Integer
+    Dim ch_Item1_1_cn1_1(ch_Teki1_1_MAX, 8) As Integer
+    Dim ch_Item1_1_drt1_1(ch_Teki1_1_MAX, 8) As Integer
+    Dim ch_Item1_1_dr1_1(ch_Teki1_1_MAX, 8) As Double
+    Dim ch_Item1_1_acnt(ch_Teki1_1_MAX, 8) As Integer
+    Dim ch_Item1_1_acn(ch_Teki1_1_MAX, 8) As Integer
+    Dim ch_Item1_1_Active(ch_Teki1_1_MAX, 8) As Integer
     ''' <summary>
     ''' Active and Active2 are two separate arrays, both zero-filled at the start. Setting one
     ''' leaves the other unchanged.
     ''' </summary>
-    Dim ch_Item1_1_Active2(322, 8) As Integer
+    Dim ch_Item1_1_Active2(ch_Teki1_1_MAX, 8) As Integer
 
     'GameOver_
     Dim ch_GameOver_Scnt As Integer = 0
