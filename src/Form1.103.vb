@@ -48,7 +48,7 @@ Partial Public Class Form1
                             , New Size(20 + ch_Jiki1_1_Sx1_1, 8 + ch_Jiki1_1_Sy1_1 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
                             , New Rectangle(New Point(0, 0) _
-                            , New Size(20, ch_Teki1_1_Bakuhatuen1_1_0_MAX)) _
+                            , New Size(20, 64)) _
                             , System.Drawing.GraphicsUnit.Pixel)
                 ' Ship 1 uses the same flame image on both sides. Ships 2 and 3 have a separate
                 ' image for the right flame.
@@ -57,7 +57,7 @@ Partial Public Class Form1
                             , New Size(20 + ch_Jiki1_1_Sx1_2, 8 + ch_Jiki1_1_Sy1_2 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
                             , New Rectangle(New Point(0, 0) _
-                            , New Size(20, ch_Teki1_1_Bakuhatuen1_1_0_MAX)) _
+                            , New Size(20, 64)) _
                             , System.Drawing.GraphicsUnit.Pixel)
                 ' The left half starts Sx pixels further left, so it widens outward from the
                 ' centre line. Sy / 2 is a Double here, and it is rounded when the Point is built.
@@ -84,14 +84,14 @@ Partial Public Class Form1
                             , New Size(20, 8 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
                             , New Rectangle(New Point(0, 0) _
-                            , New Size(20, ch_Teki1_1_Bakuhatuen1_1_0_MAX)) _
+                            , New Size(20, 64)) _
                             , System.Drawing.GraphicsUnit.Pixel)
                 g.DrawImage(PicJiki1_Bkf1_1.Image _
                             , New Rectangle(New Point(ch_Jiki1_1_Px + 20 + 16 + 1 - 7, ch_Jiki1_1_Py + 46) _
                             , New Size(20, 8 + 16 * ch_Jiki1_1_BkfCnt1_1 _
                             )) _
                             , New Rectangle(New Point(0, 0) _
-                            , New Size(20, ch_Teki1_1_Bakuhatuen1_1_0_MAX)) _
+                            , New Size(20, 64)) _
                             , System.Drawing.GraphicsUnit.Pixel)
                 ' In single-image mode each frame is 60 pixels wide, so the source x is 60 * Acn.
                 ' Ship 1 is drawn 5 pixels up and left of Px and Py, while ships 2 and 3 are drawn
@@ -318,10 +318,7 @@ Partial Public Class Form1
                                         , New Size(80, 80)) _
                                         , System.Drawing.GraphicsUnit.Pixel)
                         End If
-                        ' The band edges come from ch_Teki1_1_V8_Val0_0_0_MAX and
-                        ' ch_Teki1_1_Bakuhatuen1_1_0_MAX, so changing either constant moves which
-                        ' slots are drawn at which size.
-                        If i >= 32 And i <= ch_Teki1_1_V8_Val0_0_0_MAX Then
+                        If i >= 32 And i <= 47 Then
                             g.DrawImage(PicZbak5bb.Image _
                                         , New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 30) _
                                         , New Size(60, 60) _
@@ -331,7 +328,7 @@ Partial Public Class Form1
                                         , System.Drawing.GraphicsUnit.Pixel)
                         End If
                         ' The largest size takes its cell from x = 400 on the sheet, not 320.
-                        If i >= 48 And i <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
+                        If i >= 48 And i <= 64 Then
                             g.DrawImage(PicZbak5bb.Image _
                                         , New Rectangle(New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(i) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(i) - 40) _
                                         , New Size(80, 80) _

@@ -145,7 +145,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5302 And m_GameTime <= 5701 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawImage(PicKiroku0_1.Image,
-                                        New Rectangle(New Point(CInt(0 + n1 + ax), CInt(aKeisuu * (0 + 42) + n2)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
+                                        New Rectangle(New Point(0 + n1 + ax, CInt(aKeisuu * (0 + 42) + n2)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 42))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
                     tGraphics1.Dispose()
@@ -166,7 +166,7 @@ Partial Public Class Form1
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     ' Even rows grow from the fixed left edge ax instead, so rows alternate sides.
                     tGraphics1.DrawImage(PicKiroku0_1.Image,
-                                        New Rectangle(New Point(CInt(0 + 0 + ax), CInt(aKeisuu * (0 + 142))), New Size(CInt(aKeisuu * (27.5 * (m_GameTime - 5302))), CInt(aKeisuu * 94))),
+                                        New Rectangle(New Point(0 + 0 + ax, CInt(aKeisuu * (0 + 142))), New Size(CInt(aKeisuu * (27.5 * (m_GameTime - 5302))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 142))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
                     tGraphics1.Dispose()
@@ -174,7 +174,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5322 And m_GameTime <= 5681 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawImage(PicKiroku0_1.Image,
-                                        New Rectangle(New Point(CInt(0 + n3 + ax), CInt(aKeisuu * (0 + 142) + n4)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
+                                        New Rectangle(New Point(0 + n3 + ax, CInt(aKeisuu * (0 + 142) + n4)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 142))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
                     tGraphics1.Dispose()
@@ -182,7 +182,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5682 And m_GameTime <= 5701 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawImage(PicKiroku0_1.Image,
-                                        New Rectangle(New Point(CInt(0 + ax), CInt(aKeisuu * (0 + 142))), New Size(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5682))), CInt(aKeisuu * 94))),
+                                        New Rectangle(New Point(0 + ax, CInt(aKeisuu * (0 + 142))), New Size(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5682))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 142))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
                     tGraphics1.Dispose()
@@ -199,7 +199,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5342 And m_GameTime <= 5661 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawImage(PicKiroku0_1.Image,
-                                        New Rectangle(New Point(CInt(0 + n5 + ax), CInt(aKeisuu * (0 + 241) + n6)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
+                                        New Rectangle(New Point(0 + n5 + ax, CInt(aKeisuu * (0 + 241) + n6)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 241))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
                     tGraphics1.Dispose()
@@ -216,7 +216,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5342 And m_GameTime <= 5361 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawImage(PicKiroku0_1.Image,
-                                        New Rectangle(New Point(CInt(0 + 0 + ax), CInt(aKeisuu * (0 + 340))), New Size(CInt(aKeisuu * (27.5 * (m_GameTime - 5342))), CInt(aKeisuu * 94))),
+                                        New Rectangle(New Point(0 + 0 + ax, CInt(aKeisuu * (0 + 340))), New Size(CInt(aKeisuu * (27.5 * (m_GameTime - 5342))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 340))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
                     tGraphics1.Dispose()
@@ -224,7 +224,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5362 And m_GameTime <= 5641 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawImage(PicKiroku0_1.Image,
-                                        New Rectangle(New Point(CInt(0 + n7 + ax), CInt(aKeisuu * (0 + 340) + n8)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
+                                        New Rectangle(New Point(0 + n7 + ax, CInt(aKeisuu * (0 + 340) + n8)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 340))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
                     tGraphics1.Dispose()
@@ -232,7 +232,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5642 And m_GameTime <= 5661 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawImage(PicKiroku0_1.Image,
-                                        New Rectangle(New Point(CInt(0 + ax), CInt(aKeisuu * (0 + 340))), New Size(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5642))), CInt(aKeisuu * 94))),
+                                        New Rectangle(New Point(0 + ax, CInt(aKeisuu * (0 + 340))), New Size(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5642))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 340))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
                     tGraphics1.Dispose()
@@ -249,7 +249,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5382 And m_GameTime <= 5621 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawImage(PicKiroku0_1.Image,
-                                        New Rectangle(New Point(CInt(0 + n9 + ax), CInt(aKeisuu * (0 + 440) + n10)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
+                                        New Rectangle(New Point(0 + n9 + ax, CInt(aKeisuu * (0 + 440) + n10)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 440))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
                     tGraphics1.Dispose()
@@ -266,7 +266,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5382 And m_GameTime <= 5401 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawImage(PicKiroku0_1.Image,
-                                        New Rectangle(New Point(CInt(0 + 0 + ax), CInt(aKeisuu * (0 + 543))), New Size(CInt(aKeisuu * (27.5 * (m_GameTime - 5382))), CInt(aKeisuu * 94))),
+                                        New Rectangle(New Point(0 + 0 + ax, CInt(aKeisuu * (0 + 543))), New Size(CInt(aKeisuu * (27.5 * (m_GameTime - 5382))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 543))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
                     tGraphics1.Dispose()
@@ -274,7 +274,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5402 And m_GameTime <= 5601 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawImage(PicKiroku0_1.Image,
-                                        New Rectangle(New Point(CInt(0 + n11 + ax), CInt(aKeisuu * (0 + 543) + n12)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
+                                        New Rectangle(New Point(0 + n11 + ax, CInt(aKeisuu * (0 + 543) + n12)), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 543))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
                     tGraphics1.Dispose()
@@ -282,7 +282,7 @@ Partial Public Class Form1
                 If m_GameTime >= 5602 And m_GameTime <= 5621 Then
                     Dim tGraphics1 As Graphics = Graphics.FromImage(CanvasWork)
                     tGraphics1.DrawImage(PicKiroku0_1.Image,
-                                        New Rectangle(New Point(CInt(0 + ax), CInt(aKeisuu * (0 + 543))), New Size(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5602))), CInt(aKeisuu * 94))),
+                                        New Rectangle(New Point(0 + ax, CInt(aKeisuu * (0 + 543))), New Size(CInt(aKeisuu * (520 - 27.5 * (m_GameTime - 5602))), CInt(aKeisuu * 94))),
                                         New Rectangle(New Point(0, CInt(aKeisuu * (0 + 543))), New Size(CInt(aKeisuu * 520), CInt(aKeisuu * 94))),
                                         GraphicsUnit.Pixel)
                     tGraphics1.Dispose()

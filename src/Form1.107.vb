@@ -145,10 +145,8 @@ Partial Public Class Form1
 				End If
 				
 				If (m_GameTime >= (261 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (1100 - (g_SCORE_END_TIME) + g_SCORE_RANK_TOPTIME)) Then
-					' Row n shows m_Score minus (n-1) x 322. This row reads ch_Teki1_1_MAX, but
-					' rows 3..7 use the literals 644, 966, 1288, 1610 and 1932 (2..6 x 322), so
-					' changing the constant moves only this row.
-					g.DrawString("SC_NO_02 : " & Str(m_Score - ch_Teki1_1_MAX), ScoreFont01, ScoreBrush01, ScorePoint02)
+					' Row n shows m_Score minus (n-1) x 322.
+					g.DrawString("SC_NO_02 : " & Str(m_Score - 322), ScoreFont01, ScoreBrush01, ScorePoint02)
 				End If
 				
 				If (m_GameTime >= (271 + g_SCORE_RANK_TOPTIME)) And (m_GameTime <= (280 + g_SCORE_RANK_TOPTIME)) Then

@@ -52,7 +52,7 @@ Partial Public Class Form1
                 ' changes how wide each line is, but not the 160 pixel spacing, which comes from
                 ' the offsets below.
                 Dim Mojisize As Font = New System.Drawing.Font("Geneva", 11, System.Drawing.FontStyle.Bold)
-                Dim Mojisize_16 As Font = New System.Drawing.Font("Geneva", 12, System.Drawing.FontStyle.Bold)
+                Dim Mojisize_12 As Font = New System.Drawing.Font("Geneva", 12, System.Drawing.FontStyle.Bold)
 
                 Dim b As System.Drawing.SolidBrush
                 b = New System.Drawing.SolidBrush(System.Drawing.Color.Yellow)
@@ -185,7 +185,7 @@ Partial Public Class Form1
                 Draw_Ptn_Kz_Str_J2_0(CanvasWork, PicStaffLineCg02.Image)
 
                 Dim Mojisize As Font = New System.Drawing.Font("Geneva", 11, System.Drawing.FontStyle.Bold)
-                Dim Mojisize_16 As Font = New System.Drawing.Font("Geneva", 12, System.Drawing.FontStyle.Bold)
+                Dim Mojisize_12 As Font = New System.Drawing.Font("Geneva", 12, System.Drawing.FontStyle.Bold)
 
                 Dim b As System.Drawing.SolidBrush
                 b = New System.Drawing.SolidBrush(System.Drawing.Color.OrangeRed)
@@ -304,7 +304,7 @@ Partial Public Class Form1
                 Draw_Ptn_Kz_Str_J3_0(CanvasWork, PicStaffLineCg03.Image)
 
                 Dim Mojisize As Font = New System.Drawing.Font("Geneva", 11, System.Drawing.FontStyle.Bold)
-                Dim Mojisize_16 As Font = New System.Drawing.Font("Geneva", 12, System.Drawing.FontStyle.Bold)
+                Dim Mojisize_12 As Font = New System.Drawing.Font("Geneva", 12, System.Drawing.FontStyle.Bold)
 
                 Dim b As System.Drawing.SolidBrush
                 b = New System.Drawing.SolidBrush(System.Drawing.Color.Cyan)

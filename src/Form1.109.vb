@@ -71,7 +71,7 @@ Partial Public Class Form1
             End With
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then '37～163:静止
-            ' The still phase fills m_Screen_Width x m_Screen_Height, so it lines up with the 800x600 zoom phases only
+            ' The still phase fills m_Screen_Width x m_Screen_Height, so it lines up with the 800x600 zoom-in phase only
             ' when the canvas is that size.
             Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 0, 0, m_Screen_Width, m_Screen_Height)
         End If
@@ -82,7 +82,7 @@ Partial Public Class Form1
             With Graphics.FromImage(CanvasWork)
                 .Transform = my_matrix '回転を行うためのMatrixを設定する
                 ' At t = 36 the size is 0.8x2.4, which CInt rounds to 1x2.
-                .DrawImage(ImageCg, CInt(11.1 * (m_GameTime - 164 - Suu200)), CInt(8.3 * (m_GameTime - 164 - Suu200)), CInt(800 - 22.2 * (m_GameTime - 164 - Suu200)), CInt(600 - 16.6 * (m_GameTime - 164 - Suu200)))
+                .DrawImage(ImageCg, CInt(11.1 * (m_GameTime - 164 - Suu200)), CInt(8.3 * (m_GameTime - 164 - Suu200)), CInt(m_Screen_Width - 22.2 * (m_GameTime - 164 - Suu200)), CInt(m_Screen_Height - 16.6 * (m_GameTime - 164 - Suu200)))
             End With
         End If
     End Sub

@@ -237,14 +237,14 @@ Partial Public Class Form1
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 ' The whole image is stretched to a fixed 800x600 area, whatever the image's own
                 ' size.
-                g.DrawImage(PicCdCg_Lf_0_0.Image, 0, 0, 800, 600)
+                g.DrawImage(PicCdCg_Lf_0_0.Image, 0, 0, m_Screen_Width, m_Screen_Height)
                 g.Dispose()
             End If
             If 6401 <= m_GameTime And m_GameTime <= 6440 Then '終了画像（フレーム）
                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 ' This reverses the zoom-in. At 6440 the frame is 20x15 at 390,292.5, and 292.5
                 ' rounds to 292.
-                g.DrawImage(PicCdCg_Lf_0_0.Image, 10 * (m_GameTime - 6401), CInt(7.5 * (m_GameTime - 6401)), 800 - 20 * (m_GameTime - 6401), 600 - 15 * (m_GameTime - 6401))
+                g.DrawImage(PicCdCg_Lf_0_0.Image, 10 * (m_GameTime - 6401), CInt(7.5 * (m_GameTime - 6401)), m_Screen_Width - 20 * (m_GameTime - 6401), m_Screen_Height - 15 * (m_GameTime - 6401))
                 g.Dispose()
             End If
         End If

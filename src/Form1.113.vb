@@ -104,7 +104,7 @@ Partial Public Class Form1
             ' Ten degrees per frame about (400, 300), so the 36 spin-in frames make exactly one
             ' full turn.
             myMatrix.RotateAt(CSng(10 * (m_GameTime - (1 + Suu200))), New Point(400, 300))
-            myGraphics = Graphics.FromImage(CType(CanvasWork, Image))
+            myGraphics = Graphics.FromImage(CanvasWork)
             myGraphics.Transform = myMatrix
             ' The image grows 22.2 by 16.6 pixels per frame around the same centre. At 36 steps
             ' the rectangle is about (0, 0, 799, 598).
@@ -126,11 +126,11 @@ Partial Public Class Form1
             ' Mirrors the spin-in. The angle runs backwards and the rectangle shrinks from 800 by
             ' 600 towards (400, 300).
             myMatrix.RotateAt(CSng(-10 * (m_GameTime - (264 + Suu200))), New Point(400, 300))
-            myGraphics = Graphics.FromImage(CType(CanvasWork, Image))
+            myGraphics = Graphics.FromImage(CanvasWork)
             myGraphics.Transform = myMatrix
             myGraphics.DrawImage(ImageCg,
                 CInt(11.1 * (m_GameTime - (264 + Suu200))), CInt(8.3 * (m_GameTime - (264 + Suu200))),
-                CInt(800 - 22.2 * (m_GameTime - (264 + Suu200))), CInt(600 - 16.6 * (m_GameTime - (264 + Suu200))))
+                CInt(m_Screen_Width - 22.2 * (m_GameTime - (264 + Suu200))), CInt(m_Screen_Height - 16.6 * (m_GameTime - (264 + Suu200))))
             myGraphics.Dispose()
             myMatrix.Dispose()
         End If
@@ -506,7 +506,7 @@ Partial Public Class Form1
             Dim myGraphics As Graphics
             Dim myMatrix As New Matrix
             myMatrix.RotateAt(CSng(10 * (m_GameTime + 1200)), New Point(400, 300))
-            myGraphics = Graphics.FromImage(CType(CanvasWork, Image))
+            myGraphics = Graphics.FromImage(CanvasWork)
             myGraphics.Transform = myMatrix
             myGraphics.DrawImage(Img00,
                 CInt(400 - 11.1 * (m_GameTime + 1200)), CInt(300 - 8.3 * (m_GameTime + 1200)),
@@ -527,11 +527,11 @@ Partial Public Class Form1
             ' by 8 pixels per frame around (400, 300). At -1190 they are 500 by 80 at (150, 260),
             ' the rectangle the next step holds.
             myMatrix.RotateAt(CSng(36 * (m_GameTime + 1200)), New Point(400, 300))
-            myGraphics = Graphics.FromImage(CType(CanvasWork, Image))
+            myGraphics = Graphics.FromImage(CanvasWork)
             myGraphics.Transform = myMatrix
-            myGraphics.DrawImage(Img01, CInt(400 - 25 * (m_GameTime + 1200)), CInt(300 - 4 * (m_GameTime + 1200)), 50 * (m_GameTime + 1200), 8 * (m_GameTime + 1200))
-            myGraphics.DrawImage(Img03, CInt(400 - 25 * (m_GameTime + 1200)), CInt(300 - 4 * (m_GameTime + 1200)), 50 * (m_GameTime + 1200), 8 * (m_GameTime + 1200))
-            myGraphics.DrawImage(Img02, CInt(400 - 25 * (m_GameTime + 1200)), CInt(300 - 4 * (m_GameTime + 1200)), 50 * (m_GameTime + 1200), 8 * (m_GameTime + 1200))
+            myGraphics.DrawImage(Img01, 400 - 25 * (m_GameTime + 1200), 300 - 4 * (m_GameTime + 1200), 50 * (m_GameTime + 1200), 8 * (m_GameTime + 1200))
+            myGraphics.DrawImage(Img03, 400 - 25 * (m_GameTime + 1200), 300 - 4 * (m_GameTime + 1200), 50 * (m_GameTime + 1200), 8 * (m_GameTime + 1200))
+            myGraphics.DrawImage(Img02, 400 - 25 * (m_GameTime + 1200), 300 - 4 * (m_GameTime + 1200), 50 * (m_GameTime + 1200), 8 * (m_GameTime + 1200))
             myGraphics.Dispose()
             myMatrix.Dispose()
         End If
@@ -549,9 +549,9 @@ Partial Public Class Form1
         If m_GameTime >= -1181 And m_GameTime <= -1170 Then
             Dim myGraphics As Graphics
             myGraphics = Graphics.FromImage(CanvasWork)
-            myGraphics.DrawImage(Img01, 150, CInt(260 - 21 * (m_GameTime + 1181)), 500, 80)
-            myGraphics.DrawImage(Img03, 150, CInt(260 - 16 * (m_GameTime + 1181)), 500, 80)
-            myGraphics.DrawImage(Img02, 150, CInt(260 + 20 * (m_GameTime + 1181)), 500, 80)
+            myGraphics.DrawImage(Img01, 150, 260 - 21 * (m_GameTime + 1181), 500, 80)
+            myGraphics.DrawImage(Img03, 150, 260 - 16 * (m_GameTime + 1181), 500, 80)
+            myGraphics.DrawImage(Img02, 150, 260 + 20 * (m_GameTime + 1181), 500, 80)
             myGraphics.Dispose()
         End If
         If m_GameTime >= -1169 And m_GameTime <= -1150 Then
@@ -575,7 +575,7 @@ Partial Public Class Form1
             myGraphics = Graphics.FromImage(CanvasWork)
             ' Grows 50 by 8 per frame about (400, 48). At -1140 it is 450 by 72, one step short of
             ' the 500 by 80 at (150, 8) held from -1139.
-            myGraphics.DrawImage(Img04, CInt(400 - 25 * (m_GameTime + 1149)), CInt(48 - 4 * (m_GameTime + 1149)), 50 * (m_GameTime + 1149), 8 * (m_GameTime + 1149))
+            myGraphics.DrawImage(Img04, 400 - 25 * (m_GameTime + 1149), 48 - 4 * (m_GameTime + 1149), 50 * (m_GameTime + 1149), 8 * (m_GameTime + 1149))
             myGraphics.Dispose()
         End If
         If m_GameTime >= -1139 And m_GameTime <= -1000 Then
@@ -605,7 +605,7 @@ Partial Public Class Form1
     End Sub
 
     Sub DrawDisplay_UpDate(ByVal CanvasWork As Bitmap)  '2023/01/19
-        PicOnScreen1.Image = CType(CanvasWork, Image)
+        PicOnScreen1.Image = CanvasWork
     End Sub
 
     ''' <summary>

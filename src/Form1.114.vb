@@ -239,7 +239,7 @@ Partial Public Class Form1
         Call DrawTitleCg1_1_1(SG)                        '   タイトルCG DrawTitleCg1_1_1
 
         '仮想画面を、メインスクリーンに表示
-        Call DrawDisplay_UpDate(SG)                      '   画面へ出力する部分-DrawDisplay_UpDate #13
+        Call DrawDisplay_UpDate(SG)                      '   画面へ出力する部分-DrawDisplay_UpDate
         If m_SG_Prev IsNot Nothing Then m_SG_Prev.Dispose()
         m_SG_Prev = SG
 
@@ -386,17 +386,13 @@ Partial Public Class Form1
         Call MoveTeki1_1(44)       '   ※敵キャラ移動　Teki1_1④　No.とV1_1レベルの2番目
         Call MoveTeki1_1(45)       '   ※敵キャラ移動　Teki1_1④　No.とV1_1レベルの2番目
         Call MoveTeki1_1(46)       '   ※敵キャラ移動　Teki1_1④　No.とV1_1レベルの2番目
-        ' This uses the constant instead of a literal, so it moves whichever slot
-        ' ch_Teki1_1_V8_Val0_0_0_MAX names. The listed order is kept whatever that value is.
-        Call MoveTeki1_1(ch_Teki1_1_V8_Val0_0_0_MAX)       '   ※敵キャラ移動　Teki1_1④　No.とV1_1レベルの2番目
+        Call MoveTeki1_1(47)       '   ※敵キャラ移動　Teki1_1④　No.とV1_1レベルの2番目
         Call MoveTeki1_1(48)       '   ※敵キャラ移動　Teki1_1④　No.とV1_1レベルの2番目
         Call MoveTeki1_1(56)       '   ※敵キャラ移動　Teki1_1④　No.とV1_1レベルの2番目
         Call MoveTeki1_1(126)      '   ※敵キャラ移動　Teki1_1④　No.とV1_1レベルの2番目 
         Call MoveTeki1_1(127)      '   ※敵キャラ移動　Teki1_1④　No.とV1_1レベルの2番目
 
-        ' The constant picks the slot, so this call follows ch_Jiki1_1_Bakuhatuen1_1_0_MAX if that
-        ' value changes.
-        Call MoveTeki1_1(ch_Jiki1_1_Bakuhatuen1_1_0_MAX)      '   Jiki1_1_Bakuhatuen1_1_0.Val0_0_0  　自機爆発　Be01u用 
+        Call MoveTeki1_1(128)      '   Jiki1_1_Bakuhatuen1_1_0.Val0_0_0  　自機爆発　Be01u用 
         Call MoveTeki1_1(129)      '   Jiki1_1_Bakuhatuen1_1_0.Val0_0_1  　自機爆発　Be01u1用 
         Call MoveTeki1_1(130)      '   Jiki1_1_Bakuhatuen1_1_0.Val0_0_2  　自機爆発　Be01u1用 
 
@@ -430,9 +426,7 @@ Partial Public Class Form1
             Call MoveTeki1_1(316)      '  ※敵キャラ移動　　登場-高速直進　Val0_0_piyo -VA-1  piyo
             Call MoveTeki1_1(317)      '    お送りします
             Call MoveTeki1_1(318)      '    お送りします
-            ' The constant picks the slot, so this call follows ch_Teki1_1_56_Bakuhatuen1_1_0_MAX
-            ' if that value changes.
-            Call MoveTeki1_1(ch_Teki1_1_56_Bakuhatuen1_1_0_MAX)      '  敵爆発-弾消滅-Draw_Teki1_1_56_Bakuhatuen1_1_0 敵に当った時の爆発　移動　小文字
+            Call MoveTeki1_1(319)      '  敵爆発-弾消滅-Draw_Teki1_1_56_Bakuhatuen1_1_0 敵に当った時の爆発　移動　小文字
             Call MoveTeki1_1(320)      '  敵爆発-弾消滅-Draw_Teki1_1_56_Bakuhatuen1_1_0 敵に当った時の爆発　移動　大文字
             Call MoveTeki1_1(321)      '  敵爆発-弾消滅-Draw_Teki1_1_56_Bakuhatuen1_1_0 敵に当った時の爆発　移動　大文字
             ' ch_Teki1_1_MAX is also the upper bound of the spawn loops. This method moves that

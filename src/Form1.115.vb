@@ -378,8 +378,8 @@ Partial Public Class Form1
                     ' field with halves going to the even number. With a 960x720 picture at igs1_1
                     ' = 2, a pointer at (500, 300) gives Px = 470 - 80 = 390 and Py = 230 - 60 -
                     ' 20 = 150.
-                    ch_Jiki1_1_Px = (e.X - 30) + (800 - PicOnScreen1.Width) / 2
-                    ch_Jiki1_1_Py = (e.Y - 70) + (600 - PicOnScreen1.Height) / 2 - (20 * (igs1_1 - 1))
+                    ch_Jiki1_1_Px = (e.X - 30) + (m_Screen_Width - PicOnScreen1.Width) / 2
+                    ch_Jiki1_1_Py = (e.Y - 70) + (m_Screen_Height - PicOnScreen1.Height) / 2 - (20 * (igs1_1 - 1))
                 End If
 
             End If

@@ -26,7 +26,7 @@ Partial Public Class Form1
         '
         'PicKtf1_6_Val01
         '
-        Me.PicKtf1_6_Val01.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 108)
+        Me.PicKtf1_6_Val01.Location = New System.Drawing.Point(322, 108)
         Me.PicKtf1_6_Val01.Name = "PicKtf1_6_Val01"
         Me.PicKtf1_6_Val01.Size = New System.Drawing.Size(19, 16)
         Me.PicKtf1_6_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -190,7 +190,7 @@ Partial Public Class Form1
         Me.PicTeki1_0_9_Bkf01.Name = "PicTeki1_0_9_Bkf01"
         Me.PicTeki1_0_9_Bkf01.Size = New System.Drawing.Size(17, 16)
         Me.PicTeki1_0_9_Bkf01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PicTeki1_0_9_Bkf01.TabIndex = ch_Jiki1_1_Bakuhatuen1_1_0_MAX
+        Me.PicTeki1_0_9_Bkf01.TabIndex = 128
         Me.PicTeki1_0_9_Bkf01.TabStop = False
         Me.PicTeki1_0_9_Bkf01.Visible = False
         '
@@ -256,7 +256,7 @@ Partial Public Class Form1
         '
         'PicTeki1_0_11_Val01
         '
-        Me.PicTeki1_0_11_Val01.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 130)
+        Me.PicTeki1_0_11_Val01.Location = New System.Drawing.Point(71, 130)
         Me.PicTeki1_0_11_Val01.Name = "PicTeki1_0_11_Val01"
         Me.PicTeki1_0_11_Val01.Size = New System.Drawing.Size(18, 15)
         Me.PicTeki1_0_11_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -356,7 +356,7 @@ Partial Public Class Form1
         '
         'PicBsf0_1_Bkf01
         '
-        Me.PicBsf0_1_Bkf01.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 130)
+        Me.PicBsf0_1_Bkf01.Location = New System.Drawing.Point(322, 130)
         Me.PicBsf0_1_Bkf01.Name = "PicBsf0_1_Bkf01"
         Me.PicBsf0_1_Bkf01.Size = New System.Drawing.Size(19, 15)
         Me.PicBsf0_1_Bkf01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -586,7 +586,7 @@ Partial Public Class Form1
         '
         'PicNextStage1_1
         '
-        Me.PicNextStage1_1.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 151)
+        Me.PicNextStage1_1.Location = New System.Drawing.Point(71, 151)
         Me.PicNextStage1_1.Name = "PicNextStage1_1"
         Me.PicNextStage1_1.Size = New System.Drawing.Size(18, 14)
         Me.PicNextStage1_1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -686,7 +686,7 @@ Partial Public Class Form1
         '
         'PicTeki1_0_12_Val01
         '
-        Me.PicTeki1_0_12_Val01.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 151)
+        Me.PicTeki1_0_12_Val01.Location = New System.Drawing.Point(322, 151)
         Me.PicTeki1_0_12_Val01.Name = "PicTeki1_0_12_Val01"
         Me.PicTeki1_0_12_Val01.Size = New System.Drawing.Size(19, 14)
         Me.PicTeki1_0_12_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -916,7 +916,7 @@ Partial Public Class Form1
         '
         'PicKtf4_2
         '
-        Me.PicKtf4_2.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 171)
+        Me.PicKtf4_2.Location = New System.Drawing.Point(71, 171)
         Me.PicKtf4_2.Name = "PicKtf4_2"
         Me.PicKtf4_2.Size = New System.Drawing.Size(18, 15)
         Me.PicKtf4_2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1016,7 +1016,7 @@ Partial Public Class Form1
         '
         'PicKtf4_6_Val01
         '
-        Me.PicKtf4_6_Val01.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 171)
+        Me.PicKtf4_6_Val01.Location = New System.Drawing.Point(322, 171)
         Me.PicKtf4_6_Val01.Name = "PicKtf4_6_Val01"
         Me.PicKtf4_6_Val01.Size = New System.Drawing.Size(19, 15)
         Me.PicKtf4_6_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1246,7 +1246,7 @@ Partial Public Class Form1
         '
         'PicBsf1_9
         '
-        Me.PicBsf1_9.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 192)
+        Me.PicBsf1_9.Location = New System.Drawing.Point(71, 192)
         Me.PicBsf1_9.Name = "PicBsf1_9"
         Me.PicBsf1_9.Size = New System.Drawing.Size(18, 15)
         Me.PicBsf1_9.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage

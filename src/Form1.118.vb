@@ -6,7 +6,7 @@ Partial Public Class Form1
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart5()
         Me.PicBsf1_5_Val04.TabStop = False
         Me.PicBsf1_5_Val04.Visible = False
-        Me.PicBsf1_6_Val01.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 192)
+        Me.PicBsf1_6_Val01.Location = New System.Drawing.Point(322, 192)
         Me.PicBsf1_6_Val01.Name = "PicBsf1_6_Val01"
         Me.PicBsf1_6_Val01.Size = New System.Drawing.Size(19, 15)
         Me.PicBsf1_6_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -167,7 +167,7 @@ Partial Public Class Form1
         Me.PicKtf6_9.TabIndex = 266
         Me.PicKtf6_9.TabStop = False
         Me.PicKtf6_9.Visible = False
-        Me.PicKtf6_0_Bkf01.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 213)
+        Me.PicKtf6_0_Bkf01.Location = New System.Drawing.Point(71, 213)
         Me.PicKtf6_0_Bkf01.Name = "PicKtf6_0_Bkf01"
         Me.PicKtf6_0_Bkf01.Size = New System.Drawing.Size(18, 15)
         Me.PicKtf6_0_Bkf01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -237,7 +237,7 @@ Partial Public Class Form1
         Me.PicKtf7_3.TabIndex = 276
         Me.PicKtf7_3.TabStop = False
         Me.PicKtf7_3.Visible = False
-        Me.PicKtf7_5.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 213)
+        Me.PicKtf7_5.Location = New System.Drawing.Point(322, 213)
         Me.PicKtf7_5.Name = "PicKtf7_5"
         Me.PicKtf7_5.Size = New System.Drawing.Size(19, 15)
         Me.PicKtf7_5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -398,7 +398,7 @@ Partial Public Class Form1
         Me.PicKtf8_10.TabIndex = 299
         Me.PicKtf8_10.TabStop = False
         Me.PicKtf8_10.Visible = False
-        Me.PicKtf8_11.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 234)
+        Me.PicKtf8_11.Location = New System.Drawing.Point(71, 234)
         Me.PicKtf8_11.Name = "PicKtf8_11"
         Me.PicKtf8_11.Size = New System.Drawing.Size(18, 15)
         Me.PicKtf8_11.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -468,7 +468,7 @@ Partial Public Class Form1
         Me.PicBsf2_0.TabIndex = 309
         Me.PicBsf2_0.TabStop = False
         Me.PicBsf2_0.Visible = False
-        Me.PicBsf2_1.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 234)
+        Me.PicBsf2_1.Location = New System.Drawing.Point(322, 234)
         Me.PicBsf2_1.Name = "PicBsf2_1"
         Me.PicBsf2_1.Size = New System.Drawing.Size(19, 15)
         Me.PicBsf2_1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -535,7 +535,7 @@ Partial Public Class Form1
         Me.PicBsf2_1_Val01.Name = "PicBsf2_1_Val01"
         Me.PicBsf2_1_Val01.Size = New System.Drawing.Size(20, 15)
         Me.PicBsf2_1_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PicBsf2_1_Val01.TabIndex = ch_Teki1_1_56_Bakuhatuen1_1_0_MAX
+        Me.PicBsf2_1_Val01.TabIndex = 319
         Me.PicBsf2_1_Val01.TabStop = False
         Me.PicBsf2_1_Val01.Visible = False
         Me.PicBsf2_2_Val01.Location = New System.Drawing.Point(567, 234)
@@ -556,7 +556,7 @@ Partial Public Class Form1
         Me.PicBsf2_5_Val01.Name = "PicBsf2_5_Val01"
         Me.PicBsf2_5_Val01.Size = New System.Drawing.Size(17, 15)
         Me.PicBsf2_5_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PicBsf2_5_Val01.TabIndex = ch_Teki1_1_MAX
+        Me.PicBsf2_5_Val01.TabIndex = 322
         Me.PicBsf2_5_Val01.TabStop = False
         Me.PicBsf2_5_Val01.Visible = False
         Me.PicBsf2_2_Val03.Location = New System.Drawing.Point(637, 234)
@@ -629,7 +629,7 @@ Partial Public Class Form1
         Me.PicKtk0_3.TabIndex = 332
         Me.PicKtk0_3.TabStop = False
         Me.PicKtk0_3.Visible = False
-        Me.PicKtk0_4.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 255)
+        Me.PicKtk0_4.Location = New System.Drawing.Point(71, 255)
         Me.PicKtk0_4.Name = "PicKtk0_4"
         Me.PicKtk0_4.Size = New System.Drawing.Size(18, 15)
         Me.PicKtk0_4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -699,7 +699,7 @@ Partial Public Class Form1
         Me.PicKtk0_3_Val03.TabIndex = 342
         Me.PicKtk0_3_Val03.TabStop = False
         Me.PicKtk0_3_Val03.Visible = False
-        Me.PicKtk0_3_Val04.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 255)
+        Me.PicKtk0_3_Val04.Location = New System.Drawing.Point(322, 255)
         Me.PicKtk0_3_Val04.Name = "PicKtk0_3_Val04"
         Me.PicKtk0_3_Val04.Size = New System.Drawing.Size(19, 15)
         Me.PicKtk0_3_Val04.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -860,7 +860,7 @@ Partial Public Class Form1
         Me.PicKtk2_4.TabIndex = 365
         Me.PicKtk2_4.TabStop = False
         Me.PicKtk2_4.Visible = False
-        Me.PicKtk2_5.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 276)
+        Me.PicKtk2_5.Location = New System.Drawing.Point(71, 276)
         Me.PicKtk2_5.Name = "PicKtk2_5"
         Me.PicKtk2_5.Size = New System.Drawing.Size(18, 16)
         Me.PicKtk2_5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -930,7 +930,7 @@ Partial Public Class Form1
         Me.PicBack4_0_0.TabIndex = 375
         Me.PicBack4_0_0.TabStop = False
         Me.PicBack4_0_0.Visible = False
-        Me.PicBack4_0_0_Bn01.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 276)
+        Me.PicBack4_0_0_Bn01.Location = New System.Drawing.Point(322, 276)
         Me.PicBack4_0_0_Bn01.Name = "PicBack4_0_0_Bn01"
         Me.PicBack4_0_0_Bn01.Size = New System.Drawing.Size(19, 16)
         Me.PicBack4_0_0_Bn01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage

@@ -197,7 +197,7 @@ Partial Public Class Form1
         '
         'PicSt4_Ktf1_4
         '
-        Me.PicSt4_Ktf1_4.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 298)
+        Me.PicSt4_Ktf1_4.Location = New System.Drawing.Point(71, 298)
         Me.PicSt4_Ktf1_4.Name = "PicSt4_Ktf1_4"
         Me.PicSt4_Ktf1_4.Size = New System.Drawing.Size(18, 16)
         Me.PicSt4_Ktf1_4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -297,7 +297,7 @@ Partial Public Class Form1
         '
         'PicSt4_Ktf1_2_Val01
         '
-        Me.PicSt4_Ktf1_2_Val01.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 298)
+        Me.PicSt4_Ktf1_2_Val01.Location = New System.Drawing.Point(322, 298)
         Me.PicSt4_Ktf1_2_Val01.Name = "PicSt4_Ktf1_2_Val01"
         Me.PicSt4_Ktf1_2_Val01.Size = New System.Drawing.Size(19, 16)
         Me.PicSt4_Ktf1_2_Val01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -527,7 +527,7 @@ Partial Public Class Form1
         '
         'PicSt4_Ktf2_3_Val02
         '
-        Me.PicSt4_Ktf2_3_Val02.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 320)
+        Me.PicSt4_Ktf2_3_Val02.Location = New System.Drawing.Point(71, 320)
         Me.PicSt4_Ktf2_3_Val02.Name = "PicSt4_Ktf2_3_Val02"
         Me.PicSt4_Ktf2_3_Val02.Size = New System.Drawing.Size(18, 14)
         Me.PicSt4_Ktf2_3_Val02.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -627,7 +627,7 @@ Partial Public Class Form1
         '
         'PicSt4_Ktf3_5_Bkf01
         '
-        Me.PicSt4_Ktf3_5_Bkf01.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 320)
+        Me.PicSt4_Ktf3_5_Bkf01.Location = New System.Drawing.Point(322, 320)
         Me.PicSt4_Ktf3_5_Bkf01.Name = "PicSt4_Ktf3_5_Bkf01"
         Me.PicSt4_Ktf3_5_Bkf01.Size = New System.Drawing.Size(19, 14)
         Me.PicSt4_Ktf3_5_Bkf01.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -857,7 +857,7 @@ Partial Public Class Form1
         '
         'PicBsf3_4_Val03
         '
-        Me.PicBsf3_4_Val03.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 340)
+        Me.PicBsf3_4_Val03.Location = New System.Drawing.Point(71, 340)
         Me.PicBsf3_4_Val03.Name = "PicBsf3_4_Val03"
         Me.PicBsf3_4_Val03.Size = New System.Drawing.Size(18, 14)
         Me.PicBsf3_4_Val03.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -957,7 +957,7 @@ Partial Public Class Form1
         '
         'PicSt4_Ktf4_7
         '
-        Me.PicSt4_Ktf4_7.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 340)
+        Me.PicSt4_Ktf4_7.Location = New System.Drawing.Point(322, 340)
         Me.PicSt4_Ktf4_7.Name = "PicSt4_Ktf4_7"
         Me.PicSt4_Ktf4_7.Size = New System.Drawing.Size(19, 14)
         Me.PicSt4_Ktf4_7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage

@@ -1,10 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Added to the vertical offset of the beam, flash and barrel of the Hou0 turrets only;
-    ''' changing it moves all of those pieces, not the 315 to 317 turrets.
-    ''' </summary>
     Public Const ch_Teki1_1_Bakuhatuen1_1_0_MAX As Integer = 64
 
     ''' <summary>
@@ -75,18 +71,18 @@ Partial Public Class Form1
                                 ' y 188 and segment 9 at 188 + 9 * 24 = 404. Once the counter
                                 ' passes 7, the spacing exceeds the 56 px segment height and gaps
                                 ' appear.
-                                g.DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
+                                g.DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + 64 + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
                             Next
                             ' The flash is drawn only while Py is 100 to 300, although the
                             ' segments have no upper Py limit. Next(10) gives 0 to 9, so the flash
                             ' jumps up by as much as 9 px each frame.
                             If ch_Teki1_1_Py(Cnt) >= 100 And ch_Teki1_1_Py(Cnt) <= (50 + 250) Then
-                                g.DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - rD.Next(10), 34, 18)
+                                g.DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + 64 + 50 - rD.Next(10), 34, 18)
                             End If
                         End If
                         ' The barrel shakes by the same 0 to 9 px range. The base is drawn after
                         ' it without any shake.
-                        g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX - rD.Next(10), 34, 54)
+                        g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + 64 - rD.Next(10), 34, 54)
                         g.DrawImage(PicObj_Hou0_0.Image, ch_Teki1_1_Px(Cnt) - 15, ch_Teki1_1_Py(Cnt) - 16, 60, 80)
                         g.Dispose()
                         m.Dispose()
@@ -103,13 +99,13 @@ Partial Public Class Form1
                         Dim rD As New Random()
                         If ch_Teki1_1_Py(Cnt) >= 100 And (ch_Teki1_1_Rt1_1(Cnt) >= 1 And ch_Teki1_1_Rt1_1(Cnt) <= 199) Then
                             For Cnt1 As Integer = 0 To 9
-                                g.DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
+                                g.DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + 64 + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
                             Next
                             If ch_Teki1_1_Py(Cnt) >= 100 And ch_Teki1_1_Py(Cnt) <= (50 + 250) Then
-                                g.DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - rD.Next(10), 34, 18)
+                                g.DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + 64 + 50 - rD.Next(10), 34, 18)
                             End If
                         End If
-                        g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX - rD.Next(10), 34, 54)
+                        g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + 64 - rD.Next(10), 34, 54)
                         g.DrawImage(PicObj_Hou0_0.Image, ch_Teki1_1_Px(Cnt) - 15, ch_Teki1_1_Py(Cnt) - 16, 60, 80)
                         g.Dispose()
                         m.Dispose()
@@ -120,13 +116,13 @@ Partial Public Class Form1
                         Dim g As Graphics = Drawing.Graphics.FromImage(CanvasWork)
                         If ch_Teki1_1_Py(Cnt) >= 100 And (ch_Teki1_1_Rt1_1(Cnt) >= 1 And ch_Teki1_1_Rt1_1(Cnt) <= 199) Then
                             For Cnt1 As Integer = 0 To 9
-                                g.DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
+                                g.DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + 64 + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
                             Next
                             If ch_Teki1_1_Py(Cnt) >= 100 And ch_Teki1_1_Py(Cnt) <= (50 + 250) Then
-                                g.DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - rD.Next(10), 34, 18)
+                                g.DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + 64 + 50 - rD.Next(10), 34, 18)
                             End If
                         End If
-                        g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX - rD.Next(10), 34, 54)
+                        g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + 64 - rD.Next(10), 34, 54)
                         g.DrawImage(PicObj_Hou0_0.Image, ch_Teki1_1_Px(Cnt) - 15, ch_Teki1_1_Py(Cnt) - 16, 60, 80)
                         g.Dispose()
                     End If
@@ -142,13 +138,13 @@ Partial Public Class Form1
                         Dim rD As New Random()
                         If ch_Teki1_1_Py(Cnt) >= 100 And (ch_Teki1_1_Rt1_1(Cnt) >= 1 And ch_Teki1_1_Rt1_1(Cnt) <= 199) Then
                             For Cnt1 As Integer = 0 To 9
-                                g.DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
+                                g.DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + 64 + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
                             Next
                             If ch_Teki1_1_Py(Cnt) >= 100 And ch_Teki1_1_Py(Cnt) <= (50 + 250) Then
-                                g.DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - rD.Next(10), 34, 18)
+                                g.DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + 64 + 50 - rD.Next(10), 34, 18)
                             End If
                         End If
-                        g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX - rD.Next(10), 34, 54)
+                        g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + 64 - rD.Next(10), 34, 54)
                         g.DrawImage(PicObj_Hou0_0.Image, ch_Teki1_1_Px(Cnt) - 15, ch_Teki1_1_Py(Cnt) - 16, 60, 80)
                         g.Dispose()
                         m.Dispose()
@@ -168,13 +164,13 @@ Partial Public Class Form1
                         ' other slots' lower bound of 1.
                         If ch_Teki1_1_Py(Cnt) >= 100 And (ch_Teki1_1_Rt1_1(Cnt) >= 0 And ch_Teki1_1_Rt1_1(Cnt) <= 199) Then
                             For Cnt1 As Integer = 0 To 9
-                                g.DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
+                                g.DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + 64 + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
                             Next
                             If ch_Teki1_1_Py(Cnt) >= 100 And ch_Teki1_1_Py(Cnt) <= (50 + 250) Then
-                                g.DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - rD.Next(10), 34, 18)
+                                g.DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + 64 + 50 - rD.Next(10), 34, 18)
                             End If
                         End If
-                        g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX - rD.Next(10), 34, 54)
+                        g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + 64 - rD.Next(10), 34, 54)
                         g.DrawImage(PicObj_Hou0_0.Image, ch_Teki1_1_Px(Cnt) - 15, ch_Teki1_1_Py(Cnt) - 16, 60, 80)
                         g.Dispose()
                         m.Dispose()
@@ -190,13 +186,13 @@ Partial Public Class Form1
                         Dim rD As New Random()
                         If ch_Teki1_1_Py(Cnt) >= 100 And (ch_Teki1_1_Rt1_1(Cnt) >= 1 And ch_Teki1_1_Rt1_1(Cnt) <= 199) Then
                             For Cnt1 As Integer = 0 To 9
-                                g.DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
+                                g.DrawImage(PicObj_Hou0_1_Val01.Image, ch_Teki1_1_Px(Cnt) - 2 + 4, ch_Teki1_1_Py(Cnt) - 16 + 64 + 50 - 60 + Cnt1 * 8 * ch_Teki1_1_Rt1_1(Cnt), 26, 56)
                             Next
                             If ch_Teki1_1_Py(Cnt) >= 100 And ch_Teki1_1_Py(Cnt) <= (50 + 250) Then
-                                g.DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX + 50 - rD.Next(10), 34, 18)
+                                g.DrawImage(PicObj_Hou0_1_Val01_stf01.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + 64 + 50 - rD.Next(10), 34, 18)
                             End If
                         End If
-                        g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + ch_Teki1_1_Bakuhatuen1_1_0_MAX - rD.Next(10), 34, 54)
+                        g.DrawImage(PicObj_Hou0_1.Image, ch_Teki1_1_Px(Cnt) - 2, ch_Teki1_1_Py(Cnt) - 16 + 64 - rD.Next(10), 34, 54)
                         g.DrawImage(PicObj_Hou0_0.Image, ch_Teki1_1_Px(Cnt) - 15, ch_Teki1_1_Py(Cnt) - 16, 60, 80)
                         g.Dispose()
                         m.Dispose()
@@ -343,7 +339,7 @@ Partial Public Class Form1
                         ' "/" divides as Double and CInt rounds halves to even. For example, m_Screen_Width
                         ' = 643 gives 306.5, which becomes 306.
                         ch_Teki1_1_Px(Cnt) = CInt((m_Screen_Width - 30) / 2)
-                        ch_Teki1_1_Py(Cnt) = CInt(Er6550)
+                        ch_Teki1_1_Py(Cnt) = Er6550
                         ' Rt1_1, Rot1_1 and Rot1_2 are left as they are here.
                         ch_Teki1_1_Active(Cnt) = 2
                         ch_Teki1_1_BonBon_Cnt(Cnt) = 0

@@ -85,9 +85,7 @@ Partial Public Class Form1
             If ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= 61 And ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 70 Then
                 ch_Teki1_1_Toujyou_Rt1_8(ti1_1) += 1
             End If
-            ' The lower bound comes from the constant, so changing ch_Teki1_1_V_Val1_1_0_MAX moves
-            ' this window too.
-            If ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= ch_Teki1_1_V_Val1_1_0_MAX And ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 75 Then
+            If ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= 71 And ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 75 Then
                 ch_Teki1_1_Toujyou_Rt1_9(ti1_1) += 1
             End If
             If ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= 76 And ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 80 Then

@@ -86,9 +86,9 @@ Partial Public Class Form1
             If ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= 61 And ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 70 Then
                 ch_Teki1_1_Toujyou_Rt1_8(ti1_1) += 1
             End If
-            ' The constant 71 is the lower bound of this window. Changing it moves where the
+            ' 71 is the lower bound of this window. Changing it moves where the
             ' fourth Rt1_9 rise starts, and it can stop Rt1_9 from returning to 0.
-            If ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= ch_Teki1_1_V_Val1_1_0_MAX And ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 75 Then
+            If ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= 71 And ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 75 Then
                 ch_Teki1_1_Toujyou_Rt1_9(ti1_1) += 1
             End If
             If ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= 76 And ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 80 Then
@@ -138,23 +138,23 @@ Partial Public Class Form1
 
         ' Outer parts add every earlier spread term, so they open last and travel farthest. At
         ' full spread the offset is 7+36+30+57+33 = 163 px on each side.
-        g.DrawImage(PicBsf1_8.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Toujyou_Rt1_6(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57, 40, 160)
-        g.DrawImage(PicBsf1_8.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Toujyou_Rt1_6(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57, 40, 160)
-        g.DrawImage(PicBsf1_8.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Toujyou_Rt1_6(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116, 40, 160)
-        g.DrawImage(PicBsf1_8.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Toujyou_Rt1_6(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116, 40, 160)
+        g.DrawImage(PicBsf1_8.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Toujyou_Rt1_6(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57, 40, 160)
+        g.DrawImage(PicBsf1_8.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Toujyou_Rt1_6(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57, 40, 160)
+        g.DrawImage(PicBsf1_8.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Toujyou_Rt1_6(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57 + 116, 40, 160)
+        g.DrawImage(PicBsf1_8.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Toujyou_Rt1_6(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57 + 116, 40, 160)
 
-        g.DrawImage(PicBsf1_6.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 65 - 80 - 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36, 160, 80)
-        g.DrawImage(PicBsf1_7.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 65 + 80 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36, 160, 80)
+        g.DrawImage(PicBsf1_6.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 65 - 80 - 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - 47 + 36, 160, 80)
+        g.DrawImage(PicBsf1_7.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 65 + 80 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - 47 + 36, 160, 80)
 
-        g.DrawImage(PicBsf1_5.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX, 80, 160)
-        g.DrawImage(PicBsf1_5.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX, 80, 160)
+        g.DrawImage(PicBsf1_5.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - 47, 80, 160)
+        g.DrawImage(PicBsf1_5.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - 47, 80, 160)
 
         ' The fixed edge is at Py-101, with 16 px per count. The +23 and width 34 centre the flame
         ' on the 80-px part drawn next, which covers its root.
-        g.DrawImage(PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) + 23), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48 - 16 * ch_Teki1_1_Toujyou_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_Toujyou_BkfCnt1_1(ti1_1))
-        g.DrawImage(PicBsf1_5.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48, 80, 160)
-        g.DrawImage(PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) + 23), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48 - 16 * ch_Teki1_1_Toujyou_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_Toujyou_BkfCnt1_1(ti1_1))
-        g.DrawImage(PicBsf1_5.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48, 80, 160)
+        g.DrawImage(PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) + 23), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - 47 - 48 - 16 * ch_Teki1_1_Toujyou_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_Toujyou_BkfCnt1_1(ti1_1))
+        g.DrawImage(PicBsf1_5.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - 47 - 48, 80, 160)
+        g.DrawImage(PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1) + 23), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - 47 - 48 - 16 * ch_Teki1_1_Toujyou_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_Toujyou_BkfCnt1_1(ti1_1))
+        g.DrawImage(PicBsf1_5.Image, CInt(ch_Teki1_1_Toujyou_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Toujyou_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Toujyou_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Toujyou_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Toujyou_Rt1_5(ti1_1)), ch_Teki1_1_Toujyou_Py(ti1_1) - 5 - 19 - 27 - 47 - 48, 80, 160)
 
         g.Dispose()
         m.Dispose()

@@ -108,10 +108,10 @@ Partial Public Class Form1
             If (ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= 61) And (ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 70) Then
                 ch_Teki1_1_Toujyou_Rt1_8(ti1_1) = ch_Teki1_1_Toujyou_Rt1_8(ti1_1) + 1
             End If
-            ' The lower bound is the constant, currently 71, which matches the 71..75 pattern of
-            ' the other windows. Changing the constant moves this window without moving 76..80, so
+            ' The lower bound is 71, which matches the 71..75 pattern of
+            ' the other windows. Changing the bound moves this window without moving 76..80, so
             ' Rt1_9 no longer returns to zero.
-            If (ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= ch_Teki1_1_V_Val1_1_0_MAX) And (ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 75) Then
+            If (ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= 71) And (ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 75) Then
                 ch_Teki1_1_Toujyou_Rt1_9(ti1_1) = ch_Teki1_1_Toujyou_Rt1_9(ti1_1) + 1
             End If
             If (ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= 76) And (ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 80) Then

@@ -91,7 +91,7 @@ Partial Public Class Form1
             End If
             ' This range needs exactly five +1 steps to cancel the five -1 steps in 76..80. With
             ' 71 it has five; another value makes Rt1_9 drift every cycle.
-            If (ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= ch_Teki1_1_V_Val1_1_0_MAX And ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 75) Then
+            If (ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= 71 And ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 75) Then
                 ch_Teki1_1_Toujyou_Rt1_9(ti1_1) += 1
             End If
             If (ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= 76 And ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 80) Then

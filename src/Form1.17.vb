@@ -116,8 +116,8 @@ Partial Public Class Form1
             End If
 
 
-            ' Lower bound is the constant (71), which keeps this window adjacent to 61..70.
-            If (ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= ch_Teki1_1_V_Val1_1_0_MAX And ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 75) Then
+            ' Lower bound is 71, which keeps this window adjacent to 61..70.
+            If (ch_Teki1_1_Toujyou_Rt1_7(ti1_1) >= 71 And ch_Teki1_1_Toujyou_Rt1_7(ti1_1) <= 75) Then
                 ch_Teki1_1_Toujyou_Rt1_9(ti1_1) += 1
             End If
 

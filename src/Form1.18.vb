@@ -97,7 +97,7 @@ Partial Public Class Form1
                     ch_Teki1_1_Rt1_8(ti1_1) += 1
                 End If
 
-                If ch_Teki1_1_Rt1_7(ti1_1) >= ch_Teki1_1_V_Val1_1_0_MAX And ch_Teki1_1_Rt1_7(ti1_1) <= 75 Then
+                If ch_Teki1_1_Rt1_7(ti1_1) >= 71 And ch_Teki1_1_Rt1_7(ti1_1) <= 75 Then
                     ch_Teki1_1_Rt1_9(ti1_1) += 1
                 End If
                 If ch_Teki1_1_Rt1_7(ti1_1) >= 76 And ch_Teki1_1_Rt1_7(ti1_1) <= 80 Then
@@ -137,7 +137,7 @@ Partial Public Class Form1
 
         ' True for ticks 1-20, 31-40, 51-60 and 71-80. During ticks 1-10 Rt1_9 is 0, so the flame
         ' below has height 0.
-        If ch_Teki1_1_Rt1_7(ti1_1) >= 1 And ch_Teki1_1_Rt1_7(ti1_1) <= 10 Or ch_Teki1_1_Rt1_7(ti1_1) >= 11 And ch_Teki1_1_Rt1_7(ti1_1) <= 20 Or ch_Teki1_1_Rt1_7(ti1_1) >= 31 And ch_Teki1_1_Rt1_7(ti1_1) <= 40 Or ch_Teki1_1_Rt1_7(ti1_1) >= 51 And ch_Teki1_1_Rt1_7(ti1_1) <= 60 Or ch_Teki1_1_Rt1_7(ti1_1) >= ch_Teki1_1_V_Val1_1_0_MAX And ch_Teki1_1_Rt1_7(ti1_1) <= 80 Then
+        If ch_Teki1_1_Rt1_7(ti1_1) >= 1 And ch_Teki1_1_Rt1_7(ti1_1) <= 10 Or ch_Teki1_1_Rt1_7(ti1_1) >= 11 And ch_Teki1_1_Rt1_7(ti1_1) <= 20 Or ch_Teki1_1_Rt1_7(ti1_1) >= 31 And ch_Teki1_1_Rt1_7(ti1_1) <= 40 Or ch_Teki1_1_Rt1_7(ti1_1) >= 51 And ch_Teki1_1_Rt1_7(ti1_1) <= 60 Or ch_Teki1_1_Rt1_7(ti1_1) >= 71 And ch_Teki1_1_Rt1_7(ti1_1) <= 80 Then
 
             Dim rnd3 As New Random()
 
@@ -176,7 +176,7 @@ Partial Public Class Form1
         Dim g7 As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
         g7.Transform = r7
 
-        If ch_Teki1_1_Rt1_7(ti1_1) >= 1 And ch_Teki1_1_Rt1_7(ti1_1) <= 10 Or ch_Teki1_1_Rt1_7(ti1_1) >= 11 And ch_Teki1_1_Rt1_7(ti1_1) <= 20 Or ch_Teki1_1_Rt1_7(ti1_1) >= 31 And ch_Teki1_1_Rt1_7(ti1_1) <= 40 Or ch_Teki1_1_Rt1_7(ti1_1) >= 51 And ch_Teki1_1_Rt1_7(ti1_1) <= 60 Or ch_Teki1_1_Rt1_7(ti1_1) >= ch_Teki1_1_V_Val1_1_0_MAX And ch_Teki1_1_Rt1_7(ti1_1) <= 80 Then
+        If ch_Teki1_1_Rt1_7(ti1_1) >= 1 And ch_Teki1_1_Rt1_7(ti1_1) <= 10 Or ch_Teki1_1_Rt1_7(ti1_1) >= 11 And ch_Teki1_1_Rt1_7(ti1_1) <= 20 Or ch_Teki1_1_Rt1_7(ti1_1) >= 31 And ch_Teki1_1_Rt1_7(ti1_1) <= 40 Or ch_Teki1_1_Rt1_7(ti1_1) >= 51 And ch_Teki1_1_Rt1_7(ti1_1) <= 60 Or ch_Teki1_1_Rt1_7(ti1_1) >= 71 And ch_Teki1_1_Rt1_7(ti1_1) <= 80 Then
 
             Dim rnd2 As New Random()
             ' Side flames are 100 per Rt1_9 step, twice the centre flame, up to 500.
@@ -199,7 +199,7 @@ Partial Public Class Form1
         Dim g8 As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
         g8.Transform = r8
 
-        If ch_Teki1_1_Rt1_7(ti1_1) >= 1 And ch_Teki1_1_Rt1_7(ti1_1) <= 10 Or ch_Teki1_1_Rt1_7(ti1_1) >= 11 And ch_Teki1_1_Rt1_7(ti1_1) <= 20 Or ch_Teki1_1_Rt1_7(ti1_1) >= 31 And ch_Teki1_1_Rt1_7(ti1_1) <= 40 Or ch_Teki1_1_Rt1_7(ti1_1) >= 51 And ch_Teki1_1_Rt1_7(ti1_1) <= 60 Or ch_Teki1_1_Rt1_7(ti1_1) >= ch_Teki1_1_V_Val1_1_0_MAX And ch_Teki1_1_Rt1_7(ti1_1) <= 80 Then
+        If ch_Teki1_1_Rt1_7(ti1_1) >= 1 And ch_Teki1_1_Rt1_7(ti1_1) <= 10 Or ch_Teki1_1_Rt1_7(ti1_1) >= 11 And ch_Teki1_1_Rt1_7(ti1_1) <= 20 Or ch_Teki1_1_Rt1_7(ti1_1) >= 31 And ch_Teki1_1_Rt1_7(ti1_1) <= 40 Or ch_Teki1_1_Rt1_7(ti1_1) >= 51 And ch_Teki1_1_Rt1_7(ti1_1) <= 60 Or ch_Teki1_1_Rt1_7(ti1_1) >= 71 And ch_Teki1_1_Rt1_7(ti1_1) <= 80 Then
 
             Dim rnd1 As New Random()
 

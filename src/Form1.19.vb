@@ -95,9 +95,9 @@ Partial Public Class Form1
             If ch_Teki1_1_Rt1_7(ti1_1) >= 61 And 70 >= ch_Teki1_1_Rt1_7(ti1_1) Then
                 ch_Teki1_1_Rt1_8(ti1_1) += 1
             End If
-            ' The constant is 71, so this is a five-frame +1 window that balances the 76..80 -1
-            ' window. Changing the constant breaks that balance.
-            If ch_Teki1_1_Rt1_7(ti1_1) >= ch_Teki1_1_V_Val1_1_0_MAX And 75 >= ch_Teki1_1_Rt1_7(ti1_1) Then
+            ' The bound is 71, so this is a five-frame +1 window that balances the 76..80 -1
+            ' window. Changing the bound breaks that balance.
+            If ch_Teki1_1_Rt1_7(ti1_1) >= 71 And 75 >= ch_Teki1_1_Rt1_7(ti1_1) Then
                 ch_Teki1_1_Rt1_9(ti1_1) += 1
             End If
             If ch_Teki1_1_Rt1_7(ti1_1) >= 76 And 80 >= ch_Teki1_1_Rt1_7(ti1_1) Then
@@ -144,16 +144,16 @@ Partial Public Class Form1
 
         System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27, 40, 80)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57, 40, 160)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57, 40, 160)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57, 40, 160)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57, 40, 160)
 
 
         ' The pivot is the top centre of the lower arm segment, at its x + 20 and its y. Point
         ' rounds the pivot to whole pixels. The angle is 4.5 degrees per Rt1_8 step, so a swing of
         ' 10 gives 45 degrees. The right beam uses the negative angle to mirror this one.
         mtx = New System.Drawing.Drawing2D.Matrix()
-        mtx.RotateAt(4.5 * ch_Teki1_1_Rt1_8(ti1_1), New Point(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + 20, ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116))
+        mtx.RotateAt(4.5 * ch_Teki1_1_Rt1_8(ti1_1), New Point(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + 20, ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57 + 116))
         ' A fresh Graphics confines the rotation to this beam and its segment. The later FromImage
         ' calls draw unrotated.
         gr = System.Drawing.Graphics.FromImage(CanvasWork)
@@ -166,37 +166,37 @@ Partial Public Class Form1
         ' width varies from 217 to 263 and x shifts by -11 to 11. The length is 50 × (Rt1_4 +
         ' Rt1_5 + Rt1_6). From a zero start that is 250 px at cycle frame 45, 1500 px from frame
         ' 90 to 100, and zero again by frame 150.
-        gr.DrawImage(Me.PicE_Laser0_0_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + rnd.Next(12) - rnd.Next(12) - 100), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116 + 150, 240 + rnd.Next(24) - rnd.Next(24), 50 * ch_Teki1_1_Rt1_4(ti1_1) + 50 * ch_Teki1_1_Rt1_5(ti1_1) + 50 * ch_Teki1_1_Rt1_6(ti1_1))
-        gr.DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116, 40, 160)
+        gr.DrawImage(Me.PicE_Laser0_0_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + rnd.Next(12) - rnd.Next(12) - 100), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57 + 116 + 150, 240 + rnd.Next(24) - rnd.Next(24), 50 * ch_Teki1_1_Rt1_4(ti1_1) + 50 * ch_Teki1_1_Rt1_5(ti1_1) + 50 * ch_Teki1_1_Rt1_6(ti1_1))
+        gr.DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57 + 116, 40, 160)
 
 
         mtx = New System.Drawing.Drawing2D.Matrix()
-        mtx.RotateAt(-4.5 * ch_Teki1_1_Rt1_8(ti1_1), New Point(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + 20, ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116))
+        mtx.RotateAt(-4.5 * ch_Teki1_1_Rt1_8(ti1_1), New Point(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + 20, ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57 + 116))
         gr = System.Drawing.Graphics.FromImage(CanvasWork)
         gr.Transform = mtx
 
         rnd = New Random()
-        gr.DrawImage(Me.PicE_Laser0_0_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + rnd.Next(12) - rnd.Next(12) - 100), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116 + 150, 240 + rnd.Next(24) - rnd.Next(24), 50 * ch_Teki1_1_Rt1_4(ti1_1) + 50 * ch_Teki1_1_Rt1_5(ti1_1) + 50 * ch_Teki1_1_Rt1_6(ti1_1))
-        gr.DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36 + 57 + 116, 40, 160)
+        gr.DrawImage(Me.PicE_Laser0_0_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + rnd.Next(12) - rnd.Next(12) - 100), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57 + 116 + 150, 240 + rnd.Next(24) - rnd.Next(24), 50 * ch_Teki1_1_Rt1_4(ti1_1) + 50 * ch_Teki1_1_Rt1_5(ti1_1) + 50 * ch_Teki1_1_Rt1_6(ti1_1))
+        gr.DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57 + 116, 40, 160)
 
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_6.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 - 80 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36, 160, 80)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_6.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 - 80 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36, 160, 80)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 + 80 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 36, 160, 80)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 + 80 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36, 160, 80)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX, 80, 160)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47, 80, 160)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX, 80, 160)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47, 80, 160)
 
 
         ' These raised pieces move only 1.3 × Rt1_5 beyond the shoulder chain, so they trail the
         ' arm tip. The bottom edge stays at Py - 101 and the piece grows 16 px per count. The +23
         ' offset with width 34 centres it on the 80-wide part drawn next, which covers its base.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Rt1_5(ti1_1) + 23), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48, 80, 160)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Rt1_5(ti1_1) + 23), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 - 48 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 - 48, 80, 160)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Rt1_5(ti1_1) + 23), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX - 48, 80, 160)
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Rt1_5(ti1_1) + 23), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 - 48 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 - 48, 80, 160)
 
 
     End Sub

@@ -176,10 +176,10 @@ Partial Public Class Form1
 
             End If
 
-            ' The constant 71 opens this window. It must stay 71 so the windows run on from 61..70
+            ' 71 opens this window. It must stay 71 so the windows run on from 61..70
             ' into 76..80. At 72, this window would add 4 while the next subtracts 5, and Rt1_9
             ' would drift every cycle.
-            If ch_Teki1_1_Rt1_7(ti1_1) >= ch_Teki1_1_V_Val1_1_0_MAX And
+            If ch_Teki1_1_Rt1_7(ti1_1) >= 71 And
                 ch_Teki1_1_Rt1_7(ti1_1) <= 75 Then
 
                 ch_Teki1_1_Rt1_9(ti1_1) += 1

@@ -61,9 +61,7 @@ Public Sub Ptn_Draw_Teki1_1_N56_B4(ByVal CanvasWork As Bitmap, ByVal ti1_1 As In
             If ch_Teki1_1_Rt1_7(ti1_1) >= 56 And ch_Teki1_1_Rt1_7(ti1_1) <= 60 Then ch_Teki1_1_Rt1_9(ti1_1) -= 1
             If ch_Teki1_1_Rt1_7(ti1_1) >= 61 And ch_Teki1_1_Rt1_7(ti1_1) <= 70 Then ch_Teki1_1_Rt1_8(ti1_1) += 1
 
-            ' This lower bound comes from ch_Teki1_1_V_Val1_1_0_MAX. At 71 the window is 71 to 75
-            ' like its neighbours; changing the constant moves only this window.
-            If ch_Teki1_1_Rt1_7(ti1_1) >= ch_Teki1_1_V_Val1_1_0_MAX And ch_Teki1_1_Rt1_7(ti1_1) <= 75 Then ch_Teki1_1_Rt1_9(ti1_1) += 1
+            If ch_Teki1_1_Rt1_7(ti1_1) >= 71 And ch_Teki1_1_Rt1_7(ti1_1) <= 75 Then ch_Teki1_1_Rt1_9(ti1_1) += 1
             If ch_Teki1_1_Rt1_7(ti1_1) >= 76 And ch_Teki1_1_Rt1_7(ti1_1) <= 80 Then ch_Teki1_1_Rt1_9(ti1_1) -= 1
 
             If ch_Teki1_1_Rt1_7(ti1_1) >= 81 Then ch_Teki1_1_Rt1_7(ti1_1) = 0
@@ -77,7 +75,7 @@ Public Sub Ptn_Draw_Teki1_1_N56_B4(ByVal CanvasWork As Bitmap, ByVal ti1_1 As In
         Dim wk0 As Graphics
         ' The pivot is the flame's base centre. Its x is the flame's left edge plus half of the 40
         ' px width, and its y is Py-94, the flame's bottom edge.
-        mtx3x.RotateAt(-20, New Point(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50 + 20, ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 + CInt(+53)))
+        mtx3x.RotateAt(-20, New Point(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50 + 20, ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 + 53))
 
         ' A fresh Graphics starts with the identity transform. The unrotated copies depend on
         ' that, so drawing them through wk0 would rotate them.
@@ -85,52 +83,52 @@ Public Sub Ptn_Draw_Teki1_1_N56_B4(ByVal CanvasWork As Bitmap, ByVal ti1_1 As In
         wk0.Transform = mtx3x  ' 描き込み先に適用する
 
         '描画
-        wk0.DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+53), 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        wk0.DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 53, 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         wk0.Dispose()
         mtx3x.Dispose()
 
         ' The flame is 22*BkfCnt1_1 tall with its top at Py-94-22*BkfCnt1_1, so it grows upward
         ' from a fixed base. The -20, +20 and unrotated copies fan out from that base.
         mtx3x = New Matrix
-        mtx3x.RotateAt(+20, New Point(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50 + 20, ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 + CInt(+53)))
+        mtx3x.RotateAt(+20, New Point(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50 + 20, ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 + 53))
 
         wk0 = Graphics.FromImage(CanvasWork)
         wk0.Transform = mtx3x  ' 描き込み先に適用する
 
         '描画
-        wk0.DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+53), 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        wk0.DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 53, 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         wk0.Dispose()
         mtx3x.Dispose()
 
         With Graphics.FromImage(CanvasWork)
-            .DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+53), 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 - 70 - 2.5 * ch_Teki1_1_Rt1_2(ti1_1) - 3.9 * ch_Teki1_1_Rt1_3(ti1_1) - 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 53, 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
             .Dispose()
         End With
 
         ' The right-leg flames mirror the left ones, with the same offsets and flipped signs.
         mtx3x = New Matrix
-        mtx3x.RotateAt(-20, New Point(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50 + 20, ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 + CInt(+53)))
+        mtx3x.RotateAt(-20, New Point(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50 + 20, ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 + 53))
 
         wk0 = Graphics.FromImage(CanvasWork)
         wk0.Transform = mtx3x  ' 描き込み先に適用する
 
         '描画
-        wk0.DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+53), 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        wk0.DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 53, 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         wk0.Dispose()
         mtx3x.Dispose()
 
         mtx3x = New Matrix
-        mtx3x.RotateAt(+20, New Point(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50 + 20, ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 + CInt(+53)))
+        mtx3x.RotateAt(+20, New Point(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50 + 20, ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 + 53))
 
         wk0 = Graphics.FromImage(CanvasWork)
         wk0.Transform = mtx3x  ' 描き込み先に適用する
 
         '描画
-        wk0.DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+53), 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        wk0.DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 53, 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         wk0.Dispose()
         mtx3x.Dispose()
         With Graphics.FromImage(CanvasWork)
-            .DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+53), 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .DrawImage(PicBsf3_4_Bkf01.Image, CSng(ch_Teki1_1_Px(ti1_1) - 55 + 70 + 2.5 * ch_Teki1_1_Rt1_2(ti1_1) + 3.9 * ch_Teki1_1_Rt1_3(ti1_1) + 3.0 * ch_Teki1_1_Rt1_4(ti1_1) + 50), ch_Teki1_1_Py(ti1_1) - 50 - 49 - 48 - 22 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 53, 40, 22 * ch_Teki1_1_BkfCnt1_1(ti1_1))
             .Dispose()
         End With
 
@@ -149,7 +147,7 @@ Public Sub Ptn_Draw_Teki1_1_N56_B4(ByVal CanvasWork As Bitmap, ByVal ti1_1 As In
 
         ' The top is at Py-24-12*BkfCnt1_1, so the bottom edge stays at Py-24 as the height grows.
         With Graphics.FromImage(CanvasWork)
-            .DrawImage(PicBsf3_0_Bkf01.Image, ch_Teki1_1_Px(ti1_1) - 2, ch_Teki1_1_Py(ti1_1) - 50 - 12 * ch_Teki1_1_BkfCnt1_1(ti1_1) + CInt(+26), 34, 12 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+            .DrawImage(PicBsf3_0_Bkf01.Image, ch_Teki1_1_Px(ti1_1) - 2, ch_Teki1_1_Py(ti1_1) - 50 - 12 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 26, 34, 12 * ch_Teki1_1_BkfCnt1_1(ti1_1))
             .Dispose()
         End With
 

@@ -35,7 +35,7 @@ Partial Public Class Form1
                             End If
                             ' The bands are tested one after another, not with ElseIf. A slot that
                             ' falls inside two ranges draws both sprites, the smaller one first.
-                            If z >= 32 And z <= ch_Teki1_1_V8_Val0_0_0_MAX Then
+                            If z >= 32 And z <= 47 Then
                                 Dim gs As Graphics = Graphics.FromImage(CanvasWork)
                                 gs.DrawImage(PicZbak5bgg.Image, New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(k, z) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(k, z) - 30), New Size(60, 60)), New Rectangle(240, 0, 80, 80), GraphicsUnit.Pixel)
                                 gs.Dispose()
@@ -395,7 +395,7 @@ Partial Public Class Form1
                                 mt.RotateAt(CInt(-90 + ch_Teki1_1_V3_Val0_0_0_dr(i, k) * 180 / PI), New Point(ch_Teki1_1_V3_Val0_0_0_x(i, k) + 5, ch_Teki1_1_V3_Val0_0_0_y(i, k) + 5))
                                 gs = Graphics.FromImage(CanvasWork)
                                 gs.Transform = mt
-                                gs.DrawImage(PicVal3_9_0.Image, New Rectangle(New Point(ch_Teki1_1_V3_Val0_0_0_x(i, k) - 27, ch_Teki1_1_V3_Val0_0_0_y(i, k) - 16), New Size(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 42)), New Rectangle(0, 0, ch_Teki1_1_Bakuhatuen1_1_0_MAX, 42), GraphicsUnit.Pixel)
+                                gs.DrawImage(PicVal3_9_0.Image, New Rectangle(New Point(ch_Teki1_1_V3_Val0_0_0_x(i, k) - 27, ch_Teki1_1_V3_Val0_0_0_y(i, k) - 16), New Size(64, 42)), New Rectangle(0, 0, 64, 42), GraphicsUnit.Pixel)
                                 If ch_Teki1_1_V3_Val0_0_0_stf(i, k) = 1 Then
                                     ' The flame is 32x18 and sits 18 px above the hull's upper
                                     ' offset. It is cleared after drawing, as in the other stages.

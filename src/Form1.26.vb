@@ -185,14 +185,9 @@ Partial Public Class Form1
 								m1.RotateAt(CInt(-90 + (ch_Teki1_1_V8_1_Val0_0_0_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V8_1_Val0_0_0_x(i, j) + 5, ch_Teki1_1_V8_1_Val0_0_0_y(i, j) + 5))
 								w1 = Graphics.FromImage(CanvasWork)
 								w1.Transform = m1
-								' The body height is ch_Teki1_1_Bakuhatuen1_1_0_MAX, so changing
-								' that constant resizes this sprite and the source rectangle read
-								' from its image.
-								w1.DrawImage(Me.PicTeki1_0_11_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V8_1_Val0_0_0_x(i, j) - (42 \ 2) + 5, ch_Teki1_1_V8_1_Val0_0_0_y(i, j) - (ch_Teki1_1_Bakuhatuen1_1_0_MAX \ 2) + 5), New Size(42, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New Rectangle(New Point(0, 0), New Size(42, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+								w1.DrawImage(Me.PicTeki1_0_11_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V8_1_Val0_0_0_x(i, j) - (42 \ 2) + 5, ch_Teki1_1_V8_1_Val0_0_0_y(i, j) - (64 \ 2) + 5), New Size(42, 64)), New Rectangle(New Point(0, 0), New Size(42, 64)), GraphicsUnit.Pixel)
 								If ch_Teki1_1_V8_1_Val0_0_0_stf(i, j) = 1 Then
-									' The flame's height math uses a literal 64 rather than
-									' ch_Teki1_1_Bakuhatuen1_1_0_MAX, so its bottom meets the body
-									' top at y - 27 only while that constant stays 64.
+									' The flame's bottom meets the body top at y - 27.
 									w1.DrawImage(Me.PicTeki1_0_11_Val01_stf01.Image, New Rectangle(New Point(ch_Teki1_1_V8_1_Val0_0_0_x(i, j) - (4 \ 2), ch_Teki1_1_V8_1_Val0_0_0_y(i, j) - (64 \ 2) + 5 - 28), New Size(34, 28)), New Rectangle(New Point(0, 0), New Size(34, 28)), GraphicsUnit.Pixel)
 									ch_Teki1_1_V8_1_Val0_0_0_stf(i, j) = 0
 								End If

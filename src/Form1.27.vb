@@ -354,11 +354,8 @@ Partial Public Class Form1
                                 myMatrix011.RotateAt(CInt(-90 + ch_Teki1_1_V36_Val0_0_0_dr(i, j) * 180 / System.Math.PI), New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) + 5, ch_Teki1_1_V36_Val0_0_0_y(i, j) + 5))
                                 g = Graphics.FromImage(CanvasWork)
                                 g.Transform = myMatrix011
-                                ' The height comes from ch_Teki1_1_Bakuhatuen1_1_0_MAX (64). The
-                                ' top y-27 plus 32 is y+5, which keeps the sprite centred. If that
-                                ' constant changes, the -27 offset must move by half the change,
-                                ' and every other use of the constant changes too.
-                                g.DrawImage(PicSt4_Ktf3_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 4, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 27), New Size(18, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_0_acnt(i, j), 0), New Size(18, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                                ' The top y-27 plus 32 is y+5, which keeps the sprite centred.
+                                g.DrawImage(PicSt4_Ktf3_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_0_x(i, j) - 4, ch_Teki1_1_V36_Val0_0_0_y(i, j) - 27), New Size(18, 64)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_0_acnt(i, j), 0), New Size(18, 64)), GraphicsUnit.Pixel)
                                 g.Dispose()
                                 myMatrix011.Dispose()
 
@@ -539,9 +536,9 @@ Partial Public Class Form1
                                 g = Graphics.FromImage(CanvasWork)
                                 g.Transform = myMatrix011
                                 ' Same sizing rule as the other set: the height is
-                                ' ch_Teki1_1_Bakuhatuen1_1_0_MAX and the -27 offset is half of it
+                                ' 64 and the -27 offset is half of it
                                 ' minus 5.
-                                g.DrawImage(PicSt4_Ktf3_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 4, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 27), New Size(18, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_1_acnt(i, j), 0), New Size(18, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicSt4_Ktf3_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V36_Val0_0_1_x(i, j) - 4, ch_Teki1_1_V36_Val0_0_1_y(i, j) - 27), New Size(18, 64)), New Rectangle(New Point(10 * ch_Teki1_1_V36_Val0_0_1_acnt(i, j), 0), New Size(18, 64)), GraphicsUnit.Pixel)
                                 g.Dispose()
                                 myMatrix011.Dispose()
 

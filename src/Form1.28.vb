@@ -224,10 +224,8 @@ Partial Public Class Form1
 
                             CanvasTmp01.Transform = myMatrix
 
-                            ' The constant ch_Teki1_1_Bakuhatuen1_1_0_MAX gives this sprite's
-                            ' height. Changing that constant resizes this sprite. With 64, the box
-                            ' is y-27..y+37, centred on y+5.
-                            CanvasTmp01.DrawImage(PicSt5_S_Ktf1_4_Val1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Yw_Val0_0_0_x(ii, jj) - 8, ch_Teki1_1_V2_Yw_Val0_0_0_y(ii, jj) - 27), New Size(26, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New Rectangle(New Point(0, 0), New Size(26, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                            ' The box is y-27..y+37, centred on y+5.
+                            CanvasTmp01.DrawImage(PicSt5_S_Ktf1_4_Val1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Yw_Val0_0_0_x(ii, jj) - 8, ch_Teki1_1_V2_Yw_Val0_0_0_y(ii, jj) - 27), New Size(26, 64)), New Rectangle(New Point(0, 0), New Size(26, 64)), GraphicsUnit.Pixel)
 
                             'ショット時の弾発射エフェクトレーザーの場合
                             If ch_Teki1_1_V2_Yw_Val0_0_0_stf(ii, jj) = 1 Then

@@ -153,7 +153,7 @@ Partial Class Form1
         '
         'PicTitle01_Ptn03
         '
-        Me.PicTitle01_Ptn03.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 38)
+        Me.PicTitle01_Ptn03.Location = New System.Drawing.Point(71, 38)
         Me.PicTitle01_Ptn03.Name = "PicTitle01_Ptn03"
         Me.PicTitle01_Ptn03.Size = New System.Drawing.Size(18, 18)
         Me.PicTitle01_Ptn03.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -253,7 +253,7 @@ Partial Class Form1
         '
         'PicJiki2
         '
-        Me.PicJiki2.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 38)
+        Me.PicJiki2.Location = New System.Drawing.Point(322, 38)
         Me.PicJiki2.Name = "PicJiki2"
         Me.PicJiki2.Size = New System.Drawing.Size(19, 18)
         Me.PicJiki2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -483,7 +483,7 @@ Partial Class Form1
         '
         'PicJiki1_1Shot1_7
         '
-        Me.PicJiki1_1Shot1_7.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 62)
+        Me.PicJiki1_1Shot1_7.Location = New System.Drawing.Point(71, 62)
         Me.PicJiki1_1Shot1_7.Name = "PicJiki1_1Shot1_7"
         Me.PicJiki1_1Shot1_7.Size = New System.Drawing.Size(18, 18)
         Me.PicJiki1_1Shot1_7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -583,7 +583,7 @@ Partial Class Form1
         '
         'PicJikiSelect03
         '
-        Me.PicJikiSelect03.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 62)
+        Me.PicJikiSelect03.Location = New System.Drawing.Point(322, 62)
         Me.PicJikiSelect03.Name = "PicJikiSelect03"
         Me.PicJikiSelect03.Size = New System.Drawing.Size(19, 18)
         Me.PicJikiSelect03.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -597,7 +597,7 @@ Partial Class Form1
         Me.PicBack1_0_0.Name = "PicBack1_0_0"
         Me.PicBack1_0_0.Size = New System.Drawing.Size(19, 18)
         Me.PicBack1_0_0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PicBack1_0_0.TabIndex = ch_Teki1_1_V8_Val0_0_0_MAX
+        Me.PicBack1_0_0.TabIndex = 47
         Me.PicBack1_0_0.TabStop = False
         Me.PicBack1_0_0.Visible = False
         '
@@ -767,7 +767,7 @@ Partial Class Form1
         Me.PicTeki1_0_4.Name = "PicTeki1_0_4"
         Me.PicTeki1_0_4.Size = New System.Drawing.Size(18, 18)
         Me.PicTeki1_0_4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PicTeki1_0_4.TabIndex = ch_Teki1_1_Bakuhatuen1_1_0_MAX
+        Me.PicTeki1_0_4.TabIndex = 64
         Me.PicTeki1_0_4.TabStop = False
         Me.PicTeki1_0_4.Visible = False
         '
@@ -813,7 +813,7 @@ Partial Class Form1
         '
         'PicTeki1_0_9
         '
-        Me.PicTeki1_0_9.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 86)
+        Me.PicTeki1_0_9.Location = New System.Drawing.Point(71, 86)
         Me.PicTeki1_0_9.Name = "PicTeki1_0_9"
         Me.PicTeki1_0_9.Size = New System.Drawing.Size(18, 16)
         Me.PicTeki1_0_9.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -837,7 +837,7 @@ Partial Class Form1
         Me.PicZbak5bsp.Name = "PicZbak5bsp"
         Me.PicZbak5bsp.Size = New System.Drawing.Size(20, 16)
         Me.PicZbak5bsp.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
-        Me.PicZbak5bsp.TabIndex = ch_Teki1_1_V_Val1_1_0_MAX
+        Me.PicZbak5bsp.TabIndex = 71
         Me.PicZbak5bsp.TabStop = False
         Me.PicZbak5bsp.Visible = False
         '
@@ -913,7 +913,7 @@ Partial Class Form1
         '
         'PicJiki2_Bkf1_1
         '
-        Me.PicJiki2_Bkf1_1.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 86)
+        Me.PicJiki2_Bkf1_1.Location = New System.Drawing.Point(322, 86)
         Me.PicJiki2_Bkf1_1.Name = "PicJiki2_Bkf1_1"
         Me.PicJiki2_Bkf1_1.Size = New System.Drawing.Size(19, 16)
         Me.PicJiki2_Bkf1_1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1143,7 +1143,7 @@ Partial Class Form1
         '
         'PicKtf1_1
         '
-        Me.PicKtf1_1.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 108)
+        Me.PicKtf1_1.Location = New System.Drawing.Point(71, 108)
         Me.PicKtf1_1.Name = "PicKtf1_1"
         Me.PicKtf1_1.Size = New System.Drawing.Size(18, 16)
         Me.PicKtf1_1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage

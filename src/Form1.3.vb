@@ -72,8 +72,8 @@ Partial Public Class Form1
             ch_Jiki1_1_Shot1_1_Stf(nIndex) = 0
             ' Stb holds one entry per shot and per enemy slot. Its second dimension has to reach
             ' ch_Teki1_1_MAX, the same bound as the enemy loop below.
-            For nTime As Integer = 0 To ch_Teki1_1_MAX
-                ch_Jiki1_1_Shot1_1_Stb(nIndex, nTime) = 0
+            For nTeki As Integer = 0 To ch_Teki1_1_MAX
+                ch_Jiki1_1_Shot1_1_Stb(nIndex, nTeki) = 0
             Next
         Next
         ch_Jiki1_1_Shot1_1_Py_Ft = 0

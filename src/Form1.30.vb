@@ -308,14 +308,10 @@ Partial Public Class Form1
                                 Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                 g.Transform = rot
 
-                                ' The height of this sprite comes from
-                                ' ch_Teki1_1_Bakuhatuen1_1_0_MAX, which is 64. Changing that
-                                ' constant also changes both the drawn and the source height. The
-                                ' offset -27 equals 5 - 64 / 2 and would have to follow any such
-                                ' change.
+                                ' The offset -27 equals 5 - 64 / 2.
                                 g.DrawImage(Me.PicSt5_S_Ktf2_3_Val0_0.Image, _
-                                New Rectangle((New Point(ch_Teki1_1_V2_C_Tw_Val1_0_0_x(ch, n) - 10, ch_Teki1_1_V2_C_Tw_Val1_0_0_y(ch, n) - 27)), (New Size(30, ch_Teki1_1_Bakuhatuen1_1_0_MAX))), _
-                                New Rectangle(New Point(0, 0), New Size(30, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                                New Rectangle((New Point(ch_Teki1_1_V2_C_Tw_Val1_0_0_x(ch, n) - 10, ch_Teki1_1_V2_C_Tw_Val1_0_0_y(ch, n) - 27)), (New Size(30, 64))), _
+                                New Rectangle(New Point(0, 0), New Size(30, 64)), GraphicsUnit.Pixel)
 
                                 '---------------------------------------------------------------------[Sta]被弾・爆発
                                 If ch_Teki1_1_V2_C_Tw_Val1_0_0_stf(ch, n) = 1 Then

@@ -144,7 +144,7 @@ Partial Public Class Form1
                 Next
             Next
 
-            'V2_Tw_Val1_1_0      小型戦闘機 エリア5No1　#Rev2
+            'V2_Tw_Val1_1_0      小型戦闘機 エリア5No1
             For i As Integer = 28 To 30
                 For j As Integer = 0 To 19
                     If ch_Teki1_1_V2_Tw_Val1_0_0_active(i, j) = 1 Then

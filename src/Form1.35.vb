@@ -139,11 +139,9 @@ Partial Public Class Form1
                                 g = Graphics.FromImage(CanvasWork)
                                 g.Transform = (m)
 
-                                ' Source and destination heights both use
-                                ' ch_Teki1_1_Bakuhatuen1_1_0_MAX, so the drawn height follows that
-                                ' value with no scaling. The box is 34 wide at x-12, which centres
+                                ' The box is 34 wide at x-12, which centres
                                 ' it on x+5.
-                                g.DrawImage(PicKtk2_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 12, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 27), New Size(34, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New Rectangle(New Point(0, 0), New Size(34, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                                g.DrawImage(PicKtk2_5_Val01.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 12, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 27), New Size(34, 64)), New Rectangle(New Point(0, 0), New Size(34, 64)), GraphicsUnit.Pixel)
 
                                 If (ch_Teki1_1_V2_Bw_Val0_0_0_stf(i, k) = 1) Then
                                     g.DrawImage(PicVal3_1_0_stf1_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 4, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 10 - 18), New Size(18, 18)), New Rectangle(New Point(0, 0), New Size(18, 18)), GraphicsUnit.Pixel)
@@ -287,10 +285,9 @@ Partial Public Class Form1
                                 End If
 
                                 If (i >= 23 And i <= 25) Then
-                                    ' The height again follows ch_Teki1_1_Bakuhatuen1_1_0_MAX for
-                                    ' both source and destination. The box is 24 wide at x-7,
+                                    ' The box is 24 wide at x-7,
                                     ' which centres it on x+5.
-                                    g.DrawImage(PicSt5_S_Ktf3_0_1_Val2_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 7, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 29), New Size(24, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), New Rectangle(New Point(0, 0), New Size(24, ch_Teki1_1_Bakuhatuen1_1_0_MAX)), GraphicsUnit.Pixel)
+                                    g.DrawImage(PicSt5_S_Ktf3_0_1_Val2_0.Image, New Rectangle(New Point(ch_Teki1_1_V2_Bw_Val0_0_0_x(i, k) - 7, ch_Teki1_1_V2_Bw_Val0_0_0_y(i, k) - 29), New Size(24, 64)), New Rectangle(New Point(0, 0), New Size(24, 64)), GraphicsUnit.Pixel)
                                 End If
 
                                 If (ch_Teki1_1_V2_Bw_Val0_0_0_stf(i, k) = 1) Then

@@ -56,7 +56,7 @@ Partial Public Class Form1
                             mtx.RotateAt(CInt(-90 + (ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_dr(Kazu) * 180 / Math.PI)), New Point(ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_x(Kazu) + 5, ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_y(Kazu) + 5))
                             g = Graphics.FromImage(CanvasWork)
                             g.Transform = mtx
-                            g.DrawImage(PicBsf3_4_Val02.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_x(Kazu) - (27), ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_y(Kazu) - (25)), New Size(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 60)), New Rectangle(New Point(0, 0), New Size(ch_Teki1_1_Bakuhatuen1_1_0_MAX, 60)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicBsf3_4_Val02.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_x(Kazu) - (27), ch_Teki1_1_56_St4_V2_Tw_Enk_Val3_0_0_y(Kazu) - (25)), New Size(64, 60)), New Rectangle(New Point(0, 0), New Size(64, 60)), GraphicsUnit.Pixel)
                             g.Dispose()
                             mtx.Dispose()
                         End If
@@ -427,9 +427,9 @@ Partial Public Class Form1
             ch_Teki1_1_V_Val1_1_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10
             ch_Teki1_1_V_Val1_1_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10
 
-            ' Speed is set only for indices in 0..ch_Teki1_1_V8_Val0_0_0_MAX. Any other index
+            ' Speed is set only for indices in 0..47. Any other index
             ' keeps the dx and dy it already had.
-            If (Kazu1 >= (0) And Kazu1 <= ch_Teki1_1_V8_Val0_0_0_MAX) Then
+            If (Kazu1 >= (0) And Kazu1 <= 47) Then
                 ch_Teki1_1_V_Val1_1_0_dx(Kazu0, Kazu1) = 9
                 ch_Teki1_1_V_Val1_1_0_dy(Kazu0, Kazu1) = 9
             End If
@@ -447,8 +447,8 @@ Partial Public Class Form1
             ' up to 330 for index 15, still turned relative to the player.
             If ((Kazu1 >= (15) And Kazu1 <= (32))) Then ch_Teki1_1_V_Val1_1_0_dr(Kazu0, Kazu1) = 20 * (32 - Kazu1) * Math.PI / 180 - 10 * Math.PI / 180 + Math.PI + Math.Atan2((ch_Teki1_1_V_Val1_1_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V_Val1_1_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 30))
             ' The remaining indices step 6 degrees apart, starting at -45 degrees for the last
-            ' index. If ch_Teki1_1_V8_Val0_0_0_MAX is below 33, this line never applies.
-            If ((Kazu1 >= (33) And Kazu1 <= ch_Teki1_1_V8_Val0_0_0_MAX)) Then ch_Teki1_1_V_Val1_1_0_dr(Kazu0, Kazu1) = 6 * (ch_Teki1_1_V8_Val0_0_0_MAX - Kazu1) * Math.PI / 180 - 45 * Math.PI / 180 + Math.PI + Math.Atan2((ch_Teki1_1_V_Val1_1_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V_Val1_1_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 30))
+            ' index.
+            If ((Kazu1 >= (33) And Kazu1 <= 47)) Then ch_Teki1_1_V_Val1_1_0_dr(Kazu0, Kazu1) = 6 * (47 - Kazu1) * Math.PI / 180 - 45 * Math.PI / 180 + Math.PI + Math.Atan2((ch_Teki1_1_V_Val1_1_0_y(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Py + 30), (ch_Teki1_1_V_Val1_1_0_x(Kazu0, Kazu1) + 5) - (ch_Jiki1_1_Px + 30))
 
 
             ch_Teki1_1_V_Val1_1_0_drt(Kazu0, Kazu1) = 0

@@ -485,7 +485,7 @@ Partial Class Form1
         '
         'PicEndCg06
         '
-        Me.PicEndCg06.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 360)
+        Me.PicEndCg06.Location = New System.Drawing.Point(71, 360)
         Me.PicEndCg06.Name = "PicEndCg06"
         Me.PicEndCg06.Size = New System.Drawing.Size(18, 15)
         Me.PicEndCg06.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -585,7 +585,7 @@ Partial Class Form1
         '
         'PicEndCg17
         '
-        Me.PicEndCg17.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 360)
+        Me.PicEndCg17.Location = New System.Drawing.Point(322, 360)
         Me.PicEndCg17.Name = "PicEndCg17"
         Me.PicEndCg17.Size = New System.Drawing.Size(19, 15)
         Me.PicEndCg17.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -815,7 +815,7 @@ Partial Class Form1
         '
         'PicSt5_S_Ktf2_3
         '
-        Me.PicSt5_S_Ktf2_3.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 381)
+        Me.PicSt5_S_Ktf2_3.Location = New System.Drawing.Point(71, 381)
         Me.PicSt5_S_Ktf2_3.Name = "PicSt5_S_Ktf2_3"
         Me.PicSt5_S_Ktf2_3.Size = New System.Drawing.Size(18, 15)
         Me.PicSt5_S_Ktf2_3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -915,7 +915,7 @@ Partial Class Form1
         '
         'PicSt5_S_Ktf2_4_Val1_0
         '
-        Me.PicSt5_S_Ktf2_4_Val1_0.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 381)
+        Me.PicSt5_S_Ktf2_4_Val1_0.Location = New System.Drawing.Point(322, 381)
         Me.PicSt5_S_Ktf2_4_Val1_0.Name = "PicSt5_S_Ktf2_4_Val1_0"
         Me.PicSt5_S_Ktf2_4_Val1_0.Size = New System.Drawing.Size(19, 15)
         Me.PicSt5_S_Ktf2_4_Val1_0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1145,7 +1145,7 @@ Partial Class Form1
         '
         'PicSt5_S_Ktf4_1
         '
-        Me.PicSt5_S_Ktf4_1.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 402)
+        Me.PicSt5_S_Ktf4_1.Location = New System.Drawing.Point(71, 402)
         Me.PicSt5_S_Ktf4_1.Name = "PicSt5_S_Ktf4_1"
         Me.PicSt5_S_Ktf4_1.Size = New System.Drawing.Size(18, 15)
         Me.PicSt5_S_Ktf4_1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1245,7 +1245,7 @@ Partial Class Form1
         '
         'PicSt5_S_Ktf4_5_Val0_0
         '
-        Me.PicSt5_S_Ktf4_5_Val0_0.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 402)
+        Me.PicSt5_S_Ktf4_5_Val0_0.Location = New System.Drawing.Point(322, 402)
         Me.PicSt5_S_Ktf4_5_Val0_0.Name = "PicSt5_S_Ktf4_5_Val0_0"
         Me.PicSt5_S_Ktf4_5_Val0_0.Size = New System.Drawing.Size(19, 15)
         Me.PicSt5_S_Ktf4_5_Val0_0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage

@@ -165,7 +165,7 @@ Partial Public Class Form1
                 Dim g As Graphics
                 Dim mx As New Drawing2D.Matrix
                 '角度　ch_Back5_0_0_Px(2):回転基準X座標　ch_Back5_0_0_Py(2):回転基準Y座標
-                mx.RotateAt(1 * (m_GameTime - 2601), New Point(CInt(ch_Back5_0_0_Px(2) + 201), CInt(ch_Back5_0_0_Py(2) + 588)))
+                mx.RotateAt(1 * (m_GameTime - 2601), New Point(ch_Back5_0_0_Px(2) + 201, ch_Back5_0_0_Py(2) + 588))
                 g = Graphics.FromImage(CanvasWork)
                 g.Transform = mx
                 g.DrawImage(PicBackEnd5_0_3.Image, ch_Back5_0_0_Px(2), ch_Back5_0_0_Py(2), 201 * 2, 294 * 2)
@@ -175,7 +175,7 @@ Partial Public Class Form1
                 Dim g2 As Graphics
                 Dim mx2 As New Drawing2D.Matrix
                 '角度　ch_Back5_0_0_Px(3):回転基準X座標　ch_Back5_0_0_Py(3):回転基準Y座標
-                mx2.RotateAt(-1 * (m_GameTime - 2601), New Point(CInt(ch_Back5_0_0_Px(3) + 201), CInt(ch_Back5_0_0_Py(3) + 588)))
+                mx2.RotateAt(-1 * (m_GameTime - 2601), New Point(ch_Back5_0_0_Px(3) + 201, ch_Back5_0_0_Py(3) + 588))
                 g2 = Graphics.FromImage(CanvasWork)
                 g2.Transform = mx2
                 g2.DrawImage(PicBackEnd5_0_3.Image, ch_Back5_0_0_Px(3), ch_Back5_0_0_Py(3), 201 * 2, 294 * 2)

@@ -16,8 +16,8 @@ Partial Public Class Form1
             ' Position has to be set before the aim below, because the angle is taken from the new
             ' spawn point.
             If (m_Back_No = 1) Then
-                ch_Teki1_1_V4_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) + 10)
-                ch_Teki1_1_V4_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) + 10 + 20)
+                ch_Teki1_1_V4_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10
+                ch_Teki1_1_V4_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 10 + 20
 
                 If (Kazu1 >= 0 And Kazu1 <= 39) Then
                     ch_Teki1_1_V4_Val0_0_0_dx(Kazu0, Kazu1) = 10
@@ -29,11 +29,11 @@ Partial Public Class Form1
                 ' On this stage only enemies 3 to 6 get a spawn point. Enemies 3 and 6 spawn at Py
                 ' + 85, enemies 4 and 5 at Py + 45.
                 If (Kazu0 = 3 Or Kazu0 = 6) Then
-                    ch_Teki1_1_V4_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) + 10)
+                    ch_Teki1_1_V4_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10
                     ch_Teki1_1_V4_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 70
                 End If
                 If (Kazu0 = 4 Or Kazu0 = 5) Then
-                    ch_Teki1_1_V4_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) + 10)
+                    ch_Teki1_1_V4_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10
                     ch_Teki1_1_V4_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 30
                 End If
 
@@ -239,7 +239,7 @@ Partial Public Class Form1
 
                 ' On stage 1 only enemy 28 gets a spawn point, at Px + 3 and Py + 108.
                 If (Kazu0 = 28) Then
-                    ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 7 + 10)
+                    ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 7 + 10
                     ch_Teki1_1_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 + 8 + 110
                 End If
                 If (Kazu1 >= 0 And Kazu1 <= 49) Then
@@ -252,11 +252,11 @@ Partial Public Class Form1
             If (m_Back_No = 3) Then
 
                 If (Kazu0 = 0 Or Kazu0 = 1 Or Kazu0 = 2 Or Kazu0 = 3 Or Kazu0 = 6) Then
-                    ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) + 10)
+                    ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10
                     ch_Teki1_1_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 80
                 End If
                 If (Kazu0 = 4 Or Kazu0 = 5) Then
-                    ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) + 10)
+                    ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) + 10
                     ch_Teki1_1_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) + 15 + 30
                 End If
                 If (Kazu1 >= 0 And Kazu1 <= 49) Then
@@ -269,7 +269,7 @@ Partial Public Class Form1
             If (m_Back_No = 4) Then
 
                 If (Kazu0 >= 22 And Kazu0 <= 25) Then
-                    ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 55 + 65)
+                    ch_Teki1_1_V5_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 55 + 65
                     ch_Teki1_1_V5_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 55 + 106
                 End If
                 If (Kazu1 >= 0 And Kazu1 <= 49) Then

@@ -214,7 +214,7 @@ Partial Class Form1
         '
         'PicSt5_S_Ktf5_1_Val2_0
         '
-        Me.PicSt5_S_Ktf5_1_Val2_0.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 423)
+        Me.PicSt5_S_Ktf5_1_Val2_0.Location = New System.Drawing.Point(71, 423)
         Me.PicSt5_S_Ktf5_1_Val2_0.Name = "PicSt5_S_Ktf5_1_Val2_0"
         Me.PicSt5_S_Ktf5_1_Val2_0.Size = New System.Drawing.Size(18, 14)
         Me.PicSt5_S_Ktf5_1_Val2_0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -314,7 +314,7 @@ Partial Class Form1
         '
         'PicSt5_S_Ktf6_7
         '
-        Me.PicSt5_S_Ktf6_7.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 423)
+        Me.PicSt5_S_Ktf6_7.Location = New System.Drawing.Point(322, 423)
         Me.PicSt5_S_Ktf6_7.Name = "PicSt5_S_Ktf6_7"
         Me.PicSt5_S_Ktf6_7.Size = New System.Drawing.Size(19, 14)
         Me.PicSt5_S_Ktf6_7.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -544,7 +544,7 @@ Partial Class Form1
         '
         'PicEndCg22
         '
-        Me.PicEndCg22.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 443)
+        Me.PicEndCg22.Location = New System.Drawing.Point(71, 443)
         Me.PicEndCg22.Name = "PicEndCg22"
         Me.PicEndCg22.Size = New System.Drawing.Size(18, 14)
         Me.PicEndCg22.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -644,7 +644,7 @@ Partial Class Form1
         '
         'PicEndText00
         '
-        Me.PicEndText00.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 443)
+        Me.PicEndText00.Location = New System.Drawing.Point(322, 443)
         Me.PicEndText00.Name = "PicEndText00"
         Me.PicEndText00.Size = New System.Drawing.Size(19, 14)
         Me.PicEndText00.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -874,7 +874,7 @@ Partial Class Form1
         '
         'PicGage2_1
         '
-        Me.PicGage2_1.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 463)
+        Me.PicGage2_1.Location = New System.Drawing.Point(71, 463)
         Me.PicGage2_1.Name = "PicGage2_1"
         Me.PicGage2_1.Size = New System.Drawing.Size(18, 14)
         Me.PicGage2_1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -984,7 +984,7 @@ Partial Class Form1
         '
         'PicCdCg04s
         '
-        Me.PicCdCg04s.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 483)
+        Me.PicCdCg04s.Location = New System.Drawing.Point(71, 483)
         Me.PicCdCg04s.Name = "PicCdCg04s"
         Me.PicCdCg04s.Size = New System.Drawing.Size(18, 14)
         Me.PicCdCg04s.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1094,7 +1094,7 @@ Partial Class Form1
         '
         'PicCdCg14s
         '
-        Me.PicCdCg14s.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 483)
+        Me.PicCdCg14s.Location = New System.Drawing.Point(322, 483)
         Me.PicCdCg14s.Name = "PicCdCg14s"
         Me.PicCdCg14s.Size = New System.Drawing.Size(19, 14)
         Me.PicCdCg14s.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage

@@ -309,9 +309,9 @@ Partial Public Class Form1
 					End If
 				End If
 			End If
-			' Runs from tick 71 (ch_Teki1_1_V_Val1_1_0_MAX) in stages 1 and up, or on ticks 151 to
+			' Runs from tick 71 in stages 1 and up, or on ticks 151 to
 			' 200 in stage 0.
-			If (m_Back_No = 0 And (m_GameTime >= 151 And m_GameTime <= 200)) Or (m_Back_No >= 1 And m_GameTime >= ch_Teki1_1_V_Val1_1_0_MAX + 0) Then
+			If (m_Back_No = 0 And (m_GameTime >= 151 And m_GameTime <= 200)) Or (m_Back_No >= 1 And m_GameTime >= 71 + 0) Then
 				' BkfCt steps 1 to 20 and then resets. BkfCnt rises on steps 1 to 10 and falls on
 				' 11 to 20, so it swings up by 10 and back every 20 ticks with no net drift. BkfCt
 				' must start between 0 and 20; a value above 20 is reset to 0 on the first pass.

@@ -23,22 +23,22 @@ Partial Public Class Form1
                         ' 73 and right x = 100 + 45 + 2 = 147.
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 20 - 35 - 0.2 * (ch_Teki1_1_Rt1_2(Kazu0)) + 30)
                         ' y = Py + 138 + 3·Rt1_4, the same for both sides.
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 10 - 28 + 46 + 3 * (ch_Teki1_1_Rt1_4(Kazu0)) + 120 + 10)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 28 + 46 + 3 * (ch_Teki1_1_Rt1_4(Kazu0)) + 120 + 10
                     End If
                     If Kazu1 >= 10 And Kazu1 <= 19 Then
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 20 + 35 + 0.2 * (ch_Teki1_1_Rt1_2(Kazu0)) + 30)
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 10 - 28 + 46 + 3 * (ch_Teki1_1_Rt1_4(Kazu0)) + 120 + 10)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 28 + 46 + 3 * (ch_Teki1_1_Rt1_4(Kazu0)) + 120 + 10
                     End If
                 End If
                 If Kazu0 = 28 Then
                     If Kazu1 >= 0 And Kazu1 <= 9 Then
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 30 - 45 - 0.6 * (ch_Teki1_1_Rt1_2(Kazu0)) + 40)
                         ' y = Py + 122. The Rt terms do not affect height here.
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 10 - 58 + 180 + 10)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 58 + 180 + 10
                     End If
                     If Kazu1 >= 10 And Kazu1 <= 19 Then
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 30 + 45 + 0.6 * (ch_Teki1_1_Rt1_2(Kazu0)) + 40)
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 10 - 58 + 180 + 10)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 58 + 180 + 10
                     End If
                 End If
             End If
@@ -49,11 +49,11 @@ Partial Public Class Form1
                 If Kazu0 >= 19 And Kazu0 <= 21 Then
                     If Kazu1 >= 0 And Kazu1 <= 9 Then
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 20 - 35 - 0.5 * (ch_Teki1_1_Rt1_2(Kazu0)) + 30)
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 20 + 42 + 70 + 10)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 20 + 42 + 70 + 10
                     End If
                     If Kazu1 >= 10 And Kazu1 <= 19 Then
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 20 + 35 + 0.5 * (ch_Teki1_1_Rt1_2(Kazu0)) + 30)
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 20 + 42 + 70 + 10)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 20 + 42 + 70 + 10
                     End If
                 End If
                 If Kazu0 = 28 Then
@@ -61,11 +61,11 @@ Partial Public Class Form1
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 55 - 70 - 0.2 * (ch_Teki1_1_Rt1_2(Kazu0)) - 2.2 * (ch_Teki1_1_Rt1_3(Kazu0)) + 65)
                         ' y = Py + 37. The left x is Px − 60 minus the Rt terms, and the right x
                         ' is Px + 80 plus them.
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 10 - 41 - 52 + 140)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 41 - 52 + 140
                     End If
                     If Kazu1 >= 10 And Kazu1 <= 19 Then
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 55 + 70 + 0.2 * (ch_Teki1_1_Rt1_2(Kazu0)) + 2.2 * (ch_Teki1_1_Rt1_3(Kazu0)) + 65)
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 10 - 41 - 52 + 140)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 41 - 52 + 140
                     End If
                 End If
             End If
@@ -78,11 +78,11 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= 9 Then
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 25 - 40 - 0.5 * (ch_Teki1_1_Rt1_2(Kazu0)) - 3.3 * (ch_Teki1_1_Rt1_3(Kazu0)) - 4 * (ch_Teki1_1_Rt1_4(Kazu0)) + 35)
                         ' y = Py + 180, with the left x at Px − 30 minus the Rt terms.
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 55 - 62 + 67 + 230)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 55 - 62 + 67 + 230
                     End If
                     If Kazu1 >= 10 And Kazu1 <= 19 Then
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 25 + 40 + 0.5 * (ch_Teki1_1_Rt1_2(Kazu0)) + 3.3 * (ch_Teki1_1_Rt1_3(Kazu0)) + 4 * (ch_Teki1_1_Rt1_4(Kazu0)) + 35)
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 55 - 62 + 67 + 230)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 55 - 62 + 67 + 230
                     End If
                 End If
 
@@ -91,11 +91,11 @@ Partial Public Class Form1
                         ' Rt1_4 appears twice, for an effective weight of 9.7 + 5.8 = 15.5. y = Py
                         ' + 147.
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 55 - 70 - 0.6 * (ch_Teki1_1_Rt1_2(Kazu0)) - 2.7 * (ch_Teki1_1_Rt1_3(Kazu0)) - 9.7 * (ch_Teki1_1_Rt1_4(Kazu0)) - 5.8 * (ch_Teki1_1_Rt1_4(Kazu0)) + 65)
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 10 - 32 - 123 + 93 - 61 + 280)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 32 - 123 + 93 - 61 + 280
                     End If
                     If Kazu1 >= 10 And Kazu1 <= 19 Then
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 55 + 70 + 0.6 * (ch_Teki1_1_Rt1_2(Kazu0)) + 2.7 * (ch_Teki1_1_Rt1_3(Kazu0)) + 9.7 * (ch_Teki1_1_Rt1_4(Kazu0)) + 5.8 * (ch_Teki1_1_Rt1_4(Kazu0)) + 65)
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 10 - 32 - 123 + 93 - 61 + 280)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 32 - 123 + 93 - 61 + 280
                     End If
                 End If
             End If
@@ -107,22 +107,22 @@ Partial Public Class Form1
                     If Kazu1 >= 0 And Kazu1 <= 9 Then
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 10 - 25 - 1.1 * (ch_Teki1_1_Rt1_2(Kazu0)) - 2.5 * (ch_Teki1_1_Rt1_3(Kazu0)) + 20)
                         ' y = Py + 91 + 2·Rt1_4.
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 10 - 26 + 10 + 2 * (ch_Teki1_1_Rt1_4(Kazu0)) + 117)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 26 + 10 + 2 * (ch_Teki1_1_Rt1_4(Kazu0)) + 117
                     End If
                     If Kazu1 >= 10 And Kazu1 <= 19 Then
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 10 + 25 + 1.1 * (ch_Teki1_1_Rt1_2(Kazu0)) + 2.5 * (ch_Teki1_1_Rt1_3(Kazu0)) + 20)
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 10 - 26 + 10 + 2 * (ch_Teki1_1_Rt1_4(Kazu0)) + 117)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 26 + 10 + 2 * (ch_Teki1_1_Rt1_4(Kazu0)) + 117
                     End If
                 End If
                 If Kazu0 >= 41 And Kazu0 <= 45 Then
                     If Kazu1 >= 0 And Kazu1 <= 9 Then
                         ' Rt1_2 appears twice, for an effective weight of 8.2. y = Py + 32.
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 25 - 40 - 4.6 * (ch_Teki1_1_Rt1_2(Kazu0)) - 3.6 * (ch_Teki1_1_Rt1_2(Kazu0)) + 35)
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 5 - 138 + 175)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 - 138 + 175
                     End If
                     If Kazu1 >= 10 And Kazu1 <= 19 Then
                         ch_Teki1_1_V2_Tw_Val0_0_0_x(Kazu0, Kazu1) = CInt(ch_Teki1_1_Px(Kazu0) - 25 + 40 + 4.6 * (ch_Teki1_1_Rt1_2(Kazu0)) + 3.6 * (ch_Teki1_1_Rt1_2(Kazu0)) + 35)
-                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = CInt(ch_Teki1_1_Py(Kazu0) - 5 - 138 + 175)
+                        ch_Teki1_1_V2_Tw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 5 - 138 + 175
                     End If
                 End If
             End If

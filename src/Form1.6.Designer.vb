@@ -3,7 +3,7 @@ Partial Class Form1
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponentPart9()
-        Me.PicCdCg37s.Location = New System.Drawing.Point(ch_Teki1_1_V_Val1_1_0_MAX, 503)
+        Me.PicCdCg37s.Location = New System.Drawing.Point(71, 503)
         Me.PicCdCg37s.Name = "PicCdCg37s"
         Me.PicCdCg37s.Size = New System.Drawing.Size(18, 15)
         Me.PicCdCg37s.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -103,7 +103,7 @@ Partial Class Form1
         '
         'PicCdCg47s
         '
-        Me.PicCdCg47s.Location = New System.Drawing.Point(ch_Teki1_1_MAX, 503)
+        Me.PicCdCg47s.Location = New System.Drawing.Point(322, 503)
         Me.PicCdCg47s.Name = "PicCdCg47s"
         Me.PicCdCg47s.Size = New System.Drawing.Size(19, 15)
         Me.PicCdCg47s.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage

@@ -107,16 +107,12 @@ Partial Public Class Form1
 
     Sub Put_Ptn_Teki1_1_V6_Tw_Val0_0_2(ByVal Kazu0 As Integer, ByVal ie1 As Integer)
 
-        Dim bk0 As Integer
-
         ' Column ie1 fires when the counter equals 5 + 5 * ie1, so columns 0 to 9 fire at counts
         ' 5, 10, ..., 50. That gives ten volleys of six bullets, one every five calls, then
         ' nothing until the counter wraps.
-        bk0 = 5 + 5 * ie1
-
         ' Each slot gets one spawn attempt per 300-count cycle. If its bullet is still in flight,
         ' PutTeki leaves it running and that shot is skipped.
-        If ch_Teki1_1_V6_Tw_Val0_0_2_cnt(Kazu0) = bk0 Then
+        If ch_Teki1_1_V6_Tw_Val0_0_2_cnt(Kazu0) = 5 + 5 * ie1 Then
             PutTeki1_1_V6_Tw_Val0_0_2(Kazu0, ie1)
             PutTeki1_1_V6_Tw_Val0_0_2(Kazu0, 10 + ie1)
             PutTeki1_1_V6_Tw_Val0_0_2(Kazu0, 20 + ie1)

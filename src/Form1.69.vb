@@ -333,11 +333,11 @@ Partial Public Class Form1
     ''' reset.
     ''' </summary>
     Public Sub SetTeki1_1_V12_Tw_Val0_0_0(Kazu0 As Integer)
-        Dim dumie1 As Integer
+        Dim ie1 As Integer
         If (m_Back_No = 2) Then
             ch_Teki1_1_V12_Tw_Val0_0_0_cnt(Kazu0) += 1
-            For dumie1 = 0 To 9
-                Put_Ptn_Teki1_1_V12_Tw_Val0_0_0(Kazu0, dumie1)
+            For ie1 = 0 To 9
+                Put_Ptn_Teki1_1_V12_Tw_Val0_0_0(Kazu0, ie1)
             Next
 
             ' Both branches reset at 300, giving a 300-call cycle: ten volleys at counts 5 to 50,

@@ -62,11 +62,11 @@ Partial Public Class Form1
                         ' start is Px + 210 plus them, again mirrored about Px + 10. The y start
                         ' works out to Py - 181.
                         ch_Teki1_1_V6_Bw_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 - 100 - 0.6 * ch_Teki1_1_Rt1_2(Kazu0) - 0.8 * ch_Teki1_1_Rt1_3(Kazu0) + 95 - 100
-                        ch_Teki1_1_V6_Bw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 32 - 123 - ch_Teki1_1_V_Val1_1_0_MAX + 95.0 - 40
+                        ch_Teki1_1_V6_Bw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 32 - 123 - 71 + 95.0 - 40
                     End If
                     If Kazu1 >= 30 And Kazu1 <= 59 Then
                         ch_Teki1_1_V6_Bw_Val0_0_0_x(Kazu0, Kazu1) = ch_Teki1_1_Px(Kazu0) - 85 + 100 + 0.6 * ch_Teki1_1_Rt1_2(Kazu0) + 0.8 * ch_Teki1_1_Rt1_3(Kazu0) + 95 + 100
-                        ch_Teki1_1_V6_Bw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 32 - 123 - ch_Teki1_1_V_Val1_1_0_MAX + 95.0 - 40
+                        ch_Teki1_1_V6_Bw_Val0_0_0_y(Kazu0, Kazu1) = ch_Teki1_1_Py(Kazu0) - 10 - 32 - 123 - 71 + 95.0 - 40
                     End If
                 End If
                 If Kazu0 >= 41 And Kazu0 <= 45 Then

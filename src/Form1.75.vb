@@ -5,12 +5,6 @@ Partial Public Class Form1
     Public ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_cnt As Integer
     Public ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_cnt As Integer
     ''' <summary>
-    ''' The play field is (ch_Mp_Max_X + 1) * m_Mj by (ch_Mp_Max_Y + 1) * m_Mj, 800 by 600 like m_Screen_Width and m_Screen_Height.
-    ''' </summary>
-    Public m_Mj As Integer = 40
-    Public ch_Mp_Max_X As Integer = 19
-    Public ch_Mp_Max_Y As Integer = 14
-    ''' <summary>
     ''' Moves the 20-slot Val0_0_0 wave; only active slots move or test for contact.
     ''' </summary>
     Public Sub MoveTeki1_1_56_St1_V2_Tw_Enk_Val0_0_0()
@@ -38,11 +32,11 @@ Partial Public Class Form1
                 ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_y(i) += CInt(ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_dy(i) * Math.Sin(ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_dr(i)))
                 ' The bounds reach 60 px past every edge, so a sprite is parked only once it is
                 ' fully clear of the field.
-                If ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_x(i) >= (ch_Mp_Max_X + 1) * m_Mj + 60 Or ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_y(i) >= (ch_Mp_Max_Y + 1) * m_Mj + 60 Then
+                If ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_x(i) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_y(i) >= m_Screen_Height + 60 Then
                     ' Parked slots sit 2550 px right of the field, vertically centred, with zero
                     ' speed, the same state Init gives; Put checks only active before reuse.
-                    ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_x(i) = (ch_Mp_Max_X + 1) * m_Mj + 2550
-                    ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_y(i) = CInt(((ch_Mp_Max_Y + 1) * m_Mj - 10) / 2)
+                    ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_x(i) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_y(i) = CInt((m_Screen_Height - 10) / 2)
                     ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_dx(i) = 0
                     ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_dy(i) = 0
                     ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_0_active(i) = 0
@@ -72,8 +66,8 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_56_St1_V2_Tw_Enk_Val0_0_1()
         For i = 0 To 19
-            ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_x(i) = (ch_Mp_Max_X + 1) * m_Mj + 2550
-            ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_y(i) = CInt(((ch_Mp_Max_Y + 1) * m_Mj - 10) / 2)
+            ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_x(i) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_y(i) = CInt((m_Screen_Height - 10) / 2)
             ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_dx(i) = 0
             ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_dy(i) = 0
             ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_dr(i) = 0
@@ -193,9 +187,9 @@ Partial Public Class Form1
                 End If
                 ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_x(i) += CInt(ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_dx(i) * Math.Cos(ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_dr(i)))
                 ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_y(i) += CInt(ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_dy(i) * Math.Sin(ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_dr(i)))
-                If ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_x(i) <= -60 Or ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_x(i) >= (ch_Mp_Max_X + 1) * m_Mj + 60 Or ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_y(i) <= -60 Or ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_y(i) >= (ch_Mp_Max_Y + 1) * m_Mj + 60 Then
-                    ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_x(i) = (ch_Mp_Max_X + 1) * m_Mj + 2550
-                    ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_y(i) = CInt(((ch_Mp_Max_Y + 1) * m_Mj - 10) / 2)
+                If ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_x(i) <= -60 Or ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_x(i) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_y(i) <= -60 Or ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_y(i) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_x(i) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_y(i) = CInt((m_Screen_Height - 10) / 2)
                     ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_dx(i) = 0
                     ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_dy(i) = 0
                     ch_Teki1_1_56_St1_V2_Tw_Enk_Val0_0_1_active(i) = 0
@@ -218,8 +212,8 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitTeki1_1_56_St1_V4_Tw_Enk_Val0_0_0()
         For i = 0 To 39
-            ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_x(i) = (ch_Mp_Max_X + 1) * m_Mj + 2550
-            ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_y(i) = CInt(((ch_Mp_Max_Y + 1) * m_Mj - 10) / 2)
+            ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_x(i) = m_Screen_Width + 2550
+            ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_y(i) = CInt((m_Screen_Height - 10) / 2)
             ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_dx(i) = 0
             ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_dy(i) = 0
             ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_dr(i) = 0
@@ -329,9 +323,9 @@ Partial Public Class Form1
                 End If
                 ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_x(i) += CInt(ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_dx(i) * Math.Cos(ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_dr(i)))
                 ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_y(i) += CInt(ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_dy(i) * Math.Sin(ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_dr(i)))
-                If ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_x(i) >= (ch_Mp_Max_X + 1) * m_Mj + 60 Or ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_y(i) >= (ch_Mp_Max_Y + 1) * m_Mj + 60 Then
-                    ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_x(i) = (ch_Mp_Max_X + 1) * m_Mj + 2550
-                    ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_y(i) = CInt(((ch_Mp_Max_Y + 1) * m_Mj - 10) / 2)
+                If ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_x(i) <= -60 Or ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_x(i) >= m_Screen_Width + 60 Or ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_y(i) <= -60 Or ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_y(i) >= m_Screen_Height + 60 Then
+                    ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_x(i) = m_Screen_Width + 2550
+                    ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_y(i) = CInt((m_Screen_Height - 10) / 2)
                     ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_dx(i) = 0
                     ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_dy(i) = 0
                     ch_Teki1_1_56_St1_V4_Tw_Enk_Val0_0_0_active(i) = 0

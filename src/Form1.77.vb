@@ -343,29 +343,29 @@ Partial Public Class Form1
 			' With all Rt1 terms 0, the four groups start at Px - 40, Px - 20, Px + 40 and Px +
 			' 60.
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(Kazu1) = CInt(ch_Teki1_1_Px(56) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(56) - 3.6 * ch_Teki1_1_Rt1_3(56) - 3 * ch_Teki1_1_Rt1_4(56) + 35 - 10)
-			' The constants sum to +99, so y is Py + 99 - ch_Teki1_1_V8_Val0_0_0_MAX.
-			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 150
+			' The constants sum to +52, so y is Py + 52.
+			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - 5 - 19 - 27 - 47 + 150
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dx(Kazu1) = 8
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dy(Kazu1) = 8
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dr(Kazu1) = Math.PI / 2
 		End If
 		If Kazu1 >= 10 And Kazu1 <= 19 Then
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(Kazu1) = CInt(ch_Teki1_1_Px(56) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(56) - 3.6 * ch_Teki1_1_Rt1_3(56) - 3 * ch_Teki1_1_Rt1_4(56) + 35 + 10)
-			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 150
+			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - 5 - 19 - 27 - 47 + 150
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dx(Kazu1) = 8
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dy(Kazu1) = 8
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dr(Kazu1) = Math.PI / 2
 		End If
 		If Kazu1 >= 20 And Kazu1 <= 29 Then
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(Kazu1) = CInt(ch_Teki1_1_Px(56) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(56) + 3.6 * ch_Teki1_1_Rt1_3(56) + 3 * ch_Teki1_1_Rt1_4(56) + 35 - 10)
-			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 150
+			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - 5 - 19 - 27 - 47 + 150
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dx(Kazu1) = 8
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dy(Kazu1) = 8
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dr(Kazu1) = Math.PI / 2
 		End If
 		If Kazu1 >= 30 And Kazu1 <= 39 Then
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_x(Kazu1) = CInt(ch_Teki1_1_Px(56) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(56) + 3.6 * ch_Teki1_1_Rt1_3(56) + 3 * ch_Teki1_1_Rt1_4(56) + 35 + 10)
-			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - 5 - 19 - 27 - ch_Teki1_1_V8_Val0_0_0_MAX + 150
+			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - 5 - 19 - 27 - 47 + 150
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dx(Kazu1) = 8
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dy(Kazu1) = 8
 			ch_Teki1_1_56_St2_V4_Tw_Enk_Val0_0_0_dr(Kazu1) = Math.PI / 2

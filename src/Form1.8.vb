@@ -114,7 +114,7 @@ Partial Public Class Form1
                         ch_jiki1_Ray2_ww1_x(k) = ch_Jiki1_1_Px + 10
                         ch_jiki1_Ray2_ww1_y(k) = ch_Jiki1_1_Py + 50
                     End If
-                    If k = 1 Or k = 3 Or k = 5 Or k = 7 Or k = 9 Or k = 11 Or k = 13 Or k = 15 Or k = 17 Or k = 19 Or k = 21 Or k = 23 Or k = 25 Or k = 27 Or k = 29 Or k = 31 Or k = 33 Or k = 35 Or k = 37 Or k = 39 Or k = 41 Or k = 43 Or k = 45 Or k = ch_Teki1_1_V8_Val0_0_0_MAX Or k = 49 Or k = 51 Or k = 53 Or k = 55 Or k = 57 Then
+                    If k = 1 Or k = 3 Or k = 5 Or k = 7 Or k = 9 Or k = 11 Or k = 13 Or k = 15 Or k = 17 Or k = 19 Or k = 21 Or k = 23 Or k = 25 Or k = 27 Or k = 29 Or k = 31 Or k = 33 Or k = 35 Or k = 37 Or k = 39 Or k = 41 Or k = 43 Or k = 45 Or k = 47 Or k = 49 Or k = 51 Or k = 53 Or k = 55 Or k = 57 Then
                         ch_jiki1_Ray2_ww1_x(k) = ch_Jiki1_1_Px + 40
                         ch_jiki1_Ray2_ww1_y(k) = ch_Jiki1_1_Py + 50
                     End If
@@ -149,7 +149,7 @@ Partial Public Class Form1
                             ch_jiki1_Ray2_ww1_x(k) = ch_Jiki1_1_Px + 10
                             ch_jiki1_Ray2_ww1_y(k) = ch_Jiki1_1_Py + 50
                         End If
-                        If k = 1 Or k = 3 Or k = 5 Or k = 7 Or k = 9 Or k = 11 Or k = 13 Or k = 15 Or k = 17 Or k = 19 Or k = 21 Or k = 23 Or k = 25 Or k = 27 Or k = 29 Or k = 31 Or k = 33 Or k = 35 Or k = 37 Or k = 39 Or k = 41 Or k = 43 Or k = 45 Or k = ch_Teki1_1_V8_Val0_0_0_MAX Or k = 49 Or k = 51 Or k = 53 Or k = 55 Or k = 57 Then
+                        If k = 1 Or k = 3 Or k = 5 Or k = 7 Or k = 9 Or k = 11 Or k = 13 Or k = 15 Or k = 17 Or k = 19 Or k = 21 Or k = 23 Or k = 25 Or k = 27 Or k = 29 Or k = 31 Or k = 33 Or k = 35 Or k = 37 Or k = 39 Or k = 41 Or k = 43 Or k = 45 Or k = 47 Or k = 49 Or k = 51 Or k = 53 Or k = 55 Or k = 57 Then
                             ch_jiki1_Ray2_ww1_x(k) = ch_Jiki1_1_Px + 40
                             ch_jiki1_Ray2_ww1_y(k) = ch_Jiki1_1_Py + 50
                         End If
@@ -195,7 +195,7 @@ Partial Public Class Form1
                         ' frame it was launched on; from St = j + 21 it keeps the Dr it reached
                         ' and only Dr2 follows the enemy.
                         If bl_Ray2_ww1_St(k) >= 0 + j And bl_Ray2_ww1_St(k) <= 20 + j Then
-                            If k = 1 Or k = 3 Or k = 5 Or k = 7 Or k = 9 Or k = 11 Or k = 13 Or k = 15 Or k = 17 Or k = 19 Or k = 21 Or k = 23 Or k = 25 Or k = 27 Or k = 29 Or k = 31 Or k = 33 Or k = 35 Or k = 37 Or k = 39 Or k = 41 Or k = 43 Or k = 45 Or k = ch_Teki1_1_V8_Val0_0_0_MAX Or k = 49 Or k = 51 Or k = 53 Or k = 55 Or k = 56 Then
+                            If k = 1 Or k = 3 Or k = 5 Or k = 7 Or k = 9 Or k = 11 Or k = 13 Or k = 15 Or k = 17 Or k = 19 Or k = 21 Or k = 23 Or k = 25 Or k = 27 Or k = 29 Or k = 31 Or k = 33 Or k = 35 Or k = 37 Or k = 39 Or k = 41 Or k = 43 Or k = 45 Or k = 47 Or k = 49 Or k = 51 Or k = 53 Or k = 55 Or k = 56 Then
                                 ' Odd lanes turn by -0.1208 rad a frame and even lanes by +0.1208,
                                 ' so paired beams curve out to opposite sides; k = 56 turns with
                                 ' the odd set and k = 57 with the even set. Starting from π, 21
@@ -498,14 +498,13 @@ Partial Public Class Form1
 
                     ch_Jiki1_1_Bakuhatuen1_1_0_x(k) = ch_Jiki1_1_Px + 25
                     ch_Jiki1_1_Bakuhatuen1_1_0_y(k) = ch_Jiki1_1_Py + 30
-                    ' With n = ch_Teki1_1_Bakuhatuen1_1_0_MAX, each component ranges from -(n - 1)
-                    ' - 8 to (n - 1) - 8; Next throws for a negative n.
+                    ' Each component ranges from -63 - 8 to 63 - 8.
                     ch_Jiki1_1_Bakuhatuen1_1_0_dx(k) = _
-                    (rnd5.Next(ch_Teki1_1_Bakuhatuen1_1_0_MAX) - _
-                    rnd5.Next(ch_Teki1_1_Bakuhatuen1_1_0_MAX)) - 8
+                    (rnd5.Next(64) - _
+                    rnd5.Next(64)) - 8
                     ch_Jiki1_1_Bakuhatuen1_1_0_dy(k) = _
-                    (rnd5.Next(ch_Teki1_1_Bakuhatuen1_1_0_MAX) - _
-                    rnd5.Next(ch_Teki1_1_Bakuhatuen1_1_0_MAX)) - 8
+                    (rnd5.Next(64) - _
+                    rnd5.Next(64)) - 8
                     ch_Jiki1_1_Bakuhatuen1_1_0_active(k) = 1
                 End If
             End If

@@ -50,7 +50,7 @@ Partial Public Class Form1
                 ' result is rounded to Integer on assignment.
                 ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_x(Kazu1) = ch_Teki1_1_Px(56) - (35 + 30) - (30 + 50) - 0.7 * ch_Teki1_1_Rt1_2(56) - 3.6 * ch_Teki1_1_Rt1_3(56) - 3 * ch_Teki1_1_Rt1_4(56) - 5.7 * ch_Teki1_1_Rt1_5(56) - 10
                 ' The constants net to Py(56) - 27 (-24 - 27 - 47 + 36 + 35).
-                ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - (5 + 14 + 5) - (5 + 14 + 8) - ch_Teki1_1_V8_Val0_0_0_MAX + (5 + 31) + 35
+                ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - (5 + 14 + 5) - (5 + 14 + 8) - 47 + (5 + 31) + 35
                 ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_dx(Kazu1) = 8
                 ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_dy(Kazu1) = 8
                 ' 180 degrees gives a cosine of -1, so the shot first moves straight left.
@@ -63,7 +63,7 @@ Partial Public Class Form1
                 ' Right slots mirror the left ones, starting at Px(56) + 175 (-65 + 80 + 160) plus
                 ' the same weighted terms.
                 ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_x(Kazu1) = ch_Teki1_1_Px(56) - (35 + 30) + (30 + 50) + 0.7 * ch_Teki1_1_Rt1_2(56) + 3.6 * ch_Teki1_1_Rt1_3(56) + 3 * ch_Teki1_1_Rt1_4(56) + 5.7 * ch_Teki1_1_Rt1_5(56) + 160
-                ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - (5 + 14 + 5) - (5 + 14 + 8) - ch_Teki1_1_V8_Val0_0_0_MAX + (5 + 31) + 35
+                ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - (5 + 14 + 5) - (5 + 14 + 8) - 47 + (5 + 31) + 35
                 ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_dx(Kazu1) = 8
                 ch_Teki1_1_56_St2_V2_Yw_Enk_Val0_0_0_dy(Kazu1) = 8
                 ' 0 degrees makes the shot first move straight right.
@@ -270,7 +270,7 @@ Partial Public Class Form1
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_x(Kazu1) = ch_Teki1_1_Px(56) - (20 + 5) - (30 + 10) - 0.7 * ch_Teki1_1_Rt1_2(56) - 3.6 * ch_Teki1_1_Rt1_3(56) - 3 * ch_Teki1_1_Rt1_4(56) - 1.3 * ch_Teki1_1_Rt1_5(56) + (20 + 15) - (20 + 10)
                 ' Bw shots start at Py(56) - 156 (-24 - 27 - 47 - 48 - 10), well above the Yw
                 ' launch height.
-                ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - (5 + 14 + 5) - (5 + 14 + 8) - ch_Teki1_1_V8_Val0_0_0_MAX - (20 + 16 + 12) - 10
+                ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - (5 + 14 + 5) - (5 + 14 + 8) - 47 - (20 + 16 + 12) - 10
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_dx(Kazu1) = 8
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_dy(Kazu1) = 8
                 ' 270 degrees gives a sine of -1, so both sides start moving up.
@@ -281,7 +281,7 @@ Partial Public Class Form1
             If Kazu1 >= 10 And Kazu1 <= 19 Then
 
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_x(Kazu1) = ch_Teki1_1_Px(56) - (20 + 5) + (30 + 10) + 0.7 * ch_Teki1_1_Rt1_2(56) + 3.6 * ch_Teki1_1_Rt1_3(56) + 3 * ch_Teki1_1_Rt1_4(56) + 1.3 * ch_Teki1_1_Rt1_5(56) + (20 + 15) + (20 + 10)
-                ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - (5 + 14 + 5) - (5 + 14 + 8) - ch_Teki1_1_V8_Val0_0_0_MAX - (20 + 16 + 12) - 10
+                ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - (5 + 14 + 5) - (5 + 14 + 8) - 47 - (20 + 16 + 12) - 10
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_dx(Kazu1) = 8
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_dy(Kazu1) = 8
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_0_dr(Kazu1) = 270 * Math.PI / 180
@@ -461,7 +461,7 @@ Partial Public Class Form1
                 ' offset, and right x nets to Px(56) + 20 plus them. These shots start closer to
                 ' the enemy than group 0_0_0's.
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_x(Kazu1) = ch_Teki1_1_Px(56) - (20 + 5) - (30 + 10) - 0.7 * ch_Teki1_1_Rt1_2(56) - 3.6 * ch_Teki1_1_Rt1_3(56) - 3 * ch_Teki1_1_Rt1_4(56) - 1.3 * ch_Teki1_1_Rt1_5(56) + (20 + 15) + (20 + 10)
-                ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(Kazu1) = ch_Teki1_1_Py(56) - (5 + 14 + 5) - (5 + 14 + 8) - ch_Teki1_1_V8_Val0_0_0_MAX - (20 + 16 + 12) - 10
+                ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(Kazu1) = ch_Teki1_1_Py(56) - (5 + 14 + 5) - (5 + 14 + 8) - 47 - (20 + 16 + 12) - 10
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_dx(Kazu1) = 8
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_dy(Kazu1) = 8
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_dr(Kazu1) = 270 * Math.PI / 180
@@ -471,7 +471,7 @@ Partial Public Class Form1
             If Kazu1 >= 10 And Kazu1 <= 19 Then
 
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_x(Kazu1) = ch_Teki1_1_Px(56) - (20 + 5) + (30 + 10) + 0.7 * ch_Teki1_1_Rt1_2(56) + 3.6 * ch_Teki1_1_Rt1_3(56) + 3 * ch_Teki1_1_Rt1_4(56) + 1.3 * ch_Teki1_1_Rt1_5(56) + (20 + 15) - (20 + 10)
-                ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(Kazu1) = ch_Teki1_1_Py(56) - (5 + 14 + 5) - (5 + 14 + 8) - ch_Teki1_1_V8_Val0_0_0_MAX - (20 + 16 + 12) - 10
+                ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_y(Kazu1) = ch_Teki1_1_Py(56) - (5 + 14 + 5) - (5 + 14 + 8) - 47 - (20 + 16 + 12) - 10
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_dx(Kazu1) = 8
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_dy(Kazu1) = 8
                 ch_Teki1_1_56_St2_V2_Bw_Enk_Val0_0_1_dr(Kazu1) = 270 * Math.PI / 180

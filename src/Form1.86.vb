@@ -252,7 +252,7 @@ Partial Public Class Form1
             If (m_Back_No = 4) Then
                 ' Spawn x is Px(56) - 42 - Rt1_2(56) * 2.5, and spawn y is Py(56) + 23.
                 ch_Teki1_1_56_St4_V3_Val0_0_0_x(Kazu1) = CInt(ch_Teki1_1_Px(56) - 50 - 65 - ch_Teki1_1_Rt1_2(56) * 2.5 + 60 + 13)
-                ch_Teki1_1_56_St4_V3_Val0_0_0_y(Kazu1) = CInt(ch_Teki1_1_Py(56) - 50 - 49 + 60 + 62)
+                ch_Teki1_1_56_St4_V3_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - 50 - 49 + 60 + 62
 
                 If (Kazu1 >= 0 And Kazu1 <= 29) Then
                     ch_Teki1_1_56_St4_V3_Val0_0_0_dx(Kazu1) = 10

@@ -125,7 +125,7 @@ Partial Public Class Form1
 			' Position and speed are set only on stages 4 and 5. Set checks the stage before
 			' calling here.
 			If m_Back_No = 4 Then
-				ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(Kazu1) = CInt(ch_Teki1_1_Px(56) + 10 + 166)
+				ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(Kazu1) = ch_Teki1_1_Px(56) + 10 + 166
 				ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(Kazu1) = ch_Teki1_1_Py(56) + 15 - 30
 				If Kazu1 >= 0 And Kazu1 <= 119 Then
 					ch_Teki1_1_56_St4_V20_En6_Val0_0_1_dx(Kazu1) = 10
@@ -134,7 +134,7 @@ Partial Public Class Form1
 			End If
 			If m_Back_No = 5 Then
 				ch_Teki1_1_56_St4_V20_En6_Val0_0_1_x(Kazu1) = CInt(ch_Teki1_1_Px(56) - 45 + 60 + 0.9 * (ch_Teki1_1_Rt1_2(56)) + 2.3 * (ch_Teki1_1_Rt1_3(56)) + 4.9 * (ch_Teki1_1_Rt1_4(56)) + 55)
-				ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(Kazu1) = CInt(ch_Teki1_1_Py(56) - 10 - 36 - 55 - 109 + 75)
+				ch_Teki1_1_56_St4_V20_En6_Val0_0_1_y(Kazu1) = ch_Teki1_1_Py(56) - 10 - 36 - 55 - 109 + 75
 				If Kazu1 >= 0 And Kazu1 <= 119 Then
 					ch_Teki1_1_56_St4_V20_En6_Val0_0_1_dx(Kazu1) = 10
 					ch_Teki1_1_56_St4_V20_En6_Val0_0_1_dy(Kazu1) = 10
@@ -265,12 +265,12 @@ Partial Public Class Form1
 	Public Sub PutTeki1_1_56_St4_V36_Val0_0_0(ByVal Kazu1 As Integer)
 		If ch_Teki1_1_56_St4_V36_Val0_0_0_active(Kazu1) = 0 Then
 			If m_Back_No = 4 Then
-				ch_Teki1_1_56_St4_V36_Val0_0_0_x(Kazu1) = CInt(ch_Teki1_1_Px(56) + 10 - 90)
-				ch_Teki1_1_56_St4_V36_Val0_0_0_y(Kazu1) = CInt(ch_Teki1_1_Py(56) + 10)
+				ch_Teki1_1_56_St4_V36_Val0_0_0_x(Kazu1) = ch_Teki1_1_Px(56) + 10 - 90
+				ch_Teki1_1_56_St4_V36_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) + 10
 			End If
 			If m_Back_No = 5 Then
 				ch_Teki1_1_56_St4_V36_Val0_0_0_x(Kazu1) = CInt(ch_Teki1_1_Px(56) - 79 - 94 - 0.9 * (ch_Teki1_1_Rt1_2(56)) - 2.3 * (ch_Teki1_1_Rt1_3(56)) - 4.9 * (ch_Teki1_1_Rt1_4(56)) - 6.3 * (ch_Teki1_1_Rt1_5(56)) - 5.7 * (ch_Teki1_1_Rt1_6(56)) + 89)
-				ch_Teki1_1_56_St4_V36_Val0_0_0_y(Kazu1) = CInt(ch_Teki1_1_Py(56) - 10 - 36 - 55 - 109 + 91 + 40 + 26)
+				ch_Teki1_1_56_St4_V36_Val0_0_0_y(Kazu1) = ch_Teki1_1_Py(56) - 10 - 36 - 55 - 109 + 91 + 40 + 26
 			End If
 			If Kazu1 >= 0 And Kazu1 <= 35 Then
 				ch_Teki1_1_56_St4_V36_Val0_0_0_dx(Kazu1) = 16
@@ -374,12 +374,12 @@ Partial Public Class Form1
 	Public Sub PutTeki1_1_56_St4_V36_Val0_0_1(ByVal Kazu1 As Integer)
 		If ch_Teki1_1_56_St4_V36_Val0_0_1_active(Kazu1) = 0 Then
 			If m_Back_No = 4 Then
-				ch_Teki1_1_56_St4_V36_Val0_0_1_x(Kazu1) = CInt(ch_Teki1_1_Px(56) + 10 + 90)
-				ch_Teki1_1_56_St4_V36_Val0_0_1_y(Kazu1) = CInt(ch_Teki1_1_Py(56) + 10)
+				ch_Teki1_1_56_St4_V36_Val0_0_1_x(Kazu1) = ch_Teki1_1_Px(56) + 10 + 90
+				ch_Teki1_1_56_St4_V36_Val0_0_1_y(Kazu1) = ch_Teki1_1_Py(56) + 10
 			End If
 			If m_Back_No = 5 Then
 				ch_Teki1_1_56_St4_V36_Val0_0_1_x(Kazu1) = CInt(ch_Teki1_1_Px(56) - 79 + 94 + 0.9 * (ch_Teki1_1_Rt1_2(56)) + 2.3 * (ch_Teki1_1_Rt1_3(56)) + 4.9 * (ch_Teki1_1_Rt1_4(56)) + 6.3 * (ch_Teki1_1_Rt1_5(56)) + 5.7 * (ch_Teki1_1_Rt1_6(56)) + 89)
-				ch_Teki1_1_56_St4_V36_Val0_0_1_y(Kazu1) = CInt(ch_Teki1_1_Py(56) - 10 - 36 - 55 - 109 + 91 + 40 + 26)
+				ch_Teki1_1_56_St4_V36_Val0_0_1_y(Kazu1) = ch_Teki1_1_Py(56) - 10 - 36 - 55 - 109 + 91 + 40 + 26
 			End If
 			If Kazu1 >= 0 And Kazu1 <= 35 Then
 				ch_Teki1_1_56_St4_V36_Val0_0_1_dx(Kazu1) = 16

@@ -396,11 +396,9 @@ Partial Public Class Form1
 
                     ch_Teki1_1_56_Bakuhatuen1_1_0_x(i1) = ch_Teki1_1_Px(56) + 15
                     ch_Teki1_1_56_Bakuhatuen1_1_0_y(i1) = ch_Teki1_1_Py(56) + 15
-                    ' The spread is bounded by ch_Jiki1_1_Bakuhatuen1_1_0_MAX, not this pool's own
-                    ' MAX. Each axis is a difference in -(M-1)..(M-1), shifted by -8 toward up and
-                    ' left; M = 10 gives -17..1. A negative M makes Random.Next throw.
-                    ch_Teki1_1_56_Bakuhatuen1_1_0_dx(i1) = tr1.Next(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) - tr1.Next(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) - 8
-                    ch_Teki1_1_56_Bakuhatuen1_1_0_dy(i1) = tr1.Next(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) - tr1.Next(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) - 8
+                    ' Each axis is a difference in -127..127, shifted by -8 toward up and left.
+                    ch_Teki1_1_56_Bakuhatuen1_1_0_dx(i1) = tr1.Next(128) - tr1.Next(128) - 8
+                    ch_Teki1_1_56_Bakuhatuen1_1_0_dy(i1) = tr1.Next(128) - tr1.Next(128) - 8
                     ch_Teki1_1_56_Bakuhatuen1_1_0_active(i1) = 1
 
                 End If
@@ -468,8 +466,8 @@ Partial Public Class Form1
 
                     ch_Teki1_1_56_Bakuhatuen1_1_1_x(i1) = ch_Teki1_1_Px(56) + 15 - 200
                     ch_Teki1_1_56_Bakuhatuen1_1_1_y(i1) = ch_Teki1_1_Py(56) + 15 - 43
-                    ch_Teki1_1_56_Bakuhatuen1_1_1_dx(i1) = tr1.Next(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) - tr1.Next(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) - 8
-                    ch_Teki1_1_56_Bakuhatuen1_1_1_dy(i1) = tr1.Next(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) - tr1.Next(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) - 8
+                    ch_Teki1_1_56_Bakuhatuen1_1_1_dx(i1) = tr1.Next(128) - tr1.Next(128) - 8
+                    ch_Teki1_1_56_Bakuhatuen1_1_1_dy(i1) = tr1.Next(128) - tr1.Next(128) - 8
                     ch_Teki1_1_56_Bakuhatuen1_1_1_active(i1) = 1
 
                 End If
@@ -532,8 +530,8 @@ Partial Public Class Form1
                     ' Mirror of the 1_1_1 set, 200 px to the right.
                     ch_Teki1_1_56_Bakuhatuen1_1_2_x(i1) = ch_Teki1_1_Px(56) + 15 + 200
                     ch_Teki1_1_56_Bakuhatuen1_1_2_y(i1) = ch_Teki1_1_Py(56) + 15 - 43
-                    ch_Teki1_1_56_Bakuhatuen1_1_2_dx(i1) = tr1.Next(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) - tr1.Next(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) - 8
-                    ch_Teki1_1_56_Bakuhatuen1_1_2_dy(i1) = tr1.Next(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) - tr1.Next(ch_Jiki1_1_Bakuhatuen1_1_0_MAX) - 8
+                    ch_Teki1_1_56_Bakuhatuen1_1_2_dx(i1) = tr1.Next(128) - tr1.Next(128) - 8
+                    ch_Teki1_1_56_Bakuhatuen1_1_2_dy(i1) = tr1.Next(128) - tr1.Next(128) - 8
                     ch_Teki1_1_56_Bakuhatuen1_1_2_active(i1) = 1
 
                 End If

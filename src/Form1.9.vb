@@ -331,11 +331,10 @@ Partial Public Class Form1
         Next
     End Sub
     Public Sub PutTeki1_1(ti1_1 As Integer, ADD_DX As Integer, ADD_DY As Integer)
-        Dim DRd1_1 As System.Random = m_Teki1_1_PutRnd
         If ch_Teki1_1_Active(ti1_1) = 0 Then
             ' Random.Next(n) returns 0 to n - 1, so x falls between 0 and m_Screen_Width - 31. If m_Screen_Width is
             ' 30, x is always 0, and if m_Screen_Width is below 30, Next throws ArgumentOutOfRangeException.
-            ch_Teki1_1_Px(ti1_1) = DRd1_1.Next(m_Screen_Width - 30) '位置x座標
+            ch_Teki1_1_Px(ti1_1) = m_Teki1_1_PutRnd.Next(m_Screen_Width - 30) '位置x座標
             ch_Teki1_1_Py(ti1_1) = -500 '位置y座標
             ch_Teki1_1_Dx(ti1_1) = ADD_DX '移動スピード(基本数値)
             ch_Teki1_1_Dy(ti1_1) = ADD_DY '移動スピード(基本数値)

@@ -126,7 +126,7 @@ Partial Public Class Form1
             If (ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_0_cnt = 180) Then
                 PutTeki1_1_Toujyou_56_St1_V5_Val0_0_0(45)
                 PutTeki1_1_Toujyou_56_St1_V5_Val0_0_0(46)
-                PutTeki1_1_Toujyou_56_St1_V5_Val0_0_0(ch_Teki1_1_V8_Val0_0_0_MAX)
+                PutTeki1_1_Toujyou_56_St1_V5_Val0_0_0(47)
                 PutTeki1_1_Toujyou_56_St1_V5_Val0_0_0(48)
                 PutTeki1_1_Toujyou_56_St1_V5_Val0_0_0(49)
             End If
@@ -319,7 +319,7 @@ Partial Public Class Form1
             If (ch_Teki1_1_Toujyou_56_St1_V5_Val0_0_1_cnt = 180) Then
                 PutTeki1_1_Toujyou_56_St1_V5_Val0_0_1(45)
                 PutTeki1_1_Toujyou_56_St1_V5_Val0_0_1(46)
-                PutTeki1_1_Toujyou_56_St1_V5_Val0_0_1(ch_Teki1_1_V8_Val0_0_0_MAX)
+                PutTeki1_1_Toujyou_56_St1_V5_Val0_0_1(47)
                 PutTeki1_1_Toujyou_56_St1_V5_Val0_0_1(48)
                 PutTeki1_1_Toujyou_56_St1_V5_Val0_0_1(49)
             End If

@@ -240,9 +240,7 @@ Partial Public Class Form1
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_0(44)
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_0(45)
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_0(46)
-                ' This constant equals 47, so the call fills slot 47 and completes the 42 to 48
-                ' fan. Changing the constant changes which slot this wave fires.
-                PutTeki1_1_Toujyou_56_St2_V7_Val0_0_0(ch_Teki1_1_V8_Val0_0_0_MAX)
+                PutTeki1_1_Toujyou_56_St2_V7_Val0_0_0(47)
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_0(48)
             End If
 
@@ -268,9 +266,7 @@ Partial Public Class Form1
 
             If ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_0_cnt = 180 Then
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_0(63)
-                ' This constant equals 64, so the call fills slot 64 of the 63 to 69 fan. Changing
-                ' the constant changes which slot this wave fires.
-                PutTeki1_1_Toujyou_56_St2_V7_Val0_0_0(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                PutTeki1_1_Toujyou_56_St2_V7_Val0_0_0(64)
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_0(65)
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_0(66)
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_0(67)

@@ -77,9 +77,7 @@ Partial Public Class Form1
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_1(44)
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_1(45)
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_1(46)
-                ' ch_Teki1_1_V8_Val0_0_0_MAX is 47, which keeps the 42 to 48 run unbroken.
-                ' Changing that constant would move this bullet to another slot.
-                PutTeki1_1_Toujyou_56_St2_V7_Val0_0_1(ch_Teki1_1_V8_Val0_0_0_MAX)
+                PutTeki1_1_Toujyou_56_St2_V7_Val0_0_1(47)
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_1(48)
             End If
             If ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_cnt = 140 Then
@@ -102,9 +100,7 @@ Partial Public Class Form1
             End If
             If ch_Teki1_1_Toujyou_56_St2_V7_Val0_0_1_cnt = 180 Then
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_1(63)
-                ' ch_Teki1_1_Bakuhatuen1_1_0_MAX is 64, which fills the 63 to 69 run. Its value is
-                ' tied to this wave in the same way.
-                PutTeki1_1_Toujyou_56_St2_V7_Val0_0_1(ch_Teki1_1_Bakuhatuen1_1_0_MAX)
+                PutTeki1_1_Toujyou_56_St2_V7_Val0_0_1(64)
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_1(65)
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_1(66)
                 PutTeki1_1_Toujyou_56_St2_V7_Val0_0_1(67)

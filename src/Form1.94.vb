@@ -488,7 +488,7 @@ Partial Public Class Form1
                                                               ((40 * Math.PI / 180) * 1.0) + (135 * Math.PI / 180)
         End If
         '* 8
-        If Kazu1 >= 63 And Kazu1 <= (ch_Teki1_1_V_Val1_1_0_MAX) Then
+        If Kazu1 >= 63 And Kazu1 <= 71 Then
             ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_dr(Kazu1) = ((10 * (Kazu1 - 63)) * Math.PI / 180) -
                                                               ((40 * Math.PI / 180) * 1.0) + (135 * Math.PI / 180)
         End If
@@ -601,7 +601,7 @@ Partial Public Class Form1
         '*　For ループを使う。
         '----------------------------------
         If ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_0_cnt = 140 Then
-            For Kazu1 = 63 To ch_Teki1_1_V_Val1_1_0_MAX
+            For Kazu1 = 63 To 71
                 '       Teki(Kazu1) を入れるか判定する。
                 PutTeki1_1_Toujyou_56_St3_V9_Val0_0_0(Kazu1)
             Next Kazu1

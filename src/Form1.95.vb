@@ -53,7 +53,7 @@ Partial Public Class Form1
             If Kazu1 >= 54 And Kazu1 <= 63 - 1 Then
                 ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_dr(Kazu1) = (10 * (Kazu1 - 54)) * Math.PI / 180 - 40 * Math.PI / 180 + 45 * Math.PI / 180
             End If
-            If Kazu1 >= 63 And Kazu1 <= ch_Teki1_1_V_Val1_1_0_MAX Then
+            If Kazu1 >= 63 And Kazu1 <= 72 - 1 Then
                 ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_dr(Kazu1) = (10 * (Kazu1 - 63)) * Math.PI / 180 - 40 * Math.PI / 180 + 45 * Math.PI / 180
             End If
             If Kazu1 >= 72 And Kazu1 <= 81 - 1 Then
@@ -118,7 +118,7 @@ Partial Public Class Form1
                 Next
             End If
             If ch_Teki1_1_Toujyou_56_St3_V9_Val0_0_1_cnt = 140 Then
-                For i As Integer = 63 To ch_Teki1_1_V_Val1_1_0_MAX
+                For i As Integer = 63 To 72 - 1
                     PutTeki1_1_Toujyou_56_St3_V9_Val0_0_1(i)
                 Next
             End If

@@ -116,17 +116,17 @@ Partial Public Class Form1
 
                 ' This ring starts 68 pixels left of the launch point plus 10; the _1 ring starts
                 ' 68 to the right.
-                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_x(Kazu1) = CInt(ch_Teki1_1_Toujyou_Px(2) + 10 - 68)
+                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_x(Kazu1) = ch_Teki1_1_Toujyou_Px(2) + 10 - 68
 
-                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(Kazu1) = CInt(ch_Teki1_1_Toujyou_Py(2) + 10)
+                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(Kazu1) = ch_Teki1_1_Toujyou_Py(2) + 10
 
             End If
 
             If m_Back_No = 5 Then
 
-                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_x(Kazu1) = CInt(ch_Teki1_1_Toujyou_Px(4) + 10 - 68)
+                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_x(Kazu1) = ch_Teki1_1_Toujyou_Px(4) + 10 - 68
 
-                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(Kazu1) = CInt(ch_Teki1_1_Toujyou_Py(4) + 10)
+                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_0_y(Kazu1) = ch_Teki1_1_Toujyou_Py(4) + 10
 
             End If
 
@@ -310,17 +310,17 @@ Partial Public Class Form1
 
             If m_Back_No = 3 Then
 
-                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_x(Kazu1) = CInt(ch_Teki1_1_Toujyou_Px(2) + 10 + 68)
+                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_x(Kazu1) = ch_Teki1_1_Toujyou_Px(2) + 10 + 68
 
-                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(Kazu1) = CInt(ch_Teki1_1_Toujyou_Py(2) + 10)
+                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(Kazu1) = ch_Teki1_1_Toujyou_Py(2) + 10
 
             End If
 
             If m_Back_No = 5 Then
 
-                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_x(Kazu1) = CInt(ch_Teki1_1_Toujyou_Px(4) + 10 + 68)
+                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_x(Kazu1) = ch_Teki1_1_Toujyou_Px(4) + 10 + 68
 
-                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(Kazu1) = CInt(ch_Teki1_1_Toujyou_Py(4) + 10)
+                ch_Teki1_1_Toujyou_56_St3_V60_Val0_0_1_y(Kazu1) = ch_Teki1_1_Toujyou_Py(4) + 10
 
             End If
 
@@ -445,7 +445,7 @@ Partial Public Class Form1
 
                 If m_GameTime >= 1 And m_GameTime <= 180 Then
 
-                    g.DrawImage(PicJikiSelect00.Image, 0, 0, 800, 600)
+                    g.DrawImage(PicJikiSelect00.Image, 0, 0, m_Screen_Width, m_Screen_Height)
 
                 End If
 
@@ -454,7 +454,7 @@ Partial Public Class Form1
                     ' Shrinks toward the centre while keeping 4:3. At k = m_GameTime - 181 the
                     ' offset is (20k, 15k) and the size is (800 - 40k, 600 - 30k), reaching 0 by
                     ' 40 at k = 20.
-                    g.DrawImage(PicJikiSelect00.Image, 4 * 5 * (m_GameTime - 181), 3 * 5 * (m_GameTime - 181), 800 - 4 * 2 * 5 * (m_GameTime - 181), 600 - 3 * 2 * 5 * (m_GameTime - 181))
+                    g.DrawImage(PicJikiSelect00.Image, 4 * 5 * (m_GameTime - 181), 3 * 5 * (m_GameTime - 181), m_Screen_Width - 4 * 2 * 5 * (m_GameTime - 181), m_Screen_Height - 3 * 2 * 5 * (m_GameTime - 181))
 
                 End If
 
@@ -473,11 +473,11 @@ Partial Public Class Form1
 
                 If m_GameTime >= 1 And m_GameTime <= 150 Then
 
-                    If m_Jiki_No = 1 Then g.DrawImage(PicJikiSelect01.Image, 0, 0, 800, 600)
+                    If m_Jiki_No = 1 Then g.DrawImage(PicJikiSelect01.Image, 0, 0, m_Screen_Width, m_Screen_Height)
 
-                    If m_Jiki_No = 2 Then g.DrawImage(PicJikiSelect02.Image, 0, 0, 800, 600)
+                    If m_Jiki_No = 2 Then g.DrawImage(PicJikiSelect02.Image, 0, 0, m_Screen_Width, m_Screen_Height)
 
-                    If m_Jiki_No = 3 Then g.DrawImage(PicJikiSelect03.Image, 0, 0, 800, 600)
+                    If m_Jiki_No = 3 Then g.DrawImage(PicJikiSelect03.Image, 0, 0, m_Screen_Width, m_Screen_Height)
 
                 End If
 
@@ -485,11 +485,11 @@ Partial Public Class Form1
 
                     ' Same 4:3 shrink as the background, starting 30 frames earlier. At frame 170
                     ' the panel is 40 by 30.
-                    If m_Jiki_No = 1 Then g.DrawImage(PicJikiSelect01.Image, 4 * 5 * (m_GameTime - 151), 3 * 5 * (m_GameTime - 151), 800 - 4 * 2 * 5 * (m_GameTime - 151), 600 - 3 * 2 * 5 * (m_GameTime - 151))
+                    If m_Jiki_No = 1 Then g.DrawImage(PicJikiSelect01.Image, 4 * 5 * (m_GameTime - 151), 3 * 5 * (m_GameTime - 151), m_Screen_Width - 4 * 2 * 5 * (m_GameTime - 151), m_Screen_Height - 3 * 2 * 5 * (m_GameTime - 151))
 
-                    If m_Jiki_No = 2 Then g.DrawImage(PicJikiSelect02.Image, 4 * 5 * (m_GameTime - 151), 3 * 5 * (m_GameTime - 151), 800 - 4 * 2 * 5 * (m_GameTime - 151), 600 - 3 * 2 * 5 * (m_GameTime - 151))
+                    If m_Jiki_No = 2 Then g.DrawImage(PicJikiSelect02.Image, 4 * 5 * (m_GameTime - 151), 3 * 5 * (m_GameTime - 151), m_Screen_Width - 4 * 2 * 5 * (m_GameTime - 151), m_Screen_Height - 3 * 2 * 5 * (m_GameTime - 151))
 
-                    If m_Jiki_No = 3 Then g.DrawImage(PicJikiSelect03.Image, 4 * 5 * (m_GameTime - 151), 3 * 5 * (m_GameTime - 151), 800 - 4 * 2 * 5 * (m_GameTime - 151), 600 - 3 * 2 * 5 * (m_GameTime - 151))
+                    If m_Jiki_No = 3 Then g.DrawImage(PicJikiSelect03.Image, 4 * 5 * (m_GameTime - 151), 3 * 5 * (m_GameTime - 151), m_Screen_Width - 4 * 2 * 5 * (m_GameTime - 151), m_Screen_Height - 3 * 2 * 5 * (m_GameTime - 151))
 
                 End If
 

@@ -22,18 +22,18 @@ Partial Public Class Form1
                     If (ch_Teki1_1_V3_Val0_0_1_active(i, j) = 1 AndAlso ch_Teki1_1_V3_Val0_0_1_bonbon(i, j) = 0) Then
 
                         If (m_Back_No = 4) Then
-                            Dim g As Drawing2D.Matrix = New Drawing2D.Matrix
+                            Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
                             ' The angle is the heading in degrees minus 90, rounded by CInt. For
                             ' example, dr = PI/2 gives 0 (unrotated), dr = 0 gives -90, and dr =
                             ' 0.01 gives -89.43, which rounds to -89. The pivot (x + 5, y + 5) is
                             ' the centre of every sprite rectangle below, so the sprite turns in
                             ' place.
-                            g.RotateAt(CInt(-90 + (ch_Teki1_1_V3_Val0_0_1_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V3_Val0_0_1_x(i, j) + 5, ch_Teki1_1_V3_Val0_0_1_y(i, j) + 5))
+                            mtx.RotateAt(CInt(-90 + (ch_Teki1_1_V3_Val0_0_1_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V3_Val0_0_1_x(i, j) + 5, ch_Teki1_1_V3_Val0_0_1_y(i, j) + 5))
                             ' A new Graphics is made for each enemy, and assigning Transform
                             ' replaces the matrix rather than multiplying it. One enemy's rotation
                             ' therefore never carries into the next.
                             Dim GrDC As Graphics = Graphics.FromImage(CanvasWork)
-                            GrDC.Transform = g
+                            GrDC.Transform = mtx
 
                             ' A 16x50 box at (x - 3, y - 20) has its centre at (x + 5, y + 5), the
                             ' rotation pivot. Source and destination are the same size, so the
@@ -62,7 +62,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_V3_Val0_0_1_stf(i, j) = 0
                             End If
                             GrDC.Dispose()
-                            g.Dispose()
+                            mtx.Dispose()
                         End If
 
                     End If
@@ -74,10 +74,10 @@ Partial Public Class Form1
                     If (ch_Teki1_1_V3_Val0_0_1_active(i, j) = 1 AndAlso ch_Teki1_1_V3_Val0_0_1_bonbon(i, j) = 0) Then
 
                         If (m_Back_No = 4) Then
-                            Dim g As Drawing2D.Matrix = New Drawing2D.Matrix
-                            g.RotateAt(CInt(-90 + (ch_Teki1_1_V3_Val0_0_1_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V3_Val0_0_1_x(i, j) + 5, ch_Teki1_1_V3_Val0_0_1_y(i, j) + 5))
+                            Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                            mtx.RotateAt(CInt(-90 + (ch_Teki1_1_V3_Val0_0_1_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V3_Val0_0_1_x(i, j) + 5, ch_Teki1_1_V3_Val0_0_1_y(i, j) + 5))
                             Dim GrDC As Graphics = Graphics.FromImage(CanvasWork)
-                            GrDC.Transform = g
+                            GrDC.Transform = mtx
 
                             ' An 18x56 box at (x - 4, y - 23) is also centred on (x + 5, y + 5).
                             GrDC.DrawImage(PicSt4_Ktf4_2_Val01.Image _
@@ -97,7 +97,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_V3_Val0_0_1_stf(i, j) = 0
                             End If
                             GrDC.Dispose()
-                            g.Dispose()
+                            mtx.Dispose()
                         End If
 
                     End If
@@ -114,10 +114,10 @@ Partial Public Class Form1
                     If (ch_Teki1_1_V3_Val0_0_1_active(i, j) = 1 AndAlso ch_Teki1_1_V3_Val0_0_1_bonbon(i, j) = 0) Then
 
                         If (m_Back_No = 5) Then
-                            Dim g As Drawing2D.Matrix = New Drawing2D.Matrix
-                            g.RotateAt(CInt(-90 + (ch_Teki1_1_V3_Val0_0_1_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V3_Val0_0_1_x(i, j) + 5, ch_Teki1_1_V3_Val0_0_1_y(i, j) + 5))
+                            Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                            mtx.RotateAt(CInt(-90 + (ch_Teki1_1_V3_Val0_0_1_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V3_Val0_0_1_x(i, j) + 5, ch_Teki1_1_V3_Val0_0_1_y(i, j) + 5))
                             Dim GrDC As Graphics = Graphics.FromImage(CanvasWork)
-                            GrDC.Transform = g
+                            GrDC.Transform = mtx
 
                             ' A 24x60 box at (x - 7, y - 25) is centred on (x + 5, y + 5).
                             GrDC.DrawImage(PicSt5_S_Ktf3_0_1_Val1_0.Image _
@@ -138,7 +138,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_V3_Val0_0_1_stf(i, j) = 0
                             End If
                             GrDC.Dispose()
-                            g.Dispose()
+                            mtx.Dispose()
                         End If
 
                     End If
@@ -161,10 +161,10 @@ Partial Public Class Form1
                     If (ch_Teki1_1_V3_Val0_0_2_active(i, j) = 1 AndAlso ch_Teki1_1_V3_Val0_0_2_bonbon(i, j) = 0) Then
 
                         If (m_Back_No = 4) Then
-                            Dim g As Drawing2D.Matrix = New Drawing2D.Matrix
-                            g.RotateAt(CInt(-90 + (ch_Teki1_1_V3_Val0_0_2_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V3_Val0_0_2_x(i, j) + 5, ch_Teki1_1_V3_Val0_0_2_y(i, j) + 5))
+                            Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                            mtx.RotateAt(CInt(-90 + (ch_Teki1_1_V3_Val0_0_2_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V3_Val0_0_2_x(i, j) + 5, ch_Teki1_1_V3_Val0_0_2_y(i, j) + 5))
                             Dim GrDC As Graphics = Graphics.FromImage(CanvasWork)
-                            GrDC.Transform = g
+                            GrDC.Transform = mtx
 
                             GrDC.DrawImage(PicSt4_Ktf3_2_Val02.Image _
                                            , New Rectangle(New Point(ch_Teki1_1_V3_Val0_0_2_x(i, j) - 3, ch_Teki1_1_V3_Val0_0_2_y(i, j) - 20) _
@@ -183,7 +183,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_V3_Val0_0_2_stf(i, j) = 0
                             End If
                             GrDC.Dispose()
-                            g.Dispose()
+                            mtx.Dispose()
                         End If
 
                     End If
@@ -195,10 +195,10 @@ Partial Public Class Form1
                     If (ch_Teki1_1_V3_Val0_0_2_active(i, j) = 1 AndAlso ch_Teki1_1_V3_Val0_0_2_bonbon(i, j) = 0) Then
 
                         If (m_Back_No = 4) Then
-                            Dim g As Drawing2D.Matrix = New Drawing2D.Matrix
-                            g.RotateAt(CInt(-90 + (ch_Teki1_1_V3_Val0_0_2_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V3_Val0_0_2_x(i, j) + 5, ch_Teki1_1_V3_Val0_0_2_y(i, j) + 5))
+                            Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                            mtx.RotateAt(CInt(-90 + (ch_Teki1_1_V3_Val0_0_2_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V3_Val0_0_2_x(i, j) + 5, ch_Teki1_1_V3_Val0_0_2_y(i, j) + 5))
                             Dim GrDC As Graphics = Graphics.FromImage(CanvasWork)
-                            GrDC.Transform = g
+                            GrDC.Transform = mtx
 
                             GrDC.DrawImage(PicSt4_Ktf4_2_Val01.Image _
                                            , New Rectangle(New Point(ch_Teki1_1_V3_Val0_0_2_x(i, j) - 4, ch_Teki1_1_V3_Val0_0_2_y(i, j) - 23) _
@@ -217,7 +217,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_V3_Val0_0_2_stf(i, j) = 0
                             End If
                             GrDC.Dispose()
-                            g.Dispose()
+                            mtx.Dispose()
                         End If
 
                     End If
@@ -233,10 +233,10 @@ Partial Public Class Form1
                     If (ch_Teki1_1_V3_Val0_0_2_active(i, j) = 1 AndAlso ch_Teki1_1_V3_Val0_0_2_bonbon(i, j) = 0) Then
 
                         If (m_Back_No = 5) Then
-                            Dim g As Drawing2D.Matrix = New Drawing2D.Matrix
-                            g.RotateAt(CInt(-90 + (ch_Teki1_1_V3_Val0_0_2_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V3_Val0_0_2_x(i, j) + 5, ch_Teki1_1_V3_Val0_0_2_y(i, j) + 5))
+                            Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                            mtx.RotateAt(CInt(-90 + (ch_Teki1_1_V3_Val0_0_2_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V3_Val0_0_2_x(i, j) + 5, ch_Teki1_1_V3_Val0_0_2_y(i, j) + 5))
                             Dim GrDC As Graphics = Graphics.FromImage(CanvasWork)
-                            GrDC.Transform = g
+                            GrDC.Transform = mtx
 
                             GrDC.DrawImage(PicSt5_S_Ktf3_0_1_Val1_0.Image _
                                               , New Rectangle(New Point(ch_Teki1_1_V3_Val0_0_2_x(i, j) - 7, ch_Teki1_1_V3_Val0_0_2_y(i, j) - 25) _
@@ -256,7 +256,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_V3_Val0_0_2_stf(i, j) = 0
                             End If
                             GrDC.Dispose()
-                            g.Dispose()
+                            mtx.Dispose()
                         End If
 
                     End If
@@ -288,11 +288,11 @@ Partial Public Class Form1
 
                         ' Only this block draws for stage 1.
                         If (m_Back_No = 1) Then
-                            Dim g As Drawing2D.Matrix = New Drawing2D.Matrix
-                            g.RotateAt(CInt(-90 + (ch_Teki1_1_V4_Val0_0_0_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V4_Val0_0_0_x(i, j) + 5, ch_Teki1_1_V4_Val0_0_0_y(i, j) + 5))
+                            Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                            mtx.RotateAt(CInt(-90 + (ch_Teki1_1_V4_Val0_0_0_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V4_Val0_0_0_x(i, j) + 5, ch_Teki1_1_V4_Val0_0_0_y(i, j) + 5))
 
                             Dim GrDC As Graphics = Graphics.FromImage(CanvasWork)
-                            GrDC.Transform = g
+                            GrDC.Transform = mtx
 
                             ' A 6x30 box at (x + 2, y - 10) is centred on (x + 5, y + 5).
                             GrDC.DrawImage(PicVal3_1_0.Image _
@@ -314,7 +314,7 @@ Partial Public Class Form1
 
                             End If
                             GrDC.Dispose()
-                            g.Dispose()
+                            mtx.Dispose()
 
                         End If
 
@@ -329,10 +329,10 @@ Partial Public Class Form1
                     If (ch_Teki1_1_V4_Val0_0_0_active(i, j) = 1 AndAlso ch_Teki1_1_V4_Val0_0_0_bonbon(i, j) = 0) Then
 
                         If (m_Back_No = 2) Then
-                            Dim g As Drawing2D.Matrix = New Drawing2D.Matrix
-                            g.RotateAt(CInt(-90 + (ch_Teki1_1_V4_Val0_0_0_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V4_Val0_0_0_x(i, j) + 5, ch_Teki1_1_V4_Val0_0_0_y(i, j) + 5))
+                            Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                            mtx.RotateAt(CInt(-90 + (ch_Teki1_1_V4_Val0_0_0_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V4_Val0_0_0_x(i, j) + 5, ch_Teki1_1_V4_Val0_0_0_y(i, j) + 5))
                             Dim GrDC As Graphics = Graphics.FromImage(CanvasWork)
-                            GrDC.Transform = g
+                            GrDC.Transform = mtx
 
                             ' A 24x32 box at (x - 7, y - 11) is centred on (x + 5, y + 5).
                             GrDC.DrawImage(PicVal3_4_0.Image _
@@ -355,7 +355,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_V4_Val0_0_0_stf(i, j) = 0
                             End If
                             GrDC.Dispose()
-                            g.Dispose()
+                            mtx.Dispose()
                         End If
 
                     End If
@@ -378,10 +378,10 @@ Partial Public Class Form1
                     If (ch_Teki1_1_V5_Val0_0_0_active(i, j) = 1 AndAlso ch_Teki1_1_V5_Val0_0_0_bonbon(i, j) = 0) Then
 
                         If (m_Back_No = 1) Then
-                            Dim g As Drawing2D.Matrix = New Drawing2D.Matrix
-                            g.RotateAt(CInt(-90 + (ch_Teki1_1_V5_Val0_0_0_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V5_Val0_0_0_x(i, j) + 5, ch_Teki1_1_V5_Val0_0_0_y(i, j) + 5))
+                            Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                            mtx.RotateAt(CInt(-90 + (ch_Teki1_1_V5_Val0_0_0_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V5_Val0_0_0_x(i, j) + 5, ch_Teki1_1_V5_Val0_0_0_y(i, j) + 5))
                             Dim GrDC As Graphics = Graphics.FromImage(CanvasWork)
-                            GrDC.Transform = g
+                            GrDC.Transform = mtx
 
                             ' A 22x40 box at (x - 6, y - 15) is centred on (x + 5, y + 5).
                             GrDC.DrawImage(PicKtk0_1_Val01.Image _
@@ -405,7 +405,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_V5_Val0_0_0_stf(i, j) = 0
                             End If
                             GrDC.Dispose()
-                            g.Dispose()
+                            mtx.Dispose()
                         End If
 
                     End If
@@ -420,10 +420,10 @@ Partial Public Class Form1
 
                         If (m_Back_No = 3) Then
 
-                            Dim g As Drawing2D.Matrix = New Drawing2D.Matrix
-                            g.RotateAt(CInt(-90 + (ch_Teki1_1_V5_Val0_0_0_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V5_Val0_0_0_x(i, j) + 5, ch_Teki1_1_V5_Val0_0_0_y(i, j) + 5))
+                            Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                            mtx.RotateAt(CInt(-90 + (ch_Teki1_1_V5_Val0_0_0_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V5_Val0_0_0_x(i, j) + 5, ch_Teki1_1_V5_Val0_0_0_y(i, j) + 5))
                             Dim GrDC As Graphics = Graphics.FromImage(CanvasWork)
-                            GrDC.Transform = g
+                            GrDC.Transform = mtx
 
                             ' A 30x48 box at (x - 10, y - 19) is centred on (x + 5, y + 5).
                             GrDC.DrawImage(PicTeki1_0_13_Val01.Image _
@@ -443,7 +443,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_V5_Val0_0_0_stf(i, j) = 0
                             End If
                             GrDC.Dispose()
-                            g.Dispose()
+                            mtx.Dispose()
                         End If
 
                     End If
@@ -457,11 +457,11 @@ Partial Public Class Form1
                     If (ch_Teki1_1_V5_Val0_0_0_active(i, j) = 1 AndAlso ch_Teki1_1_V5_Val0_0_0_bonbon(i, j) = 0) Then
 
                         If (m_Back_No = 4) Then
-                            Dim g As Drawing2D.Matrix = New Drawing2D.Matrix
-                            g.RotateAt(CInt(-90 + (ch_Teki1_1_V5_Val0_0_0_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V5_Val0_0_0_x(i, j) + 5, ch_Teki1_1_V5_Val0_0_0_y(i, j) + 5))
+                            Dim mtx As Drawing2D.Matrix = New Drawing2D.Matrix
+                            mtx.RotateAt(CInt(-90 + (ch_Teki1_1_V5_Val0_0_0_dr(i, j) * 180 / Math.PI)), New Point(ch_Teki1_1_V5_Val0_0_0_x(i, j) + 5, ch_Teki1_1_V5_Val0_0_0_y(i, j) + 5))
 
                             Dim GrDC As Graphics = Graphics.FromImage(CanvasWork)
-                            GrDC.Transform = g
+                            GrDC.Transform = mtx
 
                             ' A 36x36 box at (x - 13, y - 13) is centred on (x + 5, y + 5).
                             GrDC.DrawImage(PicSt4_Ktf2_0_Val01.Image _
@@ -482,7 +482,7 @@ Partial Public Class Form1
                                 ch_Teki1_1_V5_Val0_0_0_stf(i, j) = 0
                             End If
                             GrDC.Dispose()
-                            g.Dispose()
+                            mtx.Dispose()
                         End If
 
                     End If
