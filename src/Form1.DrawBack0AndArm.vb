@@ -27,6 +27,7 @@ Partial Public Class Form1
                        New Rectangle(New Point(ch_Back4_0_0_Px, ch_Back4_0_0_Py - 600), New Size(400, 300)), _
                        New Rectangle(New Point(0, 0), New Size(400, 300)), _
                        GraphicsUnit.Pixel)
+        g0_0.Dispose()
 
         Dim g0_1 As Graphics
         g0_1 = System.Drawing.Graphics.FromImage(CanvasWork)
@@ -34,6 +35,7 @@ Partial Public Class Form1
                        New Rectangle(New Point(ch_Back4_0_0_Px, ch_Back4_0_0_Py - 300), New Size(400, 300)), _
                        New Rectangle(New Point(0, 300), New Size(400, 300)), _
                        GraphicsUnit.Pixel)
+        g0_1.Dispose()
 
         Dim g0_2 As Graphics
         g0_2 = System.Drawing.Graphics.FromImage(CanvasWork)
@@ -41,6 +43,7 @@ Partial Public Class Form1
                        New Rectangle(New Point(ch_Back4_0_0_Px, ch_Back4_0_0_Py), New Size(400, 300)), _
                        New Rectangle(New Point(0, 0), New Size(400, 300)), _
                        GraphicsUnit.Pixel)
+        g0_2.Dispose()
 
         Dim g0_3 As Graphics
         g0_3 = System.Drawing.Graphics.FromImage(CanvasWork)
@@ -48,6 +51,7 @@ Partial Public Class Form1
                        New Rectangle(New Point(ch_Back4_0_0_Px, ch_Back4_0_0_Py + 300), New Size(400, 300)), _
                        New Rectangle(New Point(0, 300), New Size(400, 300)), _
                        GraphicsUnit.Pixel)
+        g0_3.Dispose()
 
 
         '2P
@@ -57,6 +61,7 @@ Partial Public Class Form1
                        New Rectangle(New Point(ch_Back4_0_0_Px + 400, ch_Back4_0_0_Py - 600), New Size(400, 300)), _
                        New Rectangle(New Point(400, 0), New Size(400, 300)), _
                        GraphicsUnit.Pixel)
+        g1_0.Dispose()
 
         Dim g1_1 As Graphics
         g1_1 = System.Drawing.Graphics.FromImage(CanvasWork)
@@ -64,6 +69,7 @@ Partial Public Class Form1
                        New Rectangle(New Point(ch_Back4_0_0_Px + 400, ch_Back4_0_0_Py - 300), New Size(400, 300)), _
                        New Rectangle(New Point(400, 300), New Size(400, 300)), _
                        GraphicsUnit.Pixel)
+        g1_1.Dispose()
 
         Dim g1_2 As Graphics
         g1_2 = System.Drawing.Graphics.FromImage(CanvasWork)
@@ -71,6 +77,7 @@ Partial Public Class Form1
                        New Rectangle(New Point(ch_Back4_0_0_Px + 400, ch_Back4_0_0_Py), New Size(400, 300)), _
                        New Rectangle(New Point(400, 0), New Size(400, 300)), _
                        GraphicsUnit.Pixel)
+        g1_2.Dispose()
 
         Dim g1_3 As Graphics
         g1_3 = System.Drawing.Graphics.FromImage(CanvasWork)
@@ -78,6 +85,7 @@ Partial Public Class Form1
                        New Rectangle(New Point(ch_Back4_0_0_Px + 400, ch_Back4_0_0_Py + 300), New Size(400, 300)), _
                        New Rectangle(New Point(400, 300), New Size(400, 300)), _
                        GraphicsUnit.Pixel)
+        g1_3.Dispose()
 
 
     End Sub
@@ -88,27 +96,29 @@ Partial Public Class Form1
     ''' picture.
     ''' </summary>
     Public Sub Ptn_DrawBack0_0_0_a(ByVal CanvasWork As Bitmap, ByVal Img As Image)
+        Dim g As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px - 400, ch_Back0_0_3_Py - 600, 400, 300)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px - 400, ch_Back0_0_3_Py - 300, 400, 300)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px - 400, ch_Back0_0_3_Py, 400, 300)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px - 400, ch_Back0_0_3_Py + 300, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px - 400, ch_Back0_0_3_Py - 600, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px - 400, ch_Back0_0_3_Py - 300, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px - 400, ch_Back0_0_3_Py, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px - 400, ch_Back0_0_3_Py + 300, 400, 300)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 600, 400, 300)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px + 400, ch_Back0_0_3_Py - 600, 400, 300)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 300, 400, 300)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px + 400, ch_Back0_0_3_Py - 300, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 600, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px + 400, ch_Back0_0_3_Py - 600, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px, ch_Back0_0_3_Py - 300, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px + 400, ch_Back0_0_3_Py - 300, 400, 300)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px, ch_Back0_0_3_Py, 400, 300)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px + 400, ch_Back0_0_3_Py, 400, 300)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 300, 400, 300)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px + 400, ch_Back0_0_3_Py + 300, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px, ch_Back0_0_3_Py, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px + 400, ch_Back0_0_3_Py, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px, ch_Back0_0_3_Py + 300, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px + 400, ch_Back0_0_3_Py + 300, 400, 300)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px + 400 + 400, ch_Back0_0_3_Py - 600, 400, 300)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px + 400 + 400, ch_Back0_0_3_Py - 300, 400, 300)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px + 400 + 400, ch_Back0_0_3_Py, 400, 300)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_3_Px + 400 + 400, ch_Back0_0_3_Py + 300, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px + 400 + 400, ch_Back0_0_3_Py - 600, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px + 400 + 400, ch_Back0_0_3_Py - 300, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px + 400 + 400, ch_Back0_0_3_Py, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_3_Px + 400 + 400, ch_Back0_0_3_Py + 300, 400, 300)
 
+        g.Dispose()
     End Sub
 
     ''' <summary>
@@ -154,6 +164,8 @@ Partial Public Class Form1
                 ' The matrix is set on this Graphics object only, so the rotation applies to this
                 ' one arm and not to later draws on the canvas.
                 g0_2_0.DrawImage(PicBackEnd5_0_3.Image, ch_Back5_0_0_Px(2), ch_Back5_0_0_Py(2), 402, 588)
+                g0_2_0.Dispose()
+                mtrx0_2_0.Dispose()
 
 
                 '右腕
@@ -163,6 +175,8 @@ Partial Public Class Form1
                 g0_3_0 = System.Drawing.Graphics.FromImage(CanvasWork)
                 g0_3_0.Transform = mtrx0_3_0
                 g0_3_0.DrawImage(PicBackEnd5_0_3.Image, ch_Back5_0_0_Px(3), ch_Back5_0_0_Py(3), 402, 588)
+                g0_3_0.Dispose()
+                mtrx0_3_0.Dispose()
 
             End If
 
@@ -178,6 +192,8 @@ Partial Public Class Form1
                 g0_2_0 = System.Drawing.Graphics.FromImage(CanvasWork)
                 g0_2_0.Transform = mtrx0_2_0
                 g0_2_0.DrawImage(PicBackEnd5_0_3.Image, ch_Back5_0_0_Px(2), ch_Back5_0_0_Py(2), 402, 588)
+                g0_2_0.Dispose()
+                mtrx0_2_0.Dispose()
 
 
                 '右腕
@@ -187,6 +203,8 @@ Partial Public Class Form1
                 g0_3_0 = System.Drawing.Graphics.FromImage(CanvasWork)
                 g0_3_0.Transform = mtrx0_3_0
                 g0_3_0.DrawImage(PicBackEnd5_0_3.Image, ch_Back5_0_0_Px(3), ch_Back5_0_0_Py(3), 402, 588)
+                g0_3_0.Dispose()
+                mtrx0_3_0.Dispose()
 
             End If
 
@@ -208,6 +226,7 @@ Partial Public Class Form1
                 ' Everything below, including the arms, is drawn only when the object level is
                 ' zero or more.
                 If m_Back_Object_Level >= 0 Then
+                    Dim g As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
 
                     '親背景レイヤー(Lv0のスクロールする背景)描画
@@ -227,22 +246,26 @@ Partial Public Class Form1
                         ' The lower piece is drawn first, so the upper piece at y 226, 100 pixels
                         ' higher, overlaps it.
                         ge0_w_d_1.DrawImage(PicBack0_0_0_Waka_D_1_0_0.Image, 202, 326, 396, 160)
+                        ge0_w_d_1.Dispose()
 
                         '子のスクロールに隠れて見えなくなる物　描画
                         Dim ge0_branch_3 As Graphics
                         ge0_branch_3 = System.Drawing.Graphics.FromImage(CanvasWork)
                         ge0_branch_3.DrawImage(PicBack0_0_0_Bou0_0_3.Image, 354, 0, 92, 600)
+                        ge0_branch_3.Dispose()
                         Dim ge0_msk As Graphics
                         ge0_msk = System.Drawing.Graphics.FromImage(CanvasWork)
                         ' The mask spans x 189 to 611, which contains the branch drawn just before
                         ' it at x 354 to 446. Drawing the mask after the branch hides the branch,
                         ' and the upper piece drawn next goes over both.
                         ge0_msk.DrawImage(PicBack0_0_0_Mk0_0_0.Image, 189, 0, 422, 600)
+                        ge0_msk.Dispose()
 
                         '子のスクロール(親と合わせて動く背景)描画
                         Dim ge0_w_u_1 As Graphics
                         ge0_w_u_1 = System.Drawing.Graphics.FromImage(CanvasWork)
                         ge0_w_u_1.DrawImage(PicBack0_0_0_Waka_U_1_0_0.Image, 202, 226, 396, 160)
+                        ge0_w_u_1.Dispose()
 
 
                     End If
@@ -257,57 +280,61 @@ Partial Public Class Form1
                         ' together, so they keep the same offsets they had while still. At tick
                         ' 900 they sit 598 pixels below their still position.
                         ge0_w_d_1.DrawImage(PicBack0_0_0_Waka_D_1_0_0.Image, 202, 326 + 2 * (m_GameTime - 601), 396, 160)
+                        ge0_w_d_1.Dispose()
                         '子のスクロールに隠れて見えなくなる物　描画
                         Dim ge0_branch_3 As Graphics
                         ge0_branch_3 = System.Drawing.Graphics.FromImage(CanvasWork)
                         ge0_branch_3.DrawImage(PicBack0_0_0_Bou0_0_3.Image, 354, 0 + 2 * (m_GameTime - 601), 92, 600)
+                        ge0_branch_3.Dispose()
                         Dim ge0_msk As Graphics
                         ge0_msk = System.Drawing.Graphics.FromImage(CanvasWork)
                         ge0_msk.DrawImage(PicBack0_0_0_Mk0_0_0.Image, 189, 0 + 2 * (m_GameTime - 601), 422, 600)
+                        ge0_msk.Dispose()
 
                         '子のスクロール(親と合わせて動く背景)描画
                         Dim ge0_w_u_1 As Graphics
                         ge0_w_u_1 = System.Drawing.Graphics.FromImage(CanvasWork)
                         ge0_w_u_1.DrawImage(PicBack0_0_0_Waka_U_1_0_0.Image, 202, 226 + 2 * (m_GameTime - 601), 396, 160)
+                        ge0_w_u_1.Dispose()
                     End If
 
 
 
                     '枝用移動分岐物
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 1200, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 1200, 404, 164)
                     ' The lower branch pieces form two columns 800 pixels apart, at Px-202 and
                     ' Px+598. Each column has four rows 300 pixels apart, from Py-1200 to Py-300.
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 900, 404, 164)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 600, 404, 164)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 300, 404, 164)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 1200, 404, 164)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 900, 404, 164)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 600, 404, 164)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 300, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 900, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 600, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 300, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 1200, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 900, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 600, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 300, 404, 164)
 
 
                     '枝用左移動分岐物
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_1.Image, ch_Back0_0_1_Px, ch_Back0_0_1_Py - 600, 46, 600)
+                    g.DrawImage(PicBack0_0_0_Bou0_0_1.Image, ch_Back0_0_1_Px, ch_Back0_0_1_Py - 600, 46, 600)
                     ' The left rail is two 600-high strips, at Py-600 and Py, so it repeats every
                     ' 600 pixels of Py.
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_1.Image, ch_Back0_0_1_Px, ch_Back0_0_1_Py, 46, 600)
+                    g.DrawImage(PicBack0_0_0_Bou0_0_1.Image, ch_Back0_0_1_Px, ch_Back0_0_1_Py, 46, 600)
 
                     '枝用右移動分岐物
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_2.Image, ch_Back0_0_1_Px + 754, ch_Back0_0_1_Py - 600, 46, 600)
+                    g.DrawImage(PicBack0_0_0_Bou0_0_2.Image, ch_Back0_0_1_Px + 754, ch_Back0_0_1_Py - 600, 46, 600)
                     ' The right rail sits at Px+754, so its 46-pixel width ends at Px+800, the
                     ' same span as the branch columns.
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_2.Image, ch_Back0_0_1_Px + 754, ch_Back0_0_1_Py, 46, 600)
+                    g.DrawImage(PicBack0_0_0_Bou0_0_2.Image, ch_Back0_0_1_Px + 754, ch_Back0_0_1_Py, 46, 600)
 
                     '放射状軌道物
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164)
                     ' The upper pieces repeat the same grid 90 pixels higher than the lower ones.
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 900, 404, 164)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 600, 404, 164)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 300, 404, 164)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 1200, 404, 164)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 900, 404, 164)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 600, 404, 164)
-                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 300, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 900, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 600, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 300, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 1200, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 900, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 600, 404, 164)
+                    g.DrawImage(PicBack0_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 300, 404, 164)
 
                     '腕の移動
                     Move_Back_Arm0_0_0()
@@ -316,6 +343,7 @@ Partial Public Class Form1
                     Draw_Back_Arm0_0_0(CanvasWork)
 
 
+                    g.Dispose()
                 End If
 
             End If

@@ -36,6 +36,7 @@ Partial Public Class Form1
         ' earlier ones. The base columns scale PicBack4_0_0_Wk01 to 210x600 at Px+115 and Px+475,
         ' leaving 150 px between them, with copies at Py-600 and Py.
         If m_Back_No = 4 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
             '****背景****
             '奥スクロール
@@ -43,17 +44,17 @@ Partial Public Class Form1
 
             '基地
             '左上
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
                 Me.PicBack4_0_0_Wk01.Image, ch_Back4_0_2_Px + 295 - 180, ch_Back4_0_2_Py - 600, 210, 600)
             '左下
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
                 Me.PicBack4_0_0_Wk01.Image, ch_Back4_0_2_Px + 295 - 180, ch_Back4_0_2_Py, 210, 600)
 
             '右上
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
                 Me.PicBack4_0_0_Wk01.Image, ch_Back4_0_2_Px + 295 + 180, ch_Back4_0_2_Py - 600, 210, 600)
             '右下
-            Graphics.FromImage(CanvasWork).DrawImage(
+            g.DrawImage(
                 Me.PicBack4_0_0_Wk01.Image, ch_Back4_0_2_Px + 295 + 180, ch_Back4_0_2_Py, 210, 600)
 
 
@@ -62,17 +63,17 @@ Partial Public Class Form1
             If m_GameTime >= 201 And m_GameTime <= 228 Then
                 '現在の場所を基準の300pixel左上の720pixelを表示
                 '左上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_2.Image, ch_Back4_0_3_Px + (- 211) + 211 - 22, ch_Back4_0_3_Py - 600, 422, 600)
                 '左下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_3.Image, ch_Back4_0_3_Px + (- 211) + 211 - 22, ch_Back4_0_3_Py, 422, 600)
 
                 '右上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_2.Image, ch_Back4_0_3_Px + 800 - 211 - 211 + 22, ch_Back4_0_3_Py - 600, 422, 600)
                 '右下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_3.Image, ch_Back4_0_3_Px + 800 - 211 - 211 + 22, ch_Back4_0_3_Py, 422, 600)
 
             End If
@@ -83,17 +84,17 @@ Partial Public Class Form1
             If m_GameTime >= 229 And m_GameTime <= 418 Then
                 '現在の場所を基準の300pixel左上の720pixelを表示
                 '左上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_2.Image, ch_Back4_0_3_Px + (- 211) + 211 - 22 - (m_GameTime - 229), ch_Back4_0_3_Py - 600, 422, 600)
                 '左下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_3.Image, ch_Back4_0_3_Px + (- 211) + 211 - 22 - (m_GameTime - 229), ch_Back4_0_3_Py, 422, 600)
 
                 '右上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_2.Image, ch_Back4_0_3_Px + 800 - 211 - 211 + 22 + (m_GameTime - 229), ch_Back4_0_3_Py - 600, 422, 600)
                 '右下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_3.Image, ch_Back4_0_3_Px + 800 - 211 - 211 + 22 + (m_GameTime - 229), ch_Back4_0_3_Py, 422, 600)
                 'スピードアップ時はハイ
             End If
@@ -102,17 +103,17 @@ Partial Public Class Form1
             If m_GameTime >= 419 And m_GameTime <= 4800 Then
                 '現在の場所を基準の300pixel左上の720pixelを表示
                 '左上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_2.Image, ch_Back4_0_3_Px + (- 211), ch_Back4_0_3_Py - 600, 422, 600)
                 '左下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_3.Image, ch_Back4_0_3_Px + (- 211), ch_Back4_0_3_Py, 422, 600)
 
                 '右上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_2.Image, ch_Back4_0_3_Px + 800 - 211, ch_Back4_0_3_Py - 600, 422, 600)
                 '右下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_3.Image, ch_Back4_0_3_Px + 800 - 211, ch_Back4_0_3_Py, 422, 600)
 
             End If
@@ -123,17 +124,17 @@ Partial Public Class Form1
             If m_GameTime >= 4801 And m_GameTime <= 4989 Then
                 '現在の場所を基準の300pixel左上の720pixelを表示
                 '左上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_2.Image, ch_Back4_0_3_Px + (- 211) + (m_GameTime - 4801), ch_Back4_0_3_Py - 600, 422, 600)
                 '左下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_3.Image, ch_Back4_0_3_Px + (- 211) + (m_GameTime - 4801), ch_Back4_0_3_Py, 422, 600)
 
                 '右上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_2.Image, ch_Back4_0_3_Px + 800 - 211 - (m_GameTime - 4801), ch_Back4_0_3_Py - 600, 422, 600)
                 '右下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_3.Image, ch_Back4_0_3_Px + 800 - 211 - (m_GameTime - 4801), ch_Back4_0_3_Py, 422, 600)
 
 
@@ -143,20 +144,21 @@ Partial Public Class Form1
             If m_GameTime >= 4990 Then
                 '現在の場所を基準の300pixel左上の720pixelを表示
                 '左上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_2.Image, ch_Back4_0_3_Px + (- 211) + 211 - 22, ch_Back4_0_3_Py - 600, 422, 600)
                 '左下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_3.Image, ch_Back4_0_3_Px + (- 211) + 211 - 22, ch_Back4_0_3_Py, 422, 600)
 
                 '右上
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_2.Image, ch_Back4_0_3_Px + 800 - 211 - 211 + 22, ch_Back4_0_3_Py - 600, 422, 600)
                 '右下
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_3.Image, ch_Back4_0_3_Px + 800 - 211 - 211 + 22, ch_Back4_0_3_Py, 422, 600)
 
             End If
+            g.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -287,15 +289,17 @@ Partial Public Class Form1
 
         If m_Back_No = 1 Then
             For i As Integer = 0 To 2
-                Graphics.FromImage(CanvasWork).DrawImage(
+                Dim g As Graphics = Graphics.FromImage(CanvasWork)
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_2.Image,
                     ch_Back0_0_5_Ob_Px(i), ch_Back0_0_5_Ob_Py(i) - 600,
                     422, 600)
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack0_0_0_Mk0_0_3.Image,
                     ch_Back0_0_5_Ob_Px(i), ch_Back0_0_5_Ob_Py(i),
                     422, 600)
 
+                g.Dispose()
             Next i
             ' Called after the loop so its output lies over the obstacle columns; the m_Back_No 2
             ' and 3 routines call the same one.
@@ -309,15 +313,17 @@ Partial Public Class Form1
 
         If m_Back_No = 2 Then
             For i As Integer = 0 To 2
-                Graphics.FromImage(CanvasWork).DrawImage(
+                Dim g As Graphics = Graphics.FromImage(CanvasWork)
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_0.Image,
                     Me.ch_Back0_0_5_Ob_Px(i), Me.ch_Back0_0_5_Ob_Py(i) - 600,
                     400, 600)
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack1_0_0_Mk0_0_1.Image,
                     Me.ch_Back0_0_5_Ob_Px(i), Me.ch_Back0_0_5_Ob_Py(i),
                     400, 600)
 
+                g.Dispose()
             Next i
             Call Draw_St1_Base1_1_Hou1_1(CanvasWork)
         End If
@@ -330,16 +336,18 @@ Partial Public Class Form1
 
         If m_Back_No = 3 Then
             For i As Integer = 0 To 2
-                Graphics.FromImage(CanvasWork).DrawImage(
+                Dim g As Graphics = Graphics.FromImage(CanvasWork)
+                g.DrawImage(
                     Me.PicBack2_0_0_Mk0_0_0.Image,
                     Me.ch_Back0_0_5_Ob_Px(i), Me.ch_Back0_0_5_Ob_Py(i) - 600,
                     640, 600)
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                     Me.PicBack2_0_0_Mk0_0_1.Image,
                     Me.ch_Back0_0_5_Ob_Px(i), Me.ch_Back0_0_5_Ob_Py(i),
                     640, 600)
 
 
+                g.Dispose()
             Next i
             Call Draw_St1_Base1_1_Hou1_1(CanvasWork)
         End If
@@ -363,6 +371,7 @@ Partial Public Class Form1
         ' layers overlap, the outer one ends on top. Every strip is drawn twice, at Py-600 and at
         ' Py, covering 1200 px of height from one 600-tall source.
         If m_Back_No = 3 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
             '山間部手前
             'Stack2x
@@ -371,79 +380,79 @@ Partial Public Class Form1
             Dim MyRect1 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(0) + 372, ch_Back3_0_0_Oku_Scr01_1_Py(0) - 600), New Size(56, 600))
             '    (描く場所        , 上                   ,XXX    , 0,XXX      ,Width ,Height) 
 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect1, New Rectangle(New Point(372, 0), New Size(56, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect1, New Rectangle(New Point(372, 0), New Size(56, 600)), GraphicsUnit.Pixel)
             '右
             '     (描く場所        ,上             ,XXX        ,0,XXX     ,Width ,Height) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(0) + 372, ch_Back3_0_0_Oku_Scr01_1_Py(0)), New Size(56, 600)), New Rectangle(New Point(372, 0), New Size(56, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(0) + 372, ch_Back3_0_0_Oku_Scr01_1_Py(0)), New Size(56, 600)), New Rectangle(New Point(372, 0), New Size(56, 600)), GraphicsUnit.Pixel)
 
             'Stack2
             '左
             '     (描く場所        ,上              , X   , 0,X      ,W    ,H) 
             Dim MyRect2 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(1) + 372 - 116, ch_Back3_0_0_Oku_Scr01_1_Py(1) - 600), New Size(116, 600))
             '    (描く場所        ,上                    ,XXX    ,0,XXX      ,W            ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect2, New Rectangle(New Point(116 + 140, 0), New Size(116, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect2, New Rectangle(New Point(116 + 140, 0), New Size(116, 600)), GraphicsUnit.Pixel)
             '右
             '     (描く場所        ,上              ,X    ,0,X      ,W   ,H) 
             Dim MyRect3 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(1) + 372 - 116, ch_Back3_0_0_Oku_Scr01_1_Py(1)), New Size(116, 600))
             '    (描く場所        ,上                ,X   ,0,X     ,W           ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect3, New Rectangle(New Point(116 + 140, 0), New Size(116, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect3, New Rectangle(New Point(116 + 140, 0), New Size(116, 600)), GraphicsUnit.Pixel)
 
             '左
             '    (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
             Dim MyRect4 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(1) + 372 + 56, ch_Back3_0_0_Oku_Scr01_1_Py(1) - 600), New Size(56 + 60, 600))
             '   (描く場所        ,上              ,X    ,0,X      ,W          ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect4, New Rectangle(New Point(372 + 56, 0), New Size(56 + 60, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect4, New Rectangle(New Point(372 + 56, 0), New Size(56 + 60, 600)), GraphicsUnit.Pixel)
             '右
             '   (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
             Dim MyRect5 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(1) + 372 + 56, ch_Back3_0_0_Oku_Scr01_1_Py(1)), New Size(56 + 60, 600))
             '(描く場所        ,上                   ,X    ,0,X      ,W          ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect5, New Rectangle(New Point(372 + 56, 0), New Size(56 + 60, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect5, New Rectangle(New Point(372 + 56, 0), New Size(56 + 60, 600)), GraphicsUnit.Pixel)
 
             'Stack1
             '  左
             '  (描く場所                                 ,上              ,X                ,0,X      ,W    ,H) 
             Dim MyRect6 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(2) + 372 - 116 - 116, ch_Back3_0_0_Oku_Scr01_1_Py(2) - 600), New Size(116, 600))
             '       (描く場所        ,上                ,X       ,0,X     ,W      ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect6, New Rectangle(New Point(116 + 24, 0), New Size(116, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect6, New Rectangle(New Point(116 + 24, 0), New Size(116, 600)), GraphicsUnit.Pixel)
             '  右
             '       (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
             Dim MyRect7 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(2) + 372 - 116 - 116, ch_Back3_0_0_Oku_Scr01_1_Py(2)), New Size(116, 600))
             '       (描く場所        ,上                  ,X   ,0, X  ,W      ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect7, New Rectangle(New Point(116 + 24, 0), New Size(116, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect7, New Rectangle(New Point(116 + 24, 0), New Size(116, 600)), GraphicsUnit.Pixel)
 
             '  左
             '       (描く場所                                 ,上              ,X              ,0,X      ,W    ,H) 
             Dim MyRect8 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(2) + 372 + 56 + 116, ch_Back3_0_0_Oku_Scr01_1_Py(2) - 600), New Size(116, 600))
             '       (描く場所        ,上              ,X    ,0,X      ,W        ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect8, New Rectangle(New Point(372 + 56 + 116, 0), New Size(116, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect8, New Rectangle(New Point(372 + 56 + 116, 0), New Size(116, 600)), GraphicsUnit.Pixel)
             '  右
             '       (描く場所                     ,上              ,X    ,0,X      ,W    ,H) 
             Dim MyRect9 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(2) + 372 + 56 + 116, ch_Back3_0_0_Oku_Scr01_1_Py(2)), New Size(116, 600))
             '       (描く場所        ,上              ,X    ,0,X      ,W          ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect9, New Rectangle(New Point(372 + 56 + 116, 0), New Size(116, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect9, New Rectangle(New Point(372 + 56 + 116, 0), New Size(116, 600)), GraphicsUnit.Pixel)
 
             'Stack0.5
             '  左
             '     (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
             Dim MyRect10 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(3) + 372 - 116 - 116 - 114, ch_Back3_0_0_Oku_Scr01_1_Py(3) - 600), New Size(114, 600))
             '         (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect10, New Rectangle(New Point(26, 0), New Size(114, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect10, New Rectangle(New Point(26, 0), New Size(114, 600)), GraphicsUnit.Pixel)
             '  右
             '       (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
             Dim MyRect11 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(3) + 372 - 116 - 116 - 114, ch_Back3_0_0_Oku_Scr01_1_Py(3)), New Size(114, 600))
             '         (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect11, New Rectangle(New Point(26, 0), New Size(114, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect11, New Rectangle(New Point(26, 0), New Size(114, 600)), GraphicsUnit.Pixel)
 
             '  左
             '       (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
             Dim MyRect12 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(3) + 372 + 56 + 116 + 116, ch_Back3_0_0_Oku_Scr01_1_Py(3) - 600), New Size(114, 600))
             '    (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect12, New Rectangle(New Point(372 + 56 + 116 + 116, 0), New Size(114, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect12, New Rectangle(New Point(372 + 56 + 116 + 116, 0), New Size(114, 600)), GraphicsUnit.Pixel)
             '  右
             '      (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
             Dim MyRect13 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(3) + 372 + 56 + 116 + 116, ch_Back3_0_0_Oku_Scr01_1_Py(3)), New Size(116 - 2, 600))
             '    (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect13, New Rectangle(New Point(372 + 56 + 116 + 116, 0), New Size(114, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect13, New Rectangle(New Point(372 + 56 + 116 + 116, 0), New Size(114, 600)), GraphicsUnit.Pixel)
 
 
             'Stack_026
@@ -451,24 +460,25 @@ Partial Public Class Form1
             '      (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
             Dim MyRect14 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(4) + 372 - 116 - 116 - 114 - 26, ch_Back3_0_0_Oku_Scr01_1_Py(4) - 600), New Size(26, 600))
             '    (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect14, New Rectangle(New Point(0, 0), New Size(26, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect14, New Rectangle(New Point(0, 0), New Size(26, 600)), GraphicsUnit.Pixel)
             '  右
             '      (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
             Dim MyRect15 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(4) + 372 - 116 - 116 - 114 - 26, ch_Back3_0_0_Oku_Scr01_1_Py(4)), New Size(26, 600))
             '    (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect15, New Rectangle(New Point(0, 0), New Size(26, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect15, New Rectangle(New Point(0, 0), New Size(26, 600)), GraphicsUnit.Pixel)
 
             '  左
             '    (描く場所        ,上              ,X    ,0,X       ,W    ,H) 
             Dim MyRect16 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(4) + 372 + 56 + 116 + 116 + 114, ch_Back3_0_0_Oku_Scr01_1_Py(4) - 600), New Size(26, 600))
             '       (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect16, New Rectangle(New Point(372 + 56 + 116 + 116 + 114, 0), New Size(26, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect16, New Rectangle(New Point(372 + 56 + 116 + 116 + 114, 0), New Size(26, 600)), GraphicsUnit.Pixel)
             '  右
             '      (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
             Dim MyRect17 As New Rectangle(New Point(ch_Back3_0_0_Oku_Scr01_1_Px(4) + 372 + 56 + 116 + 116 + 114, ch_Back3_0_0_Oku_Scr01_1_Py(4)), New Size(26, 600))
             '      (描く場所        ,上              ,X    ,0,X      ,W    ,H) 
-            Graphics.FromImage(CanvasWork).DrawImage(PicBack2_0_0.Image, MyRect17, New Rectangle(New Point(372 + 56 + 116 + 116 + 114, 0), New Size(26, 600)), GraphicsUnit.Pixel)
+            g.DrawImage(PicBack2_0_0.Image, MyRect17, New Rectangle(New Point(372 + 56 + 116 + 116 + 114, 0), New Size(26, 600)), GraphicsUnit.Pixel)
 
+            g.Dispose()
         End If
     End Sub
 

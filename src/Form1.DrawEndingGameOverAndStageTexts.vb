@@ -16,6 +16,7 @@ Partial Public Class Form1
             '背景を黒塗り
             With Graphics.FromImage(CanvasWork)
                 .FillRectangle(Brushes.Black, 0, 0, m_Screen_Width, m_Screen_Height)
+                .Dispose()
             End With
         End If
 
@@ -29,13 +30,17 @@ Partial Public Class Form1
                 ' Grows about (400,300); at t = 35 the size is 231x77, just short of the 240x80
                 ' still size.
                 .DrawImage(ImageCg, CInt(400 - 3.3 * (m_GameTime - 1 - Suu200)), CInt(300 - 1.1 * (m_GameTime - 1 - Suu200)), CInt(6.6 * (m_GameTime - 1 - Suu200)), CInt(2.2 * (m_GameTime - 1 - Suu200)))
+                .Dispose()
             End With
+            my_matrix.Dispose()
         End If
 
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then '37～163:静止
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             ' 280,260 with 240x80 puts the caption's centre at (400,300), the same centre the zoom
             ' uses.
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 280, 260, 240, 80)
+            g.DrawImage(ImageCg, 280, 260, 240, 80)
+            g.Dispose()
         End If
 
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then '164～200:DOWN
@@ -47,7 +52,9 @@ Partial Public Class Form1
                 ' Shrinks about (400,300); at t = 36 the size is 2.4x0.8, which CInt rounds to
                 ' 2x1.
                 .DrawImage(ImageCg, CInt(280 + 3.3 * (m_GameTime - 164 - Suu200)), CInt(260 + 1.1 * (m_GameTime - 164 - Suu200)), CInt(240 - 6.6 * (m_GameTime - 164 - Suu200)), CInt(80 - 2.2 * (m_GameTime - 164 - Suu200)))
+                .Dispose()
             End With
+            my_matrix.Dispose()
         End If
     End Sub
 
@@ -56,10 +63,11 @@ Partial Public Class Form1
     ''' timing as the caption zoom.
     ''' </summary>
     Sub DisplayEndCg1_1_1(ByVal CanvasWork As Bitmap, ByVal ImageCg As Image, ByVal Suu200 As Integer) '全画面CGを回転ズームイン・ズームアウト
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         ' Clears the whole canvas every call, so anything drawn earlier in the frame is lost and
         ' overlays must come after this call.
-        Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, m_Screen_Width, m_Screen_Height)
+        g.FillRectangle(Brushes.Black, 0, 0, m_Screen_Width, m_Screen_Height)
 
         If m_GameTime >= 1 + Suu200 And m_GameTime <= 36 + Suu200 Then '1～36:UP
             Dim my_matrix As New System.Drawing.Drawing2D.Matrix
@@ -68,12 +76,14 @@ Partial Public Class Form1
                 .Transform = my_matrix '回転を行うためのMatrixを設定する
                 ' Grows to 800x600 about (400,300); at t = 35 the size is 777x581.
                 .DrawImage(ImageCg, CInt(400 - 11.1 * (m_GameTime - 1 - Suu200)), CInt(300 - 8.3 * (m_GameTime - 1 - Suu200)), CInt(22.2 * (m_GameTime - 1 - Suu200)), CInt(16.6 * (m_GameTime - 1 - Suu200)))
+                .Dispose()
             End With
+            my_matrix.Dispose()
         End If
         If m_GameTime >= 37 + Suu200 And m_GameTime <= 163 + Suu200 Then '37～163:静止
             ' The still phase fills m_Screen_Width x m_Screen_Height, so it lines up with the 800x600 zoom-in phase only
             ' when the canvas is that size.
-            Graphics.FromImage(CanvasWork).DrawImage(ImageCg, 0, 0, m_Screen_Width, m_Screen_Height)
+            g.DrawImage(ImageCg, 0, 0, m_Screen_Width, m_Screen_Height)
         End If
 
         If m_GameTime >= 164 + Suu200 And m_GameTime <= 200 + Suu200 Then '164～200:DOWN
@@ -83,8 +93,11 @@ Partial Public Class Form1
                 .Transform = my_matrix '回転を行うためのMatrixを設定する
                 ' At t = 36 the size is 0.8x2.4, which CInt rounds to 1x2.
                 .DrawImage(ImageCg, CInt(11.1 * (m_GameTime - 164 - Suu200)), CInt(8.3 * (m_GameTime - 164 - Suu200)), CInt(m_Screen_Width - 22.2 * (m_GameTime - 164 - Suu200)), CInt(m_Screen_Height - 16.6 * (m_GameTime - 164 - Suu200)))
+                .Dispose()
             End With
+            my_matrix.Dispose()
         End If
+        g.Dispose()
     End Sub
 
     ''' <summary>
@@ -94,6 +107,7 @@ Partial Public Class Form1
     Sub DrawEndCg1_1_1(ByVal CanvasWork As Bitmap)
 
         If m_Back_No = 6 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             If m_GameTime >= 201 And m_GameTime <= 400 Then
                 ' The offset passed is always the window start minus 1, so the callee sees local
                 ' frames 1 to 200; keep the two in step when moving a window.
@@ -182,7 +196,7 @@ Partial Public Class Form1
             If m_GameTime >= 401 And m_GameTime <= 500 Then '401～500
                 ' Slides up into the right half: the top edge goes from y 600 at frame 401 to y 6
                 ' at frame 500, 6 pixels per frame.
-                Graphics.FromImage(CanvasWork).DrawImage( _
+                g.DrawImage( _
                 PicEndText00.Image, _
                 New Rectangle(New Point(400, 600 - (m_GameTime - 401) * 6), New Size(400, 600)), _
                 New Rectangle(New Point(0, 0), New Size(400, 600)), _
@@ -190,7 +204,7 @@ Partial Public Class Form1
             End If
 
             If m_GameTime >= 501 And m_GameTime <= 600 Then '501～600
-                Graphics.FromImage(CanvasWork).DrawImage( _
+                g.DrawImage( _
                 PicEndText00.Image, _
                 New Rectangle(New Point(400, 0), New Size(400, 600)), _
                 New Rectangle(New Point(0, 0), New Size(400, 600)), _
@@ -201,7 +215,7 @@ Partial Public Class Form1
                 Dim r As New System.Random
                 ' Moves left 8 pixels per frame, from x 400 at frame 601 to x -392 at frame 700,
                 ' so the text leaves past the left edge.
-                Graphics.FromImage(CanvasWork).DrawImage( _
+                g.DrawImage( _
                 PicEndText00.Image, _
                 New Rectangle(New Point(400 - (m_GameTime - 601) * 8 + r.Next(20) - r.Next(20), 0), New Size(400, 600)), _
                 New Rectangle(New Point(0, 0), New Size(400, 600)), _
@@ -212,14 +226,14 @@ Partial Public Class Form1
             If m_GameTime >= 401 And m_GameTime <= 500 Then '401～500
                 ' Uses the same rectangles and windows as PicEndText00, so this image is drawn
                 ' over it in the same place.
-                Graphics.FromImage(CanvasWork).DrawImage( _
+                g.DrawImage( _
                 PicEndText01.Image, _
                 New Rectangle(New Point(400, 600 - (m_GameTime - 401) * 6), New Size(400, 600)), _
                 New Rectangle(New Point(0, 0), New Size(400, 600)), _
                 GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 501 And m_GameTime <= 600 Then '501～600
-                Graphics.FromImage(CanvasWork).DrawImage( _
+                g.DrawImage( _
                 PicEndText01.Image, _
                 New Rectangle(New Point(400, 0), New Size(400, 600)), _
                 New Rectangle(New Point(0, 0), New Size(400, 600)), _
@@ -227,7 +241,7 @@ Partial Public Class Form1
             End If
             If m_GameTime >= 601 And m_GameTime <= 700 Then '601～700
                 Dim r As New System.Random
-                Graphics.FromImage(CanvasWork).DrawImage( _
+                g.DrawImage( _
                 PicEndText01.Image, _
                 New Rectangle(New Point(400 - (m_GameTime - 601) * 8 + r.Next(20) - r.Next(20), 0), New Size(400, 600)), _
                 New Rectangle(New Point(0, 0), New Size(400, 600)), _
@@ -239,6 +253,7 @@ Partial Public Class Form1
             If m_GameTime >= 5401 And m_GameTime <= 5600 Then
                 Draw_Text_2dCg1_1_1(CanvasWork, PicTheEnd1_1.Image, 5400)
             End If
+            g.Dispose()
         End If
     End Sub
 
@@ -250,18 +265,21 @@ Partial Public Class Form1
             With Graphics.FromImage(CanvasWork)
                 ' With s = counter - 41 (0 to 39), the size is 10s x 5s, ending at 390x195.
                 .DrawImage(Img, New Rectangle(New Point(CInt((m_Screen_Width - 400) / 2 + 200 - 5 * (ch_GameOver_Scnt - 41)), CInt((m_Screen_Height - 200) / 2 + 100 - 2.5 * (ch_GameOver_Scnt - 41))), New Size(10 * (ch_GameOver_Scnt - 41), 5 * (ch_GameOver_Scnt - 41))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+                .Dispose()
             End With
         End If
         If ch_GameOver_Scnt >= 81 And ch_GameOver_Scnt <= 140 Then '顔描画
             With Graphics.FromImage(CanvasWork)
                 ' Full size, centred.
                 .DrawImage(Img, New Rectangle(New Point(CInt((m_Screen_Width - 400) / 2), CInt((m_Screen_Height - 200) / 2)), New Size(400, 200)), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+                .Dispose()
             End With
         End If
         If ch_GameOver_Scnt >= 141 And ch_GameOver_Scnt <= 180 Then 'ズームダウン
             With Graphics.FromImage(CanvasWork)
                 ' Shrinks to 10x5 at counter 180.
                 .DrawImage(Img, New Rectangle(New Point(CInt((m_Screen_Width - 400) / 2 + 5 * (ch_GameOver_Scnt - 141)), CInt((m_Screen_Height - 200) / 2 + 2.5 * (ch_GameOver_Scnt - 141))), New Size(400 - 10 * (ch_GameOver_Scnt - 141), 200 - 5 * (ch_GameOver_Scnt - 141))), New Rectangle(New Point(0, 0), New Size(400, 200)), GraphicsUnit.Pixel)
+                .Dispose()
             End With
         End If
         ' The reset runs after the last drawing frame. Setting ch_Jiki1_1_Active to 1 stops the
@@ -282,12 +300,16 @@ Partial Public Class Form1
             ' Incremented before the checks, so the first frame sees 1, never 0.
             ch_GameOver_Scnt += 1
             If ch_GameOver_Scnt >= 1 And ch_GameOver_Scnt <= 40 Then '0.6sのアニメーション
+                Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 Dim r As New System.Random
                 Dim myFont As New Font("Geneva", 32, FontStyle.Bold)
                 Dim myBrush As New SolidBrush(Color.Yellow)
                 ' Each axis is shaken by -9 to +9 pixels around (256,284).
                 Dim myPos As New Point(256 + r.Next(10) - r.Next(10), 284 + r.Next(10) - r.Next(10))
-                Graphics.FromImage(CanvasWork).DrawString("GAME OVER", myFont, myBrush, myPos)
+                g.DrawString("GAME OVER", myFont, myBrush, myPos)
+                g.Dispose()
+                myFont.Dispose()
+                myBrush.Dispose()
             End If
             ' The counter reset is only inside DisplayGameOverCG_Ptn1_1_1, so any m_Jiki_No other
             ' than 1 to 3 leaves the counter rising and the lives unchanged.
@@ -309,10 +331,11 @@ Partial Public Class Form1
     ''' </summary>
     Sub DrawStageNo1_1_1(ByVal CanvasWork As Bitmap)
         If m_Back_No >= 1 And m_Back_No <= 5 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             If m_GameTime >= 461 And m_GameTime <= 500 Then
                 ' The source row is 80 * (m_Back_No - 1), one 240x80 band per stage, so stage 5
                 ' reads rows 320 to 400. The zoom is centred on (400,300), not on m_Screen_Width/m_Screen_Height.
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicStageNo1_1.Image,
                         New Rectangle(New Point(400 - (m_GameTime - 461) * 3, 300 - (m_GameTime - 461) * 1), New Size((m_GameTime - 461) * 6, (m_GameTime - 461) * 2)),
                         New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)),
@@ -320,7 +343,7 @@ Partial Public Class Form1
             End If
             If m_GameTime >= 501 And m_GameTime <= 570 Then
                 ' Held centred on the canvas.
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicStageNo1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)),
@@ -328,12 +351,13 @@ Partial Public Class Form1
             End If
             If m_GameTime >= 571 And m_GameTime <= 610 Then
                 ' At frame 610 the size is 6x2.
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicStageNo1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + (m_GameTime - 571) * 3), CInt((m_Screen_Height - 80) / 2 + (m_GameTime - 571) * 1)), New Size(240 - (m_GameTime - 571) * 6, 80 - (m_GameTime - 571) * 2)),
                         New Rectangle(New Point(0, 80 * (m_Back_No - 1)), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
+            g.Dispose()
         End If
     End Sub
 
@@ -343,15 +367,16 @@ Partial Public Class Form1
     ''' </summary>
     Sub DrawGameStart1_1_1(ByVal CanvasWork As Bitmap)
         If m_Back_No >= 1 And m_Back_No <= 4 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             If m_GameTime >= 210 And m_GameTime <= 249 Then
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicGameStart1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + 120 - (m_GameTime - 210) * 3), CInt((m_Screen_Height - 80) / 2 + 40 - (m_GameTime - 210) * 1)), New Size((m_GameTime - 210) * 6, (m_GameTime - 210) * 2)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 250 And m_GameTime <= 299 Then
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicGameStart1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
@@ -370,22 +395,25 @@ Partial Public Class Form1
                             New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                             New Rectangle(New Point(0, 0), New Size(240, 80)),
                             GraphicsUnit.Pixel)
+                    .Dispose()
                 End With
+                my_matrix.Dispose()
             End If
             If m_GameTime >= 360 And m_GameTime <= 399 Then
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicGameStart1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 400 And m_GameTime <= 439 Then
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicGameStart1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + (m_GameTime - 400) * 3), CInt((m_Screen_Height - 80) / 2 + (m_GameTime - 400) * 1)), New Size(240 - (m_GameTime - 400) * 6, 80 - (m_GameTime - 400) * 2)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
+            g.Dispose()
         End If
     End Sub
 
@@ -395,15 +423,16 @@ Partial Public Class Form1
     ''' </summary>
     Sub DrawWarning1_1_1(ByVal CanvasWork As Bitmap)
         If m_Back_No >= 1 And m_Back_No <= 4 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             If m_GameTime >= 3010 And m_GameTime <= 3049 Then
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicWarning1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + 120 - (m_GameTime - 3010) * 3), CInt((m_Screen_Height - 80) / 2 + 40 - (m_GameTime - 3010) * 1)), New Size((m_GameTime - 3010) * 6, (m_GameTime - 3010) * 2)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 3050 And m_GameTime <= 3099 Then
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicWarning1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
@@ -419,10 +448,12 @@ Partial Public Class Form1
                     New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                     New Rectangle(New Point(0, 0), New Size(240, 80)),
                     GraphicsUnit.Pixel)
+                    .Dispose()
                 End With
+                my_matrix.Dispose()
             End If
             If m_GameTime >= 3160 And m_GameTime <= 3199 Then
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicWarning1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
@@ -430,12 +461,13 @@ Partial Public Class Form1
             End If
             '消去
             If m_GameTime >= 3200 And m_GameTime <= 3239 Then
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicWarning1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + (m_GameTime - 3200) * 3), CInt((m_Screen_Height - 80) / 2 + (m_GameTime - 3200) * 1)), New Size(240 - (m_GameTime - 3200) * 6, 80 - (m_GameTime - 3200) * 2)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
+            g.Dispose()
         End If
     End Sub
 
@@ -444,15 +476,16 @@ Partial Public Class Form1
     ''' </summary>
     Sub DrawGameClear1_1_1(ByVal CanvasWork As Bitmap)
         If m_Back_No >= 1 And m_Back_No <= 5 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             If m_GameTime >= 5010 And m_GameTime <= 5049 Then
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicGameClear1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + 120 - (m_GameTime - 5010) * 3), CInt((m_Screen_Height - 80) / 2 + 40 - (m_GameTime - 5010) * 1)), New Size((m_GameTime - 5010) * 6, (m_GameTime - 5010) * 2)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 5050 And m_GameTime <= 5099 Then
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicGameClear1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
@@ -468,22 +501,25 @@ Partial Public Class Form1
                     New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                     New Rectangle(New Point(0, 0), New Size(240, 80)),
                     GraphicsUnit.Pixel)
+                    .Dispose()
                 End With
+                my_matrix.Dispose()
             End If
             If m_GameTime >= 5160 And m_GameTime <= 5199 Then
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicGameClear1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2), CInt((m_Screen_Height - 80) / 2)), New Size(240, 80)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
             If m_GameTime >= 5200 And m_GameTime <= 5239 Then
-                Graphics.FromImage(CanvasWork).DrawImage(
+                g.DrawImage(
                         PicGameClear1_1.Image,
                         New Rectangle(New Point(CInt((m_Screen_Width - 240) / 2 + (m_GameTime - 5200) * 3), CInt((m_Screen_Height - 80) / 2 + (m_GameTime - 5200) * 1)), New Size(240 - (m_GameTime - 5200) * 6, 80 - (m_GameTime - 5200) * 2)),
                         New Rectangle(New Point(0, 0), New Size(240, 80)),
                         GraphicsUnit.Pixel)
             End If
+            g.Dispose()
         End If
     End Sub
 

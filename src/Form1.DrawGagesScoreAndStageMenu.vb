@@ -6,8 +6,9 @@ Partial Public Class Form1
         ' The ending slideshow is drawn only for m_Back_No 8. The whole m_Screen_Width by m_Screen_Height canvas is
         ' cleared to black on each call, so nothing from earlier layers shows through.
         If m_Back_No = 8 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
-            Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, m_Screen_Width, m_Screen_Height)
+            g.FillRectangle(Brushes.Black, 0, 0, m_Screen_Width, m_Screen_Height)
 
             DrawCdCgFrame1_1_1(CanvasWork)
 
@@ -115,12 +116,14 @@ Partial Public Class Form1
             If m_GameTime >= 6401 And m_GameTime <= 6600 Then Draw_Text_2dCg1_1_1(CanvasWork, PicText_CGCA_1_1.Image, 6400)
             If m_GameTime >= 6601 And m_GameTime <= 6800 Then
             End If
+            g.Dispose()
 
         End If 'If m_Back_No = 8 Then
 
     End Sub
 
     Public Sub Draw_Ptn_JikiShotGage1_1_1(CanvasWork As Bitmap, Img1 As Image, Img2 As Image, Img3 As Image, Img4 As Image)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         ' The needle turns 12 degrees per step of ch_Jiki1_1_Shot1_1_Py_St, so steps 0 to 30 make
         ' one full turn. The pivot (43, 68) is the centre of the 10x32 needle drawn at (38, 52),
         ' so it spins in place. For example, step 5 gives 60 degrees.
@@ -134,7 +137,9 @@ Partial Public Class Form1
         With Graphics.FromImage(CanvasWork)
             .Transform = TempMatrix
             .DrawImage(Img2, New Rectangle(New Point(38, 52 + m_Gage_Y), New Size(10, 32)), New Rectangle(New Point(0, 0), New Size(10, 32)), GraphicsUnit.Pixel)
+            .Dispose()
         End With
+        TempMatrix.Dispose()
 
         Dim TempMatrix2 As New System.Drawing.Drawing2D.Matrix
         ' At -3.6 degrees per ch_Jiki1_1_BonBon_Cnt, the dial makes one full turn against the
@@ -144,23 +149,26 @@ Partial Public Class Form1
         With Graphics.FromImage(CanvasWork)
             .Transform = TempMatrix2
             .DrawImage(Img1, New Rectangle(New Point(2, 30 + m_Gage_Y), New Size(80, 80)), New Rectangle(New Point(0, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+            .Dispose()
         End With
+        TempMatrix2.Dispose()
 
         ' Steps 1 to 15 grow the bar to a width of 6.6 * (step - 1). Step 1 is 0 pixels and step
         ' 15 is CInt(92.4) = 92. The 100-pixel source is squeezed into this width rather than
         ' cropped.
         If ch_Jiki1_1_Shot1_1_Py_St >= 1 And ch_Jiki1_1_Shot1_1_Py_St <= 15 Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img4, New Rectangle(New Point(86, 65 + m_Gage_Y), New Size(CInt(6.6 * (ch_Jiki1_1_Shot1_1_Py_St - 1)), 16)), New Rectangle(New Point(0, 0), New Size(100, 16)), GraphicsUnit.Pixel)
+            g.DrawImage(Img4, New Rectangle(New Point(86, 65 + m_Gage_Y), New Size(CInt(6.6 * (ch_Jiki1_1_Shot1_1_Py_St - 1)), 16)), New Rectangle(New Point(0, 0), New Size(100, 16)), GraphicsUnit.Pixel)
         End If
         ' Steps 16 to 30 shrink the bar again. Step 16 is the full 100 pixels and step 30 is
         ' CInt(7.6) = 8. Steps outside 1 to 30 draw no bar at all.
         If ch_Jiki1_1_Shot1_1_Py_St >= 16 And ch_Jiki1_1_Shot1_1_Py_St <= 30 Then
-            Graphics.FromImage(CanvasWork).DrawImage(Img4, New Rectangle(New Point(86, 65 + m_Gage_Y), New Size(CInt(100 - 6.6 * (ch_Jiki1_1_Shot1_1_Py_St - 16)), 16)), New Rectangle(New Point(0, 0), New Size(100, 16)), GraphicsUnit.Pixel)
+            g.DrawImage(Img4, New Rectangle(New Point(86, 65 + m_Gage_Y), New Size(CInt(100 - 6.6 * (ch_Jiki1_1_Shot1_1_Py_St - 16)), 16)), New Rectangle(New Point(0, 0), New Size(100, 16)), GraphicsUnit.Pixel)
         End If
 
         ' The frame is drawn after the bar so it sits on top, since its rows 54 to 79 overlap the
         ' bar's rows from 65.
-        Graphics.FromImage(CanvasWork).DrawImage(Img3, New Rectangle(New Point(86, 54 + m_Gage_Y), New Size(100, 26)), New Rectangle(New Point(0, 0), New Size(100, 26)), GraphicsUnit.Pixel)
+        g.DrawImage(Img3, New Rectangle(New Point(86, 54 + m_Gage_Y), New Size(100, 26)), New Rectangle(New Point(0, 0), New Size(100, 26)), GraphicsUnit.Pixel)
+        g.Dispose()
 
     End Sub
 
@@ -203,6 +211,7 @@ Partial Public Class Form1
 
 
     Public Sub Draw_Ptn_JikiSuu1_1_1(CanvasWork As Bitmap)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         ' The colour follows m_Jiki_No, matching the score line: 1 is yellow, 2 is orange-red and
         ' 3 is cyan. Other values draw nothing. The text starts at x 52, the same spot as the
@@ -214,7 +223,9 @@ Partial Public Class Form1
             Dim TextPoint As New Point(52, 24)
             ' Str puts a leading space before a non-negative number, so 12 lives read "▲ *  12"
             ' with two spaces.
-            Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), TextFont, TextBrush, TextPoint)
+            g.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), TextFont, TextBrush, TextPoint)
+            TextFont.Dispose()
+            TextBrush.Dispose()
         Else
         End If
 
@@ -223,7 +234,9 @@ Partial Public Class Form1
             Dim TextFont As New Font("Geneva", 6, FontStyle.Bold)
             Dim TextBrush As New SolidBrush(Color.OrangeRed)
             Dim TextPoint As New Point(52, 24)
-            Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), TextFont, TextBrush, TextPoint)
+            g.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), TextFont, TextBrush, TextPoint)
+            TextFont.Dispose()
+            TextBrush.Dispose()
         Else
         End If
 
@@ -232,9 +245,12 @@ Partial Public Class Form1
             Dim TextFont As New Font("Geneva", 6, FontStyle.Bold)
             Dim TextBrush As New SolidBrush(Color.Cyan)
             Dim TextPoint As New Point(52, 24)
-            Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), TextFont, TextBrush, TextPoint)
+            g.DrawString("JIKI SUU : ▲ * " & Str(m_Jiki_Suu), TextFont, TextBrush, TextPoint)
+            TextFont.Dispose()
+            TextBrush.Dispose()
         Else
         End If
+        g.Dispose()
 
     End Sub
 
@@ -246,6 +262,7 @@ Partial Public Class Form1
             If m_Back_No >= 1 And m_Back_No <= 5 Then
 
                 If m_GameTime >= 201 Then
+                    Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
                     ' From 7 to 200 lives the icons give way to a numeric count. Counts above 200
                     ' or below 0 draw neither icons nor text.
@@ -257,42 +274,42 @@ Partial Public Class Form1
                         ' Each icon is the 16x16 slice at x = 16 * (m_Jiki_No - 1) of
                         ' PicJikiSuu123, so ship 2 reads from x 16. Icons sit 20 pixels apart from
                         ' x 100, one per remaining life, up to six.
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(100, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(120, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(140, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(160, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(180, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(200, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(100, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(120, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(140, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(160, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(180, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(200, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
                     End If
 
                     If m_Jiki_Suu = 5 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(100, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(120, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(140, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(160, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(180, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(100, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(120, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(140, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(160, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(180, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
                     End If
 
                     If m_Jiki_Suu = 4 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(100, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(120, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(140, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(160, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(100, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(120, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(140, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(160, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
                     End If
 
                     If m_Jiki_Suu = 3 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(100, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(120, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(140, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(100, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(120, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(140, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
                     End If
 
                     If m_Jiki_Suu = 2 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(100, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(120, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(100, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(120, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
                     End If
 
                     If m_Jiki_Suu = 1 Then
-                        Graphics.FromImage(CanvasWork).DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(100, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
+                        g.DrawImage(PicJikiSuu123.Image, New Rectangle(New Point(100, 20), New Size(16, 16)), New Rectangle(New Point(16 * (m_Jiki_No - 1), 0), New Size(16, 16)), GraphicsUnit.Pixel)
                     End If
 
                     If m_Jiki_No = 1 Then
@@ -304,7 +321,9 @@ Partial Public Class Form1
                         ' no icons after it. For 7 and more, Draw_Ptn_JikiSuu1_1_1 draws the label
                         ' together with the number.
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then _
-                        Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", TextFont, TextBrush, TextPoint)
+                        g.DrawString("JIKI SUU : ", TextFont, TextBrush, TextPoint)
+                        TextFont.Dispose()
+                        TextBrush.Dispose()
                     Else
                     End If
 
@@ -314,7 +333,9 @@ Partial Public Class Form1
                         Dim TextBrush As New SolidBrush(Color.OrangeRed)
                         Dim TextPoint As New Point(52, 24)
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then _
-                        Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", TextFont, TextBrush, TextPoint)
+                        g.DrawString("JIKI SUU : ", TextFont, TextBrush, TextPoint)
+                        TextFont.Dispose()
+                        TextBrush.Dispose()
                     Else
                     End If
 
@@ -324,9 +345,12 @@ Partial Public Class Form1
                         Dim TextBrush As New SolidBrush(Color.Cyan)
                         Dim TextPoint As New Point(52, 24)
                         If m_Jiki_Suu >= 0 And m_Jiki_Suu <= 6 Then _
-                        Graphics.FromImage(CanvasWork).DrawString("JIKI SUU : ", TextFont, TextBrush, TextPoint)
+                        g.DrawString("JIKI SUU : ", TextFont, TextBrush, TextPoint)
+                        TextFont.Dispose()
+                        TextBrush.Dispose()
                     Else
                     End If
+                    g.Dispose()
 
                 Else
                 End If
@@ -347,10 +371,11 @@ Partial Public Class Form1
             If m_Back_No >= 1 And m_Back_No <= 5 Then
 
                 If m_GameTime >= 201 Then
+                    Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
                     ' This takes the 48x28 badge at x = 48 * (m_Jiki_No - 1) from
                     ' PicScoreLineCg123, so ship 3 reads from x 96.
-                    Graphics.FromImage(CanvasWork).DrawImage(PicScoreLineCg123.Image, New Rectangle(New Point(2, 2), New Size(48, 28)), New Rectangle(New Point(48 * (m_Jiki_No - 1), 0), New Size(48, 28)), GraphicsUnit.Pixel)
+                    g.DrawImage(PicScoreLineCg123.Image, New Rectangle(New Point(2, 2), New Size(48, 28)), New Rectangle(New Point(48 * (m_Jiki_No - 1), 0), New Size(48, 28)), GraphicsUnit.Pixel)
 
                     ' The 1P/2P/3P prefix and the colour both follow m_Jiki_No.
                     If m_Jiki_No = 1 Then
@@ -359,10 +384,13 @@ Partial Public Class Form1
                         Dim ScorePoint As New Point(52, 13)
                         ' Str leaves a leading space before a non-negative score, so it reads "1P
                         ' SCORE :  1500". The high score goes at x 185 on the same row.
-                        Graphics.FromImage(CanvasWork).DrawString("1P SCORE : " & Str(m_Score), TextFont, ScoreBrush, ScorePoint)
+                        g.DrawString("1P SCORE : " & Str(m_Score), TextFont, ScoreBrush, ScorePoint)
                         Dim HiScoreBrush As New SolidBrush(Color.Yellow)
                         Dim HiScorePoint As New Point(185, 13)
-                        Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), TextFont, HiScoreBrush, HiScorePoint)
+                        g.DrawString("HISCORE : " & Str(m_HiScore), TextFont, HiScoreBrush, HiScorePoint)
+                        TextFont.Dispose()
+                        ScoreBrush.Dispose()
+                        HiScoreBrush.Dispose()
                     Else
                     End If
 
@@ -370,10 +398,13 @@ Partial Public Class Form1
                         Dim TextFont As New Font("Geneva", 6, FontStyle.Bold)
                         Dim ScoreBrush As New SolidBrush(Color.OrangeRed)
                         Dim ScorePoint As New Point(52, 13)
-                        Graphics.FromImage(CanvasWork).DrawString("2P SCORE : " & Str(m_Score), TextFont, ScoreBrush, ScorePoint)
+                        g.DrawString("2P SCORE : " & Str(m_Score), TextFont, ScoreBrush, ScorePoint)
                         Dim HiScoreBrush As New SolidBrush(Color.OrangeRed)
                         Dim HiScorePoint As New Point(185, 13)
-                        Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), TextFont, HiScoreBrush, HiScorePoint)
+                        g.DrawString("HISCORE : " & Str(m_HiScore), TextFont, HiScoreBrush, HiScorePoint)
+                        TextFont.Dispose()
+                        ScoreBrush.Dispose()
+                        HiScoreBrush.Dispose()
                     Else
                     End If
 
@@ -381,12 +412,16 @@ Partial Public Class Form1
                         Dim TextFont As New Font("Geneva", 6, FontStyle.Bold)
                         Dim ScoreBrush As New SolidBrush(Color.Cyan)
                         Dim ScorePoint As New Point(52, 13)
-                        Graphics.FromImage(CanvasWork).DrawString("3P SCORE : " & Str(m_Score), TextFont, ScoreBrush, ScorePoint)
+                        g.DrawString("3P SCORE : " & Str(m_Score), TextFont, ScoreBrush, ScorePoint)
                         Dim HiScoreBrush As New SolidBrush(Color.Cyan)
                         Dim HiScorePoint As New Point(185, 13)
-                        Graphics.FromImage(CanvasWork).DrawString("HISCORE : " & Str(m_HiScore), TextFont, HiScoreBrush, HiScorePoint)
+                        g.DrawString("HISCORE : " & Str(m_HiScore), TextFont, HiScoreBrush, HiScorePoint)
+                        TextFont.Dispose()
+                        ScoreBrush.Dispose()
+                        HiScoreBrush.Dispose()
                     Else
                     End If
+                    g.Dispose()
 
                 Else
                 End If

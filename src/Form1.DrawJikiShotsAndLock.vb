@@ -15,6 +15,7 @@ Partial Public Class Form1
                 ' Any other ship number skips the whole body, so those shots are neither drawn nor
                 ' retired here.
                 If m_Jiki_No = 1 Or m_Jiki_No = 2 Or m_Jiki_No = 3 Then
+                    Dim gCanvas As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                     Dim rotate As New System.Drawing.Drawing2D.Matrix()
                     ' Adds 90° to the heading converted to degrees. Example: Dr = -π/2 gives 90 -
                     ' 90 = 0°, no turn. The pivot (Px+15, Py+40) lies 10 px below the sprite
@@ -31,96 +32,96 @@ Partial Public Class Form1
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
                             ' A fresh Graphics has no transform, so the two flashes stay upright
                             ' at ship x+8 and x+32 whatever the shot's angle.
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 2 Then
                         g.DrawImage(PicJiki1_1Shot1_2.Image, ch_Jiki1_1_Shot1_1_Px(i) - 17, ch_Jiki1_1_Shot1_1_Py(i) + 5, 64, 50)
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 3 Then
                         g.DrawImage(PicJiki1_1Shot1_3.Image, ch_Jiki1_1_Shot1_1_Px(i) - 5, ch_Jiki1_1_Shot1_1_Py(i) - 4, 40, 68)
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygb.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygb.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygb.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygb.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 4 Then
                         g.DrawImage(PicJiki1_1Shot1_4.Image, ch_Jiki1_1_Shot1_1_Px(i), ch_Jiki1_1_Shot1_1_Py(i) + 7, 30, 46)
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygmb.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygmb.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygmb.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygmb.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 5 Then
                         g.DrawImage(PicJiki1_1Shot1_5.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12, ch_Jiki1_1_Shot1_1_Py(i) + 3, 54, 54)
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 6 Then
                         g.DrawImage(PicJiki1_1Shot1_6.Image, ch_Jiki1_1_Shot1_1_Px(i) - 3, ch_Jiki1_1_Shot1_1_Py(i) + 1, 36, 58)
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygmb.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygmb.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygmb.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygmb.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 7 Then
                         g.DrawImage(PicJiki1_1Shot1_7.Image, ch_Jiki1_1_Shot1_1_Px(i) - 1, ch_Jiki1_1_Shot1_1_Py(i) + 5, 32, 50)
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 8 Then
                         g.DrawImage(PicJiki1_1Shot1_8.Image, ch_Jiki1_1_Shot1_1_Px(i) - 12, ch_Jiki1_1_Shot1_1_Py(i) + 5, 54, 50)
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygp.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygp.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygp.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygp.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 9 Then
                         g.DrawImage(PicJiki1_1Shot1_9.Image, ch_Jiki1_1_Shot1_1_Px(i) - 7, ch_Jiki1_1_Shot1_1_Py(i) + 8, 44, 44)
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 10 Then
                         g.DrawImage(PicJiki1_1Shot1_10.Image, ch_Jiki1_1_Shot1_1_Px(i), ch_Jiki1_1_Shot1_1_Py(i) + 5, 30, 50)
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 11 Then
                         g.DrawImage(PicJiki1_1Shot1_11.Image, ch_Jiki1_1_Shot1_1_Px(i), ch_Jiki1_1_Shot1_1_Py(i) + 5, 30, 50)
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
                     If ch_Jiki1_1_Shot1_1_No = 12 Then
                         g.DrawImage(PicJiki1_1Shot1_12.Image, ch_Jiki1_1_Shot1_1_Px(i), ch_Jiki1_1_Shot1_1_Py(i) + 5, 30, 50)
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
-                            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
+                            gCanvas.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
                             ch_Jiki1_1_Shot1_1_Stf(i) = 0
                         End If
                     End If
@@ -146,6 +147,9 @@ Partial Public Class Form1
                             End If
                         End If
                     Next
+                    g.Dispose()
+                    rotate.Dispose()
+                    gCanvas.Dispose()
                 End If
             End If
         Next i
@@ -158,6 +162,7 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         Dim k As Integer
+        Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
         For i = 0 To ch_Teki1_1_MAX
             For j = 0 To 69
@@ -165,11 +170,12 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Stb1_1_Shot1_1_Active(i, j, k) = 1 Then
                         ' The source rectangle (8k, 0, 8, 8) picks frame k of the strip. The
                         ' destination is 8 x 8, centred on the fragment's point.
-                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicHahenen_0_7.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(i, j, k) - 4, ch_Jiki1_1_Stb1_1_Shot1_1_Py(i, j, k) - 4), New System.Drawing.Size(8, 8)), New System.Drawing.Rectangle(New System.Drawing.Point(8 * k, 0), New System.Drawing.Size(8, 8)), System.Drawing.GraphicsUnit.Pixel)
+                        g.DrawImage(PicHahenen_0_7.Image, New System.Drawing.Rectangle(New System.Drawing.Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(i, j, k) - 4, ch_Jiki1_1_Stb1_1_Shot1_1_Py(i, j, k) - 4), New System.Drawing.Size(8, 8)), New System.Drawing.Rectangle(New System.Drawing.Point(8 * k, 0), New System.Drawing.Size(8, 8)), System.Drawing.GraphicsUnit.Pixel)
                     End If
                 Next k
             Next j
         Next i
+        g.Dispose()
     End Sub
 
     Public Sub DrawJiki1_1_LockLaser(ByVal CanvasWork As System.Drawing.Bitmap)
@@ -202,6 +208,8 @@ Partial Public Class Form1
                                     Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                                     g.Transform = rotate
                                     g.DrawImage(PicJ_L_1_1.Image, CSng(sp_bl_1y_Ray2_ww1_x(i, j) - 10), CSng(sp_bl_1y_Ray2_ww1_y(i, j) - 25), 20, 50)
+                                    g.Dispose()
+                                    rotate.Dispose()
                                 End If
                                 If m_Jiki_No = 2 Then
                                     Dim rotate As New System.Drawing.Drawing2D.Matrix()
@@ -209,6 +217,8 @@ Partial Public Class Form1
                                     Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                                     g.Transform = rotate
                                     g.DrawImage(PicJ_L_1_2.Image, CSng(sp_bl_1y_Ray2_ww1_x(i, j) - 10), CSng(sp_bl_1y_Ray2_ww1_y(i, j) - 20), 20, 40)
+                                    g.Dispose()
+                                    rotate.Dispose()
                                 End If
                                 If m_Jiki_No = 3 Then
                                     Dim rotate As New System.Drawing.Drawing2D.Matrix()
@@ -216,6 +226,8 @@ Partial Public Class Form1
                                     Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                                     g.Transform = rotate
                                     g.DrawImage(PicJ_L_1_3.Image, CSng(sp_bl_1y_Ray2_ww1_x(i, j) - 10), CSng(sp_bl_1y_Ray2_ww1_y(i, j) - 20), 20, 40)
+                                    g.Dispose()
+                                    rotate.Dispose()
                                 End If
                             End If
                         End If
@@ -227,18 +239,20 @@ Partial Public Class Form1
                         For k = 0 To 7
                             If j >= 1 And j <= 16 Then
                                 If ch_Jiki1_1_Stb1_1_RayShot1_1_Active(i, j, k) = 1 Then
+                                    Dim gCanvas As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                                     If m_Jiki_No = 1 Then
                                         ' Sparkle k is a square of side 2k centred on its point. k
                                         ' = 7 gives 14 x 14 at (Px-7, Py-7); k = 0 gives zero
                                         ' size. Colour follows the ship: 1 ygb, 2 yg, 3 ygy.
-                                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygb.Image, ch_Jiki1_1_Stb1_1_RayShot1_1_Px(i, j, k) - k, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(i, j, k) - k, 2 * k, 2 * k)
+                                        gCanvas.DrawImage(PicMyshot1ygb.Image, ch_Jiki1_1_Stb1_1_RayShot1_1_Px(i, j, k) - k, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(i, j, k) - k, 2 * k, 2 * k)
                                     End If
                                     If m_Jiki_No = 2 Then
-                                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Stb1_1_RayShot1_1_Px(i, j, k) - k, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(i, j, k) - k, 2 * k, 2 * k)
+                                        gCanvas.DrawImage(PicMyshot1yg.Image, ch_Jiki1_1_Stb1_1_RayShot1_1_Px(i, j, k) - k, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(i, j, k) - k, 2 * k, 2 * k)
                                     End If
                                     If m_Jiki_No = 3 Then
-                                        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Stb1_1_RayShot1_1_Px(i, j, k) - k, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(i, j, k) - k, 2 * k, 2 * k)
+                                        gCanvas.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Stb1_1_RayShot1_1_Px(i, j, k) - k, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(i, j, k) - k, 2 * k, 2 * k)
                                     End If
+                                    gCanvas.Dispose()
                                 End If
                             End If
                         Next k
@@ -262,6 +276,7 @@ Partial Public Class Form1
                         ' centred on (x, y) and shrinks by 4 px per count. Example: cn = 10, cnt =
                         ' 5 gives 20 x 20 at x-10, y-10. When cnt equals cn the marker is 0 x 0.
                         If ch_Teki1_1_BonBon_Cnt(i) >= 0 And ch_Teki1_1_BonBon_Cnt(i) <= 20 Then
+                            Dim gCanvas As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             If m_Jiki_No = 1 Then
                                 ' On these backgrounds the marker turns 18° per cn step, so 20
                                 ' steps make a full turn. The pivot is the marker centre, so it
@@ -272,8 +287,10 @@ Partial Public Class Form1
                                     Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                                     g.Transform = rotate
                                     g.DrawImage(PicLockMk1_1.Image, ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
+                                    g.Dispose()
+                                    rotate.Dispose()
                                 Else
-                                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicLockMk1_1.Image, ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
+                                    gCanvas.DrawImage(PicLockMk1_1.Image, ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
                                 End If
                             End If
                             If m_Jiki_No = 2 Then
@@ -283,8 +300,10 @@ Partial Public Class Form1
                                     Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                                     g.Transform = rotate
                                     g.DrawImage(PicLockMk1_2.Image, ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
+                                    g.Dispose()
+                                    rotate.Dispose()
                                 Else
-                                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicLockMk1_2.Image, ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
+                                    gCanvas.DrawImage(PicLockMk1_2.Image, ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
                                 End If
                             End If
                             If m_Jiki_No = 3 Then
@@ -294,10 +313,13 @@ Partial Public Class Form1
                                     Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                                     g.Transform = rotate
                                     g.DrawImage(PicLockMk1_3.Image, ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
+                                    g.Dispose()
+                                    rotate.Dispose()
                                 Else
-                                    System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicLockMk1_3.Image, ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
+                                    gCanvas.DrawImage(PicLockMk1_3.Image, ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
                                 End If
                             End If
+                            gCanvas.Dispose()
                         End If
                     End If
                 Next i

@@ -240,11 +240,13 @@ Partial Public Class Form1
 			
 			' Thirteen copies at a 160 px pitch cover 2080 px from ch_StaffRoll1_1_Py - 50
 			' downward. A 120 px tall image leaves a 40 px gap between copies.
+			Dim g As Graphics = Graphics.FromImage(CanvasWork)
 			For i = 0 To 12
 				
-				System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img01, ch_StaffRoll1_1_Px - 56, ch_StaffRoll1_1_Py + (160 * i) - 50, 180, 120)
+				g.DrawImage(Img01, ch_StaffRoll1_1_Px - 56, ch_StaffRoll1_1_Py + (160 * i) - 50, 180, 120)
 				
 			Next i
+			g.Dispose()
 			
 		End If
 		
@@ -256,13 +258,15 @@ Partial Public Class Form1
 		
 		If (m_Kz_Stfr_On = 1) Then
 			
+			Dim g As Graphics = Graphics.FromImage(CanvasWork)
 			For i = 0 To 12
 				
 				' This draw is 240 wide instead of 180 and starts 50 px further left than the J1
 				' column.
-				System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img01, ch_StaffRoll1_1_Px - 106, ch_StaffRoll1_1_Py + (160 * i) - 50, 240, 120)
+				g.DrawImage(Img01, ch_StaffRoll1_1_Px - 106, ch_StaffRoll1_1_Py + (160 * i) - 50, 240, 120)
 				
 			Next i
+			g.Dispose()
 			
 		End If
 		
@@ -274,12 +278,14 @@ Partial Public Class Form1
 		
 		If (m_Kz_Stfr_On = 1) Then
 			
+			Dim g As Graphics = Graphics.FromImage(CanvasWork)
 			For i = 0 To 12
 				
 				' At 150 px tall, the copies leave only a 10 px gap at the 160 px pitch.
-				System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Img01, ch_StaffRoll1_1_Px - 108, ch_StaffRoll1_1_Py + (160 * i) - 65, 160, 150)
+				g.DrawImage(Img01, ch_StaffRoll1_1_Px - 108, ch_StaffRoll1_1_Py + (160 * i) - 65, 160, 150)
 				
 			Next i
+			g.Dispose()
 			
 		End If
 		

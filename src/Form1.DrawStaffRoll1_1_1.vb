@@ -36,6 +36,7 @@ Partial Public Class Form1
         ' by 4 x 1001 = 4004 pixels from its start. Outside this window nothing is drawn and Py
         ' keeps its last value.
         If m_GameTime >= 1200 And m_GameTime <= 2200 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
             ' One Random serves every shaken line in this frame, so each line and each axis gets
             ' its own values.
@@ -68,100 +69,100 @@ Partial Public Class Form1
                     ' often near 0. The text therefore trembles around its true spot instead of
                     ' drifting away from it.
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Mojisize, b, p)
+                    g.DrawString("STAFF ROLL", Mojisize, b, p)
                 Else
                     ' Outside the band the line is drawn at its exact position, so the shake never
                     ' leaves a lasting offset.
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                    Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Mojisize, b, p)
+                    g.DrawString("STAFF ROLL", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 160 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Programing   H. Nakano", Mojisize, b, p)
+                    g.DrawString("Programing   H. Nakano", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-                    Graphics.FromImage(CanvasWork).DrawString("Programing   H. Nakano", Mojisize, b, p)
+                    g.DrawString("Programing   H. Nakano", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 320 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("CG   Hiroshi Nakano", Mojisize, b, p)
+                    g.DrawString("CG   Hiroshi Nakano", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-                    Graphics.FromImage(CanvasWork).DrawString("CG   Hiroshi Nakano", Mojisize, b, p)
+                    g.DrawString("CG   Hiroshi Nakano", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 480 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("BGM  Kenji Oda", Mojisize, b, p)
+                    g.DrawString("BGM  Kenji Oda", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                    Graphics.FromImage(CanvasWork).DrawString("BGM  Kenji Oda", Mojisize, b, p)
+                    g.DrawString("BGM  Kenji Oda", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 640 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Produce  Jun Mori", Mojisize, b, p)
+                    g.DrawString("Produce  Jun Mori", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-                    Graphics.FromImage(CanvasWork).DrawString("Produce  Jun Mori", Mojisize, b, p)
+                    g.DrawString("Produce  Jun Mori", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 800 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Text  Saki", Mojisize, b, p)
+                    g.DrawString("Text  Saki", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-                    Graphics.FromImage(CanvasWork).DrawString("Text  Saki", Mojisize, b, p)
+                    g.DrawString("Text  Saki", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 960 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Test Play   Yuta Kai", Mojisize, b, p)
+                    g.DrawString("Test Play   Yuta Kai", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                    Graphics.FromImage(CanvasWork).DrawString("Test Play   Yuta Kai", Mojisize, b, p)
+                    g.DrawString("Test Play   Yuta Kai", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1120 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Mojisize, b, p)
+                    g.DrawString("Hp  FENNEFEN GAME WORLD", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Mojisize, b, p)
+                    g.DrawString("Hp  FENNEFEN GAME WORLD", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1280 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Mojisize, b, p)
+                    g.DrawString("Hp  FENNEFEN STG COM", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Mojisize, b, p)
+                    g.DrawString("Hp  FENNEFEN STG COM", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1440 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE NOVA BEAM RHYTHM", Mojisize, b, p)
+                    g.DrawString("Hp  ONLINE NOVA BEAM RHYTHM", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE NOVA BEAM RHYTHM", Mojisize, b, p)
+                    g.DrawString("Hp  ONLINE NOVA BEAM RHYTHM", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1600 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Mojisize, b, p)
+                    g.DrawString("Blog  FENNEFEN BLOG", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-                    Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Mojisize, b, p)
+                    g.DrawString("Blog  FENNEFEN BLOG", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1760 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Mojisize, b, p)
+                    g.DrawString("Ci-en  FENNEFEN", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-                    Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Mojisize, b, p)
+                    g.DrawString("Ci-en  FENNEFEN", Mojisize, b, p)
                 End If
 
                 ' The last line sits 1920 pixels below Py, so it reaches the shake band only once
@@ -169,11 +170,14 @@ Partial Public Class Form1
                 ' start value set on frame 1199.
                 If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1920 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", Mojisize, b, p)
+                    g.DrawString("(c)2025  FENNEFEN", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                    Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", Mojisize, b, p)
+                    g.DrawString("(c)2025  FENNEFEN", Mojisize, b, p)
                 End If
+                Mojisize.Dispose()
+                Mojisize_12.Dispose()
+                b.Dispose()
 
             End If
 
@@ -193,107 +197,110 @@ Partial Public Class Form1
 
                 If ch_StaffRoll1_1_Py >= 160 And ch_StaffRoll1_1_Py <= 320 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Mojisize, b, p)
+                    g.DrawString("STAFF ROLL", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                    Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Mojisize, b, p)
+                    g.DrawString("STAFF ROLL", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 160 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Programing   H. Nakano", Mojisize, b, p)
+                    g.DrawString("Programing   H. Nakano", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-                    Graphics.FromImage(CanvasWork).DrawString("Programing   H. Nakano", Mojisize, b, p)
+                    g.DrawString("Programing   H. Nakano", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 320 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("CG   Hiroshi Nakano", Mojisize, b, p)
+                    g.DrawString("CG   Hiroshi Nakano", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-                    Graphics.FromImage(CanvasWork).DrawString("CG   Hiroshi Nakano", Mojisize, b, p)
+                    g.DrawString("CG   Hiroshi Nakano", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 480 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("BGM  Kenji Oda", Mojisize, b, p)
+                    g.DrawString("BGM  Kenji Oda", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                    Graphics.FromImage(CanvasWork).DrawString("BGM  Kenji Oda", Mojisize, b, p)
+                    g.DrawString("BGM  Kenji Oda", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 640 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Produce  Jun Mori", Mojisize, b, p)
+                    g.DrawString("Produce  Jun Mori", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-                    Graphics.FromImage(CanvasWork).DrawString("Produce  Jun Mori", Mojisize, b, p)
+                    g.DrawString("Produce  Jun Mori", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 800 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Text  Saki", Mojisize, b, p)
+                    g.DrawString("Text  Saki", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-                    Graphics.FromImage(CanvasWork).DrawString("Text  Saki", Mojisize, b, p)
+                    g.DrawString("Text  Saki", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 960 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Test Play   Yuta Kai", Mojisize, b, p)
+                    g.DrawString("Test Play   Yuta Kai", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                    Graphics.FromImage(CanvasWork).DrawString("Test Play   Yuta Kai", Mojisize, b, p)
+                    g.DrawString("Test Play   Yuta Kai", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1120 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Mojisize, b, p)
+                    g.DrawString("Hp  FENNEFEN GAME WORLD", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Mojisize, b, p)
+                    g.DrawString("Hp  FENNEFEN GAME WORLD", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1280 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Mojisize, b, p)
+                    g.DrawString("Hp  FENNEFEN STG COM", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Mojisize, b, p)
+                    g.DrawString("Hp  FENNEFEN STG COM", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1440 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE NOVA BEAM RHYTHM", Mojisize, b, p)
+                    g.DrawString("Hp  ONLINE NOVA BEAM RHYTHM", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE NOVA BEAM RHYTHM", Mojisize, b, p)
+                    g.DrawString("Hp  ONLINE NOVA BEAM RHYTHM", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1600 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Mojisize, b, p)
+                    g.DrawString("Blog  FENNEFEN BLOG", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-                    Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Mojisize, b, p)
+                    g.DrawString("Blog  FENNEFEN BLOG", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1760 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Mojisize, b, p)
+                    g.DrawString("Ci-en  FENNEFEN", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-                    Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Mojisize, b, p)
+                    g.DrawString("Ci-en  FENNEFEN", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1920 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", Mojisize, b, p)
+                    g.DrawString("(c)2025  FENNEFEN", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                    Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", Mojisize, b, p)
+                    g.DrawString("(c)2025  FENNEFEN", Mojisize, b, p)
                 End If
+                Mojisize.Dispose()
+                Mojisize_12.Dispose()
+                b.Dispose()
 
             End If
 
@@ -312,107 +319,110 @@ Partial Public Class Form1
 
                 If ch_StaffRoll1_1_Py >= 160 And ch_StaffRoll1_1_Py <= 320 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Mojisize, b, p)
+                    g.DrawString("STAFF ROLL", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
-                    Graphics.FromImage(CanvasWork).DrawString("STAFF ROLL", Mojisize, b, p)
+                    g.DrawString("STAFF ROLL", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= 0 And ch_StaffRoll1_1_Py <= 160 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 160 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Programing   H. Nakano", Mojisize, b, p)
+                    g.DrawString("Programing   H. Nakano", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 160)
-                    Graphics.FromImage(CanvasWork).DrawString("Programing   H. Nakano", Mojisize, b, p)
+                    g.DrawString("Programing   H. Nakano", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -160 And ch_StaffRoll1_1_Py <= 0 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 320 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("CG   Hiroshi Nakano", Mojisize, b, p)
+                    g.DrawString("CG   Hiroshi Nakano", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 320)
-                    Graphics.FromImage(CanvasWork).DrawString("CG   Hiroshi Nakano", Mojisize, b, p)
+                    g.DrawString("CG   Hiroshi Nakano", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -320 And ch_StaffRoll1_1_Py <= -160 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 480 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("BGM  Kenji Oda", Mojisize, b, p)
+                    g.DrawString("BGM  Kenji Oda", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 480)
-                    Graphics.FromImage(CanvasWork).DrawString("BGM  Kenji Oda", Mojisize, b, p)
+                    g.DrawString("BGM  Kenji Oda", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -480 And ch_StaffRoll1_1_Py <= -320 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 640 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Produce  Jun Mori", Mojisize, b, p)
+                    g.DrawString("Produce  Jun Mori", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 640)
-                    Graphics.FromImage(CanvasWork).DrawString("Produce  Jun Mori", Mojisize, b, p)
+                    g.DrawString("Produce  Jun Mori", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -640 And ch_StaffRoll1_1_Py <= -480 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 800 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Text  Saki", Mojisize, b, p)
+                    g.DrawString("Text  Saki", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 800)
-                    Graphics.FromImage(CanvasWork).DrawString("Text  Saki", Mojisize, b, p)
+                    g.DrawString("Text  Saki", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -800 And ch_StaffRoll1_1_Py <= -640 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 960 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Test Play   Yuta Kai", Mojisize, b, p)
+                    g.DrawString("Test Play   Yuta Kai", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 960)
-                    Graphics.FromImage(CanvasWork).DrawString("Test Play   Yuta Kai", Mojisize, b, p)
+                    g.DrawString("Test Play   Yuta Kai", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -960 And ch_StaffRoll1_1_Py <= -800 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1120 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Mojisize, b, p)
+                    g.DrawString("Hp  FENNEFEN GAME WORLD", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1120)
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN GAME WORLD", Mojisize, b, p)
+                    g.DrawString("Hp  FENNEFEN GAME WORLD", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1120 And ch_StaffRoll1_1_Py <= -960 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1280 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Mojisize, b, p)
+                    g.DrawString("Hp  FENNEFEN STG COM", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1280)
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  FENNEFEN STG COM", Mojisize, b, p)
+                    g.DrawString("Hp  FENNEFEN STG COM", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1280 And ch_StaffRoll1_1_Py <= -1120 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1440 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE NOVA BEAM RHYTHM", Mojisize, b, p)
+                    g.DrawString("Hp  ONLINE NOVA BEAM RHYTHM", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1440)
-                    Graphics.FromImage(CanvasWork).DrawString("Hp  ONLINE NOVA BEAM RHYTHM", Mojisize, b, p)
+                    g.DrawString("Hp  ONLINE NOVA BEAM RHYTHM", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1440 And ch_StaffRoll1_1_Py <= -1280 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1600 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Mojisize, b, p)
+                    g.DrawString("Blog  FENNEFEN BLOG", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1600)
-                    Graphics.FromImage(CanvasWork).DrawString("Blog  FENNEFEN BLOG", Mojisize, b, p)
+                    g.DrawString("Blog  FENNEFEN BLOG", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1600 And ch_StaffRoll1_1_Py <= -1440 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1760 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Mojisize, b, p)
+                    g.DrawString("Ci-en  FENNEFEN", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1760)
-                    Graphics.FromImage(CanvasWork).DrawString("Ci-en  FENNEFEN", Mojisize, b, p)
+                    g.DrawString("Ci-en  FENNEFEN", Mojisize, b, p)
                 End If
 
                 If ch_StaffRoll1_1_Py >= -1760 And ch_StaffRoll1_1_Py <= -1600 Then
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px + r.Next(10) - r.Next(10), ch_StaffRoll1_1_Py + 1920 + r.Next(10) - r.Next(10))
-                    Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", Mojisize, b, p)
+                    g.DrawString("(c)2025  FENNEFEN", Mojisize, b, p)
                 Else
                     Dim p As Point = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + 1920)
-                    Graphics.FromImage(CanvasWork).DrawString("(c)2025  FENNEFEN", Mojisize, b, p)
+                    g.DrawString("(c)2025  FENNEFEN", Mojisize, b, p)
                 End If
+                Mojisize.Dispose()
+                Mojisize_12.Dispose()
+                b.Dispose()
 
             End If
 
@@ -420,6 +430,7 @@ Partial Public Class Form1
             ' At 4 pixels per frame a line crosses the 160 pixel shake band in about 40 frames. Px
             ' is left as it is, so the roll moves straight up.
             ch_StaffRoll1_1_Py += -4
+            g.Dispose()
 
         End If
 

@@ -598,6 +598,8 @@ Partial Public Class Form1
                             ' The 56x60 rectangle from (x-23, y-25) centres on (x-23+28, y-25+30)
                             ' = (x+5, y+5).
                             g.DrawImage(Me.PicBsf3_2_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_x(i) - 23, ch_Teki1_1_56_St4_V2_Yw_Enk_Val0_0_0_y(i) - 25), New Size(56, 60)), New Rectangle(New Point(0, 0), New Size(56, 60)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mx.Dispose()
                         End If
 
                     End If
@@ -638,6 +640,8 @@ Partial Public Class Form1
                             ' The 20x42 rectangle from (x-5, y-16) centres on (x-5+10, y-16+21) =
                             ' (x+5, y+5).
                             g.DrawImage(Me.PicBsf3_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_x(i) - 5, ch_Teki1_1_56_St4_V2_Tw_Enk_Val0_0_0_y(i) - 16), New Size(20, 42)), New Rectangle(New Point(0, 0), New Size(20, 42)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mx.Dispose()
                         End If
 
                     End If
@@ -679,6 +683,8 @@ Partial Public Class Form1
                             ' The 26x44 rectangle from (x-8, y-17) centres on (x-8+13, y-17+22) =
                             ' (x+5, y+5).
                             g.DrawImage(Me.PicBsf3_0_Val02.Image, New Rectangle(New Point(ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_x(i) - 8, ch_Teki1_1_56_St4_V2_Tw_Enk_Val1_0_0_y(i) - 17), New Size(26, 44)), New Rectangle(New Point(0, 0), New Size(26, 44)), GraphicsUnit.Pixel)
+                            g.Dispose()
+                            mx.Dispose()
                         End If
 
                     End If

@@ -222,6 +222,7 @@ Partial Public Class Form1
                             ' 5 gives a 30x30 flame at x - 15, y - 15. At a count of 20 the size
                             ' reaches zero.
                             gs.DrawImage(PicBsf0_1_Bkf01.Image, New Rectangle(New Point(ch_Teki1_1_56_BackFire1_1_0_x(k) - 20 + ch_Teki1_1_BonBon_Cnt(56), ch_Teki1_1_56_BackFire1_1_0_y(k) - 20 + ch_Teki1_1_BonBon_Cnt(56)), New Size(40 - 2 * ch_Teki1_1_BonBon_Cnt(56), 40 - 2 * ch_Teki1_1_BonBon_Cnt(56))), New Rectangle(0, 0, 40, 40), GraphicsUnit.Pixel)
+                            gs.Dispose()
                         End If
                     End If
 

@@ -9,6 +9,7 @@ Partial Public Class Form1
     Public Sub Draw_Back1_0_0(CanvasWork As Bitmap)
         ' Any other value draws nothing at all, not even the backgrounds.
         If m_Back_No = 2 Then
+            Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
             ' Each image drawn here must be set, because Graphics.DrawImage throws
             ' ArgumentNullException for Nothing.
             Ptn_DrawBack0_0_0(CanvasWork, PicBack1_0_0.Image)
@@ -21,39 +22,39 @@ Partial Public Class Form1
             ' X+396..X+800.
             If m_GameTime >= 201 And m_GameTime <= 300 Then
                 '下に流れる
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 300, 404, 164) '枠
 
                 ' The right column starts at X+396 rather than X+404, so the two columns overlap
                 ' by 8 px (404 + 396 = 800).
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 300, 404, 164) '枠
 
                 'BOUND0_0_0
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46, ch_Back0_0_1_Py - 600, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46, ch_Back0_0_1_Py - 600, 92, 600)
                 ' The lower tile starts at Y, just under the tile at Y-600, so each bar is one
                 ' 1200-high column from Y-600 to Y+600. The left bar spans X+156..X+248, which is
                 ' centred on X+202.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46, ch_Back0_0_1_Py, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46, ch_Back0_0_1_Py, 92, 600)
                 ' The right bar spans X+552..X+644, centred on X+598, which mirrors the left bar
                 ' around X+400.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202, ch_Back0_0_1_Py - 600, 92, 600)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202, ch_Back0_0_1_Py, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202, ch_Back0_0_1_Py - 600, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202, ch_Back0_0_1_Py, 92, 600)
 
                 '上にながれる
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
 
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
 
             End If
 
@@ -64,42 +65,42 @@ Partial Public Class Form1
             If m_GameTime >= 301 And m_GameTime <= 502 Then
                 '下に流れる
                 '左下
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 300, 404, 164) '枠
 
                 '右下
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 1200, 404, 164) '枠
                 ' Mirror of the left column. Adding d moves it right at the same rate the left
                 ' column moves left.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 300, 404, 164) '枠
 
                 'BOUND0_0_0
                 '左
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46 - (m_GameTime - 301), ch_Back0_0_1_Py - 600, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46 - (m_GameTime - 301), ch_Back0_0_1_Py - 600, 92, 600)
                 ' The bars move with the same d as the frames, so bars and frames keep their
                 ' spacing throughout the slide.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46 - (m_GameTime - 301), ch_Back0_0_1_Py, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46 - (m_GameTime - 301), ch_Back0_0_1_Py, 92, 600)
 
                 '右
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202 + (m_GameTime - 301), ch_Back0_0_1_Py - 600, 92, 600)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202 + (m_GameTime - 301), ch_Back0_0_1_Py, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202 + (m_GameTime - 301), ch_Back0_0_1_Py - 600, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202 + (m_GameTime - 301), ch_Back0_0_1_Py, 92, 600)
 
                 '上にながれる
                 '左
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
 
                 '右
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
 
             End If
 
@@ -108,43 +109,43 @@ Partial Public Class Form1
             ' span X+598..X+1002, centred on X+800.
             If m_GameTime >= 503 And m_GameTime <= 4800 Then
                 '通常状態 下降
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 300, 404, 164) '枠
 
                 ' No slide term here, so these positions stay fixed for the whole range up to
                 ' 4800.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 300, 404, 164) '枠
 
                 'BOUND0_0_0
                 '左
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_1.Image, ch_Back0_0_1_Px, ch_Back0_0_1_Py - 600, 46, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_1.Image, ch_Back0_0_1_Px, ch_Back0_0_1_Py - 600, 46, 600)
                 ' The 46-wide left bar spans X..X+46. The moving phases use the 92-wide image, so
                 ' changing this width doesn't affect them.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_1.Image, ch_Back0_0_1_Px, ch_Back0_0_1_Py, 46, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_1.Image, ch_Back0_0_1_Px, ch_Back0_0_1_Py, 46, 600)
 
                 '右
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_2.Image, ch_Back0_0_1_Px + 754, ch_Back0_0_1_Py - 600, 46, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_2.Image, ch_Back0_0_1_Px + 754, ch_Back0_0_1_Py - 600, 46, 600)
                 ' The right half bar spans X+754..X+800, ending at the same edge as the right
                 ' frames' centre.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_2.Image, ch_Back0_0_1_Px + 754, ch_Back0_0_1_Py, 46, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_2.Image, ch_Back0_0_1_Px + 754, ch_Back0_0_1_Py, 46, 600)
 
                 '上にながれる
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
                 ' Up frames follow the same X as the down frames in every phase. Any horizontal
                 ' change must be made in both sets, or the 74 px overlap shifts sideways.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
 
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
 
             End If
 
@@ -157,43 +158,43 @@ Partial Public Class Form1
             If m_GameTime >= 4801 And m_GameTime <= 5001 Then
                 'ワープ状態 中央へ移動
                 '左
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 300, 404, 164) '枠
 
                 '右
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 1200, 404, 164) '枠
                 ' Subtracting d moves the right column toward the centre, mirroring the left
                 ' column's added d.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 300, 404, 164) '枠
 
                 'BOUND0_0_0
                 '左
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px - 46 + (m_GameTime - 4801), ch_Back0_0_1_Py - 600, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px - 46 + (m_GameTime - 4801), ch_Back0_0_1_Py - 600, 92, 600)
                 ' The left bar starts 46 px left of X, so its centre begins on X and ends 2 px
                 ' short of X+202 at time 5001.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px - 46 + (m_GameTime - 4801), ch_Back0_0_1_Py, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px - 46 + (m_GameTime - 4801), ch_Back0_0_1_Py, 92, 600)
 
                 '右
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - (m_GameTime - 4801), ch_Back0_0_1_Py - 600, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - (m_GameTime - 4801), ch_Back0_0_1_Py - 600, 92, 600)
                 ' The right bar's left edge moves from X+754 to X+554 over the 201 steps.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - (m_GameTime - 4801), ch_Back0_0_1_Py, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - (m_GameTime - 4801), ch_Back0_0_1_Py, 92, 600)
 
                 '上にながれる
                 '左
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
 
                 '右
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
 
             End If
 
@@ -202,42 +203,43 @@ Partial Public Class Form1
             If m_GameTime >= 5002 Then
                 'ワープ状態 中央へ移動完了
                 '左
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 300, 404, 164) '枠
 
                 '右
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 300, 404, 164) '枠
 
                 'BOUND0_0_0
                 '左
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46, ch_Back0_0_1_Py - 600, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46, ch_Back0_0_1_Py - 600, 92, 600)
                 ' Same bar position as the 201-300 block: centred on X+202, which is the middle of
                 ' the left frame when both origins share the same X.
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46, ch_Back0_0_1_Py, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46, ch_Back0_0_1_Py, 92, 600)
 
                 '右
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202, ch_Back0_0_1_Py - 600, 92, 600)
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202, ch_Back0_0_1_Py, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202, ch_Back0_0_1_Py - 600, 92, 600)
+                g.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202, ch_Back0_0_1_Py, 92, 600)
 
                 '上にながれる
                 '左
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
 
                 '右
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 900, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 600, 404, 164) '枠
+                g.DrawImage(PicBack1_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 300, 404, 164) '枠
 
             End If
+            g.Dispose()
 
         End If
 

@@ -124,27 +124,35 @@ Partial Public Class Form1
                 Dim G As System.Drawing.Graphics
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 1200, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 900, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 600, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 300, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 1200, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 900, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 600, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 300, 404, 164)
+                G.Dispose()
 
 
 
@@ -153,40 +161,52 @@ Partial Public Class Form1
                 ' The pillars use the same d as the rings. Each pillar stays centered in its ring
                 ' for the whole move, and changing one shift without the other breaks that.
                 G.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46 - (m_GameTime - 301), ch_Back0_0_1_Py - 600, 92, 600)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46 - (m_GameTime - 301), ch_Back0_0_1_Py, 92, 600)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202 + (m_GameTime - 301), ch_Back0_0_1_Py - 600, 92, 600)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202 + (m_GameTime - 301), ch_Back0_0_1_Py, 92, 600)
+                G.Dispose()
 
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 1200, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 900, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 600, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202 - (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 300, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 1200, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 900, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 600, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202 + (m_GameTime - 301), ch_Back0_0_2_Py - 90 - 300, 404, 164)
+                G.Dispose()
 
             End If
 
@@ -198,27 +218,35 @@ Partial Public Class Form1
                 Dim G As System.Drawing.Graphics
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 1200, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 900, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 600, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 300, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 1200, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 900, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 600, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 300, 404, 164)
+                G.Dispose()
 
 
 
@@ -228,43 +256,55 @@ Partial Public Class Form1
                 Dim G4 As System.Drawing.Graphics
                 G4 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G4.DrawImage(PicBack0_0_0_Bou0_0_1.Image, ch_Back0_0_1_Px, ch_Back0_0_1_Py - 600, 46, 600)
+                G4.Dispose()
 
                 Dim G5 As System.Drawing.Graphics
                 G5 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G5.DrawImage(PicBack0_0_0_Bou0_0_1.Image, ch_Back0_0_1_Px, ch_Back0_0_1_Py, 46, 600)
+                G5.Dispose()
 
                 Dim G6 As System.Drawing.Graphics
                 G6 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G6.DrawImage(PicBack0_0_0_Bou0_0_2.Image, ch_Back0_0_1_Px + 754, ch_Back0_0_1_Py - 600, 46, 600)
+                G6.Dispose()
 
                 Dim G7 As System.Drawing.Graphics
                 G7 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G7.DrawImage(PicBack0_0_0_Bou0_0_2.Image, ch_Back0_0_1_Px + 754, ch_Back0_0_1_Py, 46, 600)
+                G7.Dispose()
 
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 900, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 600, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202, ch_Back0_0_2_Py - 90 - 300, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 1200, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 900, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 600, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598, ch_Back0_0_2_Py - 90 - 300, 404, 164)
+                G.Dispose()
 
             End If
 
@@ -278,35 +318,43 @@ Partial Public Class Form1
                 Dim G6 As System.Drawing.Graphics
                 G6 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G6.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 1200, 404, 164)
+                G6.Dispose()
 
                 Dim G7 As System.Drawing.Graphics
                 G7 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G7.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 900, 404, 164)
+                G7.Dispose()
 
                 Dim G8 As System.Drawing.Graphics
                 G8 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G8.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 600, 404, 164)
+                G8.Dispose()
 
                 Dim G9 As System.Drawing.Graphics
                 G9 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G9.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 300, 404, 164)
+                G9.Dispose()
 
 
                 Dim G10 As System.Drawing.Graphics
                 G10 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G10.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 1200, 404, 164)
+                G10.Dispose()
 
                 Dim G11 As System.Drawing.Graphics
                 G11 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G11.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 900, 404, 164)
+                G11.Dispose()
 
                 Dim G12 As System.Drawing.Graphics
                 G12 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G12.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 600, 404, 164)
+                G12.Dispose()
 
                 Dim G13 As System.Drawing.Graphics
                 G13 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G13.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 300, 404, 164)
+                G13.Dispose()
 
 
 
@@ -318,53 +366,65 @@ Partial Public Class Form1
                 ' Px+d. The right pillar, Px+754-d, is centered at Px+800-d, matching the right
                 ' ring.
                 G14.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px - 46 + (m_GameTime - 4801), ch_Back0_0_1_Py - 600, 92, 600)
+                G14.Dispose()
 
                 Dim G15 As System.Drawing.Graphics
                 G15 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G15.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px - 46 + (m_GameTime - 4801), ch_Back0_0_1_Py, 92, 600)
+                G15.Dispose()
 
 
                 Dim G16 As System.Drawing.Graphics
                 G16 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G16.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - (m_GameTime - 4801), ch_Back0_0_1_Py - 600, 92, 600)
+                G16.Dispose()
 
                 Dim G17 As System.Drawing.Graphics
                 G17 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G17.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - (m_GameTime - 4801), ch_Back0_0_1_Py, 92, 600)
+                G17.Dispose()
 
 
                 Dim G18 As System.Drawing.Graphics
                 G18 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G18.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 1200, 404, 164)
+                G18.Dispose()
 
                 Dim G19 As System.Drawing.Graphics
                 G19 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G19.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 900, 404, 164)
+                G19.Dispose()
 
                 Dim G20 As System.Drawing.Graphics
                 G20 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G20.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 600, 404, 164)
+                G20.Dispose()
 
                 Dim G21 As System.Drawing.Graphics
                 G21 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G21.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 300, 404, 164)
+                G21.Dispose()
 
 
                 Dim G22 As System.Drawing.Graphics
                 G22 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G22.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 1200, 404, 164)
+                G22.Dispose()
 
                 Dim G23 As System.Drawing.Graphics
                 G23 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G23.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 900, 404, 164)
+                G23.Dispose()
 
                 Dim G24 As System.Drawing.Graphics
                 G24 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G24.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 600, 404, 164)
+                G24.Dispose()
 
                 Dim G25 As System.Drawing.Graphics
                 G25 = System.Drawing.Graphics.FromImage(CanvasWork)
                 G25.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - (m_GameTime - 4801), ch_Back0_0_2_Py - 90 - 300, 404, 164)
+                G25.Dispose()
             End If
 
 
@@ -376,67 +436,87 @@ Partial Public Class Form1
                 Dim G As System.Drawing.Graphics
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 1200, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 900, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 600, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 300, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 1200, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 900, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 600, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_D_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 300, 404, 164)
+                G.Dispose()
 
 
 
                 '前から奥に向かっての流れ
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46, ch_Back0_0_1_Py - 600, 92, 600)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 202 - 46, ch_Back0_0_1_Py, 92, 600)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202, ch_Back0_0_1_Py - 600, 92, 600)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack0_0_0_Bou0_0_0.Image, ch_Back0_0_1_Px + 754 - 202, ch_Back0_0_1_Py, 92, 600)
+                G.Dispose()
 
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 900, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 600, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px - 202 + 202, ch_Back0_0_2_Py - 90 - 300, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 1200, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 900, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 600, 404, 164)
+                G.Dispose()
 
                 G = System.Drawing.Graphics.FromImage(CanvasWork)
                 G.DrawImage(PicBack2_0_0_Waka_U_0_0_0.Image, ch_Back0_0_2_Px + 598 - 202, ch_Back0_0_2_Py - 90 - 300, 404, 164)
+                G.Dispose()
 
             End If
 

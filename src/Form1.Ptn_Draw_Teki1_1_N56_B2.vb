@@ -11,6 +11,7 @@ Partial Public Class Form1
         Dim gr As Graphics
         Dim mtx As System.Drawing.Drawing2D.Matrix
         Dim rnd As Random
+        Dim g As Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
 
         ' Counters advance only while Py is between 60 and 860 inclusive. Outside that band the
@@ -113,40 +114,40 @@ Partial Public Class Form1
 
         ' Every left and right pair is mirrored about x = Px + 15. For example, this 38-wide piece
         ' at Px - 4 is centred there. Keep new pairs symmetric about that line.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_1.Image, ch_Teki1_1_Px(ti1_1) - 4, ch_Teki1_1_Py(ti1_1) - 5 + 22, 38, 80)
+        g.DrawImage(Me.PicBsf1_1.Image, ch_Teki1_1_Px(ti1_1) - 4, ch_Teki1_1_Py(ti1_1) - 5 + 22, 38, 80)
 
         ' The bottom edge stays at Py + 8 and the piece grows upward by 8 px per BkfCnt1_1. For
         ' example, a count of 3 gives 24 px, from Py - 16 to Py + 8, and a count of 0 gives zero
         ' height. It is drawn before PicBsf1_0 so the body covers its base.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0_Bkf01.Image, ch_Teki1_1_Px(ti1_1) + 4, ch_Teki1_1_Py(ti1_1) - 5 - 8 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 13, 22, 8 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        g.DrawImage(Me.PicBsf1_0_Bkf01.Image, ch_Teki1_1_Px(ti1_1) + 4, ch_Teki1_1_Py(ti1_1) - 5 - 8 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 13, 22, 8 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0.Image, ch_Teki1_1_Px(ti1_1) - 5, ch_Teki1_1_Py(ti1_1) - 5, 40, 40)
+        g.DrawImage(Me.PicBsf1_0.Image, ch_Teki1_1_Px(ti1_1) - 5, ch_Teki1_1_Py(ti1_1) - 5, 40, 40)
 
         ' Same rule as above: the bottom edge stays at Py - 7, and the piece grows 11 px per count
         ' behind the side piece drawn next.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0_Bkf02.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 10), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 11 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 17, 20, 11 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19, 40, 40)
+        g.DrawImage(Me.PicBsf1_0_Bkf02.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 10), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 11 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 17, 20, 11 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        g.DrawImage(Me.PicBsf1_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19, 40, 40)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0_Bkf02.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 10), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 11 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 17, 20, 11 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19, 40, 40)
+        g.DrawImage(Me.PicBsf1_0_Bkf02.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 10), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 11 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 17, 20, 11 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        g.DrawImage(Me.PicBsf1_0.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19, 40, 40)
 
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66 + 60, 80, 40)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66 + 60, 80, 40)
+        g.DrawImage(Me.PicBsf1_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.5 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66 + 60, 80, 40)
+        g.DrawImage(Me.PicBsf1_4.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.5 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66 + 60, 80, 40)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 1.3 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66, 60, 120)
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 1.3 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66, 60, 120)
+        g.DrawImage(Me.PicBsf1_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 - 30 - 1.3 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66, 60, 120)
+        g.DrawImage(Me.PicBsf1_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 15 + 30 + 1.3 * ch_Teki1_1_Rt1_2(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 + 66, 60, 120)
 
         ' Horizontal offsets build up joint by joint, and each part further out adds one more Rt
         ' term. With Rt1_2 to Rt1_6 all at 10 from a zero start, the arm end below sits 7 + 36 +
         ' 30 + 57 + 33 = 163 px further out than at rest.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27, 40, 80)
+        g.DrawImage(Me.PicBsf1_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27, 40, 80)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27, 40, 80)
+        g.DrawImage(Me.PicBsf1_2.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27, 40, 80)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57, 40, 160)
+        g.DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57, 40, 160)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57, 40, 160)
+        g.DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57, 40, 160)
 
 
         ' The pivot is the top centre of the lower arm segment, at its x + 20 and its y. Point
@@ -154,7 +155,7 @@ Partial Public Class Form1
         ' 10 gives 45 degrees. The right beam uses the negative angle to mirror this one.
         mtx = New System.Drawing.Drawing2D.Matrix()
         mtx.RotateAt(4.5 * ch_Teki1_1_Rt1_8(ti1_1), New Point(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + 20, ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57 + 116))
-        ' A fresh Graphics confines the rotation to this beam and its segment. The later FromImage
+        ' A fresh Graphics confines the rotation to this beam and its segment. The later g
         ' calls draw unrotated.
         gr = System.Drawing.Graphics.FromImage(CanvasWork)
         gr.Transform = mtx
@@ -168,6 +169,8 @@ Partial Public Class Form1
         ' 90 to 100, and zero again by frame 150.
         gr.DrawImage(Me.PicE_Laser0_0_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + rnd.Next(12) - rnd.Next(12) - 100), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57 + 116 + 150, 240 + rnd.Next(24) - rnd.Next(24), 50 * ch_Teki1_1_Rt1_4(ti1_1) + 50 * ch_Teki1_1_Rt1_5(ti1_1) + 50 * ch_Teki1_1_Rt1_6(ti1_1))
         gr.DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 - 20 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1) - 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57 + 116, 40, 160)
+        gr.Dispose()
+        mtx.Dispose()
 
 
         mtx = New System.Drawing.Drawing2D.Matrix()
@@ -178,25 +181,28 @@ Partial Public Class Form1
         rnd = New Random()
         gr.DrawImage(Me.PicE_Laser0_0_3.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1) + rnd.Next(12) - rnd.Next(12) - 100), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57 + 116 + 150, 240 + rnd.Next(24) - rnd.Next(24), 50 * ch_Teki1_1_Rt1_4(ti1_1) + 50 * ch_Teki1_1_Rt1_5(ti1_1) + 50 * ch_Teki1_1_Rt1_6(ti1_1))
         gr.DrawImage(Me.PicBsf1_8.Image, CInt(ch_Teki1_1_Px(ti1_1) - 5 + 20 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1) + 3.3 * ch_Teki1_1_Rt1_6(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36 + 57 + 116, 40, 160)
+        gr.Dispose()
+        mtx.Dispose()
 
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_6.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 - 80 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36, 160, 80)
+        g.DrawImage(Me.PicBsf1_6.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 - 80 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 5.7 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36, 160, 80)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 + 80 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36, 160, 80)
+        g.DrawImage(Me.PicBsf1_7.Image, CInt(ch_Teki1_1_Px(ti1_1) - 65 + 80 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 5.7 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 + 36, 160, 80)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47, 80, 160)
+        g.DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47, 80, 160)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47, 80, 160)
+        g.DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47, 80, 160)
 
 
         ' These raised pieces move only 1.3 × Rt1_5 beyond the shoulder chain, so they trail the
         ' arm tip. The bottom edge stays at Py - 101 and the piece grows 16 px per count. The +23
         ' offset with width 34 centres it on the 80-wide part drawn next, which covers its base.
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Rt1_5(ti1_1) + 23), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 - 48 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 - 48, 80, 160)
+        g.DrawImage(Me.PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Rt1_5(ti1_1) + 23), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 - 48 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        g.DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1) - 3.6 * ch_Teki1_1_Rt1_3(ti1_1) - 3 * ch_Teki1_1_Rt1_4(ti1_1) - 1.3 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 - 48, 80, 160)
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Rt1_5(ti1_1) + 23), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 - 48 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 - 48, 80, 160)
+        g.DrawImage(Me.PicBsf1_5_Bkf01.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Rt1_5(ti1_1) + 23), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 - 48 - 16 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 45, 34, 16 * ch_Teki1_1_BkfCnt1_1(ti1_1))
+        g.DrawImage(Me.PicBsf1_5.Image, CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1) + 3.6 * ch_Teki1_1_Rt1_3(ti1_1) + 3 * ch_Teki1_1_Rt1_4(ti1_1) + 1.3 * ch_Teki1_1_Rt1_5(ti1_1)), ch_Teki1_1_Py(ti1_1) - 5 - 19 - 27 - 47 - 48, 80, 160)
+        g.Dispose()
 
 
     End Sub

@@ -10,6 +10,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub Ptn_Draw_Teki1_1_N56_B3(ByVal CanvasWork As Bitmap, ByVal ti1_1 As Integer)
 
+        Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
         ' Counters advance only while Py is within 60..860. Outside that band the robot is still
         ' drawn, frozen in its last pose.
         If ch_Teki1_1_Py(ti1_1) >= 0 + 60 And
@@ -202,7 +203,7 @@ Partial Public Class Form1
         End If
 
         '左足
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_1.Image,
+        Call g.DrawImage(Me.PicBsf2_1.Image,
                             CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.7 * ch_Teki1_1_Rt1_2(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 + 23,
                             50,
@@ -210,14 +211,14 @@ Partial Public Class Form1
 
 
         '右足
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_1.Image,
+        Call g.DrawImage(Me.PicBsf2_1.Image,
                             CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.7 * ch_Teki1_1_Rt1_2(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 + 23,
                             50,
                             100)
 
         '右足の裏
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_0_Bkf01.Image,
+        Call g.DrawImage(Me.PicBsf2_0_Bkf01.Image,
                             ch_Teki1_1_Px(ti1_1) + 1,
                             ch_Teki1_1_Py(ti1_1) - 10 - 8 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 14,
                             28,
@@ -225,74 +226,74 @@ Partial Public Class Form1
 
 
         '腰
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_0.Image,
+        Call g.DrawImage(Me.PicBsf2_0.Image,
                             ch_Teki1_1_Px(ti1_1) - 10,
                             ch_Teki1_1_Py(ti1_1) - 10,
                             50,
                             50)
 
         '左ブレード
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_0.Image,
+        Call g.DrawImage(Me.PicBsf2_0.Image,
                             CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22,
                             50,
                             50)
 
         '右ブレード
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_0.Image,
+        Call g.DrawImage(Me.PicBsf2_0.Image,
                             CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22,
                             50,
                             50)
 
         '左上腕の裏
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_2_Bkf01.Image,
+        Call g.DrawImage(Me.PicBsf2_2_Bkf01.Image,
                             CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * ch_Teki1_1_Rt1_3(ti1_1) + 11),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 82 - 13 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 30,
                             28,
                             13 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
         '左上腕
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_2.Image,
+        Call g.DrawImage(Me.PicBsf2_2.Image,
                             CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * ch_Teki1_1_Rt1_3(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 82,
                             50,
                             100)
 
         '右上腕の裏
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_2_Bkf01.Image,
+        Call g.DrawImage(Me.PicBsf2_2_Bkf01.Image,
                             CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * ch_Teki1_1_Rt1_3(ti1_1) + 11),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 82 - 13 * ch_Teki1_1_BkfCnt1_1(ti1_1) + 30,
                             28,
                             13 * ch_Teki1_1_BkfCnt1_1(ti1_1))
 
         '右上腕
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_2.Image,
+        Call g.DrawImage(Me.PicBsf2_2.Image,
                             CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * ch_Teki1_1_Rt1_3(ti1_1)),
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 82,
                             50,
                             100)
 
         '左大腕
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_5.Image,
+        Call g.DrawImage(Me.PicBsf2_5.Image,
                                         CInt(ch_Teki1_1_Px(ti1_1) - 25 - 40 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 5.8 * ch_Teki1_1_Rt1_4(ti1_1) - 0.67 * 10 * ch_Teki1_1_Rt1_5(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 - 70,
                                         80,
                                         200)
         '右大腕
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_5.Image,
+        Call g.DrawImage(Me.PicBsf2_5.Image,
                                         CInt(ch_Teki1_1_Px(ti1_1) - 25 + 40 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 5.8 * ch_Teki1_1_Rt1_4(ti1_1) + 0.67 * 10 * ch_Teki1_1_Rt1_5(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 - 70,
                                         80,
                                         200)
         '右スラスタ
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_6.Image,
+        Call g.DrawImage(Me.PicBsf2_6.Image,
                                         CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 5.8 * ch_Teki1_1_Rt1_4(ti1_1) - 2.9 * ch_Teki1_1_Rt1_5(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 + 68,
                                         50,
                                         150)
         '左スラスタ
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_6.Image,
+        Call g.DrawImage(Me.PicBsf2_6.Image,
                                         CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 5.8 * ch_Teki1_1_Rt1_4(ti1_1) + 2.9 * ch_Teki1_1_Rt1_5(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 + 68,
                                         50,
@@ -332,7 +333,9 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 + 68 + 88,
                             80,
                             200)
+            .Dispose()
         End With
+        mMatrix_L.Dispose()
 
 
         Dim mMatrix_R As New System.Drawing.Drawing2D.Matrix()
@@ -357,24 +360,26 @@ Partial Public Class Form1
                             ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37 + 68 + 88,
                             80,
                             200)
+            .Dispose()
         End With
+        mMatrix_R.Dispose()
 
         '左大腿後
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_4.Image,
+        Call g.DrawImage(Me.PicBsf2_4.Image,
                                          CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 5.8 * ch_Teki1_1_Rt1_4(ti1_1)),
                                          ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37,
                                          100,
                                          100)
 
         '右大腿後
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_4.Image,
+        Call g.DrawImage(Me.PicBsf2_4.Image,
                                          CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 5.8 * ch_Teki1_1_Rt1_4(ti1_1)),
                                          ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 - 37,
                                          100,
                                          100)
 
         '左下腕
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_2.Image,
+        Call g.DrawImage(Me.PicBsf2_2.Image,
                                         CInt(ch_Teki1_1_Px(ti1_1) - 10 - 25 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_4(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 + 28,
                                         50,
@@ -382,25 +387,26 @@ Partial Public Class Form1
 
 
         '右下腕
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_2.Image,
+        Call g.DrawImage(Me.PicBsf2_2.Image,
                                         CInt(ch_Teki1_1_Px(ti1_1) - 10 + 25 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_4(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28 + 28,
                                         50,
                                         100)
 
         '左腿後
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_3.Image,
+        Call g.DrawImage(Me.PicBsf2_3.Image,
                                          CInt(ch_Teki1_1_Px(ti1_1) - 35 - 50 - 0.8 * ch_Teki1_1_Rt1_2(ti1_1) - 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1)),
                                          ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28,
                                          100,
                                          50)
 
         '右腿後
-        Call System.Drawing.Graphics.FromImage(CanvasWork).DrawImage(Me.PicBsf2_3.Image,
+        Call g.DrawImage(Me.PicBsf2_3.Image,
                                         CInt(ch_Teki1_1_Px(ti1_1) - 35 + 50 + 0.8 * ch_Teki1_1_Rt1_2(ti1_1) + 1.2 * 2.75 * ch_Teki1_1_Rt1_3(ti1_1)),
                                         ch_Teki1_1_Py(ti1_1) - 10 - 22 - 28,
                                         100,
                                         50)
+        g.Dispose()
 
     End Sub
 

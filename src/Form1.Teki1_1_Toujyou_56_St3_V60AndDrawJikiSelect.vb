@@ -508,20 +508,22 @@ Partial Public Class Form1
         ' Draws on both stage 0 and stage 1, so the launched ship stays visible as the next stage
         ' begins.
         If m_Back_No = 0 Or m_Back_No = 1 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
             If m_GameTime >= 1 And m_GameTime <= 200 Then
 
                 '発進した自機
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect04.Image, New Rectangle(New Point(300, m_Screen_Height - 172), New Size(200, 104)), New Rectangle(New Point(0, 0), New Size(200, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect04.Image, New Rectangle(New Point(300, m_Screen_Height - 172), New Size(200, 104)), New Rectangle(New Point(0, 0), New Size(200, 104)), GraphicsUnit.Pixel)
 
             End If
 
             If m_GameTime >= 201 And m_GameTime <= 600 Then
 
                 ' Sinks 1 pixel per frame from frame 201 and is 400 pixels lower by frame 600.
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect04.Image, New Rectangle(New Point(300, m_Screen_Height - 172 + (m_GameTime - 201)), New Size(200, 104)), New Rectangle(New Point(0, 0), New Size(200, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect04.Image, New Rectangle(New Point(300, m_Screen_Height - 172 + (m_GameTime - 201)), New Size(200, 104)), New Rectangle(New Point(0, 0), New Size(200, 104)), GraphicsUnit.Pixel)
 
             End If
+            g.Dispose()
 
         End If
 
@@ -532,32 +534,33 @@ Partial Public Class Form1
     Sub Draw_JikiSelect0_0_2(ByVal CanvasWork As Bitmap)
 
         If m_Back_No = 0 Or m_Back_No = 1 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
             If m_GameTime >= 1 And m_GameTime <= 20 Then
 
                 ' The left and right halves of the 200-wide booster image are drawn as separate
                 ' 100-wide pieces at 300 and 400.
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
             End If
 
             If m_GameTime >= 21 And m_GameTime <= 60 Then
 
                 ' The halves part by 1 pixel per frame each and are 40 apart at frame 60.
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300 - (m_GameTime - 21), m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300 - (m_GameTime - 21), m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400 + (m_GameTime - 21), m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400 + (m_GameTime - 21), m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
             End If
 
             If m_GameTime >= 61 And m_GameTime <= 160 Then
 
                 ' Held open until frame 160, after which the closing pair below takes over.
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300 - 40, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300 - 40, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400 + 40, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400 + 40, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
             End If
 
@@ -565,28 +568,29 @@ Partial Public Class Form1
 
                 ' Closes at 2 pixels per frame. At frame 180 each half is 2 pixels from the joined
                 ' position.
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300 - 40 + 2 * (m_GameTime - 161), m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300 - 40 + 2 * (m_GameTime - 161), m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400 + 40 - 2 * (m_GameTime - 161), m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400 + 40 - 2 * (m_GameTime - 161), m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
             End If
 
             If m_GameTime >= 181 And m_GameTime <= 200 Then
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400, m_Screen_Height - 172), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
             End If
 
             If m_GameTime >= 201 And m_GameTime <= 600 Then
 
                 ' Both halves sink together at the same rate as the ship.
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300, m_Screen_Height - 172 + (m_GameTime - 201)), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(300, m_Screen_Height - 172 + (m_GameTime - 201)), New Size(100, 104)), New Rectangle(New Point(0, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
-                Graphics.FromImage(CanvasWork).DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400, m_Screen_Height - 172 + (m_GameTime - 201)), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
+                g.DrawImage(PicJikiSelect05.Image, New Rectangle(New Point(400, m_Screen_Height - 172 + (m_GameTime - 201)), New Size(100, 104)), New Rectangle(New Point(100, 0), New Size(100, 104)), GraphicsUnit.Pixel)
 
             End If
+            g.Dispose()
 
         End If
 
@@ -595,29 +599,31 @@ Partial Public Class Form1
     'パターン　背景
 
     Sub Ptn_DrawBack0_0_0(ByVal CanvasWork As Bitmap, ByVal Img As System.Drawing.Image)
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         '縦を2放つ、それを2ブロック分繰り返すつまり4回（0ースタート）
 
         '縦を一回書く
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_0_Px, ch_Back0_0_0_Py - 600, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_0_Px, ch_Back0_0_0_Py - 600, 400, 300)
 
         ' Two 400-wide columns and four 300-tall rows cover 800 by 1200 from Py - 600 to Py + 600.
         ' The 800 by 600 canvas is fully covered only while Px is 0 and Py stays between 0 and
         ' 600.
-        Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_0_Px + 400, ch_Back0_0_0_Py - 600, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_0_Px + 400, ch_Back0_0_0_Py - 600, 400, 300)
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_0_Px, ch_Back0_0_0_Py - 300, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_0_Px, ch_Back0_0_0_Py - 300, 400, 300)
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_0_Px + 400, ch_Back0_0_0_Py - 300, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_0_Px + 400, ch_Back0_0_0_Py - 300, 400, 300)
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_0_Px, ch_Back0_0_0_Py, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_0_Px, ch_Back0_0_0_Py, 400, 300)
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_0_Px + 400, ch_Back0_0_0_Py, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_0_Px + 400, ch_Back0_0_0_Py, 400, 300)
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_0_Px, ch_Back0_0_0_Py + 300, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_0_Px, ch_Back0_0_0_Py + 300, 400, 300)
 
-        Graphics.FromImage(CanvasWork).DrawImage(Img, ch_Back0_0_0_Px + 400, ch_Back0_0_0_Py + 300, 400, 300)
+        g.DrawImage(Img, ch_Back0_0_0_Px + 400, ch_Back0_0_0_Py + 300, 400, 300)
+        g.Dispose()
 
     End Sub
 

@@ -401,4 +401,24 @@ Public Class StageTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Stage 2's background draws its twenty scrolling tiles through one Graphics that it frees, so
+    ''' drawing it for many frames holds no more memory. A Graphics per tile left to the finalizer
+    ''' grows the process by some 50 MB over 600 frames.
+    ''' </summary>
+    <Fact>
+    Public Sub Stage2BackgroundFreesWhatItDrawsWith()
+        Using game As New Game(), canvas As New Bitmap(800, 600)
+            game.Click("Stage2")
+            game("m_GameTime") = 300
+            game.Run("Draw_Back1_0_0", canvas)
+            Dim memory As Long = Process.GetCurrentProcess().WorkingSet64
+            For n As Integer = 1 To 600
+                game.Run("Draw_Back1_0_0", canvas)
+            Next
+            Dim grownMB As Long = (Process.GetCurrentProcess().WorkingSet64 - memory) \ (1024 * 1024)
+            Assert.True(grownMB < 10, "grew by " & grownMB & " MB")
+        End Using
+    End Sub
+
 End Class
