@@ -270,10 +270,11 @@ Partial Public Class Form1
                                     If ch_Teki1_1_Py(T) >= 90 And ch_Teki1_1_Py(T) <= m_Screen_Height + 150 Then
                                         If T >= 126 And T <= 145 Then
                                             Dim gm1 As New Drawing2D.Matrix()
-                                            ' Rot1_1 is overwritten with the bearing here and then
-                                            ' compared with the same expression. The >= test
-                                            ' therefore holds, and Rot1_3 rises by one every
-                                            ' frame. In the earlier rotation blocks, the
+                                            ' Rot1_1 is an Integer, so it takes the bearing rounded
+                                            ' here and is then compared with the same expression.
+                                            ' Rot1_3 rises by one in a frame where the bearing
+                                            ' rounds up and falls by one where it rounds down, so
+                                            ' the column sweeps. In the earlier rotation blocks, the
                                             ' comparisons for m_Back_No 1 and 3 read the Rot1_1
                                             ' stored on the previous frame.
                                             ch_Teki1_1_Rot1_1(T) = 0 + Math.Atan2((ch_Jiki1_1_Py + (60 \ 2)) - (ch_Teki1_1_Py(T) + (30 \ 2)), (ch_Jiki1_1_Px + (60 \ 2)) - (ch_Teki1_1_Px(T) + (30 \ 2)))
@@ -329,8 +330,8 @@ Partial Public Class Form1
                                         If T >= 146 And T <= 165 Then
                                             Dim gm1 As New Drawing2D.Matrix()
                                             ' The second half adds three quarter-turns (3π/2) to
-                                            ' the bearing instead of 0. The assignment and the >=
-                                            ' test again match, so Rot1_3 rises one per frame.
+                                            ' the bearing instead of 0. The >= test again compares
+                                            ' the rounded bearing with itself, as above.
                                             ch_Teki1_1_Rot1_1(T) = (Math.PI / 2) * 3 + Math.Atan2((ch_Jiki1_1_Py + (60 \ 2)) - (ch_Teki1_1_Py(T) + (30 \ 2)), (ch_Jiki1_1_Px + (60 \ 2)) - (ch_Teki1_1_Px(T) + (30 \ 2)))
                                             If ch_Teki1_1_Rot1_1(T) >= (Math.PI / 2) * 3 + Math.Atan2((ch_Jiki1_1_Py + (60 \ 2)) - (ch_Teki1_1_Py(T) + (30 \ 2)), (ch_Jiki1_1_Px + (60 \ 2)) - (ch_Teki1_1_Px(T) + (30 \ 2))) Then
                                                 ch_Teki1_1_Rot1_3(T) += 1
