@@ -9,13 +9,13 @@ Partial Public Class Form1
         ' drawing.
         Dim i As Integer
         Dim j As Integer
+        Dim gCanvas As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
         For i = 0 To 69
             If ch_Jiki1_1_Shot1_1_Active(i) = 1 Then
                 ' Any other ship number skips the whole body, so those shots are neither drawn nor
                 ' retired here.
                 If m_Jiki_No = 1 Or m_Jiki_No = 2 Or m_Jiki_No = 3 Then
-                    Dim gCanvas As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                     Dim rotate As New System.Drawing.Drawing2D.Matrix()
                     ' Adds 90° to the heading converted to degrees. Example: Dr = -π/2 gives 90 -
                     ' 90 = 0°, no turn. The pivot (Px+15, Py+40) lies 10 px below the sprite
@@ -30,7 +30,7 @@ Partial Public Class Form1
                     If ch_Jiki1_1_Shot1_1_No = 1 Then
                         g.DrawImage(PicJiki1_1Shot1_1.Image, ch_Jiki1_1_Shot1_1_Px(i) - 3, ch_Jiki1_1_Shot1_1_Py(i) + 3, 36, 54)
                         If ch_Jiki1_1_Shot1_1_Stf(i) = 1 Then
-                            ' A fresh Graphics has no transform, so the two flashes stay upright
+                            ' gCanvas has no transform, so the two flashes stay upright
                             ' at ship x+8 and x+32 whatever the shot's angle.
                             gCanvas.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 - 12, ch_Jiki1_1_Py - 28, 20, 34)
                             gCanvas.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Px + 20 + 12, ch_Jiki1_1_Py - 28, 20, 34)
@@ -149,10 +149,10 @@ Partial Public Class Form1
                     Next
                     g.Dispose()
                     rotate.Dispose()
-                    gCanvas.Dispose()
                 End If
             End If
         Next i
+        gCanvas.Dispose()
     End Sub
 
     '    ***** Draw Jiki1_1_Shot1_1_Stb *****
@@ -184,6 +184,7 @@ Partial Public Class Form1
         Dim i As Integer
         Dim j As Integer
         Dim k As Integer
+        Dim gCanvas As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
         ' Nothing here draws before m_GameTime 201 or while m_Laser_On is not 1.
         If m_GameTime >= 201 Then
@@ -239,7 +240,6 @@ Partial Public Class Form1
                         For k = 0 To 7
                             If j >= 1 And j <= 16 Then
                                 If ch_Jiki1_1_Stb1_1_RayShot1_1_Active(i, j, k) = 1 Then
-                                    Dim gCanvas As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                                     If m_Jiki_No = 1 Then
                                         ' Sparkle k is a square of side 2k centred on its point. k
                                         ' = 7 gives 14 x 14 at (Px-7, Py-7); k = 0 gives zero
@@ -252,7 +252,6 @@ Partial Public Class Form1
                                     If m_Jiki_No = 3 Then
                                         gCanvas.DrawImage(PicMyshot1ygy.Image, ch_Jiki1_1_Stb1_1_RayShot1_1_Px(i, j, k) - k, ch_Jiki1_1_Stb1_1_RayShot1_1_Py(i, j, k) - k, 2 * k, 2 * k)
                                     End If
-                                    gCanvas.Dispose()
                                 End If
                             End If
                         Next k
@@ -260,6 +259,7 @@ Partial Public Class Form1
                 Next i
             End If
         End If
+        gCanvas.Dispose()
     End Sub
 
     '    ***** LockMk1 *****
@@ -267,6 +267,7 @@ Partial Public Class Form1
         ' Draws one marker per locked enemy across all 0 to ch_Teki1_1_MAX slots, unlike the
         ' laser's 0 to 57. It is shown only while BonBon_Cnt is from 0 to 20.
         Dim i As Integer
+        Dim gCanvas As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
         If m_GameTime >= 201 Then
             If m_Lock_On = 1 Then
@@ -276,7 +277,6 @@ Partial Public Class Form1
                         ' centred on (x, y) and shrinks by 4 px per count. Example: cn = 10, cnt =
                         ' 5 gives 20 x 20 at x-10, y-10. When cnt equals cn the marker is 0 x 0.
                         If ch_Teki1_1_BonBon_Cnt(i) >= 0 And ch_Teki1_1_BonBon_Cnt(i) <= 20 Then
-                            Dim gCanvas As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
                             If m_Jiki_No = 1 Then
                                 ' On these backgrounds the marker turns 18° per cn step, so 20
                                 ' steps make a full turn. The pivot is the marker centre, so it
@@ -319,12 +319,12 @@ Partial Public Class Form1
                                     gCanvas.DrawImage(PicLockMk1_3.Image, ch_Jiki1_1_Lock1_1_x(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), ch_Jiki1_1_Lock1_1_y(i) - 2 * ch_Jiki1_1_Lock1_1_cn(i) + 2 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i), 4 * ch_Jiki1_1_Lock1_1_cn(i) - 4 * ch_Teki1_1_BonBon_Cnt(i))
                                 End If
                             End If
-                            gCanvas.Dispose()
                         End If
                     End If
                 Next i
             End If
         End If
+        gCanvas.Dispose()
     End Sub
 
     '*****
